@@ -1,0 +1,84 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RptForm
+#Region "Windows フォーム デザイナで生成されたコード "
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        MyBase.New()
+
+        'この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+    End Sub
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing Then
+                If Not components Is Nothing Then
+                    components.Dispose()
+                End If
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Viewer1 = New DataDynamics.ActiveReports.Viewer.Viewer
+        Me.BtnSetPrint = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'Viewer1
+        '
+        Me.Viewer1.BackColor = System.Drawing.SystemColors.Control
+        Me.Viewer1.Document = New DataDynamics.ActiveReports.Document.Document("ARNet Document")
+        Me.Viewer1.Location = New System.Drawing.Point(0, 40)
+        Me.Viewer1.Name = "Viewer1"
+        Me.Viewer1.ReportViewer.CurrentPage = 0
+        Me.Viewer1.ReportViewer.MultiplePageCols = 3
+        Me.Viewer1.ReportViewer.MultiplePageRows = 2
+        Me.Viewer1.ReportViewer.ViewType = DataDynamics.ActiveReports.Viewer.ViewType.Normal
+        Me.Viewer1.Size = New System.Drawing.Size(1014, 728)
+        Me.Viewer1.TabIndex = 4
+        Me.Viewer1.TableOfContents.Text = "Table Of Contents"
+        Me.Viewer1.TableOfContents.Width = 200
+        Me.Viewer1.TabTitleLength = 35
+        Me.Viewer1.Toolbar.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        '
+        'BtnSetPrint
+        '
+        Me.BtnSetPrint.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.BtnSetPrint.Location = New System.Drawing.Point(30, 5)
+        Me.BtnSetPrint.Name = "BtnSetPrint"
+        Me.BtnSetPrint.Size = New System.Drawing.Size(120, 25)
+        Me.BtnSetPrint.TabIndex = 175
+        Me.BtnSetPrint.Text = "F3:出力仕様等設定"
+        Me.BtnSetPrint.UseVisualStyleBackColor = True
+        '
+        'RptForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1016, 734)
+        Me.Controls.Add(Me.BtnSetPrint)
+        Me.Controls.Add(Me.Viewer1)
+        Me.Name = "RptForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "RptForm"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Viewer1 As DataDynamics.ActiveReports.Viewer.Viewer
+    Friend WithEvents BtnSetPrint As System.Windows.Forms.Button
+#End Region
+
+End Class

@@ -1,0 +1,56 @@
+Partial Public Class Rpt_EstAO02
+    Inherits DataDynamics.ActiveReports.ActiveReport3
+
+    Private WithEvents lblJibaiseki As DataDynamics.ActiveReports.Label
+    Private WithEvents lblJAF As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNini As DataDynamics.ActiveReports.Label
+    Private WithEvents lblAzukariKensaToroku As DataDynamics.ActiveReports.Label
+    Private WithEvents lblAzukariShakoShomei As DataDynamics.ActiveReports.Label
+    Private WithEvents lblAzukariSitadori As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriNenshiki As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriKatashiki As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriShakennbi As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriJibaiMikeika As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriTorokuNo As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriShadaiNo As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShidadoriSoko As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriZeiMikeika As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShidatoriKakaku As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriTotal As DataDynamics.ActiveReports.Label
+    Private WithEvents lblGenkin As DataDynamics.ActiveReports.Label
+    Private WithEvents lblHikazeiYobiM1 As DataDynamics.ActiveReports.Label
+    Private WithEvents lblHikazeiYobiM2 As DataDynamics.ActiveReports.Label
+    Private WithEvents lblHikazeiYobiM3 As DataDynamics.ActiveReports.Label
+    Private WithEvents lblHikazeiYobiM4 As DataDynamics.ActiveReports.Label
+    Private WithEvents lblSonotaTotal As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShokeihiTotal As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShohizeiTotal As DataDynamics.ActiveReports.Label
+    Private WithEvents lblGenkinHanbaiKakaku As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriZansaiGaku As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriZei As DataDynamics.ActiveReports.Label
+    Private WithEvents lblMoushikomikin As DataDynamics.ActiveReports.Label
+    Private WithEvents lbbShitadorisha As DataDynamics.ActiveReports.Label
+    Private WithEvents lblAtamakin As DataDynamics.ActiveReports.Label
+    Private WithEvents lblKappuGankin As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShiharaiGokeikin As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriSateigaku As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriShoyusha As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShitadoriSateibi As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShiyousha As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniSharyoMenseki As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaijinKbn As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaibutuKbn As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTojoshaKbn As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniSharyoShurui As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniSharyoMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaijinShurui As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaijinMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaibutuShurui As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTaibutuMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTojoshaShurui As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTojoshaMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniShurui As DataDynamics.ActiveReports.Label
+    Private WithEvents lblNiniTotalMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShokeihiKazeiMoney As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShokeihiKazeiTax As DataDynamics.ActiveReports.Label
+End Class

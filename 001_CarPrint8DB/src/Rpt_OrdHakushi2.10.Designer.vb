@@ -1,0 +1,79 @@
+Partial Public Class Rpt_OrdHakushi2
+    Inherits DataDynamics.ActiveReports.ActiveReport3
+#Region " ActiveReports Designer generated code "
+
+
+    Private WithEvents Label56 As DataDynamics.ActiveReports.Label
+    Private WithEvents lblShokeihiKazeiTax As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTaxInfo2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label60 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label73 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label74 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label76 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label77 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label78 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label79 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuNm9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label88 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label38 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label80 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuSu9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKin9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblFuzokuKinTotal As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label81 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label82 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label83 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label84 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label85 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label86 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuNm9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents Label98 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu7 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu8 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuSu9 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin1 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin2 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin3 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin4 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin5 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin6 As DataDynamics.ActiveReports.Label
+    Friend WithEvents lblTokubetsuKin7 As DataDynamics.ActiveReports.Label
+#End Region
+End Class

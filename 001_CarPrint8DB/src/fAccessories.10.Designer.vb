@@ -1,0 +1,63 @@
+Partial Friend Class fAccessories
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナによって生成されたコード "
+
+    Public WithEvents lblFuzokuhinMeiKin_14 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_13 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_12 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_11 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_10 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_09 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_08 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_07 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_06 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_05 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_04 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_03 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_02 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_01 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuhinMeiKin_00 As System.Windows.Forms.Label
+    Public WithEvents lbl特別仕様消費税 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuTokubetsuKin As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents lbl付属品消費税 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents lblFuzokuKin As System.Windows.Forms.Label
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents lbl_17 As System.Windows.Forms.Label
+	Public WithEvents lbl_16 As System.Windows.Forms.Label
+	Public WithEvents lbl_15 As System.Windows.Forms.Label
+	Public WithEvents lbl_14 As System.Windows.Forms.Label
+	Public WithEvents lbl_13 As System.Windows.Forms.Label
+	Public WithEvents lbl_12 As System.Windows.Forms.Label
+	Public WithEvents lbl_11 As System.Windows.Forms.Label
+	Public WithEvents lbl_10 As System.Windows.Forms.Label
+	Public WithEvents lbl_09 As System.Windows.Forms.Label
+	Public WithEvents lbl_08 As System.Windows.Forms.Label
+	Public WithEvents lbl_07 As System.Windows.Forms.Label
+	Public WithEvents lbl_06 As System.Windows.Forms.Label
+	Public WithEvents lbl_05 As System.Windows.Forms.Label
+	Public WithEvents lbl_04 As System.Windows.Forms.Label
+	Public WithEvents lbl_03 As System.Windows.Forms.Label
+	Public WithEvents lbl_02 As System.Windows.Forms.Label
+	Public WithEvents lbl_01 As System.Windows.Forms.Label
+	Public WithEvents lbl_00 As System.Windows.Forms.Label
+	Public WithEvents Label17 As System.Windows.Forms.Label
+	Public WithEvents Label15 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents Label2 As System.Windows.Forms.Label
+	Public WithEvents Label18 As System.Windows.Forms.Label
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents txtFusokuGenkaUnitT9 As System.Windows.Forms.TextBox
+    Public WithEvents txtFusokuGenkaUnitT8 As System.Windows.Forms.TextBox
+    Public WithEvents txtFusokuGenkaUnitT7 As System.Windows.Forms.TextBox
+    Public WithEvents txtFusokuGenkaUnitT6 As System.Windows.Forms.TextBox
+    Public WithEvents txtFusokuGenkaUnitT5 As System.Windows.Forms.TextBox
+    Public WithEvents txtFusokuGenkaUnitT4 As System.Windows.Forms.TextBox
+#End Region
+End Class

@@ -1,0 +1,49 @@
+Partial Class fAccessories
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents CmdCancel As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Public WithEvents mSetEtc As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mSetEtcLoan As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mSetEtcStaff As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mSetEtcFuzoku As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mSetEtcShokeihi As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mSetEtcJibaiSet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetRikuunkyoku As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetHensokuki As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetNiniShurui As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetNiniNenrei As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetSobihin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetHaikiryoUnit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcSetCarName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents CmdBtnDel18 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel17 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel16 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel15 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel14 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel13 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel12 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel11 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel10 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel9 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel8 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel7 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel6 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel5 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel4 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel3 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel2 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnDel1 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel17 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel16 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel15 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel14 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel13 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel12 As System.Windows.Forms.Button
+    Friend WithEvents CmdBtnSel11 As System.Windows.Forms.Button
+End Class

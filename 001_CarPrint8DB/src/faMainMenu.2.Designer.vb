@@ -1,0 +1,55 @@
+Partial Class faMainMenu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn1_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_01 As System.Windows.Forms.Button
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents txtInfo As System.Windows.Forms.TextBox
+    Friend WithEvents lblVerInfo As System.Windows.Forms.Label
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents Btn2_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_01 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn3_01 As System.Windows.Forms.Button
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn6_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn6_06 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class faMainMenu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn3_10S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_09S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_08S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_07S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_06S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_05S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_04S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_03S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_02S As System.Windows.Forms.Button
+    Friend WithEvents Btn3_01S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_11S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_10S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_09S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_08S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_07S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_06S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_05S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_04S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_03S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_02S As System.Windows.Forms.Button
+    Friend WithEvents Btn6_01S As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblHideCommand As System.Windows.Forms.Label
+    Friend WithEvents lblLicenseInfo As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn4_11S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_10S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_09S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_08S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_07S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_06S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_05S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_04S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_03S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_02S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_01S As System.Windows.Forms.Button
+    Friend WithEvents Btn4_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn4_01 As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,55 @@
+Partial Class faMainMenu
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents Btn5_11S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_10S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_09S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_08S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_07S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_06S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_05S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_04S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_03S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_02S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_01S As System.Windows.Forms.Button
+	Friend WithEvents Btn5_12 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_11 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_10 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_09 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_08 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_07 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_06 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_05 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_04 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_03 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_02 As System.Windows.Forms.Button
+	Friend WithEvents Btn5_01 As System.Windows.Forms.Button
+	Friend WithEvents lblBack1_1 As System.Windows.Forms.Label
+	Friend WithEvents lblBack1_3 As System.Windows.Forms.Label
+	Friend WithEvents lblBack1_2 As System.Windows.Forms.Label
+	Friend WithEvents lblBack1_1b As System.Windows.Forms.Label
+	Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+	Friend WithEvents Btn7_11S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_10S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_09S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_08S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_07S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_06S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_05S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_04S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_03S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_02S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_01S As System.Windows.Forms.Button
+	Friend WithEvents Btn7_12 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_11 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_10 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_09 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_08 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_07 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_06 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_05 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_04 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_03 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_02 As System.Windows.Forms.Button
+	Friend WithEvents Btn7_01 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class frm_DtlShiireCar
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel007 As System.Windows.Forms.Panel
+    Friend WithEvents lblPic1 As System.Windows.Forms.Label
+    Friend WithEvents lblPic2 As System.Windows.Forms.Label
+    Friend WithEvents lblPic3 As System.Windows.Forms.Label
+    Friend WithEvents lblPic4 As System.Windows.Forms.Label
+    Friend WithEvents lblPic5 As System.Windows.Forms.Label
+    Friend WithEvents BtnPic5 As System.Windows.Forms.Button
+    Friend WithEvents PicImage5 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnPic4 As System.Windows.Forms.Button
+    Friend WithEvents PicImage4 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnPic3 As System.Windows.Forms.Button
+    Friend WithEvents PicImage3 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnPic2 As System.Windows.Forms.Button
+    Friend WithEvents PicImage2 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnPic1 As System.Windows.Forms.Button
+    Friend WithEvents PicImage1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel008 As System.Windows.Forms.Panel
+    Friend WithEvents CmdFkey12 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey11 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey7 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey3 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey2 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey1 As System.Windows.Forms.Button
+    Friend WithEvents Panel005 As System.Windows.Forms.Panel
+    Friend WithEvents Panel001 As System.Windows.Forms.Panel
+    Public WithEvents lblShiresakiName As System.Windows.Forms.Label
+    Public WithEvents lblShiresakiCd As System.Windows.Forms.Label
+    Friend WithEvents CmdCust00 As System.Windows.Forms.Button
+    Public WithEvents Label59 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Public WithEvents txtSokoKyoriShiire As System.Windows.Forms.TextBox
+    Public WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Panel006 As System.Windows.Forms.Panel
+    Public WithEvents Label27 As System.Windows.Forms.Label
+    Public WithEvents txtHoshoKyori As System.Windows.Forms.TextBox
+    Public WithEvents Label26 As System.Windows.Forms.Label
+    Public WithEvents txtHoshoMonths As System.Windows.Forms.TextBox
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CmbHoshoKbn As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Panel004 As System.Windows.Forms.Panel
+    Public WithEvents Label51 As System.Windows.Forms.Label
+    Public WithEvents Label52 As System.Windows.Forms.Label
+    Public WithEvents txtTaShireDate4 As System.Windows.Forms.TextBox
+    Public WithEvents txtTaShireDate3 As System.Windows.Forms.TextBox
+    Public WithEvents txtTaShireDate2 As System.Windows.Forms.TextBox
+End Class

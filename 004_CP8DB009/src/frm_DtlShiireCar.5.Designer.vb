@@ -1,0 +1,54 @@
+Partial Public Class frm_DtlShiireCar
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtUnpanHiyo As System.Windows.Forms.TextBox
+    Public WithEvents txtSalePrice As System.Windows.Forms.TextBox
+    Public WithEvents txtHontaiShirePrice As System.Windows.Forms.TextBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents CmbHontaiPriceTaxKbn As System.Windows.Forms.ComboBox
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Public WithEvents CmbRakusatsuRyoTaxKbn As System.Windows.Forms.ComboBox
+    Public WithEvents Label69 As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents CmbUnpanHiyoTaxKbn As System.Windows.Forms.ComboBox
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents Label70 As System.Windows.Forms.Label
+    Public WithEvents Label71 As System.Windows.Forms.Label
+    Public WithEvents Label72 As System.Windows.Forms.Label
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Public WithEvents txtShireTaxRitsu As System.Windows.Forms.TextBox
+    Public WithEvents lblShireTax As System.Windows.Forms.Label
+    Public WithEvents lblTaxInfo As System.Windows.Forms.Label
+    Public WithEvents Label74 As System.Windows.Forms.Label
+    Public WithEvents CmbShireKbn As System.Windows.Forms.ComboBox
+    Public WithEvents Label77 As System.Windows.Forms.Label
+    Public WithEvents Label80 As System.Windows.Forms.Label
+    Public WithEvents CmbShiyoKbn As System.Windows.Forms.ComboBox
+    Public WithEvents Label81 As System.Windows.Forms.Label
+    Public WithEvents txtSalePrice2 As System.Windows.Forms.TextBox
+    Public WithEvents Label79 As System.Windows.Forms.Label
+    Public WithEvents txtSeibiHiyo As System.Windows.Forms.TextBox
+    Public WithEvents Label78 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents txtJidoshaShutokuZei As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents CmbCarPrice As System.Windows.Forms.ComboBox
+    Public WithEvents lblTaShiresakiCd7 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd6 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd5 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd4 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd3 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd2 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd1 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd0 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd9 As System.Windows.Forms.Label
+    Public WithEvents lblTaShiresakiCd8 As System.Windows.Forms.Label
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents CmbStaffName As System.Windows.Forms.ComboBox
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+End Class

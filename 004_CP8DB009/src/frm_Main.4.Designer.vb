@@ -1,0 +1,56 @@
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtDateToroku As System.Windows.Forms.TextBox
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents CmbNenshiki_KatashikiMM As System.Windows.Forms.ComboBox
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Public WithEvents Label43 As System.Windows.Forms.Label
+    Public WithEvents Label44 As System.Windows.Forms.Label
+    Public WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Public WithEvents CmbHaikiryoUnit2 As System.Windows.Forms.ComboBox
+    Public WithEvents txtHaikiryo2 As System.Windows.Forms.TextBox
+    Public WithEvents lblHaikiryo2 As System.Windows.Forms.Label
+    Public WithEvents CmbHaikiryoUnit1 As System.Windows.Forms.ComboBox
+    Public WithEvents txtHaikiryo1 As System.Windows.Forms.TextBox
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents PnlCustomer As System.Windows.Forms.Panel
+    Friend WithEvents BtnFormF5 As System.Windows.Forms.Button
+    Public WithEvents Label59 As System.Windows.Forms.Label
+    Public WithEvents lblCustomerCd As System.Windows.Forms.Label
+    Public WithEvents lblCustomerName As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Public WithEvents txtOwnerAddress As System.Windows.Forms.TextBox
+    Public WithEvents txtOwnerName As System.Windows.Forms.TextBox
+    Friend WithEvents BtnOwner2 As System.Windows.Forms.Button
+    Friend WithEvents BtnOwner3 As System.Windows.Forms.Button
+    Friend WithEvents BtnOwner1 As System.Windows.Forms.Button
+    Public WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Public WithEvents Label63 As System.Windows.Forms.Label
+    Public WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents BtnUser2 As System.Windows.Forms.Button
+    Friend WithEvents BtnUser3 As System.Windows.Forms.Button
+    Friend WithEvents BtnUser1 As System.Windows.Forms.Button
+    Public WithEvents txtOperaterAddress As System.Windows.Forms.TextBox
+    Public WithEvents Label31 As System.Windows.Forms.Label
+    Public WithEvents txtOperaterName As System.Windows.Forms.TextBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Public WithEvents Label27 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnState2 As System.Windows.Forms.Button
+    Friend WithEvents BtnState3 As System.Windows.Forms.Button
+    Friend WithEvents BtnState1 As System.Windows.Forms.Button
+    Public WithEvents Label47 As System.Windows.Forms.Label
+    Public WithEvents txtSiyoHonkyoti As System.Windows.Forms.TextBox
+    Friend WithEvents BtnUser4 As System.Windows.Forms.Button
+    Friend WithEvents BtnState4 As System.Windows.Forms.Button
+    Friend WithEvents BtnState5 As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Public WithEvents txtShakenYukoKigen As System.Windows.Forms.TextBox
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Public WithEvents CmbHensokuki As System.Windows.Forms.ComboBox
+    Public WithEvents txtSobihin As System.Windows.Forms.TextBox
+    Public WithEvents txtDoor As System.Windows.Forms.TextBox
+    Public WithEvents txtColor As System.Windows.Forms.TextBox
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents CmbShinChuKbn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblShinChuKbn As System.Windows.Forms.Label
+    Public WithEvents txtDateNoki As System.Windows.Forms.TextBox
+    Public WithEvents lblNoshaDay As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents txtSokoKyori As System.Windows.Forms.TextBox
+    Public WithEvents lblSokoKyori As System.Windows.Forms.Label
+    Public WithEvents Label45 As System.Windows.Forms.Label
+    Public WithEvents txtGradeType As System.Windows.Forms.TextBox
+    Public WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents lblCustomerAdress As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents TSM_10 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class RptCP8DB013Contract
+    Inherits DataDynamics.ActiveReports.ActiveReport3
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class ComFrmMfCustomerLine
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblInfo As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents CmdFkey12 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey11 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey7 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey3 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey2 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey1 As System.Windows.Forms.Button
+    Friend WithEvents FpSpread1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents FpSpread1_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblSelString4 As System.Windows.Forms.Label
+    Friend WithEvents CmbSelField4 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtSelString4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelString3 As System.Windows.Forms.Label
+    Friend WithEvents CmbSelField3 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtSelString3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelString2 As System.Windows.Forms.Label
+    Friend WithEvents CmbSelField2 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtSelString2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSelString1 As System.Windows.Forms.Label
+    Friend WithEvents CmbSelField1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtSelString1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents CmbKbnCustomer As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents CmbKbnTraide As System.Windows.Forms.ComboBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents lblDeleteData As System.Windows.Forms.Label
+    Friend WithEvents ChkEtcFlg10 As System.Windows.Forms.CheckBox
+End Class

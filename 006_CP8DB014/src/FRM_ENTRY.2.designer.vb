@@ -1,0 +1,57 @@
+Partial Class frm_Entry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents CmdFkey12 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey11 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey10 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey9 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey7 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey6 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey5 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey4 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey3 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey2 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey1 As System.Windows.Forms.Button
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblInfo As System.Windows.Forms.Label
+    Friend WithEvents txtIdKey As System.Windows.Forms.TextBox
+    Friend WithEvents BtnF3 As System.Windows.Forms.Button
+    Public WithEvents CmbRikuunKyokuBoushtNotes6 As System.Windows.Forms.ComboBox
+    Public WithEvents CmbGengoBoushtNotes3 As System.Windows.Forms.ComboBox
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents Label32 As System.Windows.Forms.Label
+    Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Public WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents BtnF8Haraide As System.Windows.Forms.Button
+    Public WithEvents lblNoshaDay As System.Windows.Forms.Label
+    Friend WithEvents Panel01UkeCar As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents lblSokoKyori As System.Windows.Forms.Label
+    Public WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents TSM_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_21RinkuunMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_22HensokukiMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_23SobihinMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_24HaikiryoUnitMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_25CarNameMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_26CustomerMnt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnF9PostNoHaraide As System.Windows.Forms.Button
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BtnF6 As System.Windows.Forms.Button
+    Friend WithEvents BtnF5 As System.Windows.Forms.Button
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents mSetEtcCustomerCarMente As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mSetEtcShireCarMente As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnF7 As System.Windows.Forms.Button
+    Public WithEvents Label51 As System.Windows.Forms.Label
+    Public WithEvents Label39 As System.Windows.Forms.Label
+End Class

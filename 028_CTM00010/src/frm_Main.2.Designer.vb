@@ -1,0 +1,50 @@
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtE_Mail2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtWorkCompany As System.Windows.Forms.TextBox
+    Friend WithEvents lblSHITEI_RPT1 As System.Windows.Forms.Label
+    Friend WithEvents CmbKbnTraide As System.Windows.Forms.ComboBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents txtKeiriCd As System.Windows.Forms.TextBox
+    Friend WithEvents lblKeiriCd As System.Windows.Forms.Label
+    Friend WithEvents txtDeleteFlg As System.Windows.Forms.TextBox
+    Friend WithEvents txtCityCd As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerStaffName As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtCustomerBD As System.Windows.Forms.TextBox
+    Friend WithEvents CmbKbnCustomer As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtTel_InSideNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtTel_CellNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtE_MailCell1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents CmbE_MailKbn As System.Windows.Forms.ComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents CmbE_MailCellKbn As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtWorkTel As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents txtWorkPlace As System.Windows.Forms.TextBox
+    Friend WithEvents CmbAtenaKbn1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAtenaOutKbn As System.Windows.Forms.Label
+    Friend WithEvents lblAtenaOutKbn1 As System.Windows.Forms.Label
+    Friend WithEvents lblAtenaOutKbn2 As System.Windows.Forms.Label
+    Friend WithEvents CmbAtenaNenga As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAtenaOutKbn3 As System.Windows.Forms.Label
+    Friend WithEvents CmbAtenaShochu As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAtenaOutKbn4 As System.Windows.Forms.Label
+    Friend WithEvents CmbAtenaEvent As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSeikyuKbn As System.Windows.Forms.Label
+    Friend WithEvents CmbBillKubun As System.Windows.Forms.ComboBox
+    Friend WithEvents lblBillingNameALL As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn1_11S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_10S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_09S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_08S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_07S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_06S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_05S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_04S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_03S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_02S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_01S As System.Windows.Forms.Button
+    Friend WithEvents Btn1_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn1_01 As System.Windows.Forms.Button
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn2_11S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_10S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_09S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_08S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_07S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_06S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_05S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_04S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_03S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_02S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_01S As System.Windows.Forms.Button
+    Friend WithEvents Btn2_12 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_11 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_10 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_09 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_08 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_07 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_06 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_05 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_04 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_03 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_02 As System.Windows.Forms.Button
+    Friend WithEvents Btn2_01 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class InvoiceReport3
+    Inherits DataDynamics.ActiveReports.ActiveReport3
+
+End Class
