@@ -9,7 +9,7 @@ passed=0; failed=0; total=0
 for proj in tests/*/*.Tests.vbproj; do
   name=$(basename "$proj" .vbproj)
   dll="$(dirname "$proj")/bin/$name.dll"
-  out=$(xvfb-run -a mono "$runner" "$dll" -noappdomain -parallel none 2>&1 || true)
+  out=$(timeout 600 xvfb-run -a mono "$runner" "$dll" -noappdomain -parallel none 2>&1 || true)
   echo "$out"
   line=$(echo "$out" | grep -E "^\s+$name\s+Total:" || true)
   t=$(echo "$line" | sed -nE 's/.*Total: ([0-9]+).*/\1/p'); t=${t:-0}

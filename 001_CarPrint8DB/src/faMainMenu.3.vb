@@ -1071,7 +1071,7 @@ Partial Public Class faMainMenu
 
                 ' Index 5 is TabPage6, the management tab that holds the licence buttons. It is
                 ' selected before the message so it is the tab on view once the message is closed.
-                TabControl1.SelectedIndex = 5
+                TabControl1.SelectedIndex = 6   'TabPage6 はタブの7番目（TabPage7 の後に追加されている）
                 Call S_MsgBox("評価版の使用期限を超過しました。" + vbNewLine + "処理を継続できません。", "S", 1)
 
                 ' Every loop stops at UBound - 1, so the F12 exit button at the last index stays

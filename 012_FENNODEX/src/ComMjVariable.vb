@@ -34,6 +34,7 @@ Module ComMjVariable
     Public PubIntCtrl001 As Integer
     Public PubIntCtrl002 As Integer
     Public PubIntCtrl003 As Integer
+    Public PubIntCtrl005 As Integer
 
     Public PubBlnCtrl001 As Boolean
     Public PubBlnCtrl002 As Boolean

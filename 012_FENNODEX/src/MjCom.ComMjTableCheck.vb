@@ -954,4 +954,12 @@ Partial Module ComMjTableCheck
 P_027DataAddA_Exit:
     End Function
 
+    ''' <summary>
+    ''' The second 2017/06/14 step (after P_027DataAddA's 16000-16050 rows). Its rows stand nowhere in the
+    ''' source, so it adds none and lets the layout check go on to the next step.
+    ''' </summary>
+    Private Function P_027DataAddB() As Boolean
+        P_027DataAddB = True
+    End Function
+
 End Module

@@ -1132,10 +1132,10 @@ Jump:
         wkPSINFO = myPro.StartInfo
 
         'EXEファイル名を指定する
-        wkPSINFO.FileName = InStrExeName
+        wkPSINFO.FileName = P_ExeNameForProcess(InStrExeName)
 
         'コマンドラインオプション
-        wkPSINFO.Arguments = InStrArgString
+        wkPSINFO.Arguments = P_ArgStringForProcess(InStrArgString)
 
         'プログラム起動時のウィンドウサイズ指定
         wkPSINFO.WindowStyle = System.Diagnostics.ProcessWindowStyle.Normal
@@ -1159,6 +1159,25 @@ Jump:
 
     End Sub
 
+    ' 機能：起動するEXEのパス。Mono では \ を / にする（起動されたプログラムの My.Application.Info.DirectoryPath が
+    '       EXEのフォルダになるように。\ のままでは /path/bin\X.exe のフォルダが /path になる）。
+    Private Function P_ExeNameForProcess(ByVal InStrExeName As String) As String
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            Return InStrExeName
+        End If
+        Return InStrExeName.Replace("\", "/")
+    End Function
+
+    ' 機能：起動するプログラムに渡す引数文字列（タブ区切りの1行）をそのまま届ける。
+    '       Windows は文字列をそのまま渡す。Mono は引数をシェルの規則で分けるので（タブは区切り、\ は
+    '       エスケープ）、1つの引数として単引用符で囲む。受け側は P_GetCommandLine で元の1行に戻る。
+    Private Function P_ArgStringForProcess(ByVal InStrArgString As String) As String
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse (InStrArgString & "") = "" Then
+            Return InStrArgString
+        End If
+        Return "'" & InStrArgString.Replace("'", "'\''") & "'"
+    End Function
+
     'Shell関数利用
     ' 機能：他のＥＸＥとしてのプログラムの実行
     Public Sub S_OtherExeStartOnly(ByVal InStrExeName As String, ByVal InStrArgString As String)
@@ -1174,9 +1193,9 @@ Jump:
         ' Shell returns without waiting for the program. The path and the arguments are joined
         ' with one space into a single command line.
         If Trim(InStrArgString & Space(1)) = "" Then
-            Call Shell(InStrExeName, AppWinStyle.NormalFocus)
+            Call Shell(P_ExeNameForProcess(InStrExeName), AppWinStyle.NormalFocus)
         Else
-            Call Shell(InStrExeName & " " & InStrArgString, AppWinStyle.NormalFocus)
+            Call Shell(P_ExeNameForProcess(InStrExeName) & " " & InStrArgString, AppWinStyle.NormalFocus)
         End If
 
     End Sub
@@ -3334,7 +3353,7 @@ Jump:
     'InBlnGetOnly = True: OutIntMaxRecに上限値を取得するのみ（チェックしない）
     Public Function P_RecordAddNewDemoLimitCheck(ByVal InStrTargetTable As String, _
             ByVal InStrWhr As String, ByVal InBlnMsgMode As Boolean, _
-            ByVal InBlnGetOnly As Boolean, ByRef OutIntMaxRec As Integer) As Boolean
+            Optional ByVal InBlnGetOnly As Boolean = False, Optional ByRef OutIntMaxRec As Integer = 0) As Boolean
 
         Dim wkProtId As Integer
         Dim wkTblLimit As Long

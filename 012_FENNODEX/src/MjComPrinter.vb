@@ -150,7 +150,9 @@ PRE_CHK_ANS:
         ' P_GetNeedPrintWIdth.
         Dim MPG As System.Drawing.Graphics
         Dim MPF As System.Drawing.Font
-        MPG = frm_Main.PictureBox1.CreateGraphics()
+        ' Measured on a 1x1 bitmap's Graphics (96 dpi, as the display under Xvfb): under Mono the picture box's
+        ' CreateGraphics (GdipCreateFromXDrawable) never returned when called from a dialog (HAN00010 printing).
+        MPG = System.Drawing.Graphics.FromImage(New System.Drawing.Bitmap(1, 1))
         ' Int drops the fraction of the size, so "10.5" is measured at 10 points; a non-numeric
         ' size throws.
         MPF = New System.Drawing.Font(InStrFontName, CSng(Int(InStrFontSize)))

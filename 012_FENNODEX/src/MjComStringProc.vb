@@ -2497,6 +2497,11 @@ Exit_Function:
             ' Command returns the arguments after the program name, and a blank result becomes an
             ' empty string. A failure shows a message and also returns an empty string.
             WW_CommandLine = Command()
+            ' Mono: the caller (S_OtherExeStartWait) passes the tab-separated line as one argument, and
+            ' Command() would add quotes around it; the argument itself is the line as it was sent.
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Environment.GetCommandLineArgs().Length = 2 Then
+                WW_CommandLine = Environment.GetCommandLineArgs()(1)
+            End If
             If Trim(WW_CommandLine + Space(1)) <> "" Then
                 WW_Ret = WW_CommandLine
             End If

@@ -262,7 +262,12 @@ Partial Module MjComTranslator
             BlnOpenMode = False
         End If
 
-        If P_CheckTableUmu("a_Version") = False Then Exit Function
+        If P_CheckTableUmu("a_Version") = False Then
+            ' The read-only connection opened above is closed on this way out too (it stayed open, and the later
+            ' reads then took the closed data connection and gave the preset value).
+            If BlnOpenMdbFlg = True Then Call S_JetMdbCloseDataMdbRO()
+            Exit Function
+        End If
 
         Dim stF As String
         Dim Selstr As String

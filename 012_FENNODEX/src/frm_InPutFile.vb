@@ -251,6 +251,7 @@ Public Class frm_InPutFile
 
         Else
             S_MsgBox(ObjStrUpdMsg & vbCrLf & vbCrLf & "終了します。", "I", 1)
+            Me.Enabled = True                   'Mono は使用不可のフォームの Close を受け付けないため、先に戻す
             Me.Close()
         End If
         Me.Enabled = True
@@ -599,9 +600,9 @@ Public Class frm_InPutFile
                                         If UBound(strSplit) >= 0 Then
                                             FpSpread1.ActiveSheet.Cells(RowNo - 1, ObjSpd.IdKeyV).Value = strSplit(0)
                                         End If
-                                        If UBound(strSplit) >= 1 AndAlso (Trim(CStr(strSplit(1) & "")) = "0" Or Trim(CStr(strSplit(1) & "")) = "1" _
-                                            Or Trim(CStr(strSplit(1) & "")) = "2" Or Trim(CStr(strSplit(1) & "")) = "3") Then
-                                            intSurysyoKeta = CInt(Trim(CStr(strSplit(1) & "")))
+                                        If UBound(strSplit) >= 3 AndAlso (Trim(CStr(strSplit(3) & "")) = "0" Or Trim(CStr(strSplit(3) & "")) = "1" _
+                                            Or Trim(CStr(strSplit(3) & "")) = "2" Or Trim(CStr(strSplit(3) & "")) = "3") Then     '要素3=MAX_SHOSU（P_GetTransTblMfShohinNew 3: 品名,単価,原価,小数桁）
+                                            intSurysyoKeta = CInt(Trim(CStr(strSplit(3) & "")))
                                         End If
                                     End If
                                 End If

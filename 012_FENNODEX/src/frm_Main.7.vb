@@ -149,7 +149,7 @@ Partial Public Class frm_Main
                 '文字列に変換後、再度整数判定
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 1).Value = MjComStringProc.P_DateFormatFrmYYYYMMDD(CStr(Dr.Item("BlcNo").ToString)) & ""
+                FpSpread1.ActiveSheet.Cells(Count - 1, 1).Value = CStr(Dr.Item("BlcNo").ToString) & ""    '通し№はそのまま（日付整形では空になり F1 戻りの P_SearchGridData が行を探せない）
 
                 '列
                 FpSpread1.ActiveSheet.Cells(Count - 1, 3).Value = CStr(Dr.Item("IdKey").ToString)

@@ -103,7 +103,8 @@ Public Class ComRptFrmCustomerA4
         Dim intDefButton As Integer
 
         ' パラメタチェック*********************************************************************************
-        intReturn = MjComStringProc.P_GetCommandLineSplit(ComMjVariable.PubStrCtrl002)
+        ' 呼出し元が PubStrCtrl001～004 に渡した値を使う。ここでコマンドライン分割をすると起動引数（PubStrCtrl001～010 ほか）が上書きされるため行わない
+        'intReturn = MjComStringProc.P_GetCommandLineSplit(ComMjVariable.PubStrCtrl002)
         If Trim(ComMjVariable.PubStrCtrl001 & Space(1)) = "" Then
             strMsgText = "引数エラー 2"
             strMsgTitle = "S"           ' 警告メッセージ

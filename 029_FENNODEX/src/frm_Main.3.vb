@@ -111,6 +111,7 @@ Partial Public Class frm_Main
         If Trim(PubStrCtrl003 + "") = "2" Then            'PubStrCtrl003=1:??2:CSV取込 
             Me.Hide()
             frm_InPutFile.ShowDialog()
+            Me.Close()                                      '取込画面を閉じたら終了（隠れたまま残らない）
             Exit Sub
         End If
 
@@ -540,6 +541,10 @@ Partial Public Class frm_Main
                 If UBound(PubStrTblArg001) = 7 Then
 
                     S_FormClear(0)
+                    ' 一覧で選んだ行の分社・倉庫・商品区分（要素1,2,4）で読み直す
+                    txtBlanchNo.Text = PubStrTblArg001(1)
+                    txtSokoNo.Text = PubStrTblArg001(2)
+                    txtCategoryId.Text = PubStrTblArg001(4)
 
                     ' Element 3 fills the date and element 6 the movement type code. Elements
                     ' 6 and 4 then locate the row after the reload.
@@ -549,7 +554,7 @@ Partial Public Class frm_Main
 
                     If FpSpread1.ActiveSheet.RowCount > 0 Then
 
-                        ObjIntTargetRow = P_SearchGridData(PubStrTblArg001(6), PubStrTblArg001(4))
+                        ObjIntTargetRow = P_SearchGridData(PubStrTblArg001(7), PubStrTblArg001(5))    '要素7=BlcNo, 要素5=IdKey
 
                         ' A negative search result leaves the active cell unchanged.
                         If ObjIntTargetRow >= 0 Then FpSpread1.ActiveSheet.SetActiveCell(ObjIntTargetRow, C_COL_003)    'RowIndexが変わらず

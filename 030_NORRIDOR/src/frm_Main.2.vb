@@ -667,23 +667,23 @@ Partial Public Class frm_Main
         End If
 
         'ログ用ユーザー名、バージョンの記録
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "X011", P_StringEncode(PubStr_UserName1))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "X012", P_StringEncode(PubStr_UserName2))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "A010", P_StringEncode(PubStr_ProductID))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "PrgmP", P_StringEncode(PubStrCurrentPath))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "X011", P_StringEncode(PubStr_UserName1))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "X012", P_StringEncode(PubStr_UserName2))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "A010", P_StringEncode(PubStr_ProductID))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "PrgmP", P_StringEncode(PubStrCurrentPath))
         iStr = P_GetVersion(1)
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "PrgmV", iStr)
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "X010", P_StringEncode(iStr))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "N003", P_StringEncode(P_GetDayOfNow(0)))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "N004", P_StringEncode(P_GetDayOfNow(0) & PubStr_UserName1))
-        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "N005", P_StringEncode(PubStr_UserName1 & P_GetDayOfNow(0)))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "PrgmV", iStr)
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "X010", P_StringEncode(iStr))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "N003", P_StringEncode(P_GetDayOfNow(0)))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "N004", P_StringEncode(P_GetDayOfNow(0) & PubStr_UserName1))
+        Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "N005", P_StringEncode(PubStr_UserName1 & P_GetDayOfNow(0)))
 
         ' The default "X" comes back only when the key is absent, so the encoded date is written
         ' once on first start and never overwritten afterwards. Appending "" turns a Nothing
         ' result into an empty string before Trim.
-        iStr = P_IniRead(PubStrCurrentPath & "2Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "98545019548255", "X")
+        iStr = P_IniRead(PubStrCurrentPath & "2Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "98545019548255", "X")
         If Trim(iStr & "") = "X" Then
-            Call P_IniWrite(PubStrCurrentPath & "2Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "98545019548255", P_StringEncode(P_GetDayOfNow(1)))
+            Call P_IniWrite(PubStrCurrentPath & "2Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "98545019548255", P_StringEncode(P_GetDayOfNow(1)))
         End If
 
 
@@ -901,7 +901,7 @@ Partial Public Class frm_Main
             End If
         Else
             ' N006 is written only when the licence is not a trial.
-            Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "MiviRio_Japan" & PubStrRegKey2, "N006", "X")
+            Call P_IniWrite(PubStrCurrentPath & "Environ.ini", "SystemKbRL_Japan" & PubStrRegKey2, "N006", "X")
         End If
 
         ' This runs after the trial lockout, so with no database the exit buttons and the database

@@ -17,6 +17,8 @@ Module ComMjOLE
     Public PubBlnOpenModeDataPrtData As Boolean
     Public PubBlnOpenModePostNo As Boolean
     Public PubBlnOpenModeTemp1 As Boolean
+    Public PubBlnOpenModeTemp2 As Boolean
+    Public PubBlnOpenModeTemp3 As Boolean
     Public PubBlnOpenModeZdata As Boolean
 
     '各コネクション
@@ -25,6 +27,8 @@ Module ComMjOLE
     Public PubCnDatPrtData As New OleDbConnection
     Public PubCnectPostNo As New OleDbConnection
     Public PubCnectTemp1 As New OleDbConnection
+    Public PubCnectTemp2 As New OleDbConnection
+    Public PubCnectTemp3 As New OleDbConnection
     Public PubCnectZdata As New OleDbConnection
 
 #End Region
@@ -128,7 +132,7 @@ Module ComMjOLE
     ''' <summary>
     ''' Opens the read-only connection and sets its own flag, independent of PubBlnOpenModeData.
     ''' </summary>
-    Public Function P_JetMdbOpenDataMDBRO() As Boolean
+    Public Function P_JetMdbOpenDataMDBRO(Optional ByVal IniBlnAlarm As Boolean = True) As Boolean
 
         P_JetMdbOpenDataMDBRO = False
 
@@ -142,7 +146,7 @@ Module ComMjOLE
             PubBlnOpenModeDataRo = True
             P_JetMdbOpenDataMDBRO = True
         Catch myException As Exception
-            MessageBox.Show(myException.Message, "エラー")
+            If IniBlnAlarm Then MessageBox.Show(myException.Message, "エラー")
         End Try
 
     End Function
@@ -167,7 +171,7 @@ Module ComMjOLE
                                     ";Mode=3;"
     End Function
 
-    Public Function P_JetMdbOpenDataMDBPrtData() As Boolean
+    Public Function P_JetMdbOpenDataMDBPrtData(Optional ByVal IniBlnAlarm As Boolean = True) As Boolean
 
         P_JetMdbOpenDataMDBPrtData = False
 
@@ -181,7 +185,7 @@ Module ComMjOLE
             PubBlnOpenModeDataPrtData = True
             P_JetMdbOpenDataMDBPrtData = True
         Catch myException As Exception
-            MessageBox.Show(myException.Message, "エラー")
+            If IniBlnAlarm Then MessageBox.Show(myException.Message, "エラー")
         End Try
 
     End Function
@@ -273,6 +277,49 @@ Module ComMjOLE
     End Sub
 #End Region
 
+#Region "Temp2/Temp3"
+    'テンポラリ2・3（PubStrTmpFullName2/3）: Temp1 と同じ開き方
+    Public Function P_JetMdbOpenTempMdb2() As Boolean
+        P_JetMdbOpenTempMdb2 = False
+        Try
+            PubCnectTemp2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & PubStrTmpFullName2 & ";Jet OLEDB:Database Password=;"
+            PubCnectTemp2.Open()
+            PubBlnOpenModeTemp2 = True
+            P_JetMdbOpenTempMdb2 = True
+        Catch myException As Exception
+        End Try
+    End Function
+
+    Public Sub S_JetMdbCloseTempMdb2()
+        Try
+            PubCnectTemp2.Close()
+            PubBlnOpenModeTemp2 = False
+            PubCnectTemp2.Dispose()
+        Catch myException As Exception
+        End Try
+    End Sub
+
+    Public Function P_JetMdbOpenTempMdb3() As Boolean
+        P_JetMdbOpenTempMdb3 = False
+        Try
+            PubCnectTemp3.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & PubStrTmpFullName3 & ";Jet OLEDB:Database Password=;"
+            PubCnectTemp3.Open()
+            PubBlnOpenModeTemp3 = True
+            P_JetMdbOpenTempMdb3 = True
+        Catch myException As Exception
+        End Try
+    End Function
+
+    Public Sub S_JetMdbCloseTempMdb3()
+        Try
+            PubCnectTemp3.Close()
+            PubBlnOpenModeTemp3 = False
+            PubCnectTemp3.Dispose()
+        Catch myException As Exception
+        End Try
+    End Sub
+#End Region
+
 #Region "Zdata"
     Public Function P_JetMdbZdataGetConnectString() As String
         P_JetMdbZdataGetConnectString = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
@@ -280,7 +327,7 @@ Module ComMjOLE
                                     ";Jet OLEDB:Database Password=" & _
                                     ";"
     End Function
-    Public Function P_JetMdbOpenZdata() As Boolean
+    Public Function P_JetMdbOpenZdata(Optional ByVal IniBlnAlarm As Boolean = True) As Boolean
         P_JetMdbOpenZdata = False
 
         Dim strConnect As String
@@ -295,7 +342,7 @@ Module ComMjOLE
 
             P_JetMdbOpenZdata = True
         Catch myException As Exception
-            MessageBox.Show(myException.Message, "P_JetMdbOpenZdata エラー")
+            If IniBlnAlarm Then MessageBox.Show(myException.Message, "P_JetMdbOpenZdata エラー")
 
         End Try
     End Function

@@ -357,7 +357,7 @@ Partial Public Class ComFrmDtShahanLine
     ''' Dispatch is by button Name. Buttons with no case here, such as F2 to F4, F6, F7, F9 and F11,
     ''' do nothing.
     ''' </summary>
-    Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey5.Click, CmdFkey8.Click, CmdFkey10.Click, CmdFkey12.Click
         Dim ObjBtn As System.Windows.Forms.Button = sender
 
         '-------------------------------------------------------------------------------
@@ -445,7 +445,7 @@ Partial Public Class ComFrmDtShahanLine
 
     End Sub
 
-    Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDateSta1.Enter, txtDateEnd1.Enter, txtDateSta2.Enter, txtDateEnd2.Enter, txtDateSta3.Enter, txtDateEnd3.Enter, txtSelString1.Enter, txtSelString2.Enter, txtSelString3.Enter, txtNumPlate4N.Enter, txtNumPlateR.Enter
 
         Dim ObjCtl As System.Windows.Forms.TextBox
 
@@ -456,7 +456,7 @@ Partial Public Class ComFrmDtShahanLine
 
     '   機      能  :EnterKeyを押されたらNextControlにフォーカスシフト
     '           :元に戻すにはこのイベントプロシージャを解除する
-    Private Sub S_EnterKeyToNextControl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub S_EnterKeyToNextControl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDateSta1.KeyPress, txtDateEnd1.KeyPress, txtDateSta2.KeyPress, txtDateEnd2.KeyPress, txtDateSta3.KeyPress, txtDateEnd3.KeyPress, txtSelString1.KeyPress, txtSelString2.KeyPress, txtSelString3.KeyPress, txtNumPlate4N.KeyPress, txtNumPlateR.KeyPress
         If e.KeyChar = Chr(System.Windows.Forms.Keys.Enter) Then
             ' タブオーダーが次のコントロールへフォーカス移動(入力単位の所へ)
             Me.SelectNextControl(sender, True, True, True, True)
@@ -466,7 +466,7 @@ Partial Public Class ComFrmDtShahanLine
     End Sub
 
     '入力コントロールのIMEモードをセットする
-    Private Sub txtImeControl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtImeControl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDateSta1.GotFocus, txtDateEnd1.GotFocus, txtDateSta2.GotFocus, txtDateEnd2.GotFocus, txtDateSta3.GotFocus, txtDateEnd3.GotFocus, txtSelString1.GotFocus, txtSelString2.GotFocus, txtSelString3.GotFocus, txtNumPlate4N.GotFocus, txtNumPlateR.GotFocus
         '日付はImeModeを変換なしに設定
         Dim ObjName As String
         Dim objctl As System.Windows.Forms.TextBox
@@ -513,7 +513,7 @@ IME_Enable_NEXT:
 
     End Sub
 
-    Private Sub Control_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Control_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDateSta1.Leave, txtDateEnd1.Leave, txtDateSta2.Leave, txtDateEnd2.Leave, txtDateSta3.Leave, txtDateEnd3.Leave, txtSelString1.Leave, txtSelString2.Leave, txtSelString3.Leave, txtNumPlate4N.Leave, txtNumPlateR.Leave
         '日付の場合、半角数字に変更してからフォーマット整形
         Dim objctl As System.Windows.Forms.TextBox
         objctl = sender

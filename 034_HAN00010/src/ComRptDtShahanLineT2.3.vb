@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class ComRptDtShahanLineT2
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
-    Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GroupFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
 
         ' When group breaks are off, the footer labels are left as they are and the running totals
         ' are not cleared.
@@ -50,7 +50,7 @@ Partial Public Class ComRptDtShahanLineT2
         End If
     End Sub
 
-    Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GroupHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupHeader1.Format
 
         If ObjGrpBrakeUmu = True Then
             If IsNumeric(Trim(txtStaffCdGH.Value & "")) = True Then

@@ -70,21 +70,11 @@ Partial Public Class frm_Main
      mSetPrintShameiTeisaiBillSenyoyoushi.Click, _
      mSetPrintShameiTeisaiNohinHakushi.Click, _
      mSetPrintShameiTeisaiNohinSenyou.Click, _
-     mSetPrintShameiTeisaiNohinSenyou.Click, _
      mPrintEstimate1.Click, _
      mPrintBill1.Click, _
      mPrintBill1B.Click, _
      mPrintNohinsho1.Click, _
-     mPrintEstimate2.Click, _
-     mPrintBill2.Click, _
-     mPrintBill2B.Click, _
      mPrintNohinsho.Click, _
-     mPrintNohinsho1.Click, _
-     mPrintNohinsho.Click, _
-     mPrintBill1.Click, _
-     mPrintBill1B.Click, _
-     mPrintBill2.Click, _
-     mPrintBill2B.Click, _
      mPrintEstimate3.Click, _
      mPrintBill3.Click, _
      mPrintBill3B.Click, _

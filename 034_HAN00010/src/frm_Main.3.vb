@@ -599,7 +599,7 @@ Partial Public Class frm_Main
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub BtnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHelp.Click
         Select Case ObjIntJobMode
             Case 6
                 Call S_OpenInterNetURL("cp8dbhelp0001-06.html")  '売上取消 時
@@ -611,7 +611,7 @@ Partial Public Class frm_Main
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub CmdBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdGetCustomerMf.Click, CmdSetCarF6.Click, CmdSetMeisaiF7.Click, CmdSetNebikiF8.Click, CmdSetNyukinF8.Click, CmdBtnCtrlF5PostNo.Click
 
         ' Disabled or hidden buttons do nothing. When F5 routes here, the postal-code button's
         ' state decides.
@@ -664,6 +664,8 @@ Partial Public Class frm_Main
 
             Case CmdSetNyukinF8.Name
                 PubIntArg0 = ObjIntJobMode
+                PubStrArg0 = Trim(txtOrderNo.Text & Space(1))       '伝票番号
+                PubStrArg1 = Trim(txtCustomerCd.Text & Space(1))    '顧客コード
                 ' Totals are passed as strings, and a non-numeric label is sent as "0".
                 If IsNumeric(Trim(lblTotalGokeiGaku.Text & Space(1))) Then
                     PubStrArg2 = lblTotalGokeiGaku.Text

@@ -430,7 +430,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub clsFurigana_Converted(ByVal sender As System.Object, ByVal e As ClsComMjIMEcontrol.ConvertedEventArgs)
+    Private Sub clsFurigana_Converted(ByVal sender As System.Object, ByVal e As ClsComMjIMEcontrol.ConvertedEventArgs) Handles clsTextBox1Furi.Converted
         If txtCutomerName.ReadOnly = True Or txtCutomerName.Enabled = False Then Exit Sub
 
         If sender.Equals(txtCutomerName) Then '顧客名
@@ -553,7 +553,8 @@ Partial Public Class frm_Main
     Private Sub TextControl_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles txtCutomerName.Leave, txtCustomerKana.Leave, txtPostNo.Leave, txtNotes.Leave, txtChoikiName.Leave _
               , txtBanchi.Leave, txtBuillName.Leave, txtRoomNo.Leave, txtTelNo.Leave, txtNotesSecret.Leave _
-              , txtCustomerTel_FaxNo.Leave, txtCustomerGroupName.Leave
+              , txtCustomerTel_FaxNo.Leave, txtCustomerGroupName.Leave _
+              , txtDateEstimate.Leave, txtDateOrder.Leave, txtDateSaled.Leave, txtDateNyukinYotei.Leave, txtDateNyukinKanryo.Leave, txtDateNoki.Leave
         Dim sysDate As Integer
         Dim TranslateData() As String
         Dim TranslateDataStr As String
@@ -659,13 +660,13 @@ Partial Public Class frm_Main
     ''' <summary>
     ''' コンボボックスがフォーカスを失った時の処理
     ''' </summary>
-    Private Sub ComboControl_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboControl_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBlanch.Leave, CmbStaff.Leave, CmbMeisaiTankaShosu.Leave, CmbNyukinKbn.Leave, CmbReportType.Leave, CmbHanbaiKbn.Leave, CmbKbnCustomer.Leave, CmbUriageKbnNum3.Leave
     End Sub
 
     ''' <summary>
     ''' 顧客区分より処理分けコンボボックスの操作
     ''' </summary>
-    Private Sub CmbKbnCustomer_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbKbnCustomer_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbKbnCustomer.SelectedIndexChanged
         '入力不可の場合
         If PubIntJobMode <> ModeNO_HENSYU And PubIntJobMode <> ModeNO_SHINKI Then Exit Sub
 
@@ -677,7 +678,7 @@ Partial Public Class frm_Main
     ''' <summary>
     ''' 顧客区分より処理分けコンボボックスのテキストが変わった時の処理
     ''' </summary>
-    Private Sub CmbKbnCustomer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbKbnCustomer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbKbnCustomer.TextChanged
 
         '入力不可の場合
         If PubIntJobMode <> ModeNO_HENSYU And PubIntJobMode <> ModeNO_SHINKI Then Exit Sub

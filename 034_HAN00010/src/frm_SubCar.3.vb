@@ -412,7 +412,7 @@ Partial Friend Class frm_SubCar
         On Error GoTo 0
     End Sub
 
-    Private Sub MenuToolBar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mSetCustomer.Click, mSetItem.Click, mSetUnit.Click, hRecycle.Click, hVersion.Click, mLinkWS_SyriVanTop.Click, mLinkWS_Supply.Click, mLinkWS_CaPrint.Click, mLinkWS_Question.Click, mSetEtcSetRikuunkyoku.Click
+    Private Sub MenuToolBar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mSetCustomer.Click, mSetItem.Click, mSetUnit.Click, hRecycle.Click, hVersion.Click, mLinkWS_SyriVanTop.Click, mLinkWS_Supply.Click, mLinkWS_CaPrint.Click, mLinkWS_Question.Click, mSetEtcSetRikuunkyoku.Click, hHelp.Click, mLinkWS_OnlineHelp.Click
         ' The current bureau selection is saved before the menu action runs, so it can be selected
         ' again after the list is rebuilt.
         Dim SavValue1 As String = ""

@@ -1,0 +1,96 @@
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.VisualBasic.ApplicationServices
+
+''' <summary>
+''' The program folder the main menu starts from, made for one test in a temporary folder: a copy of CarPrint8DB.exe,
+''' the programs and dlls the start checks for (CP8DB011.exe, CP8GETE2.dll, CP8GETNTP.dll, from the build's bin/),
+''' TempDat1.mdb, and the data folder Data\ with the databases made from data-schema/*.sql. My.Application.Info is
+''' pointed at the copied exe, so PubStrCurrentPath (S_InitializeGlobal) is this folder, as when the exe runs from it.
+''' </summary>
+Friend NotInheritable Class MenuFolder
+    Implements IDisposable
+
+    Private ReadOnly ObjTmp As New TempFolder()
+    Private ReadOnly ObjOldInfo As AssemblyInfo
+    Private Shared ReadOnly ObjInfoField As FieldInfo =
+        GetType(ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.Instance Or BindingFlags.NonPublic)
+
+    Public Shared ReadOnly Property RepoRoot As String
+        Get
+            Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(MenuFolder).Assembly.Location), "..", "..", ".."))
+        End Get
+    End Property
+
+    Public Sub New(Optional ByVal withCP8DB011 As Boolean = True)
+        Dim bin As String = Path.Combine(RepoRoot, "bin")
+        File.Copy(GetType(CarPrint8DB.faMainMenu).Assembly.Location, Exe("CarPrint8DB.exe"))
+        For Each name As String In {"CP8GETE2.dll", "CP8GETNTP.dll", "Mono.Data.Sqlite.dll"}
+            File.Copy(Path.Combine(bin, name), Exe(name))
+        Next
+        If withCP8DB011 Then File.Copy(Path.Combine(bin, "CP8DB011.exe"), Exe("CP8DB011.exe"))
+        Directory.CreateDirectory(DataDir)
+        Schema("TempDat1", Exe("TempDat1.mdb"))
+        For Each db As String In {"AllData", "PrtData", "ZdataLog", "PostNo"}
+            Schema(db, Path.Combine(DataDir, db & ".mdb"))
+        Next
+        Dim app = CarPrint8DB.My.MyProject.Application
+        ObjOldInfo = app.Info
+        ObjInfoField.SetValue(app, New AssemblyInfo(Assembly.LoadFile(Exe("CarPrint8DB.exe"))))
+    End Sub
+
+    ''' <summary>The .mdb (a SQLite file, stubs/JetOleDb) from data-schema/NAME.sql, as ./start.sh --data makes it with sqlite3.</summary>
+    Private Shared Sub Schema(ByVal db As String, ByVal mdb As String)
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & mdb)
+            cn.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(File.ReadAllText(Path.Combine(RepoRoot, "data-schema", db & ".sql")), cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>A file in the program folder.</summary>
+    Public Function Exe(ByVal name As String) As String
+        Return ObjTmp.File(name)
+    End Function
+
+    Public ReadOnly Property Folder As String
+        Get
+            Return ObjTmp.Path
+        End Get
+    End Property
+
+    Public ReadOnly Property DataDir As String
+        Get
+            Return ObjTmp.File("Data")
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Makes the main menu and lets its Load run (Show). Its FormClosed ends the process (End), which would end the test
+    ''' runner too, so that one handler is taken off.
+    ''' </summary>
+    Public Function ShowMenu() As CarPrint8DB.faMainMenu
+        Dim f As New CarPrint8DB.faMainMenu()
+        Dim d = CType([Delegate].CreateDelegate(GetType(Windows.Forms.FormClosedEventHandler), f, "faMainMenu_FormClosed"),
+                      Windows.Forms.FormClosedEventHandler)
+        RemoveHandler f.FormClosed, d
+        f.Show()
+        Windows.Forms.Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Presses a menu button as a click does (also when its tab is not the one on view).</summary>
+    Public Shared Sub Press(ByVal btn As Windows.Forms.Button)
+        GetType(Windows.Forms.Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btn, New Object() {EventArgs.Empty})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ObjInfoField.SetValue(CarPrint8DB.My.MyProject.Application, ObjOldInfo)
+        Try
+            CarPrint8DB.ComMjOLE.S_JetMdbCloseDataMdb()
+        Catch ex As Exception
+        End Try
+        ObjTmp.Dispose()
+    End Sub
+End Class
