@@ -3,6 +3,7 @@
 # Makes the data folder:                        ./start.sh --data [DIR]   (DIR defaults to bin/Data)
 set -euo pipefail
 cd "$(dirname "$0")"
+export FONTCONFIG_FILE="$PWD/fonts/fonts.conf"   # Windows Japanese font names -> IPA fonts (fonts/fonts.conf)
 
 # --- data folder (data-schema/*.sql -> .mdb files, which are SQLite files: stubs/JetOleDb) ---------------------
 run_mono() {

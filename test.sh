@@ -2,6 +2,7 @@
 # Builds the solution and runs every test project under Mono; ends with "N passed, N failed".
 set -euo pipefail
 cd "$(dirname "$0")"
+export FONTCONFIG_FILE="$PWD/fonts/fonts.conf"   # Windows Japanese font names -> IPA fonts (fonts/fonts.conf)
 dotnet build Enterprise.sln -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all

@@ -378,8 +378,8 @@ CREATE TABLE TblDtShahanMain (
   CustomerYosan TEXT(255),
   CutomerName TEXT(255),
   DateEstimate TEXT(50),
-  DateGenkinNyukin DOUBLE,
-  DateKapuNyukin DOUBLE,
+  DateGenkinNyukin TEXT(255),
+  DateKapuNyukin TEXT(255),
   DateNyukinComplete TEXT(255),
   DateOrder TEXT(50),
   DatePayMoshikomi TEXT(255),
@@ -961,7 +961,7 @@ CREATE TABLE TblMfJuryoZei (
   Years TEXT(255)
 );
 
--- TblMfShohin
+-- TblMfShohin (PictureName1-5: HAN00020 picture slots)
 CREATE TABLE TblMfShohin (
   IdKey LONG,
   Grp1 TEXT(255),
@@ -990,6 +990,11 @@ CREATE TABLE TblMfShohin (
   YobiText2 TEXT(255),
   YobiText3 TEXT(255),
   SortId LONG,
+  PictureName1 LONGTEXT,
+  PictureName2 LONGTEXT,
+  PictureName3 LONGTEXT,
+  PictureName4 LONGTEXT,
+  PictureName5 LONGTEXT,
   CreateDay DATETIME,
   CreateUser CHAR(50),
   UpdateDay DATETIME,
@@ -998,7 +1003,7 @@ CREATE TABLE TblMfShohin (
 );
 CREATE UNIQUE INDEX TblMfShohin_PrimaryKey ON TblMfShohin (IdKey);
 
--- TblMfShohinHan
+-- TblMfShohinHan (PictureName1-5: HAN00020 picture slots)
 CREATE TABLE TblMfShohinHan (
   IdKey LONG,
   Grp1 TEXT(255),
@@ -1027,6 +1032,11 @@ CREATE TABLE TblMfShohinHan (
   YobiText2 TEXT(255),
   YobiText3 TEXT(255),
   SortId LONG,
+  PictureName1 LONGTEXT,
+  PictureName2 LONGTEXT,
+  PictureName3 LONGTEXT,
+  PictureName4 LONGTEXT,
+  PictureName5 LONGTEXT,
   CreateDay DATETIME,
   CreateUser CHAR(50),
   UpdateDay DATETIME,
@@ -1112,3 +1122,18 @@ INSERT INTO TblMfZaikoNyuShuKbn (IdKey, NyuShukkoName, Notes, DeleteFlg) VALUES 
 INSERT INTO TblMfZaikoNyuShuKbn (IdKey, NyuShukkoName, Notes, DeleteFlg) VALUES (512, 'その他不良在庫減', '', '0');
 INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (15, 1, '得意先', 'ﾄｸｲｻｷ', 1, '0');
 INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (15, 2, '仕入先', 'ｼｲﾚｻｷ', 2, '0');
+-- CTM00010: combo groups of the customer master (10 宛名印刷, 11 メール区分, 12 請求区分 (3 = 請求先指定, BillingCd), 16 顧客区分 (個人 clears the group/staff names)); its Load sets index 0/1 of each
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (10, 1, '印刷する', 'ｲﾝｻﾂｽﾙ', 1, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (10, 2, '印刷しない', 'ｲﾝｻﾂｼﾅｲ', 2, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (11, 1, '送信する', 'ｿｳｼﾝｽﾙ', 1, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (11, 2, '送信しない', 'ｿｳｼﾝｼﾅｲ', 2, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (12, 1, '都度請求', 'ﾂﾄﾞｾｲｷｭｳ', 1, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (12, 2, '締め請求', 'ｼﾒｾｲｷｭｳ', 2, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (12, 3, '請求先指定', 'ｾｲｷｭｳｻｷｼﾃｲ', 3, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (16, 1, '個人', 'ｺｼﾞﾝ', 1, '0');
+INSERT INTO TblMfCommon (GRP_CD, DTL_CD, DTL_NM, DTL_KN, SORT_ID, DeleteFlg) VALUES (16, 2, '法人', 'ﾎｳｼﾞﾝ', 2, '0');
+-- CP8DB009: displacement units (TblMfCarEtc group 1) and transmissions (group 2); the car screens select unit index 1
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (1, 1, 'cc', '', 0, 0, '', 0, 1, '0');
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (1, 2, 'L', '', 0, 0, '', 0, 2, '0');
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (2, 1, 'AT', '', 0, 0, '', 0, 1, '0');
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (2, 2, 'MT', '', 0, 0, '', 0, 2, '0');

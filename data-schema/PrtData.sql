@@ -12,6 +12,8 @@ CREATE TABLE a_Version (
 CREATE UNIQUE INDEX a_Version_INDEX01 ON a_Version (IdKey);
 
 -- DtPrintedUrikakeHanMain (same columns as TempDat1 TmpRptHANA4WPMain, which CALVAREN copies in (017 frm_Main.4/.5)); added by the table checks: YobiMemoA
+-- PrintedDay, PrintedUser, BillYYYY, BillMM: the close history CALVAREN writes (017 frm_Main.5) and frm_RePrint groups by.
+-- Column order as CALVAREN writes them (017 frm_Main.5): the reprint (034 ComMjMakeTemp.8) reads SELECT * by position.
 CREATE TABLE DtPrintedUrikakeHanMain (
   OrderNo LONG,
   TopRight1 TEXT(255),
@@ -37,10 +39,6 @@ CREATE TABLE DtPrintedUrikakeHanMain (
   CutomerAddress1 TEXT(255),
   CutomerAddress2 TEXT(255),
   CutomerAddress3 TEXT(255),
-  CutomerAddress4 TEXT(255),
-  CutomerAddress5 TEXT(255),
-  CutomerAddress6 TEXT(255),
-  CutomerAddress7 TEXT(255),
   CutomerTelNoView TEXT(255),
   CodeView TEXT(255),
   CustomerCarId TEXT(255),
@@ -80,14 +78,22 @@ CREATE TABLE DtPrintedUrikakeHanMain (
   YobiMemo7 LONGTEXT,
   YobiMemo8 LONGTEXT,
   YobiMemo9 LONGTEXT,
-  TaxRitsu TEXT(255),
-  TaxKbn TEXT(255),
-  TaxHasuShori TEXT(255),
   IkkatsuZenkai TEXT(255),
   IkkatsuNyukin TEXT(255),
   IkkatsuZan TEXT(255),
   IkkatsuUri TEXT(255),
-  IkkatsuSeikyu TEXT(255)
+  IkkatsuSeikyu TEXT(255),
+  TaxRitsu TEXT(255),
+  TaxKbn TEXT(255),
+  TaxHasuShori TEXT(255),
+  PrintedDay CHAR(10),
+  PrintedUser TEXT(50),
+  BillYYYY CHAR(4),
+  BillMM CHAR(2),
+  CutomerAddress4 TEXT(255),
+  CutomerAddress5 TEXT(255),
+  CutomerAddress6 TEXT(255),
+  CutomerAddress7 TEXT(255)
 );
 
 -- DtPrintedUrikakeHanSub (same columns as TempDat1 TmpRptHANA4WPSub, which CALVAREN copies in (017 frm_Main.4/.5))
@@ -118,7 +124,9 @@ CREATE TABLE DtPrintedUrikakeHanSub (
   IkkatsuNyukinMem TEXT(255),
   IkkatsuSeikyuMem TEXT(255),
   IkkatsuTaxKbn TEXT(255),
-  IkkatsuTaxRitsu TEXT(255)
+  IkkatsuTaxRitsu TEXT(255),
+  BillYYYY CHAR(4),
+  BillMM CHAR(2)
 );
 
 -- rows

@@ -31,5 +31,14 @@ Public Class DataGridViewEx
 
         Return MyBase.ProcessDataGridViewKey(e)
     End Function
+
+    ' Mono 用（元のファイルには無い）: .NET は新規行に入ったとき DefaultValuesNeeded を起こすが、Mono は起こさず、
+    ' 新規行に入ったその時に UserAddedRow を起こす。その前に、入った新規行について DefaultValuesNeeded を起こす。
+    Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Me.NewRowIndex >= 0 Then
+            Me.OnDefaultValuesNeeded(New DataGridViewRowEventArgs(Me.Rows(Me.NewRowIndex)))
+        End If
+        MyBase.OnUserAddedRow(e)
+    End Sub
 End Class
 #End Region

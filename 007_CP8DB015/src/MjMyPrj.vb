@@ -113,5 +113,7 @@ Module MjMyPrj
     Public PubStrTxtDateEstimate As String
     Public PubStrTxtDateOrder As String
     Public PubStrTxtDateSaled As String
+    ' 入力モード（1:照会 2:新規 3:修正 4:削除）: CP8DB009 の frm_Main が使う（宣言がどこにもなかった）
+    Public PubIntEntryMode As Integer
 
 End Module

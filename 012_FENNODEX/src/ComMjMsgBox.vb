@@ -200,7 +200,7 @@ Module ComMjMsgBox
     '                   "I" : 消息提示信息 使用  " ! "
     '                   "C" : 错误提示信息 使用  " X "
     '  ByRef InBep    : 提示音 0:无，1：有
-    Public Sub S_MsgBox(ByRef InStrMsg As String, ByRef InTyp As String, ByRef InBep As Integer)
+    Public Function S_MsgBox(ByRef InStrMsg As String, ByRef InTyp As String, ByRef InBep As Integer) As Integer
         ' Shows a single-button dialog with no result. InTyp "C" is stored as icon code "E". A
         ' value other than "S", "Q", "I" or "C" leaves the icon from the previous dialog in place.
         Dim ExpErr As Exception
@@ -247,8 +247,9 @@ Module ComMjMsgBox
         Catch ExpErr
 
         End Try
+        S_MsgBox = PubIntMsgBoxReturn   '006 ComFrmPostMultiResult reads a value (the dialog's answer code)
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Same as S_MsgBox except that InIntInterval is passed on as the auto-close time in

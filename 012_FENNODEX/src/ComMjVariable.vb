@@ -213,6 +213,7 @@ Module ComMjVariable
     Public PubDblTaxRitsu As Double         '設定される消費税率（％）
     Public PubIntZeiShori As Integer        '設定される税処理（１＝内税　２＝外税　３＝非課税）
     Public PubIntHasuShori As Integer       '設定される端数処理（１＝切り捨て　２＝四捨五入　３＝切り上げ）
+    Public PubDblZeiritsu As Double         '消費税率（NORRIDOR MjMyPrj から移す：HAN00020 と共用）
 
     Public PubStrCustomerEntryAreaKbn As String
 

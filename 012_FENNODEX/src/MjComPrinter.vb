@@ -171,6 +171,14 @@ PRE_CHK_ANS:
                                         MPF _
                                         )
         stWidth = rSize.Width
+        ' Mono's TextRenderer gives a string of spaces only one fixed width however long it is (GDI on Windows counts
+        ' each space), so the padding loop below never ended for a blank string: measure spaces with their advance.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso InString <> "" AndAlso Trim(InString) = "" Then
+            Dim SF As New System.Drawing.StringFormat(System.Drawing.StringFormat.GenericTypographic)
+            SF.FormatFlags = SF.FormatFlags Or System.Drawing.StringFormatFlags.MeasureTrailingSpaces
+            stWidth = MPG.MeasureString(InString, MPF, 10000, SF).Width
+            SF.Dispose()
+        End If
 
         ' Both objects are released on every call, since the padding loop calls this once per
         ' step.

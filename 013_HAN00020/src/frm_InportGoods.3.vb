@@ -5,10 +5,11 @@ Partial Public Class frm_InportGoods
 
 
     'ToolTip
-    Private Const ObjCnStrToolTiplblCode2Out As String = "取込んだ販売品CDは仕様範囲外です。処理方法を" & vbCrLf & _
-                                                           "[販売品CDが範囲外の場合の処理](背景が空色)をから指定して下さい。"
-    Private Const ObjCnStrToolTiplblCode3DblMf As String = "取込んだ販売品CDは追加先に既に存在してます。処理方法を" & vbCrLf _
-                                  & "[同一販売品CDが既存データに存在する場合の処理](背景が赤色)から指定して下さい。"
+    '同じ定数は frm_InportGoods.vb に宣言済み（二重宣言のため以下 4 行はコメント）
+'    Private Const ObjCnStrToolTiplblCode2Out As String = "取込んだ販売品CDは仕様範囲外です。処理方法を" & vbCrLf & _
+'                                                           "[販売品CDが範囲外の場合の処理](背景が空色)をから指定して下さい。"
+'    Private Const ObjCnStrToolTiplblCode3DblMf As String = "取込んだ販売品CDは追加先に既に存在してます。処理方法を" & vbCrLf _
+'                                  & "[同一販売品CDが既存データに存在する場合の処理](背景が赤色)から指定して下さい。"
     ''取込データ取込データ内で重復あり
 
     'Form最小の大きさ
@@ -419,7 +420,7 @@ Partial Public Class frm_InportGoods
         If ComMjVariable.PubBlnDemo Then '20101118
             '件数Limitがある場合の追加件数上限定数を求める
             If MjComFunc.P_RecordAddNewDemoLimitCheck( _
-                     "TblMfCustomer", _
+                     frm_Main.ObjStrTargetMaster, _
                      "", _
                  True, _
                  False, _

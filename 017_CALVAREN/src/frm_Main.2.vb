@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Imports CP8GETNTP = CP8GETNTP.CP8EXE
+' Imports CP8GETNTP = CP8GETNTP.CP8EXE   ' 未使用の別名: 参照する CP8GETNTP 名前空間と衝突する (BC31403) ため外す
 
 Partial Public Class frm_Main
     Inherits System.Windows.Forms.Form

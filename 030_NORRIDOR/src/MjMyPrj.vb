@@ -12,7 +12,7 @@ Module MjMyPrj
     '   変数宣言（パブリック）
     '***************************************************************************
     '消費税率,消費税処理,端数処理は使います！
-    Public PubDblZeiritsu As Double
+    'Public PubDblZeiritsu As Double   → ComMjVariable へ移す（HAN00020 と共用）
     Public PubIntZeishori As Integer    '消費税通常
     Public PubIntHasuShori As Integer   '四捨五入が標準
 

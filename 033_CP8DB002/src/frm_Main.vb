@@ -1441,7 +1441,7 @@ Public Class frm_Main
         ColTblSmplBtn.Name = "SELECT_BTN"
         ColTblSmplBtn.HeaderText = "選択"
         ColTblSmplBtn.Text = "F5:選択"
-        ColTblSmplBtn.Width = ObjGridWidthSel1
+        ColTblSmplBtn.Width = Math.Max(ObjGridWidthSel1, ColTblSmplBtn.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplBtn.MinimumWidth = ColTblSmplBtn.Width
         ColTblSmplBtn.UseColumnTextForButtonValue = True
         ColTblSmplBtn.DefaultCellStyle.BackColor = Color.LightGray
@@ -1452,7 +1452,7 @@ Public Class frm_Main
         '名称
         ColTblSmplText2.HeaderText = "名称"
         ColTblSmplText2.Name = "TextColumn2"
-        ColTblSmplText2.Width = ObjGridWidthSel2
+        ColTblSmplText2.Width = Math.Max(ObjGridWidthSel2, ColTblSmplText2.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText2.MinimumWidth = ObjGridWidthSel2
         ColTblSmplText2.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText2.ReadOnly = False
@@ -1466,7 +1466,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns(ObjDataGridViewEx1.TXT_NAME).ToolTipText = "削除するには名称を空白にして下さい。" & vbNewLine & "設定可能文字数は " & CStr(ObjIntMaxLength) & " 文字です。"
         '数量
         ColTblSmplText3.HeaderText = "数量"
-        ColTblSmplText3.Width = ObjGridWidthSel3
+        ColTblSmplText3.Width = Math.Max(ObjGridWidthSel3, ColTblSmplText3.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText3.MinimumWidth = ObjGridWidthSel3
         ColTblSmplText3.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText3.ReadOnly = False
@@ -1483,7 +1483,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx1.NUM_SURYO, ColTblSmplText3)
         '金額
         ColTblSmplText4.HeaderText = "金額"
-        ColTblSmplText4.Width = ObjGridWidthSel4
+        ColTblSmplText4.Width = Math.Max(ObjGridWidthSel4, ColTblSmplText4.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText4.MinimumWidth = ObjGridWidthSel4
         ColTblSmplText4.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText4.ReadOnly = False
@@ -1496,7 +1496,7 @@ Public Class frm_Main
         End If
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx1.NUM_MONEY, ColTblSmplText4)
         ColTblSmplText5.HeaderText = "並び"
-        ColTblSmplText5.Width = ObjGridWidthSel5
+        ColTblSmplText5.Width = Math.Max(ObjGridWidthSel5, ColTblSmplText5.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText5.MinimumWidth = ObjGridWidthSel5
         ColTblSmplText5.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText5.ReadOnly = False
@@ -1513,7 +1513,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns(ObjDataGridViewEx1.NUM_SORT).ToolTipText = "選択リスト等の並びの設定ができます。" & vbNewLine & "上位に表示したいデータの数値を小さく" & _
                                                                             "(最小値=0)設定して下さい。"
         ColTblSmplText6.HeaderText = "CD"
-        ColTblSmplText6.Width = ObjGridWidthSel6
+        ColTblSmplText6.Width = Math.Max(ObjGridWidthSel6, ColTblSmplText6.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText6.MinimumWidth = ObjGridWidthSel6
         ColTblSmplText6.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ' CD comes from DtlKey and is never edited; the save uses it to find the row.
@@ -1531,7 +1531,7 @@ Public Class frm_Main
         '名称
         ColTblSmplText7.HeaderText = "名称"
         ColTblSmplText7.Name = "TextColumn7"
-        ColTblSmplText7.Width = 2
+        ColTblSmplText7.Width = Math.Max(2, ColTblSmplText7.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText7.MinimumWidth = 2
         ColTblSmplText7.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText7.ReadOnly = True
@@ -1541,7 +1541,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx1.TXT_NAME_OLD, ColTblSmplText7)
         '数量
         ColTblSmplText8.HeaderText = "数量"
-        ColTblSmplText8.Width = 2
+        ColTblSmplText8.Width = Math.Max(2, ColTblSmplText8.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText8.MinimumWidth = 2
         ColTblSmplText8.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText8.ReadOnly = True
@@ -1550,7 +1550,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx1.NUM_SURYO_OLD, ColTblSmplText8)
         '金額
         ColTblSmplText9.HeaderText = "金額"
-        ColTblSmplText9.Width = 2
+        ColTblSmplText9.Width = Math.Max(2, ColTblSmplText9.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText9.MinimumWidth = 2
         ColTblSmplText9.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText9.ReadOnly = True
@@ -1560,7 +1560,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx1.NUM_MONEY_OLD, ColTblSmplText9)
         '並び
         ColTblSmplTextA.HeaderText = "並び"
-        ColTblSmplTextA.Width = 2
+        ColTblSmplTextA.Width = Math.Max(2, ColTblSmplTextA.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextA.MinimumWidth = 2
         ColTblSmplTextA.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextA.ReadOnly = True
@@ -1599,7 +1599,7 @@ Public Class frm_Main
         ColTblSmplBtn.Name = "SELECT_BTN"
         ColTblSmplBtn.HeaderText = "選択"
         ColTblSmplBtn.Text = "F5:選択"
-        ColTblSmplBtn.Width = ObjGridWidthSel1
+        ColTblSmplBtn.Width = Math.Max(ObjGridWidthSel1, ColTblSmplBtn.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplBtn.MinimumWidth = ColTblSmplBtn.Width
         ColTblSmplBtn.UseColumnTextForButtonValue = True
         ColTblSmplBtn.DefaultCellStyle.BackColor = Color.LightGray
@@ -1610,7 +1610,7 @@ Public Class frm_Main
         '名称
         ColTblSmplText2.HeaderText = "名称"
         ColTblSmplText2.Name = "TextColumn2"
-        ColTblSmplText2.Width = ObjGridWidthSel2
+        ColTblSmplText2.Width = Math.Max(ObjGridWidthSel2, ColTblSmplText2.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText2.MinimumWidth = ObjGridWidthSel2
         ColTblSmplText2.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText2.ReadOnly = False
@@ -1623,7 +1623,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns(ObjDataGridViewEx2.TXT_NAME).ToolTipText = "削除するには名称を空白にして下さい。" & vbNewLine & "設定可能文字数は " & CStr(ObjIntMaxLength) & " 文字です。"
         '数量
         ColTblSmplText3.HeaderText = "数量"
-        ColTblSmplText3.Width = ObjGridWidthSel3
+        ColTblSmplText3.Width = Math.Max(ObjGridWidthSel3, ColTblSmplText3.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText3.MinimumWidth = ObjGridWidthSel3
         ColTblSmplText3.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText3.ReadOnly = False
@@ -1637,7 +1637,7 @@ Public Class frm_Main
         DataGridViewEx1.Columns.Insert(ObjDataGridViewEx2.NUM_SURYO, ColTblSmplText3)
         '金額
         ColTblSmplText4.HeaderText = "金額"
-        ColTblSmplText4.Width = ObjGridWidthSel4
+        ColTblSmplText4.Width = Math.Max(ObjGridWidthSel4, ColTblSmplText4.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplText4.MinimumWidth = ObjGridWidthSel4
         ColTblSmplText4.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplText4.ReadOnly = False
@@ -1652,7 +1652,7 @@ Public Class frm_Main
         '単原価
         Dim ColTblSmplTextB As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextB.HeaderText = "単原価"
-        ColTblSmplTextB.Width = ObjGridWidthSel5
+        ColTblSmplTextB.Width = Math.Max(ObjGridWidthSel5, ColTblSmplTextB.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextB.MinimumWidth = ObjGridWidthSel5
         ColTblSmplTextB.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextB.ReadOnly = False
@@ -1668,7 +1668,7 @@ Public Class frm_Main
         '並び
         Dim ColTblSmplTextC As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextC.HeaderText = "並び"
-        ColTblSmplTextC.Width = ObjGridWidthSel6
+        ColTblSmplTextC.Width = Math.Max(ObjGridWidthSel6, ColTblSmplTextC.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextC.MinimumWidth = ObjGridWidthSel6
         ColTblSmplTextC.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextC.ReadOnly = False
@@ -1684,7 +1684,7 @@ Public Class frm_Main
                                                                             "(最小値=0)設定して下さい。"
         Dim ColTblSmplTextD As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextD.HeaderText = "CD"
-        ColTblSmplTextD.Width = 2
+        ColTblSmplTextD.Width = Math.Max(2, ColTblSmplTextD.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextD.MinimumWidth = 2
         ColTblSmplTextD.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextD.ReadOnly = True
@@ -1698,7 +1698,7 @@ Public Class frm_Main
         Dim ColTblSmplTextE As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextE.HeaderText = "名称"
         ColTblSmplTextE.Name = "TextColumn7"
-        ColTblSmplTextE.Width = 2
+        ColTblSmplTextE.Width = Math.Max(2, ColTblSmplTextE.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextE.MinimumWidth = 2
         ColTblSmplTextE.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextE.ReadOnly = True
@@ -1709,7 +1709,7 @@ Public Class frm_Main
         '数量
         Dim ColTblSmplTextF As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextF.HeaderText = "数量"
-        ColTblSmplTextF.Width = 2
+        ColTblSmplTextF.Width = Math.Max(2, ColTblSmplTextF.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextF.MinimumWidth = 2
         ColTblSmplTextF.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextF.ReadOnly = True
@@ -1719,7 +1719,7 @@ Public Class frm_Main
         '金額
         Dim ColTblSmplTextG As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextG.HeaderText = "金額"
-        ColTblSmplTextG.Width = 2
+        ColTblSmplTextG.Width = Math.Max(2, ColTblSmplTextG.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextG.MinimumWidth = 2
         ColTblSmplTextG.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextG.ReadOnly = True
@@ -1730,7 +1730,7 @@ Public Class frm_Main
         '並び
         Dim ColTblSmplTextH As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextH.HeaderText = "並び"
-        ColTblSmplTextH.Width = 2
+        ColTblSmplTextH.Width = Math.Max(2, ColTblSmplTextH.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextH.MinimumWidth = 2
         ColTblSmplTextH.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextH.ReadOnly = True
@@ -1742,7 +1742,7 @@ Public Class frm_Main
         '単原価
         Dim ColTblSmplTextI As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn
         ColTblSmplTextI.HeaderText = "並び"
-        ColTblSmplTextI.Width = 2
+        ColTblSmplTextI.Width = Math.Max(2, ColTblSmplTextI.MinimumWidth) ' .NET は最小幅未満を最小幅に上げる（Mono は例外）
         ColTblSmplTextI.MinimumWidth = 2
         ColTblSmplTextI.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
         ColTblSmplTextI.ReadOnly = True

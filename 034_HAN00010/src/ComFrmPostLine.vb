@@ -590,8 +590,8 @@ Public Class ComFrmPostLine
                 DataGridPostNo.Columns(1).Width = 200 * PubDblAdjustFactor
                 DataGridPostNo.Columns(2).Width = 150 * PubDblAdjustFactor
                 DataGridPostNo.Columns(3).Width = 100 * PubDblAdjustFactor
-                DataGridPostNo.Columns(4).Width = 0
-                DataGridPostNo.Columns(5).Width = 0
+                DataGridPostNo.Columns(4).Width = DataGridPostNo.Columns(4).MinimumWidth   '0 (.NET raises a width below the minimum to it; Mono throws)
+                DataGridPostNo.Columns(5).Width = DataGridPostNo.Columns(5).MinimumWidth   '0 (.NET raises a width below the minimum to it; Mono throws)
                 DataGridPostNo.Columns(4).Visible = False
                 DataGridPostNo.Columns(5).Visible = False
 
@@ -616,8 +616,8 @@ Public Class ComFrmPostLine
                 DataGridPostNo.Columns(2).Width = 200 * PubDblAdjustFactor
                 DataGridPostNo.Columns(3).Width = 150 * PubDblAdjustFactor
                 DataGridPostNo.Columns(4).Width = 100 * PubDblAdjustFactor
-                DataGridPostNo.Columns(5).Width = 0
-                DataGridPostNo.Columns(6).Width = 0
+                DataGridPostNo.Columns(5).Width = DataGridPostNo.Columns(5).MinimumWidth   '0 (.NET raises a width below the minimum to it; Mono throws)
+                DataGridPostNo.Columns(6).Width = DataGridPostNo.Columns(6).MinimumWidth   '0 (.NET raises a width below the minimum to it; Mono throws)
                 DataGridPostNo.Columns(5).Visible = False
                 DataGridPostNo.Columns(6).Visible = False
 

@@ -62,7 +62,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">呼び出し元のオブジェクト情報を保持しているオブジェクト変数</param>
     ''' <param name="e">イベントの発生時の状態を格納しているオブジェクト</param>
     ''' <remarks></remarks>
-    Private Sub CmdFkey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdFkey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey2.Click, CmdFkey3.Click, CmdFkey4.Click, CmdFkey5.Click, CmdFkey6.Click, CmdFkey7.Click, CmdFkey8.Click, CmdFkey9.Click, CmdFkey10.Click, CmdFkey11.Click, CmdFkey12.Click
         ' ObjIntJobMode values used in this handler: 0 after delete or exit, 1 is the only mode in
         ' which F7 and F8 act, 2 is new entry, 3 is change, and 4 is set just before a delete.
         Dim W_intRtn As Integer
@@ -569,7 +569,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">イベントを発生させたオブジェクト</param>
     ''' <param name="e">イベントデータをもつイベント</param>
     ''' <remarks></remarks>
-    Private Sub S_ControlLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_ControlLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbJishaFutanKbn.Leave, CmbYobiTxt2.Leave, txtJishaFutanKin.Leave, txtNyukinDay.Leave, txtNyukinGaku.Leave, txtYobiTxt1.Leave
         Dim W_strCntType, W_strCntName As String
 
         W_strCntType = sender.GetType().Name.ToString

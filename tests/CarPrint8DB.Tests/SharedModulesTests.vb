@@ -96,4 +96,19 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnUnreadableLicenceFileLeavesTheEvaluationVersion()
+        Using tmp As New TempFolder(), dlg As New Dialogs()
+            IO.File.Copy(IO.Path.Combine(MenuFolder.RepoRoot, "bin", "CP8GETE2.dll"), tmp.File("CP8GETE2.dll"))
+            IO.File.WriteAllBytes(tmp.File("CP8EVRON.DLL"), New Byte() {1, 2, 3, 4})   ' nothing here decodes it
+            ComMjVariable.PubStrCurrentPath = tmp.Dir
+            ComMjVariable.PubIntProductOfKind = 4
+            Assert.True(ComMjRegistEtc.P_GetUserInformation())
+            Assert.True(ComMjVariable.PubBlnDemo)
+            Assert.Equal("評価版ユーザ名１", ComMjVariable.PubStr_UserName1)
+            Assert.Equal("SKCP-0830-4187938-935500", ComMjVariable.PubStr_ProductID)
+            Assert.Empty(dlg.Messages)
+        End Using
+    End Sub
+
 End Class

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Runtime.InteropServices
 
-Namespace HAN00080
+Namespace Global.HAN00080
 Partial Public Class frm_Main
     Inherits System.Windows.Forms.Form
 

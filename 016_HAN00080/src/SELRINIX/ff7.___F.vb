@@ -1,61 +1,61 @@
-Namespace SELRINIX
+Namespace Global.HAN00080
 Partial Public Class frm_Main
     Inherits System.Windows.Forms.Form
 
 #Region "メンバー変数定義"
-    Private ObjIntMinWidth As Integer
-    Private ObjIntMinHeight As Integer
-    Private ObjIntJobMode As Integer
-    Private ObjstrFrmTitla As String
-    Private ObjBlnDataCheckNeed As Boolean          'True:更新必要 False:更新不要
-    Private ObjBlnMenteAccount As Boolean           '閉処理用設定データ反映チェック
+    'Private ObjIntMinWidth As Integer '038 の frm_Main に同じ宣言があるので外す
+    'Private ObjIntMinHeight As Integer '038 の frm_Main に同じ宣言があるので外す
+    'Private ObjIntJobMode As Integer '038 の frm_Main に同じ宣言があるので外す
+    'Private ObjstrFrmTitla As String '038 の frm_Main に同じ宣言があるので外す
+    'Private ObjBlnDataCheckNeed As Boolean          'True:更新必要 False:更新不要 '038 の frm_Main に同じ宣言があるので外す
+    'Private ObjBlnMenteAccount As Boolean           '閉処理用設定データ反映チェック '038 の frm_Main に同じ宣言があるので外す
 
-    Private Const ObjSpdColMax As Integer = 20
+    'Private Const ObjSpdColMax As Integer = 20 '038 の frm_Main に同じ宣言があるので外す
 #End Region
-    Private WithEvents Combo As FarPoint.Win.FpCombo
+    'Private WithEvents Combo As FarPoint.Win.FpCombo '038 の frm_Main に同じ宣言があるので外す
 
-    Friend WithEvents FpSpread1 As FarPoint.Win.Spread.FpSpread
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents CmdFkey12 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey11 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey10 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey9 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey8 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey7 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey6 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey5 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey4 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey3 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey2 As System.Windows.Forms.Button
-    Friend WithEvents CmdFkey1 As System.Windows.Forms.Button
-    Friend WithEvents lblTitle As System.Windows.Forms.Label
-    Friend WithEvents CmbJishaFutanKbn As System.Windows.Forms.ComboBox
-    Friend WithEvents txtJishaFutanKin As System.Windows.Forms.TextBox
-    Friend WithEvents txtNyukinGaku As System.Windows.Forms.TextBox
-    Friend WithEvents txtNyukinDay As System.Windows.Forms.TextBox
-    Friend WithEvents txtYobiTxt1 As System.Windows.Forms.TextBox
-    Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents txtBillKubun As System.Windows.Forms.TextBox
-    Friend WithEvents lblSeikyuKbn As System.Windows.Forms.Label
-    Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents lblDatePrintSeikyusho As System.Windows.Forms.Label
-    Friend WithEvents Label32 As System.Windows.Forms.Label
-    Friend WithEvents lblOkaiageKin As System.Windows.Forms.Label
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents lblKurikoshiKin As System.Windows.Forms.Label
-    Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents lblNukinKin As System.Windows.Forms.Label
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents lblMaeSeikyuKin As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents lblSeikyuKin As System.Windows.Forms.Label
-    Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents CmbYobiTxt2 As System.Windows.Forms.ComboBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents lblKasanFlg As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
+    'Friend WithEvents FpSpread1 As FarPoint.Win.Spread.FpSpread '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Panel1 As System.Windows.Forms.Panel '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey12 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey11 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey10 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey9 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey8 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey7 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey6 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey5 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey4 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey3 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey2 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmdFkey1 As System.Windows.Forms.Button '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblTitle As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmbJishaFutanKbn As System.Windows.Forms.ComboBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents txtJishaFutanKin As System.Windows.Forms.TextBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents txtNyukinGaku As System.Windows.Forms.TextBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents txtNyukinDay As System.Windows.Forms.TextBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents txtYobiTxt1 As System.Windows.Forms.TextBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label25 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents txtBillKubun As System.Windows.Forms.TextBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblSeikyuKbn As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Panel2 As System.Windows.Forms.Panel '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label33 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblDatePrintSeikyusho As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label32 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblOkaiageKin As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label19 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblKurikoshiKin As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label16 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblNukinKin As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label14 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblMaeSeikyuKin As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label10 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblSeikyuKin As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label21 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents CmbYobiTxt2 As System.Windows.Forms.ComboBox '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label1 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents lblKasanFlg As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
+    'Friend WithEvents Label9 As System.Windows.Forms.Label '038 の frm_Main に同じ宣言があるので外す
 
     'UPGRADE_WARNING: Form が初期化をシャットダウンするイベントは、Windows フォームでは発生しません。
     Private Sub frm_Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -1,0 +1,127 @@
+Option Strict Off
+Option Explicit On
+
+' Rpt_OrdHakushi1: InitializeComponentPart2 は呼ばれているがどこにもない。ここで名前を付けるだけの素朴な配置にする
+' （元の位置・大きさは分からないので、項目を縦に並べる。値は各 Format 処理が入れる）。
+Partial Public Class Rpt_OrdHakushi1
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart2()
+        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Name = "lblShuHukuReki"
+        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Top = 0.10!
+        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Name = "Label110"
+        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Top = 0.30!
+        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Name = "Label108"
+        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Top = 0.50!
+        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Name = "lblShitadori2"
+        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Top = 0.70!
+        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Name = "lblShitadoriZansaiGaku"
+        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Top = 0.90!
+        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Name = "Label101"
+        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Top = 1.10!
+        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Name = "Label93"
+        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Top = 1.30!
+        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Name = "Label134"
+        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Top = 1.50!
+        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Name = "Label126"
+        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Top = 1.70!
+        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Name = "Label129"
+        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Top = 1.90!
+        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Name = "lbbShitadorisha"
+        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Top = 2.10!
+        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Name = "lblPaperVersion"
+        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Top = 2.30!
+        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Name = "Label14"
+        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Top = 2.50!
+        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Name = "lblPostNo"
+        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Top = 2.70!
+        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Name = "Label3"
+        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Top = 2.90!
+        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Name = "lblKiboNokiDay"
+        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Top = 3.10!
+        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Name = "Label5"
+        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Top = 3.30!
+        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Name = "Label2"
+        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Top = 3.50!
+        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Name = "labelHyoukabanInfo"
+        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Top = 3.70!
+        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Name = "Shape1"
+        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Top = 3.90!
+        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Name = "Label51"
+        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Top = 4.10!
+        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Name = "Label122"
+        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Top = 4.30!
+        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Name = "lblSharyoHontaiKakaku"
+        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Top = 4.50!
+        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+    End Sub
+
+End Class

@@ -1,0 +1,122 @@
+Option Strict Off
+Option Explicit On
+
+' Rpt_OrdHakushi1: InitializeComponentPart3 は呼ばれているがどこにもない。ここで名前を付けるだけの素朴な配置にする
+' （元の位置・大きさは分からないので、項目を縦に並べる。値は各 Format 処理が入れる）。
+Partial Public Class Rpt_OrdHakushi1
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart3()
+        CType(Me.Label210, DataDynamics.ActiveReports.ARControl).Name = "Label210"
+        CType(Me.Label210, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label210, DataDynamics.ActiveReports.ARControl).Top = 0.10!
+        CType(Me.Label210, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label210, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label111, DataDynamics.ActiveReports.ARControl).Name = "Label111"
+        CType(Me.Label111, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label111, DataDynamics.ActiveReports.ARControl).Top = 0.30!
+        CType(Me.Label111, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label111, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblShitadori1, DataDynamics.ActiveReports.ARControl).Name = "lblShitadori1"
+        CType(Me.lblShitadori1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShitadori1, DataDynamics.ActiveReports.ARControl).Top = 0.50!
+        CType(Me.lblShitadori1, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShitadori1, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblShitadori3, DataDynamics.ActiveReports.ARControl).Name = "lblShitadori3"
+        CType(Me.lblShitadori3, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShitadori3, DataDynamics.ActiveReports.ARControl).Top = 0.70!
+        CType(Me.lblShitadori3, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShitadori3, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label104, DataDynamics.ActiveReports.ARControl).Name = "Label104"
+        CType(Me.Label104, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label104, DataDynamics.ActiveReports.ARControl).Top = 0.90!
+        CType(Me.Label104, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label104, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Name = "lblShitadoriRecycleKin2"
+        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Top = 1.10!
+        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label121, DataDynamics.ActiveReports.ARControl).Name = "Label121"
+        CType(Me.Label121, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label121, DataDynamics.ActiveReports.ARControl).Top = 1.30!
+        CType(Me.Label121, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label121, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label135, DataDynamics.ActiveReports.ARControl).Name = "Label135"
+        CType(Me.Label135, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label135, DataDynamics.ActiveReports.ARControl).Top = 1.50!
+        CType(Me.Label135, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label135, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label128, DataDynamics.ActiveReports.ARControl).Name = "Label128"
+        CType(Me.Label128, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label128, DataDynamics.ActiveReports.ARControl).Top = 1.70!
+        CType(Me.Label128, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label128, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label130, DataDynamics.ActiveReports.ARControl).Name = "Label130"
+        CType(Me.Label130, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label130, DataDynamics.ActiveReports.ARControl).Top = 1.90!
+        CType(Me.Label130, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label130, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblAtamakin, DataDynamics.ActiveReports.ARControl).Name = "lblAtamakin"
+        CType(Me.lblAtamakin, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblAtamakin, DataDynamics.ActiveReports.ARControl).Top = 2.10!
+        CType(Me.lblAtamakin, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblAtamakin, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label195, DataDynamics.ActiveReports.ARControl).Name = "Label195"
+        CType(Me.Label195, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label195, DataDynamics.ActiveReports.ARControl).Top = 2.30!
+        CType(Me.Label195, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label195, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblUserPostNo, DataDynamics.ActiveReports.ARControl).Name = "lblUserPostNo"
+        CType(Me.lblUserPostNo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblUserPostNo, DataDynamics.ActiveReports.ARControl).Top = 2.50!
+        CType(Me.lblUserPostNo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblUserPostNo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label155, DataDynamics.ActiveReports.ARControl).Name = "Label155"
+        CType(Me.Label155, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label155, DataDynamics.ActiveReports.ARControl).Top = 2.70!
+        CType(Me.Label155, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label155, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Name = "lblContractInfo"
+        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Top = 2.90!
+        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblOrderDay, DataDynamics.ActiveReports.ARControl).Name = "lblOrderDay"
+        CType(Me.lblOrderDay, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblOrderDay, DataDynamics.ActiveReports.ARControl).Top = 3.10!
+        CType(Me.lblOrderDay, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblOrderDay, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblTitle, DataDynamics.ActiveReports.ARControl).Name = "lblTitle"
+        CType(Me.lblTitle, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblTitle, DataDynamics.ActiveReports.ARControl).Top = 3.30!
+        CType(Me.lblTitle, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblTitle, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Name = "Label1"
+        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Top = 3.50!
+        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Shape2, DataDynamics.ActiveReports.ARControl).Name = "Shape2"
+        CType(Me.Shape2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Shape2, DataDynamics.ActiveReports.ARControl).Top = 3.70!
+        CType(Me.Shape2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Shape2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label75, DataDynamics.ActiveReports.ARControl).Name = "Label75"
+        CType(Me.Label75, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label75, DataDynamics.ActiveReports.ARControl).Top = 3.90!
+        CType(Me.Label75, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label75, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.lblTokubetsu, DataDynamics.ActiveReports.ARControl).Name = "lblTokubetsu"
+        CType(Me.lblTokubetsu, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.lblTokubetsu, DataDynamics.ActiveReports.ARControl).Top = 4.10!
+        CType(Me.lblTokubetsu, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.lblTokubetsu, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        CType(Me.Label42, DataDynamics.ActiveReports.ARControl).Name = "Label42"
+        CType(Me.Label42, DataDynamics.ActiveReports.ARControl).Left = 0.10!
+        CType(Me.Label42, DataDynamics.ActiveReports.ARControl).Top = 4.30!
+        CType(Me.Label42, DataDynamics.ActiveReports.ARControl).Width = 1.9!
+        CType(Me.Label42, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+    End Sub
+
+End Class

@@ -1,0 +1,110 @@
+Option Strict Off
+Option Explicit On
+
+'------------------------------------------------------------------------------
+' frm_Main の追加部分（元のファイルには無い）
+' 呼び出し元（Load, F2, F10, F11）が名指しする表示・更新の手続き。
+' 対象は TblDtShahanMain の受注１件（OrderNo）。
+'------------------------------------------------------------------------------
+Partial Public Class frm_Main
+
+    '-------------------------------------------------------------------------------
+    '   フォームのクリア
+    '-------------------------------------------------------------------------------
+    Private Sub S_FormClear()
+        txtOrderNo.Text = ""
+        txtDateOrder.Text = ""
+        txtCustomerName.Text = ""
+        txtPayGenkin.Text = ""
+        txtPayShitadoriCarKin.Text = ""
+        lblPayKappuKin.Text = ""
+        lblPayTotalKin.Text = ""
+        lblPayAtamaKin.Text = ""
+        txtPayMousikomiKin.Text = ""
+        txtDatePayMoshikomi.Text = ""
+        txtDateGenkinNyukin.Text = ""
+        txtDateShitadoriHikitori.Text = ""
+        txtDateKapuNyukin.Text = ""
+        lblDateNyukinComplete.Text = ""
+        txtDateGenkinNyukinOLD.Text = ""
+        txtDateShitadoriHikitoriOLD.Text = ""
+        txtDateKapuNyukinOLD.Text = ""
+        lblDateNyukinCompleteOLD.Text = ""
+        txtPayGenkinFLG.Text = ""
+        txtPayShitadoriCarKinFLG.Text = ""
+        txtPayKappuKinFLG.Text = ""
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '   フォームの入力コントロールのＲＯ設定（入力できるのは３つの日付だけ）
+    '-------------------------------------------------------------------------------
+    Private Sub S_FormReadOnly(ByVal InBlnReadOnly As Boolean)
+        ' 支払のない区分（FLG が "1" でない）の日付は入力させない
+        txtDateGenkinNyukin.ReadOnly = InBlnReadOnly Or Trim(txtPayGenkinFLG.Text & "") <> "1"
+        txtDateShitadoriHikitori.ReadOnly = InBlnReadOnly Or Trim(txtPayShitadoriCarKinFLG.Text & "") <> "1"
+        txtDateKapuNyukin.ReadOnly = InBlnReadOnly Or Trim(txtPayKappuKinFLG.Text & "") <> "1"
+        CmdFkey2.Enabled = InBlnReadOnly
+        CmdFkey10.Enabled = Not InBlnReadOnly
+        CmdFkey11.Enabled = Not InBlnReadOnly
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '   画面表示（受注番号の１件を読む）
+    '-------------------------------------------------------------------------------
+    Private Function P_FormSet(ByVal InStrOrderNo As String) As Boolean
+        P_FormSet = False
+        If Not IsNumeric(InStrOrderNo) Then Exit Function
+
+        Dim cmd As New OleDb.OleDbCommand("SELECT * FROM TblDtShahanMain WHERE OrderNo = ? AND (DeleteFlg IS NULL OR DeleteFlg <> '1')", PubCnDat)
+        cmd.Parameters.AddWithValue("OrderNo", CInt(InStrOrderNo))
+        Dim rd As OleDb.OleDbDataReader = cmd.ExecuteReader()
+        Try
+            If Not rd.Read() Then Exit Function
+            txtOrderNo.Text = rd("OrderNo").ToString()
+            txtDateOrder.Text = rd("DateOrder").ToString()
+            txtCustomerName.Text = rd("CutomerName").ToString()
+            txtPayGenkin.Text = rd("PayGenKin").ToString()
+            txtPayShitadoriCarKin.Text = rd("ShitadoriKakaku").ToString()
+            lblPayKappuKin.Text = rd("PayKappuMotoKin").ToString()
+            lblPayTotalKin.Text = rd("PayAllKin").ToString()
+            lblPayAtamaKin.Text = rd("PayAtamaKinTotal").ToString()
+            txtPayMousikomiKin.Text = rd("PayMoshikomiKin").ToString()
+            txtDatePayMoshikomi.Text = rd("DatePayMoshikomi").ToString()
+            txtDateGenkinNyukin.Text = rd("DateGenkinNyukin").ToString()
+            txtDateShitadoriHikitori.Text = rd("DateShitadoriHikitori").ToString()
+            txtDateKapuNyukin.Text = rd("DateKapuNyukin").ToString()
+            lblDateNyukinComplete.Text = rd("DateNyukinComplete").ToString()
+            ' 読んだ値を OLD に控える（F10 の変更有無・完了メッセージの判定に使う）
+            txtDateGenkinNyukinOLD.Text = txtDateGenkinNyukin.Text
+            txtDateShitadoriHikitoriOLD.Text = txtDateShitadoriHikitori.Text
+            txtDateKapuNyukinOLD.Text = txtDateKapuNyukin.Text
+            lblDateNyukinCompleteOLD.Text = lblDateNyukinComplete.Text
+            ' 金額のある支払区分だけ日付を求める
+            txtPayGenkinFLG.Text = IIf(Val(txtPayGenkin.Text) <> 0, "1", "")
+            txtPayShitadoriCarKinFLG.Text = IIf(Val(txtPayShitadoriCarKin.Text) <> 0, "1", "")
+            txtPayKappuKinFLG.Text = IIf(Val(lblPayKappuKin.Text) <> 0, "1", "")
+        Finally
+            rd.Close()
+        End Try
+        Me.Text = ObjStrFrmTitle & " 照会 モード"
+        P_FormSet = True
+    End Function
+
+    '-------------------------------------------------------------------------------
+    '   更新（３つの日付と入金完了日）
+    '-------------------------------------------------------------------------------
+    Private Function P_Update(ByVal InStrOrderNo As String) As Boolean
+        P_Update = False
+        Dim cmd As New OleDb.OleDbCommand("UPDATE TblDtShahanMain SET DateGenkinNyukin = ?, DateShitadoriHikitori = ?, DateKapuNyukin = ?, DateNyukinComplete = ?, UpdateDay = ?, UpdateUser = ? WHERE OrderNo = ?", PubCnDat)
+        cmd.Parameters.AddWithValue("DateGenkinNyukin", Trim(txtDateGenkinNyukin.Text & ""))
+        cmd.Parameters.AddWithValue("DateShitadoriHikitori", Trim(txtDateShitadoriHikitori.Text & ""))
+        cmd.Parameters.AddWithValue("DateKapuNyukin", Trim(txtDateKapuNyukin.Text & ""))
+        cmd.Parameters.AddWithValue("DateNyukinComplete", Trim(lblDateNyukinComplete.Text & ""))
+        cmd.Parameters.AddWithValue("UpdateDay", Now)
+        cmd.Parameters.AddWithValue("UpdateUser", PubStrUserId & "")
+        cmd.Parameters.AddWithValue("OrderNo", CInt(InStrOrderNo))
+        If cmd.ExecuteNonQuery() <> 1 Then Exit Function
+        P_Update = True
+    End Function
+
+End Class

@@ -1,0 +1,96 @@
+Option Strict Off
+Imports Xunit
+
+''' <summary>
+''' CTM00020's jobs through its own code: the A4 12-label sheet (frm_Main.P_MakeTmpMfCustomer12, then RptCustomerA4_12)
+''' and the postcards (RptCustomerPostCard / RptCustomerPostCardTate), on TmpMfCustomer rows the caller leaves.
+''' </summary>
+Public Class LabelTests
+
+    Private Shared Function P_MakeSheets(ByVal InIntStart As Integer) As Integer
+        Dim mi = GetType(CTM00020.frm_Main).GetMethod("P_MakeTmpMfCustomer12", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return CInt(mi.Invoke(CTM00020.My.MyProject.Forms.frm_Main, New Object() {InIntStart}))
+    End Function
+
+    Private Shared Function P_PageText(ByVal InRpt As DataDynamics.ActiveReports.ActiveReport3, ByVal InIntPage As Integer) As String
+        Return InRpt.Document.Pages(InIntPage).Text
+    End Function
+
+    <Fact>
+    Public Sub LabelSheetFromPosition5HasFourBlanksFirst()
+        Using df As New DataFolder(3)
+            Assert.Equal(1, P_MakeSheets(5))
+
+            Dim rows = df.TempRows("SELECT * FROM TmpMfCustomer12WithNotes ORDER BY PageID")
+            Assert.Equal(1, rows.Count)
+            For i As Integer = 1 To 4
+                Assert.Equal("0", rows(0)("CustomerCd" & Format(i, "00")))
+            Next
+            Assert.Equal("1", rows(0)("CustomerCd05"))
+            Assert.Equal("備考1", rows(0)("Notes05"))
+            Assert.Equal("3", rows(0)("CustomerCd07"))
+            Assert.Equal("0", rows(0)("CustomerCd08"))
+
+            Dim rpt As New CTM00020.RptCustomerA4_12
+            rpt.Run(False)
+            Assert.Equal(1, rpt.Document.Pages.Count)
+            Dim StrText As String = P_PageText(rpt, 0)
+            Assert.Contains("顧客1", StrText)
+            Assert.Contains("備考1", StrText)
+            Assert.Contains("顧客3", StrText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LabelSheetsArePaddedToWholeSheetsOf12()
+        Using df As New DataFolder(13)
+            '開始 1, 13 件 -> 2 シート（2 枚目は 1 件 + 空白 11 面）
+            Assert.Equal(2, P_MakeSheets(1))
+            Dim rows = df.TempRows("SELECT * FROM TmpMfCustomer12WithNotes ORDER BY PageID")
+            Assert.Equal(2, rows.Count)
+            Assert.Equal("12", rows(0)("CustomerCd12"))
+            Assert.Equal("13", rows(1)("CustomerCd01"))
+            Assert.Equal("0", rows(1)("CustomerCd12"))
+
+            '呼出側のデータが無ければシートは作らない
+            df.TempRows("DELETE FROM TmpMfCustomer")
+            Assert.Equal(0, P_MakeSheets(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HorizontalPostcardHasOnePagePerCustomer()
+        Using df As New DataFolder(2)
+            Dim rpt As New CTM00020.RptCustomerPostCard
+            rpt.Run(False)
+            Assert.Equal(2, rpt.Document.Pages.Count)
+            Assert.Contains("東京都千代田区千代田2-1", P_PageText(rpt, 1))
+            Assert.Equal(System.Drawing.Printing.PaperKind.JapanesePostcard, rpt.PageSettings.PaperKind)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VerticalPostcardHasOnePagePerCustomer()
+        Using df As New DataFolder(2)
+            Dim rpt As New CTM00020.RptCustomerPostCardTate
+            rpt.Run(False)
+            Assert.Equal(2, rpt.Document.Pages.Count)
+            Assert.Contains("顧", P_PageText(rpt, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LabelSheetTakesTheMarginsSetFor301()
+        Using df As New DataFolder(1)
+            '余白変更 (ComFrmSetMargine, 帳票 301) が margine.ini に書く値: 上 10 mm, 左 5 mm
+            CTM00020.ComMjAPI.P_IniWrite(df.Path & "\margine.ini", "HAN-MARGINE-301", "UPPER", "10")
+            CTM00020.ComMjAPI.P_IniWrite(df.Path & "\margine.ini", "HAN-MARGINE-301", "LEFT", "5")
+            Assert.Equal(1, P_MakeSheets(1))
+            Dim rpt As New CTM00020.RptCustomerA4_12
+            rpt.Run(False)
+            Assert.Equal(0.3937, rpt.PageSettings.Margins.Top, 3)
+            Assert.Equal(0.19685, rpt.PageSettings.Margins.Left, 3)
+        End Using
+    End Sub
+
+End Class

@@ -1,0 +1,78 @@
+Option Strict Off
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' HAN00090 一括請求売掛残額調整入力: F1 読込（顧客選択）→ F2 変更 → 調整方法1で金額入力 → F10 更新。
+''' 画面は frm_Main（表示する）。Load は起動引数をプロセスのコマンド行から読むので外し、Load が引数 "1","2"
+''' （NORRIDOR の起動）で作る状態（製品区分 2 = HHK、顧客入力区分 "1000"）をここで作る。
+''' </summary>
+Public Class AdjustTests
+
+    Friend Shared Function Run(ByVal frm As HAN00090.frm_Main, ByVal name As String, ParamArray args As Object()) As Object
+        Return GetType(HAN00090.frm_Main).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, args)
+    End Function
+
+    Private Shared Function P_NewForm(ByVal data As DataFolder, ByVal InStrCustomerCd As String) As HAN00090.frm_Main
+        HAN00090.ComMjVariable.PubIntProductOfKind = 2
+        HAN00090.ComMjVariable.PubStrProductNameShort = "HHK"
+        Dim frm As New HAN00090.frm_Main
+        RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "frm_Main_Load"), EventHandler)
+        GetType(HAN00090.frm_Main).GetField("ObjStrEntryAreaKbn", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "1000")
+        frm.Show()
+        Application.DoEvents()
+        '顧客選択画面（ComFrmMfCustomerLine）では InStrCustomerCd を選ぶ
+        data.OnForm = Sub(dlg As Form)
+                          If dlg.Name = "ComFrmMfCustomerLine" Then
+                              HAN00090.ComMjVariable.PubStrSelectIndex2 = InStrCustomerCd
+                              dlg.Close()
+                          End If
+                      End Sub
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub F10_AddsTheAdjustmentRowAndTheReceivableTotal()
+        Using data As New DataFolder()
+            data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (5, '1', '0')")
+            Dim frm As HAN00090.frm_Main = P_NewForm(data, "5")
+            frm.CmdFkey1.PerformClick()
+            Assert.Equal("5", frm.txtCustomerCd.Text)
+            frm.CmdFkey2.PerformClick()
+            frm.RadioButton1.Checked = True
+            frm.txtEntryGaku.Text = "45000"
+            Run(frm, "S_ReCalc")
+            frm.CmdFkey10.PerformClick()
+
+            Assert.Equal(1L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeNyukinHan WHERE CustomerCd = 5 AND DeleteFlg = '2'")))
+            Assert.Equal(45000.0, CDbl(data.Scalar("SELECT YobiDbl1 FROM TblDtUrikakeNyukinHan WHERE CustomerCd = 5")))
+            Assert.Equal(1L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeDataHan WHERE CustomerCd = 5")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub F10_RefusesAZeroAdjustment_AndANegativeBalanceWhenAnsweredNo()
+        Using data As New DataFolder()
+            data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (6, '1', '0')")
+            Dim frm As HAN00090.frm_Main = P_NewForm(data, "6")
+            frm.CmdFkey1.PerformClick()
+            frm.CmdFkey2.PerformClick()
+            frm.RadioButton1.Checked = True
+            '調整額 0 円: 保存しない
+            frm.txtEntryGaku.Text = "0"
+            Run(frm, "S_ReCalc")
+            frm.CmdFkey10.PerformClick()
+            Assert.Contains(data.Messages, Function(m) m.StartsWith("調整金額が ０ 円です。"))
+            '調整後の残高がマイナス: 確認に「いいえ」で保存しない
+            data.AnswerNo = True
+            frm.txtEntryGaku.Text = "-3000"
+            Run(frm, "S_ReCalc")
+            frm.CmdFkey10.PerformClick()
+            Assert.Contains(data.Messages, Function(m) m.Contains("マイナスになります。"))
+            Assert.Equal(0L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeNyukinHan")))
+            Assert.Equal(0L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeDataHan")))
+        End Using
+    End Sub
+
+End Class
