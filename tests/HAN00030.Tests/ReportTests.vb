@@ -25,7 +25,7 @@ Public Class ReportTests
     <InlineData(22, "御請求書", "技術料", True)>
     <InlineData(33, "納品書", "単価", True)>
     Public Sub Preview_ShowsTheTypesReportWithCustomerLinesAndTotal(ByVal InIntType As Integer, ByVal InStrTitle As String, ByVal InStrColumn As String, ByVal InBlnVehicle As Boolean)
-        Using d As New SlipData(InIntType)
+        Using d As New SlipData(InIntType, 4)
             Dim f = P_MakeView()
             Dim StrText As String = String.Join(vbLf, f.Viewer1.Document.Pages.Select(Function(p) p.Text))
             Assert.Equal(1, f.Viewer1.Document.Pages.Count)
@@ -46,7 +46,7 @@ Public Class ReportTests
     <InlineData(22, "DatePrintSeikyusho")>
     <InlineData(32, "DatePrintNohinsho")>
     Public Sub F5Print_WritesThePrintDateOfThePrintedOrder(ByVal InIntType As Integer, ByVal InStrField As String)
-        Using d As New SlipData(InIntType)
+        Using d As New SlipData(InIntType, 4)
             Dim f = P_MakeView()
             S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5))
             '製品種別 4 は TblDtOrderMain

@@ -1,10 +1,9 @@
 Imports Mono.Data.Sqlite
-Imports InvoiceReports
 
 ''' <summary>
 ''' One test's data: a temporary folder with AllData.mdb (shipped schema, one order in TblDtOrderMain and
 ''' TblDtOrderHanMain) and TEMP\TempDat1.mdb (shipped schema) holding one slip in TmpRptHANA4WPMain/Sub, as HAN00010 /
-''' CALVAREN fill it before they start HAN00040. The program's globals are set as frm_Main's Load sets them from the
+''' CALVAREN fill it before they start HAN00040 (HAN00010 before HAN00030, whose tests link this file). The program's globals are set as frm_Main's Load sets them from the
 ''' arguments (data path, report type, copies, product kind).
 ''' </summary>
 Friend NotInheritable Class SlipData
@@ -15,7 +14,7 @@ Friend NotInheritable Class SlipData
 
     Public Sub New(ByVal InIntReportType As Integer, Optional ByVal InIntProductOfKind As Integer = 2)
         Dim StrSchema As String = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SlipData).Assembly.Location), "..", "..", "..", "data-schema"))
-        Path = IO.Path.Combine(IO.Path.GetTempPath(), "invoicereportstest_" & Guid.NewGuid().ToString("N"))
+        Path = IO.Path.Combine(IO.Path.GetTempPath(), "slipdatatest_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(Path, "TEMP"))
         S_MakeDatabase(IO.Path.Combine(StrSchema, "AllData.sql"), "AllData.mdb")
         S_MakeDatabase(IO.Path.Combine(StrSchema, "TempDat1.sql"), "TEMP\TempDat1.mdb")
