@@ -136,22 +136,16 @@ Partial Public Class frm_Entry
     '------------------------------------
     Private Function P_FormSet() As Boolean
         P_FormSet = False
-        Dim DtRow As New System.Data.DataTable
+        Dim InRow As System.Data.DataRow
         Try
-            Dim OleDbCommand As New System.Data.OleDb.OleDbCommand("SELECT * FROM TblDtKobutsuDaicho WHERE IdKey = ?", PubCnDatPrtData)
-            OleDbCommand.Parameters.AddWithValue("?", CLng(Val(txtIdKey.Text & "")))
-            Dim OleDbDataReader As System.Data.OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
-            DtRow.Load(OleDbDataReader)
-            OleDbDataReader.Close()
-            OleDbCommand.Dispose()
+            InRow = P_ReadRow(PubCnDatPrtData, "SELECT * FROM TblDtKobutsuDaicho WHERE IdKey = ?", txtIdKey.Text & "")
         Catch OleExcept As Exception
             Call S_MsgBox(OleExcept.Message.ToString() & vbCrLf & "P_FormSet Error", "S", 1)
             Exit Function
         End Try
-        If DtRow.Rows.Count = 0 Then Exit Function
+        If InRow Is Nothing Then Exit Function
         For Each ObjPair As System.Collections.Generic.KeyValuePair(Of String, System.Windows.Forms.Control) In P_LedgerControls()
-            Dim ObjValue As Object = DtRow.Rows(0)(ObjPair.Key)
-            Call S_SetCtlValue(ObjPair.Key, ObjPair.Value, IIf(IsDBNull(ObjValue), "", Trim(CStr(ObjValue))))
+            Call S_SetCtlValue(ObjPair.Key, ObjPair.Value, P_Fld(InRow, ObjPair.Key))
         Next
         Call S_SetFormAfterKokyakuKbn(0)
         Call S_SetFormAfterKokyakuKbn(1)
@@ -159,7 +153,7 @@ Partial Public Class frm_Entry
     End Function
 
     '------------------------------------
-    ' 台帳データの追加(2)・更新(3)・削除(4)  PrtData.mdb TblDtKobutsuDaicho
+    ' 台帳データの追加(2)・更新(3)  PrtData.mdb TblDtKobutsuDaicho（削除は一覧 frm_Main の F9）
     '------------------------------------
     Private Function P_Update() As Boolean
         Dim StrSql As String
@@ -193,9 +187,6 @@ Partial Public Class frm_Entry
                 Next
                 StrSql = "UPDATE TblDtKobutsuDaicho SET " & String.Join(", ", LstFields.ToArray()) & " WHERE IdKey = ?"
                 OleDbCommand.Parameters.AddWithValue("?", CLng(txtIdKey.Text))
-            Case 4
-                StrSql = "DELETE FROM TblDtKobutsuDaicho WHERE IdKey = ?"
-                OleDbCommand.Parameters.AddWithValue("?", CLng(txtIdKey.Text))
             Case Else
                 Exit Function
         End Select
@@ -221,29 +212,22 @@ Partial Public Class frm_Entry
     '------------------------------------
     Private Sub S_SetCustomerInfo(ByVal InStrCustomerCd As String, ByVal InIntSide As Integer)
         Dim StrSide As String = IIf(InIntSide = 1, "Bought", "Saled")
-        Dim DtRow As New System.Data.DataTable
-        Dim OleDbCommand As New System.Data.OleDb.OleDbCommand("SELECT * FROM TblMfCustomer WHERE CustomerCd = ?", PubCnDat)
-        OleDbCommand.Parameters.AddWithValue("?", CLng(Val(InStrCustomerCd)))
-        Dim OleDbDataReader As System.Data.OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
-        DtRow.Load(OleDbDataReader)
-        OleDbDataReader.Close()
-        OleDbCommand.Dispose()
-        If DtRow.Rows.Count = 0 Then Exit Sub
+        Dim InRow As System.Data.DataRow = P_ReadRow(PubCnDat, "SELECT * FROM TblMfCustomer WHERE CustomerCd = ?", InStrCustomerCd)
+        If InRow Is Nothing Then Exit Sub
         Dim DicCtl As System.Collections.Generic.Dictionary(Of String, System.Windows.Forms.Control) = P_LedgerControls()
         For Each StrFld As String In New String() {"CustomerCd", "CutomerName", "CustomerKana", "CustomerGroupName", _
             "CustomerStaffName", "CityCd", "PostNo", "PrefName", "CityName", "ChoikiName", "Banchi", "BuillName", _
             "RoomNo", "TelNo", "Tel_InSideNo", "Tel_CellNo", "Tel_FaxNo"}
-            Dim ObjValue As Object = DtRow.Rows(0)(StrFld)
-            Call S_SetCtlValue(StrSide & StrFld, DicCtl(StrSide & StrFld), IIf(IsDBNull(ObjValue), "", Trim(CStr(ObjValue))))
+            Call S_SetCtlValue(StrSide & StrFld, DicCtl(StrSide & StrFld), P_Fld(InRow, StrFld))
         Next
         '顧客区分（TblMfCustomer.KbnCustomer 1:個人 2:法人）
-        Dim StrKbn As String = Trim(DtRow.Rows(0)("KbnCustomer") & "")
+        Dim StrKbn As String = P_Fld(InRow, "KbnCustomer")
         If StrKbn = "2" Then
             CType(DicCtl(StrSide & "KbnCustomer"), System.Windows.Forms.ComboBox).SelectedIndex = 1
         Else
             CType(DicCtl(StrSide & "KbnCustomer"), System.Windows.Forms.ComboBox).SelectedIndex = 0
         End If
-        If InIntSide = 1 Then txtBoughtCustomerBD.Text = Trim(DtRow.Rows(0)("CustomerBD") & "")
+        If InIntSide = 1 Then txtBoughtCustomerBD.Text = P_Fld(InRow, "CustomerBD")
     End Sub
 
     '------------------------------------
@@ -305,25 +289,24 @@ Partial Public Class frm_Entry
     ' 受入車両の引用（車両項目のみ）
     '------------------------------------
     Private Sub S_SetCarFromRow(ByVal InRow As System.Data.DataRow, ByVal InStrPrefix As String)
-        Dim P_Fld As Func(Of String, String) = Function(InStrField As String) _
-            IIf(InRow.Table.Columns.Contains(InStrPrefix & InStrField) AndAlso Not IsDBNull(InRow(InStrPrefix & InStrField)), Trim(InRow(InStrPrefix & InStrField) & ""), "")
-        txtCarShameiBoughtName1.Text = P_Fld("CarName")
-        txtCarShashuBoughtName2.Text = P_Fld("CarKindNm")
-        txtGradeTypeBoughtName3.Text = P_Fld("GradeType")
-        txtKatashikiBoughtName4.Text = P_Fld("Katashiki")
-        txtShadaiBangoBoushtNotes1.Text = P_Fld("ShadaiBango")
-        txtColorBoushtNotes2.Text = P_Fld("BodyColor")
-        txtSokoKyoriBoushtNotes5.Text = P_Fld("SokoKyori")
-        CmbRikuunKyokuBoushtNotes6.Text = P_Fld("RikuunKyoku")
-        txtNumberKigoBoushtNotes7.Text = P_Fld("NumPlateKigo")
-        txtNumber1BoushtNotes8.Text = P_Fld("NumPlateNum1")
-        txtNumber2BoushtNotes9.Text = P_Fld("NumPlateNum2")
-        txtSobihinBoushtNotes10.Text = P_Fld("Sobihin")
+        txtCarShameiBoughtName1.Text = P_Fld(InRow, InStrPrefix & "CarName")
+        txtCarShashuBoughtName2.Text = P_Fld(InRow, InStrPrefix & "CarKindNm")
+        txtGradeTypeBoughtName3.Text = P_Fld(InRow, InStrPrefix & "GradeType")
+        txtKatashikiBoughtName4.Text = P_Fld(InRow, InStrPrefix & "Katashiki")
+        txtShadaiBangoBoushtNotes1.Text = P_Fld(InRow, InStrPrefix & "ShadaiBango")
+        txtColorBoushtNotes2.Text = P_Fld(InRow, InStrPrefix & "BodyColor")
+        txtSokoKyoriBoushtNotes5.Text = P_Fld(InRow, InStrPrefix & "SokoKyori")
+        CmbRikuunKyokuBoushtNotes6.Text = P_Fld(InRow, InStrPrefix & "RikuunKyoku")
+        txtNumberKigoBoushtNotes7.Text = P_Fld(InRow, InStrPrefix & "NumPlateKigo")
+        txtNumber1BoushtNotes8.Text = P_Fld(InRow, InStrPrefix & "NumPlateNum1")
+        txtNumber2BoushtNotes9.Text = P_Fld(InRow, InStrPrefix & "NumPlateNum2")
+        txtSobihinBoushtNotes10.Text = P_Fld(InRow, InStrPrefix & "Sobihin")
     End Sub
 
-    Private Function P_ReadCarRow(ByVal InStrSql As String, ByVal InStrIndex As String) As System.Data.DataRow
+    '1行読込（キー1つ）
+    Private Function P_ReadRow(ByVal InCn As System.Data.OleDb.OleDbConnection, ByVal InStrSql As String, ByVal InStrIndex As String) As System.Data.DataRow
         Dim DtRow As New System.Data.DataTable
-        Dim OleDbCommand As New System.Data.OleDb.OleDbCommand(InStrSql, PubCnDat)
+        Dim OleDbCommand As New System.Data.OleDb.OleDbCommand(InStrSql, InCn)
         OleDbCommand.Parameters.AddWithValue("?", CLng(Val(InStrIndex)))
         Dim OleDbDataReader As System.Data.OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         DtRow.Load(OleDbDataReader)
@@ -333,9 +316,16 @@ Partial Public Class frm_Entry
         Return DtRow.Rows(0)
     End Function
 
+    '列の値（無い列・NULL は ""）
+    Private Function P_Fld(ByVal InRow As System.Data.DataRow, ByVal InStrField As String) As String
+        If InRow.Table.Columns.Contains(InStrField) = False Then Return ""
+        If IsDBNull(InRow(InStrField)) Then Return ""
+        Return Trim(CStr(InRow(InStrField)))
+    End Function
+
     '顧客車両から引用（InIntMode, InStrIndex = 顧客車両キー, InStrEtc は未使用）
     Private Function P_FormSetTblMfCustomerCarNew(ByVal InIntMode As Integer, ByVal InStrIndex As String, ByVal InStrEtc As String) As Integer
-        Dim InRow As System.Data.DataRow = P_ReadCarRow("SELECT * FROM TblMfCustomerCarNew WHERE CustCarIdKey = ?", InStrIndex)
+        Dim InRow As System.Data.DataRow = P_ReadRow(PubCnDat, "SELECT * FROM TblMfCustomerCarNew WHERE CustCarIdKey = ?", InStrIndex)
         If InRow Is Nothing Then Return 1
         Call S_SetCarFromRow(InRow, "")
         Return 0
@@ -343,7 +333,7 @@ Partial Public Class frm_Entry
 
     '仕入車両から引用（仕入車両キーも保持）
     Private Function P_FormSetTblDtZaikoCar(ByVal InStrIndex As String) As Integer
-        Dim InRow As System.Data.DataRow = P_ReadCarRow("SELECT * FROM TblDtZaikoCarNew WHERE CustCarIdKey = ?", InStrIndex)
+        Dim InRow As System.Data.DataRow = P_ReadRow(PubCnDat, "SELECT * FROM TblDtZaikoCarNew WHERE CustCarIdKey = ?", InStrIndex)
         If InRow Is Nothing Then Return 1
         Call S_SetCarFromRow(InRow, "")
         txtShireSharyoKey.Text = InStrIndex
@@ -352,7 +342,7 @@ Partial Public Class frm_Entry
 
     '車販データの下取り欄から引用
     Private Function P_FormSetTblDtShitadori(ByVal InStrIndex As String) As Integer
-        Dim InRow As System.Data.DataRow = P_ReadCarRow("SELECT * FROM TblDtShahanSubNotes WHERE OrderNo = ?", InStrIndex)
+        Dim InRow As System.Data.DataRow = P_ReadRow(PubCnDat, "SELECT * FROM TblDtShahanSubNotes WHERE OrderNo = ?", InStrIndex)
         If InRow Is Nothing Then Return 1
         Call S_SetCarFromRow(InRow, "Shitadori")
         txtOrderNo.Text = InStrIndex

@@ -5,7 +5,7 @@ Option Explicit On
 ' 引数: 基本9項目 + Ctrl001 = "1" メンテ権限, Ctrl002 = 期限日付）と frm_Entry の参照
 ' （My.Forms.frm_Main.Show / ObjBlnMenteAccount）から最も素直な形で補ったもの。
 ' 台帳データ（PrtData.mdb TblDtKobutsuDaicho）を一覧にし、
-'   F1:照会（選んだ行を frm_Entry で開く）  F3:新規  F8:印刷（台帳出力対象の行を RptCP8DB014Rpt で）  F12:終了
+'   F1:照会（選んだ行を frm_Entry で開く）  F3:新規  F8:印刷（台帳出力対象の行を RptCP8DB014Rpt で）  F9:削除  F12:終了
 '----------------------------------------------------------------------
 Public Class frm_Main
     Inherits System.Windows.Forms.Form
@@ -15,6 +15,7 @@ Public Class frm_Main
     Friend WithEvents CmdFkey1 As System.Windows.Forms.Button
     Friend WithEvents CmdFkey3 As System.Windows.Forms.Button
     Friend WithEvents CmdFkey8 As System.Windows.Forms.Button
+    Friend WithEvents CmdFkey9 As System.Windows.Forms.Button
     Friend WithEvents CmdFkey12 As System.Windows.Forms.Button
     '文字幅の測定用（MjComPrinter が frm_Main.PictureBox1 に描く）
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
@@ -28,6 +29,7 @@ Public Class frm_Main
         Me.CmdFkey1 = New System.Windows.Forms.Button
         Me.CmdFkey3 = New System.Windows.Forms.Button
         Me.CmdFkey8 = New System.Windows.Forms.Button
+        Me.CmdFkey9 = New System.Windows.Forms.Button
         Me.CmdFkey12 = New System.Windows.Forms.Button
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.PictureBox1.Visible = False
@@ -43,18 +45,24 @@ Public Class frm_Main
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.MultiSelect = False
         Dim IntLeft As Integer = 8
-        For Each ObjButton As System.Windows.Forms.Button In New System.Windows.Forms.Button() {CmdFkey1, CmdFkey3, CmdFkey8, CmdFkey12}
+        For Each ObjButton As System.Windows.Forms.Button In New System.Windows.Forms.Button() {CmdFkey1, CmdFkey3, CmdFkey8, CmdFkey9, CmdFkey12}
             ObjButton.Location = New System.Drawing.Point(IntLeft, 490)
             ObjButton.Size = New System.Drawing.Size(120, 28)
             ObjButton.TabStop = False
             IntLeft = IntLeft + 128
         Next
+        Me.CmdFkey1.Name = "CmdFkey1"
+        Me.CmdFkey3.Name = "CmdFkey3"
+        Me.CmdFkey8.Name = "CmdFkey8"
+        Me.CmdFkey9.Name = "CmdFkey9"
+        Me.CmdFkey12.Name = "CmdFkey12"
         Me.CmdFkey1.Text = "F1:照会"
         Me.CmdFkey3.Text = "F3:新規"
         Me.CmdFkey8.Text = "F8:印刷"
+        Me.CmdFkey9.Text = "F9:削除"
         Me.CmdFkey12.Text = "F12:終了"
         Me.ClientSize = New System.Drawing.Size(896, 526)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {lblTitle, DataGridView1, CmdFkey1, CmdFkey3, CmdFkey8, CmdFkey12})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {lblTitle, DataGridView1, CmdFkey1, CmdFkey3, CmdFkey8, CmdFkey9, CmdFkey12})
         Me.KeyPreview = True
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
     End Sub
@@ -139,6 +147,7 @@ Public Class frm_Main
             Case Keys.F1 : Call CmdFkey_Click(CmdFkey1, e)
             Case Keys.F3 : Call CmdFkey_Click(CmdFkey3, e)
             Case Keys.F8 : Call CmdFkey_Click(CmdFkey8, e)
+            Case Keys.F9 : Call CmdFkey_Click(CmdFkey9, e)
             Case Keys.F12 : Call CmdFkey_Click(CmdFkey12, e)
         End Select
     End Sub
@@ -147,7 +156,7 @@ Public Class frm_Main
         Call CmdFkey_Click(CmdFkey1, e)
     End Sub
 
-    Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey3.Click, CmdFkey8.Click, CmdFkey12.Click
+    Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey3.Click, CmdFkey8.Click, CmdFkey9.Click, CmdFkey12.Click
         Select Case CType(sender, System.Windows.Forms.Button).Name
             Case CmdFkey1.Name
                 If DataGridView1.CurrentRow Is Nothing Then Exit Sub
@@ -160,9 +169,29 @@ Public Class frm_Main
                 Call S_OpenEntry("")
             Case CmdFkey8.Name
                 Call S_Print()
+            Case CmdFkey9.Name
+                If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+                If ObjBlnMenteAccount = False Then
+                    Call ComMjMsgBox.S_MsgBox("操作権限がありません。", "S", 1)
+                    Exit Sub
+                End If
+                If Not ComMjMsgBox.P_MsgYorN("削除してよろしいですか？", 1, 1) Then Exit Sub
+                Call S_Delete(CStr(DataGridView1.CurrentRow.Cells(0).Value))
             Case CmdFkey12.Name
                 Me.Close()
         End Select
+    End Sub
+
+    '------------------------------------
+    ' 台帳データの削除（選んだ行）
+    '------------------------------------
+    Private Sub S_Delete(ByVal InStrIndex As String)
+        Dim OleDbCommand As New System.Data.OleDb.OleDbCommand("DELETE FROM TblDtKobutsuDaicho WHERE IdKey = ?", PubCnDatPrtData)
+        OleDbCommand.Parameters.AddWithValue("?", CLng(InStrIndex))
+        OleDbCommand.ExecuteNonQuery()
+        OleDbCommand.Dispose()
+        Call ComMjMsgBox.S_MsgBox("削除しました。", "I", 1)
+        Call S_ListRefresh()
     End Sub
 
     '------------------------------------

@@ -204,4 +204,100 @@ Partial Public Class ComFrmMfCustomerLine
         Call P_PutFormSizeData(PubStrCurrentPath & "FormSize.ini", My.Application.Info.Title & "-" & My.Application.Info.Title & "-" & Me.Name, Me.Height, Me.Width)
     End Sub
 
+    '----------------------------------------------------------------------------
+    '　機能：Enterキーで次のコントロールへ
+    '----------------------------------------------------------------------------
+    Private Sub S_EnterKeyToNextControl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
+        Handles txtSelString1.KeyPress, txtSelString2.KeyPress, txtSelString3.KeyPress, txtSelString4.KeyPress, _
+                CmbSelField1.KeyPress, CmbSelField2.KeyPress, CmbSelField3.KeyPress, CmbSelField4.KeyPress, _
+                CmbKbnTraide.KeyPress, CmbKbnCustomer.KeyPress, CmbBillKubun.KeyPress, _
+                RadioButton1.KeyPress, RadioButton2.KeyPress, RbtnAndOr1And.KeyPress, RbtnAndOr2Or.KeyPress, _
+                ChkEtcFlg01.KeyPress, ChkEtcFlg02.KeyPress, ChkEtcFlg03.KeyPress, ChkEtcFlg04.KeyPress, ChkEtcFlg05.KeyPress, _
+                ChkEtcFlg06.KeyPress, ChkEtcFlg07.KeyPress, ChkEtcFlg08.KeyPress, ChkEtcFlg09.KeyPress, ChkEtcFlg10.KeyPress, _
+                CmbSelFldDate1.KeyPress, CmbSelFldDate2.KeyPress, CmbSelFldDateSE1.KeyPress, CmbSelFldDateSE2.KeyPress, _
+                CmbSelFldDateSEType1.KeyPress, CmbSelFldDateSEType2.KeyPress, _
+                txtDateSta1.KeyPress, txtDateEnd1.KeyPress, txtDateSta2.KeyPress, txtDateEnd2.KeyPress, _
+                txtDateSEsta1.KeyPress, txtDateSEend1.KeyPress, txtDateSEsta2.KeyPress, txtDateSEend2.KeyPress
+        If e.KeyChar = ChrW(13) Then
+            Me.SelectNextControl(CType(sender, System.Windows.Forms.Control), True, True, True, True)
+            e.Handled = True
+        End If
+    End Sub
+
+    'テキストボックス入力時に全選択する
+    Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles txtSelString1.Enter, txtSelString2.Enter, txtSelString3.Enter, txtSelString4.Enter, _
+                txtDateSta1.Enter, txtDateEnd1.Enter, txtDateSta2.Enter, txtDateEnd2.Enter, _
+                txtDateSEsta1.Enter, txtDateSEend1.Enter, txtDateSEsta2.Enter, txtDateSEend2.Enter
+        CType(sender, System.Windows.Forms.TextBox).SelectAll()
+    End Sub
+
+    '入力コントロールのIMEモード：日付は変換なし、抽出文字は選択項目の種別（末尾1文字 D:数字 H:かな K:カナ O:オフ）
+    Private Sub txtImeControl_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles txtSelString1.GotFocus, txtSelString2.GotFocus, txtSelString3.GotFocus, txtSelString4.GotFocus, _
+                txtDateSta1.GotFocus, txtDateEnd1.GotFocus, txtDateSta2.GotFocus, txtDateEnd2.GotFocus, _
+                txtDateSEsta1.GotFocus, txtDateSEend1.GotFocus, txtDateSEsta2.GotFocus, txtDateSEend2.GotFocus
+        Dim InCldText As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
+        Dim IntIdx As Integer = Array.IndexOf(New System.Windows.Forms.TextBox() {txtSelString1, txtSelString2, txtSelString3, txtSelString4}, InCldText)
+        If IntIdx < 0 Then
+            InCldText.ImeMode = ImeMode.Disable
+            Exit Sub
+        End If
+        Select Case P_GetStringRight(New System.Windows.Forms.ComboBox() {CmbSelField1, CmbSelField2, CmbSelField3, CmbSelField4}(IntIdx).Text, 1)
+            Case "D"
+                InCldText.ImeMode = ImeMode.Disable
+            Case "H"
+                InCldText.ImeMode = ImeMode.Hiragana
+            Case "K"
+                InCldText.ImeMode = ImeMode.KatakanaHalf
+            Case Else
+                InCldText.ImeMode = ImeMode.Off
+        End Select
+    End Sub
+
+    '日付は整形する（空白は空に）
+    Private Sub Control_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles txtDateSta1.Leave, txtDateEnd1.Leave, txtDateSta2.Leave, txtDateEnd2.Leave, _
+                txtDateSEsta1.Leave, txtDateSEend1.Leave, txtDateSEsta2.Leave, txtDateSEend2.Leave
+        Dim objctl As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
+        If Trim(objctl.Text & Space(1)) = "" Then
+            objctl.Text = ""
+        Else
+            objctl.Text = MjComStringProc.P_DateFormat2(objctl.Text, 0)
+        End If
+    End Sub
+
+    '選択項目の種別が V（メール配信・宛名の有無）は抽出文字を使わないので隠す
+    Private Sub CmbSelField_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
+        Handles CmbSelField1.SelectedIndexChanged, CmbSelField2.SelectedIndexChanged, CmbSelField3.SelectedIndexChanged, CmbSelField4.SelectedIndexChanged
+        Dim IntIdx As Integer = Array.IndexOf(New System.Windows.Forms.ComboBox() {CmbSelField1, CmbSelField2, CmbSelField3, CmbSelField4}, sender)
+        Dim BlnVisible As Boolean = (P_GetStringRight(CType(sender, System.Windows.Forms.ComboBox).Text, 1) <> "V")
+        Dim ObjTxt() As System.Windows.Forms.TextBox = {txtSelString1, txtSelString2, txtSelString3, txtSelString4}
+        Dim ObjLbl() As System.Windows.Forms.Label = {lblSelString1, lblSelString2, lblSelString3, lblSelString4}
+        ObjTxt(IntIdx).Visible = BlnVisible
+        ObjLbl(IntIdx).Visible = BlnVisible
+    End Sub
+
+    'タブを切り替えたらそのタブの先頭のコントロールへ
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        TabControl1.SelectedTab.SelectNextControl(Nothing, True, True, True, False)
+    End Sub
+
+    'データが無いときは抽出条件へ戻す
+    Private Sub FpSpread1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles FpSpread1.GotFocus
+        If FpSpread1.ActiveSheet.RowCount <= 0 Then
+            On Error Resume Next
+            txtSelString1.Focus()
+            On Error GoTo 0
+        End If
+    End Sub
+
+    'Enterでカーソルがある行を選択
+    Private Sub FpSpread1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FpSpread1.KeyPress
+        If e.KeyChar <> ChrW(13) Then Exit Sub
+        If FpSpread1.ActiveSheet.RowCount <= 0 Then Exit Sub
+        e.Handled = True
+        Call S_Selected(FpSpread1.ActiveSheet.ActiveRowIndex, 1)
+    End Sub
+
 End Class

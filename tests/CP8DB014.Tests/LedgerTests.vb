@@ -44,29 +44,113 @@ Public Class LedgerTests
         End Using
     End Sub
 
+    Private Shared Function P_OpenMain() As frm_Main
+        Dim frmMain As frm_Main = Global.CP8DB014.My.MyProject.Forms.frm_Main
+        RemoveHandler frmMain.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frmMain, "frm_Main_Load"), EventHandler)
+        frmMain.ObjBlnMenteAccount = True
+        frmMain.Show()
+        frmMain.S_ListRefresh()
+        Application.DoEvents()
+        Return frmMain
+    End Function
+
+    ''' <summary>一覧（frm_Main）から: F3 で入力し F10 で保存、F1 で読み込み、F9 で削除。</summary>
     <Fact>
-    Public Sub LedgerEntry_F10_SavesAndIsReadBack()
+    Public Sub LedgerEntry_EnteredSavedReadAndDeleted_FromTheList()
         Using data As New TestData()
-            Dim frm As frm_Entry = P_OpenEntry("")
-            frm.ChkFlg1.Checked = False
-            frm.txtBoughtDate.Text = "2024/05/01"
-            frm.txtCarShameiBoughtName1.Text = "カローラ"
-            frm.txtShadaiBangoBoushtNotes1.Text = "NZE161-777"
-            frm.txtBoughtCutomerName.Text = "受入 太郎"
-            frm.txtBoughtPrice.Text = "500,000"
-            TestData.Run(frm, "S_CmdF10KeyRun")
+            Dim frm As frm_Main = P_OpenMain()
+            data.OnForm = Sub(f As Form)
+                              Dim ent As frm_Entry = CType(f, frm_Entry)
+                              ent.ChkFlg1.Checked = False
+                              ent.txtBoughtDate.Text = "2024/05/01"
+                              ent.txtCarShameiBoughtName1.Text = "カローラ"
+                              ent.txtShadaiBangoBoushtNotes1.Text = "NZE161-777"
+                              ent.txtBoughtCutomerName.Text = "受入 太郎"
+                              ent.txtBoughtPrice.Text = "500,000"
+                              TestData.Run(ent, "S_CmdF10KeyRun")
+                          End Sub
+            frm.CmdFkey3.PerformClick()
             Assert.Contains(data.Messages, Function(m) m.StartsWith("追加 しました。"))
             Assert.Equal(1L, P_Count("SELECT COUNT(*) FROM TblDtKobutsuDaicho WHERE BoushtNotes1 = 'NZE161-777' AND BoughtPrice = '500000'"))
-            Assert.True(ComMjVariable.PubBlnCtrl001)
+            Assert.Equal(1, frm.DataGridView1.Rows.Count)
 
-            '一覧から開く（PubStrSelectIndex1 = 台帳ID）と照会モードで読み込む
-            Dim StrKey As String = P_Count("SELECT MAX(IdKey) FROM TblDtKobutsuDaicho").ToString()
-            Dim frm2 As frm_Entry = P_OpenEntry(StrKey)
-            Assert.Equal("カローラ", frm2.txtCarShameiBoughtName1.Text)
-            Assert.Equal("受入 太郎", frm2.txtBoughtCutomerName.Text)
-            Assert.Equal("500,000", frm2.txtBoughtPrice.Text)
-            Assert.False(frm2.ChkFlg1.Checked)
-            frm2.Hide()
+            '照会（F1）：保存した内容が読み込まれる
+            Dim StrRead As String = Nothing
+            data.OnForm = Sub(f As Form)
+                              Dim ent As frm_Entry = CType(f, frm_Entry)
+                              StrRead = ent.txtCarShameiBoughtName1.Text & "|" & ent.txtBoughtCutomerName.Text & "|" & ent.txtBoughtPrice.Text & "|" & ent.ChkFlg1.Checked
+                              ent.CmdFkey12.PerformClick()
+                          End Sub
+            frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(0).Cells(0)
+            frm.CmdFkey1.PerformClick()
+            Assert.Equal("カローラ|受入 太郎|500,000|False", StrRead)
+
+            '削除（F9）
+            frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(0).Cells(0)
+            frm.CmdFkey9.PerformClick()
+            Assert.Contains("削除しました。", data.Messages)
+            Assert.Equal(0L, P_Count("SELECT COUNT(*) FROM TblDtKobutsuDaicho"))
+            Assert.Equal(0, frm.DataGridView1.Rows.Count)
+            frm.Hide()
+        End Using
+    End Sub
+
+    ''' <summary>台帳出力対象の入力を F10 で保存し、一覧の F8 で印刷すると台帳のページにその行が出る。</summary>
+    <Fact>
+    Public Sub Ledger_F8_PrintsTheMarkedEntry()
+        Using data As New TestData()
+            Dim ent As frm_Entry = P_OpenEntry("")
+            ent.ChkFlg1.Checked = True
+            ent.txtBoughtDate.Text = "2024/06/10"
+            ent.CmbBoughtKbn.Text = "買取"
+            ent.txtCarShameiBoughtName1.Text = "プリウス"
+            ent.txtShadaiBangoBoushtNotes1.Text = "ZVW30-1234"
+            ent.txtBoughtCutomerName.Text = "古物 花子"
+            ent.txtKakuninMethod2.Text = "運転免許証"
+            TestData.Run(ent, "S_CmdF10KeyRun")
+            Assert.Contains(data.Messages, Function(m) m.StartsWith("追加 しました。"))
+
+            Dim frm As frm_Main = P_OpenMain()
+            Dim StrPage As String = Nothing
+            data.OnForm = Sub(f As Form)
+                              Try
+                                  StrPage = frm.ObjRpt.Document.Pages(0).Text
+                              Finally
+                                  f.Close()
+                              End Try
+                          End Sub
+            frm.CmdFkey8.PerformClick()
+            Assert.NotNull(StrPage)
+            Assert.Contains("プリウス", StrPage)
+            Assert.Contains("ZVW30-1234", StrPage)
+            Assert.Contains("古物 花子", StrPage)
+            frm.Hide()
+        End Using
+    End Sub
+
+    ''' <summary>F8（受入相手）で顧客検索を開き、顧客名で絞り込んで（F1）選んだ顧客（F5）が受入相手に入る。</summary>
+    <Fact>
+    Public Sub F8_CustomerSearch_FiltersAndFillsTheSeller()
+        Using data As New TestData()
+            data.Scalar("INSERT INTO TblMfCustomer (CustomerCd, CutomerName, CustomerKana, KbnTraide, KbnCustomer, BillKubun, TelNo, DeleteFlg) VALUES (501, '山田 太郎', 'ﾔﾏﾀﾞ ﾀﾛｳ', '1', '1', '1', '03-1111-2222', '0')")
+            data.Scalar("INSERT INTO TblMfCustomer (CustomerCd, CutomerName, CustomerKana, KbnTraide, KbnCustomer, BillKubun, TelNo, DeleteFlg) VALUES (502, '鈴木 次郎', 'ｽｽﾞｷ ｼﾞﾛｳ', '1', '1', '1', '03-3333-4444', '0')")
+            Dim ent As frm_Entry = P_OpenEntry("")
+            Dim IntRows As Integer = -1
+            data.OnForm = Sub(f As Form)
+                              Dim cus As ComFrmMfCustomerLine = CType(f, ComFrmMfCustomerLine)
+                              cus.CmbSelField1.SelectedIndex = 2                  '顧客名
+                              cus.txtSelString1.Text = "山田"
+                              cus.CmdFkey1.PerformClick()
+                              IntRows = cus.FpSpread1.ActiveSheet.RowCount
+                              cus.FpSpread1.ActiveSheet.SetActiveCell(0, 1)
+                              cus.CmdFkey5.PerformClick()
+                          End Sub
+            ent.CmdFkey8.PerformClick()
+            Assert.Equal(1, IntRows)
+            Assert.Equal("501", ent.txtBoughtCustomerCd.Text)
+            Assert.Equal("山田 太郎", ent.txtBoughtCutomerName.Text)
+            Assert.Equal("03-1111-2222", ent.txtBoughtTelNo.Text)
+            ent.Hide()
         End Using
     End Sub
 
