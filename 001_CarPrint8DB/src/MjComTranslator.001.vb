@@ -12,9 +12,10 @@ Partial Module MjComTranslator
         Return "自動車取得税"
     End Function
 
-    ''' <summary>担当者名を自社ＴＥＬ欄に印字するか（InIntKind 1:注文書 2:見積書）。設定の置き場がないので常に印字する。</summary>
+    ''' <summary>インボイス登録番号（自社ＴＥＬ欄）を印字するか（InIntKind 1:自動車注文書 2:自動車見積書）。
+    ''' 社名住所設定（CP8DB004）が TblMfCarEtc GrpCd=10, DtlKey=18 の Name2 に帳票ごとに 1 文字ずつ保存する（"0" = 印字しない）。</summary>
     Public Function P_GetTransTblMfCarEtcInvoiceNo(ByVal InIntKind As Integer) As Boolean
-        Return True
+        Return Mid(P_GetTransTblMfCarEtc(10, 18, 1) & Space(10), InIntKind, 1) <> "0"
     End Function
 
 End Module

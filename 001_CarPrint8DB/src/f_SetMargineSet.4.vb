@@ -68,11 +68,11 @@ Partial Friend Class f_SetMargineSet
 
     End Sub
 
-    'ラジオボタンの値：名前の数字、True/Yes = 1、False/No = 0
+    'ラジオボタンの値：名前の最後の数字（Rbtn_A4OrderNo0 は 0）、数字がなければ True = 1 / False = 0
     Private Function P_RadioValue(ByVal InRbtn As RadioButton) As String
         Dim StrName As String = InRbtn.Name
         Dim IntCnt As Integer
-        For IntCnt = 1 To Len(StrName)
+        For IntCnt = Len(StrName) To 1 Step -1
             If IsNumeric(Mid(StrName, IntCnt, 1)) Then Return Mid(StrName, IntCnt, 1)
         Next IntCnt
         If StrName.EndsWith("True") Then Return "1"
