@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export FONTCONFIG_FILE="$PWD/fonts/fonts.conf"   # Windows Japanese font names -> IPA fonts (fonts/fonts.conf)
-dotnet build Enterprise.sln -nologo -v q
+dotnet build Enterprise.sln -nologo -v q || dotnet build Enterprise.sln -nologo -v q   # once more after a parallel copy race into bin/
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all
 passed=0; failed=0; total=0

@@ -5,6 +5,7 @@ Imports DataDynamics.ActiveReports
 '   New と InitializeComponent（コントロールの生成、セクションへの登録、InitializeComponentPart2/Part5 の呼び出し）
 '   と、契約データ（frm_Main の ObjRowContract = TblDtContractOfCarBought の1行）を項目に入れる PageHeader_Format。
 '   どこにも書かれていなかったものを最も素直な形で補ったもの。ページヘッダーの高さは配置された項目の下端に合わせる。
+'   位置の書かれた部分（Part2/Part5）に無い値の項目は S_SetPos で置く（見出しの文字は無い部分にあったため出ない）。
 '----------------------------------------------------------------------
 Partial Public Class RptCP8DB013Contract
     Inherits DataDynamics.ActiveReports.ActiveReport3
@@ -194,11 +195,39 @@ Partial Public Class RptCP8DB013Contract
             Me.Label59})
         Call InitializeComponentPart2()
         Call InitializeComponentPart5()
+        '元の配置部分（Part1/3/4）が無く位置の無い、値を入れる項目: 残る見出しの右、無いものは空いた所に置く
+        S_SetPos(lblTorokuNo, 0.8!, 1.4!, 2.2!)
+        S_SetPos(lblShadaiBango, 3.0!, 1.6!, 2.2!)
+        S_SetPos(lblSokoKyori, 5.9!, 1.8!, 0.8!)
+        S_SetPos(lblOwnerName, 0.8!, 2.0!, 5.9!)
+        S_SetPos(lblOwnerAddress, 0.8!, 2.2!, 5.9!)
+        S_SetPos(lblOperaterName, 0.8!, 2.4!, 5.9!)
+        S_SetPos(lblOperaterAddress, 0.8!, 2.6!, 5.9!)
+        S_SetPos(lblDateHikiwatashi, 3.3!, 3.1!, 1.2!)
+        S_SetPos(lblDaysKensashoWatashi, 2.6!, 3.3!, 1.2!)
+        S_SetPos(lblCurCarPrice, 1.0!, 3.9!, 0.75!)
+        S_SetPos(lblDaysKashiTanpo, 0.1!, 4.4!, 3.0!)
+        S_SetPos(lblTokuyakuJiko, 0.1!, 4.6!, 6.6!)
+        lblTokuyakuJiko.Height = 0.8!
+        S_SetPos(lblDateContractPaper, 0.1!, 5.5!, 1.5!)
+        S_SetPos(lblUrinushiAddress, 0.1!, 5.8!, 3.2!)
+        S_SetPos(lblUrinushiName1, 0.1!, 6.0!, 3.2!)
+        S_SetPos(lblUrinushiName2, 0.1!, 6.2!, 3.2!)
+        S_SetPos(lblKainushiAddress, 3.5!, 5.8!, 3.2!)
+        S_SetPos(lblKainushiName1, 3.5!, 6.0!, 3.2!)
+        S_SetPos(lblKainushiName2, 3.5!, 6.2!, 3.2!)
         Dim SngBottom As Single = 0
         For Each ObjControl As DataDynamics.ActiveReports.ARControl In Me.PageHeader.Controls
             If ObjControl.Top + ObjControl.Height > SngBottom Then SngBottom = ObjControl.Top + ObjControl.Height
         Next
         Me.PageHeader.Height = SngBottom
+    End Sub
+
+    Private Sub S_SetPos(ByVal InCtl As DataDynamics.ActiveReports.ARControl, ByVal InSngLeft As Single, ByVal InSngTop As Single, ByVal InSngWidth As Single)
+        InCtl.Left = InSngLeft
+        InCtl.Top = InSngTop
+        InCtl.Width = InSngWidth
+        InCtl.Height = 0.2!
     End Sub
 
     Private Function P_Fld(ByVal InStrField As String) As String

@@ -122,63 +122,36 @@ Partial Public Class frm_Main
     '------------------------------------
     Private Function P_Update() As Boolean
         Dim StrSql As String
-        Dim IntRec As Integer
+        Dim StrUser As String = Trim(ComMjVariable.PubStrUserId & "")
         Dim ArFields() As String = P_ContractFields()
         Dim ArValues() As Object = P_ContractValues()
         Dim OleDbCommand As New System.Data.OleDb.OleDbCommand()
-        Dim OleDbTransaction As System.Data.OleDb.OleDbTransaction
 
         P_Update = False
 
         Select Case ObjIntJobMode
             Case 2
-                If ComMjVariable.PubBlnDemo Then
-                    If MjComFunc.P_RecordAddNewDemoLimitCheck("TblDtContractOfCarBought", "", True) = False Then
-                        Exit Function
-                    End If
-                End If
-                txtIdKey.Text = CStr(ComMjOLE.P_GetMaxValuePrtData("TblDtContractOfCarBought", "IdKey", "") + 1)
+                Dim LngIdKey As Long = ComMjDtAccess.P_GetNewIdKeyPrtData("TblDtContractOfCarBought")
+                If LngIdKey = 0 Then Exit Function
+                txtIdKey.Text = CStr(LngIdKey)
                 StrSql = "INSERT INTO TblDtContractOfCarBought (IdKey, " & String.Join(", ", ArFields) & _
                     ", CreateDay, CreateUser, UpdateDay, UpdateUser, DeleteFlg) VALUES (?" & _
                     New String("x"c, ArFields.Length).Replace("x", ", ?") & ", ?, ?, ?, ?, '0')"
-                OleDbCommand.Parameters.AddWithValue("?", CLng(txtIdKey.Text))
-                For IntRec = 0 To ArFields.Length - 1
-                    OleDbCommand.Parameters.AddWithValue("?", ArValues(IntRec))
-                Next
-                OleDbCommand.Parameters.AddWithValue("?", P_GetDayOfNow(1))
-                OleDbCommand.Parameters.AddWithValue("?", Trim(ComMjVariable.PubStrUserId & ""))
-                OleDbCommand.Parameters.AddWithValue("?", P_GetDayOfNow(1))
-                OleDbCommand.Parameters.AddWithValue("?", Trim(ComMjVariable.PubStrUserId & ""))
+                ComMjDtAccess.S_AddParameters(OleDbCommand, CLng(txtIdKey.Text))
+                ComMjDtAccess.S_AddParameters(OleDbCommand, ArValues)
+                ComMjDtAccess.S_AddParameters(OleDbCommand, P_GetDayOfNow(1), StrUser, P_GetDayOfNow(1), StrUser)
             Case 3
                 StrSql = "UPDATE TblDtContractOfCarBought SET " & String.Join("=?, ", ArFields) & "=?, UpdateDay=?, UpdateUser=? WHERE IdKey = ?"
-                For IntRec = 0 To ArFields.Length - 1
-                    OleDbCommand.Parameters.AddWithValue("?", ArValues(IntRec))
-                Next
-                OleDbCommand.Parameters.AddWithValue("?", P_GetDayOfNow(1))
-                OleDbCommand.Parameters.AddWithValue("?", Trim(ComMjVariable.PubStrUserId & ""))
-                OleDbCommand.Parameters.AddWithValue("?", CLng(txtIdKey.Text))
+                ComMjDtAccess.S_AddParameters(OleDbCommand, ArValues)
+                ComMjDtAccess.S_AddParameters(OleDbCommand, P_GetDayOfNow(1), StrUser, CLng(txtIdKey.Text))
             Case 4
                 StrSql = "UPDATE TblDtContractOfCarBought SET DeleteFlg='1', UpdateDay=?, UpdateUser=? WHERE IdKey = ?"
-                OleDbCommand.Parameters.AddWithValue("?", P_GetDayOfNow(1))
-                OleDbCommand.Parameters.AddWithValue("?", Trim(ComMjVariable.PubStrUserId & ""))
-                OleDbCommand.Parameters.AddWithValue("?", CLng(txtIdKey.Text))
+                ComMjDtAccess.S_AddParameters(OleDbCommand, P_GetDayOfNow(1), StrUser, CLng(txtIdKey.Text))
             Case Else
                 Exit Function
         End Select
 
-        OleDbTransaction = PubCnDatPrtData.BeginTransaction(System.Data.IsolationLevel.ReadCommitted)
-        Try
-            OleDbCommand.CommandText = StrSql
-            OleDbCommand.Connection = PubCnDatPrtData
-            OleDbCommand.Transaction = OleDbTransaction
-            OleDbCommand.ExecuteNonQuery()
-            OleDbCommand.Dispose()
-            OleDbTransaction.Commit()
-        Catch OleExcept As Exception
-            OleDbTransaction.Rollback()
-            Call S_MsgBox(OleExcept.Message.ToString() & vbCrLf & "P_Update Error" & vbCrLf & StrSql, "S", 1)
-            Exit Function
-        End Try
+        If ComMjDtAccess.P_ExecuteInTransaction(PubCnDatPrtData, OleDbCommand, StrSql) = False Then Exit Function
 
         If ObjIntJobMode <> 4 AndAlso Trim(CmbRikuunKyoku.Text & Space(1)) <> "" Then
             Call S_UpdateTblMfCarEtc("8", "0", 0, Trim(CmbRikuunKyoku.Text & Space(1)))
@@ -187,13 +160,7 @@ Partial Public Class frm_Main
     End Function
 
     Private Function P_ReadRow(ByVal InCn As System.Data.OleDb.OleDbConnection, ByVal InStrSql As String, ByVal InStrIndex As String) As System.Data.DataRow
-        Dim DtRow As New System.Data.DataTable
-        Dim OleDbCommand As New System.Data.OleDb.OleDbCommand(InStrSql, InCn)
-        OleDbCommand.Parameters.AddWithValue("?", CLng(Val(InStrIndex)))
-        Dim OleDbDataReader As System.Data.OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
-        DtRow.Load(OleDbDataReader)
-        OleDbDataReader.Close()
-        OleDbCommand.Dispose()
+        Dim DtRow As System.Data.DataTable = ComMjDtAccess.P_GetDataTable(InCn, InStrSql, CLng(Val(InStrIndex)))
         If DtRow.Rows.Count = 0 Then Return Nothing
         Return DtRow.Rows(0)
     End Function
@@ -223,21 +190,10 @@ Partial Public Class frm_Main
             Exit Function
         End If
         txtIdKey.Text = P_Fld(InRow, "IdKey")
-        CmbRikuunKyoku.Text = P_Fld(InRow, "RikuunKyoku")
-        txtNumber1.Text = P_Fld(InRow, "NumPlateNum1")
-        txtNumberKigo.Text = P_Fld(InRow, "NumPlateKigo")
-        txtNumber2.Text = P_Fld(InRow, "NumPlateNum2")
-        txtCarShamei.Text = P_Fld(InRow, "CarName")
-        txtKatashiki.Text = P_Fld(InRow, "Katashiki")
-        txtShadaiBango.Text = P_Fld(InRow, "ShadaiBango")
+        Call S_SetCarFromRow(InRow)
         If IsNumeric(P_Fld(InRow, "ShonenGengo")) AndAlso CInt(P_Fld(InRow, "ShonenGengo")) < CmbGengo.Items.Count Then
             CmbGengo.SelectedIndex = CInt(P_Fld(InRow, "ShonenGengo"))
         End If
-        txtNenshiki_KatashikiEE.Text = P_Fld(InRow, "ShonenNen")
-        CmbNenshiki_KatashikiMM.Text = P_Fld(InRow, "ShonenTuki")
-        txtDateToroku.Text = P_Fld(InRow, "DateToroku")
-        txtShakenYukoKigen.Text = P_Fld(InRow, "DateShaken")
-        txtSokoKyori.Text = P_Fld(InRow, "SokoKyori")
         txtDateContract.Text = P_Fld(InRow, "DateContract")
         txtDateHikiwatashi.Text = P_Fld(InRow, "DateHikiwatashi")
         txtDateMeigiHenko.Text = P_Fld(InRow, "DateMeigiHenko")
@@ -253,10 +209,6 @@ Partial Public Class frm_Main
         txtDaysKashiTanpo.Text = P_Fld(InRow, "DaysKashiTanpo")
         txtUrinushiName.Text = P_Fld(InRow, "UrinushiName1")
         txtUrinushiAddress.Text = P_Fld(InRow, "UrinushiAddress1")
-        txtOwnerName.Text = P_Fld(InRow, "OwnerName")
-        txtOwnerAddress.Text = P_Fld(InRow, "OwnerAddress")
-        txtOperaterName.Text = P_Fld(InRow, "OperaterName")
-        txtOperaterAddress.Text = P_Fld(InRow, "OperaterAddress")
         lblCustomerCdUrinushi.Text = IIf(P_Fld(InRow, "CustomerCdUrinushi") = "0", "", P_Fld(InRow, "CustomerCdUrinushi"))
         lblCustomerCdOwner.Text = IIf(P_Fld(InRow, "CustomerCdOwner") = "0", "", P_Fld(InRow, "CustomerCdOwner"))
         lblCustomerCdOperater.Text = IIf(P_Fld(InRow, "CustomerCdOperater") = "0", "", P_Fld(InRow, "CustomerCdOperater"))
@@ -270,7 +222,7 @@ Partial Public Class frm_Main
     End Function
 
     '------------------------------------
-    ' 買取車両の引用（車両項目のみ）
+    ' 買取車両の引用（車両項目のみ。契約データの表示 P_FormSet も使う: 列名が同じ）
     '------------------------------------
     Private Sub S_SetCarFromRow(ByVal InRow As System.Data.DataRow)
         If InRow Is Nothing Then Exit Sub

@@ -1,11 +1,11 @@
 Option Strict Off
 Imports System.Windows.Forms
-Imports CP8DB013
 
 ''' <summary>
 ''' One test's data folder (AllData/PrtData/PostNo from data-schema, both brought to the newest layout by the program's own
 ''' table checks) with the program's globals pointed at it; answers the program's message boxes (first button) and
 ''' keeps their text. Private routines of the forms are reached by name (the start reads the process command line).
+''' The program's namespace comes from the test project's Import item, so another program's test project can link this file.
 ''' </summary>
 Friend NotInheritable Class TestData
     Implements IDisposable
@@ -19,7 +19,7 @@ Friend NotInheritable Class TestData
 
     Public Sub New()
         Dim StrSchema As String = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(TestData).Assembly.Location), "..", "..", "..", "data-schema"))
-        Path = IO.Path.Combine(IO.Path.GetTempPath(), "cp8db013test_" & Guid.NewGuid().ToString("N"))
+        Path = IO.Path.Combine(IO.Path.GetTempPath(), GetType(TestData).Assembly.GetName().Name.ToLower() & "_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(Path, "TEMP"))
         For Each StrDb As String In New String() {"AllData", "PrtData", "PostNo"}
             System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, StrDb & ".sql"), IO.Path.Combine(Path, StrDb & ".mdb"))
