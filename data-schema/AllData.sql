@@ -439,9 +439,16 @@ CREATE TABLE TblDtShahanMain (
   Yobi2TaxRitsu DOUBLE
 );
 
--- TblDtShahanSubFuzoku (columns as the code names them)
+-- TblDtShahanSubFuzoku (columns as the code names them; one row per OrderNo: the accessory lines 1-18 of fAccessories
+-- as faMain saves them; the cost lines FusokuGenkaUnit/Kei1-9 and FusokuGenkaTotal are added by the table check,
+-- 012 ComMjTableCheck.8.vb, to this table and to TblDtShahanSubFuzokuT)
 CREATE TABLE TblDtShahanSubFuzoku (
-  OrderNo LONG
+  OrderNo LONG,
+  FusokuhinCD1 LONG, FusokuhinCD2 LONG, FusokuhinCD3 LONG, FusokuhinCD4 LONG, FusokuhinCD5 LONG, FusokuhinCD6 LONG, FusokuhinCD7 LONG, FusokuhinCD8 LONG, FusokuhinCD9 LONG, FusokuhinCD10 LONG, FusokuhinCD11 LONG, FusokuhinCD12 LONG, FusokuhinCD13 LONG, FusokuhinCD14 LONG, FusokuhinCD15 LONG, FusokuhinCD16 LONG, FusokuhinCD17 LONG, FusokuhinCD18 LONG,
+  FusokuhinNm1 TEXT(255), FusokuhinNm2 TEXT(255), FusokuhinNm3 TEXT(255), FusokuhinNm4 TEXT(255), FusokuhinNm5 TEXT(255), FusokuhinNm6 TEXT(255), FusokuhinNm7 TEXT(255), FusokuhinNm8 TEXT(255), FusokuhinNm9 TEXT(255), FusokuhinNm10 TEXT(255), FusokuhinNm11 TEXT(255), FusokuhinNm12 TEXT(255), FusokuhinNm13 TEXT(255), FusokuhinNm14 TEXT(255), FusokuhinNm15 TEXT(255), FusokuhinNm16 TEXT(255), FusokuhinNm17 TEXT(255), FusokuhinNm18 TEXT(255),
+  FusokuhinSU1 DOUBLE, FusokuhinSU2 DOUBLE, FusokuhinSU3 DOUBLE, FusokuhinSU4 DOUBLE, FusokuhinSU5 DOUBLE, FusokuhinSU6 DOUBLE, FusokuhinSU7 DOUBLE, FusokuhinSU8 DOUBLE, FusokuhinSU9 DOUBLE, FusokuhinSU10 DOUBLE, FusokuhinSU11 DOUBLE, FusokuhinSU12 DOUBLE, FusokuhinSU13 DOUBLE, FusokuhinSU14 DOUBLE, FusokuhinSU15 DOUBLE, FusokuhinSU16 DOUBLE, FusokuhinSU17 DOUBLE, FusokuhinSU18 DOUBLE,
+  FusokuhinUnitPrice1 DOUBLE, FusokuhinUnitPrice2 DOUBLE, FusokuhinUnitPrice3 DOUBLE, FusokuhinUnitPrice4 DOUBLE, FusokuhinUnitPrice5 DOUBLE, FusokuhinUnitPrice6 DOUBLE, FusokuhinUnitPrice7 DOUBLE, FusokuhinUnitPrice8 DOUBLE, FusokuhinUnitPrice9 DOUBLE, FusokuhinUnitPrice10 DOUBLE, FusokuhinUnitPrice11 DOUBLE, FusokuhinUnitPrice12 DOUBLE, FusokuhinUnitPrice13 DOUBLE, FusokuhinUnitPrice14 DOUBLE, FusokuhinUnitPrice15 DOUBLE, FusokuhinUnitPrice16 DOUBLE, FusokuhinUnitPrice17 DOUBLE, FusokuhinUnitPrice18 DOUBLE,
+  FusokuhinMeisaiKin1 DOUBLE, FusokuhinMeisaiKin2 DOUBLE, FusokuhinMeisaiKin3 DOUBLE, FusokuhinMeisaiKin4 DOUBLE, FusokuhinMeisaiKin5 DOUBLE, FusokuhinMeisaiKin6 DOUBLE, FusokuhinMeisaiKin7 DOUBLE, FusokuhinMeisaiKin8 DOUBLE, FusokuhinMeisaiKin9 DOUBLE, FusokuhinMeisaiKin10 DOUBLE, FusokuhinMeisaiKin11 DOUBLE, FusokuhinMeisaiKin12 DOUBLE, FusokuhinMeisaiKin13 DOUBLE, FusokuhinMeisaiKin14 DOUBLE, FusokuhinMeisaiKin15 DOUBLE, FusokuhinMeisaiKin16 DOUBLE, FusokuhinMeisaiKin17 DOUBLE, FusokuhinMeisaiKin18 DOUBLE
 );
 
 -- TblDtShahanSubFuzokuT (columns as the code names them)
@@ -1137,3 +1144,8 @@ INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, Y
 INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (1, 2, 'L', '', 0, 0, '', 0, 2, '0');
 INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (2, 1, 'AT', '', 0, 0, '', 0, 1, '0');
 INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg) VALUES (2, 2, 'MT', '', 0, 0, '', 0, 2, '0');
+-- CarPrint8DB fKappu: the instalment-fee tables A (group 101) and B (102), rows 1-18 each (Name1 payment count,
+-- Kingaku bonus count, Suryo fee rate %); its Load reads all 36 rows. Shipped unset (rate 0 = not offered).
+WITH RECURSIVE n(k) AS (SELECT 1 UNION ALL SELECT k + 1 FROM n WHERE k < 18)
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg)
+SELECT g, k, '0', '', 0, 0, '', 0, k, '0' FROM n, (SELECT 101 AS g UNION ALL SELECT 102);

@@ -9,14 +9,14 @@ Imports System.Data.OleDb
 ''' this is its plainest working form, written from its callers and the files beside it:
 ''' the car-sale data lives in MjVariable's slot-1 globals (S_WorkInit / S_SetForm_fMainFrmWork / S_WorkSetFrmMainForm /
 ''' S_ReCalc_fMain), the sub-forms fSalecar, fTradein, fAccessories, fShokeihi, fKappu read and write them, the tables
-''' TblDtShahanMain / SubSaleCar / SubNotes hold them, and the reports print them through RptForm.
+''' TblDtShahanMain and its Sub tables (sale car, notes and trade-in, instalment, expenses, accessories) hold them, and the reports print them through RptForm.
 ''' </summary>
 Public Class faMain
 
     '呼び出しモード（PubIntCtrl002 の値）
     Private ObjIntMode As Integer
 
-    '保存する列と MjVariable の変数（表名, 列名, 変数名）
+    '保存する列と MjVariable の変数（表名, 列名, 変数名）。明細の配列 (1, n) は列名に 1 からの行番号を付けた列に入る
     Private Shared ReadOnly ObjStrSaveMap As String(,) = { _
         {"TblDtShahanMain", "DateEstimate", "PubStr見積日付"}, _
         {"TblDtShahanMain", "DateOrder", "PubStr注文日付"}, _
@@ -67,7 +67,107 @@ Public Class faMain
         {"TblDtShahanSubNotes", "CutomerPrefName", "PubStrCutomerPrefName"}, _
         {"TblDtShahanSubNotes", "CutomerCityName", "PubStrCutomerCityName"}, _
         {"TblDtShahanSubNotes", "CutomerTelNo", "PubStrCutomerTelNo"}, _
-        {"TblDtShahanSubNotes", "CutomerTel_FaxNo", "PubStrCutomerTel_FaxNo"}}
+        {"TblDtShahanSubNotes", "CutomerTel_FaxNo", "PubStrCutomerTel_FaxNo"}, _
+        {"TblDtShahanMain", "KappuTesuryoKin", "PubDecW割賦手数料"}, _
+        {"TblDtShahanSubKappu", "KappuShiharaiKaisu", "PubIntW支払回数"}, _
+        {"TblDtShahanSubKappu", "KappuTesuryoRitsu", "PubDblW手数料率"}, _
+        {"TblDtShahanSubKappu", "KappuKeisanKbn", "PubIntW割賦計算区分"}, _
+        {"TblDtShahanSubKappu", "KappuHyoKind", "PubIntW分割払種類"}, _
+        {"TblDtShahanSubKappu", "KappuShiharaiKin1", "PubDecW第1回分割支払金"}, _
+        {"TblDtShahanSubKappu", "KappuShiharaiKaisu1", "PubIntW第1回分割支払回数"}, _
+        {"TblDtShahanSubKappu", "KappuShiharaiKin2", "PubDecW第2回分割支払金"}, _
+        {"TblDtShahanSubKappu", "KappuShiharaiKaisu2", "PubIntW第2回分割支払回数"}, _
+        {"TblDtShahanSubKappu", "KappuPayKaisu2", "PubIntW支払回数2"}, _
+        {"TblDtShahanSubKappu", "KappuBonusKasanKin", "PubDecW賞与月加算分割支払金"}, _
+        {"TblDtShahanSubKappu", "KappuBonusKaisu", "PubIntW賞与月加算分割支払回数"}, _
+        {"TblDtShahanSubKappu", "KappuBonusNormalKaisu", "PubIntW賞与通常回数"}, _
+        {"TblDtShahanSubKappu", "KappuBonusMM1", "PubIntWボーナス返済月1"}, _
+        {"TblDtShahanSubKappu", "KappuBonusMM2", "PubIntボーナス返済月2"}, _
+        {"TblDtShahanSubKappu", "KappuPayDay", "PubStrW支払日"}, _
+        {"TblDtShahanSubKappu", "DateKappuPaySta", "PubStrW支払開始日付"}, _
+        {"TblDtShahanSubKappu", "DateKappuPayEnd", "PubStrW支払満了日付"}, _
+        {"TblDtShahanSubKappu", "KappuBankName", "PubStrW金融機関名"}, _
+        {"TblDtShahanSubKappu", "KappuBankBlanchNm", "PubStrW金融機関支店名"}, _
+        {"TblDtShahanMain", "ShitadoriSateiKin", "PubDecW下取車査定額"}, _
+        {"TblDtShahanMain", "ShitadoriZansaiKin", "PubDecW下取車残債額"}, _
+        {"TblDtShahanSubNotes", "ShitadoriCarName", "PubStr下取車名"}, _
+        {"TblDtShahanSubNotes", "ShitadoriCarKindNm", "PubStr下取車種"}, _
+        {"TblDtShahanSubNotes", "ShitadoriNenshikiGengo", "PubStr下取車年式元号"}, _
+        {"TblDtShahanSubNotes", "ShitadoriNenshikiNen", "PubStr下取車年式"}, _
+        {"TblDtShahanSubNotes", "ShitadoriKatashiki", "PubStr下取車型式"}, _
+        {"TblDtShahanSubNotes", "ShitadoriShadaiBango", "PubStr下取車車台番号"}, _
+        {"TblDtShahanSubNotes", "ShitadoriRikuunKyoku", "PubStr下取車陸運局"}, _
+        {"TblDtShahanSubNotes", "ShitadoriNumPlateNum1", "PubStr下取車番号1"}, _
+        {"TblDtShahanSubNotes", "ShitadoriNumPlateKigo", "PubStr下取車記号"}, _
+        {"TblDtShahanSubNotes", "ShitadoriNumPlateNum2", "PubStr下取車番号2"}, _
+        {"TblDtShahanSubNotes", "ShitadoriSokoKyori", "PubInt下取車走行距離"}, _
+        {"TblDtShahanSubNotes", "DateShitadoriSatei", "PubStr下取車査定日"}, _
+        {"TblDtShahanSubNotes", "DateShitadoriShaken", "PubStr下取車車検満了日"}, _
+        {"TblDtShahanSubNotes", "ShitadoriShoyushaNm", "PubStrW下取車所有者名"}, _
+        {"TblDtShahanSubNotes", "ShitadoriShiyoshaNm", "PubStrW下取車使用者名"}, _
+        {"TblDtShahanSubNotes", "ShitadoriZansaiPayHoho", "PubStrW下取車残債支払方法"}, _
+        {"TblDtShahanSubNotes", "ShidadoriJibaisekiMikeikaKin", "PubDecW下取車自賠責未経過額"}, _
+        {"TblDtShahanSubNotes", "ShitadoriJidoshaZeiMikeikaKin", "PubDecW下取車自動車税未経過額"}, _
+        {"TblDtShahanSubNotes", "KatashikiNo", "PubStr下取車型式指定番号"}, _
+        {"TblDtShahanSubNotes", "RuibetsuNo", "PubStr下取車類別"}, _
+        {"TblDtShahanSubShokeihi", "KensaTorokuKin", "PubDec検査登録"}, _
+        {"TblDtShahanSubShokeihi", "KensaTorokuDaikoHiyo", "PubDecKensaTorokuDaikoHiyo"}, _
+        {"TblDtShahanSubShokeihi", "ShakoShomeiKin", "PubDec車庫証明"}, _
+        {"TblDtShahanSubShokeihi", "ShakoShomeiDaikoHiyo", "PubDecShakoShomeiDaikoHiyo"}, _
+        {"TblDtShahanSubShokeihi", "NoshaHiyo", "PubDecNoshaHiyo"}, _
+        {"TblDtShahanSubShokeihi", "ShitadorishaDaikoHiyo", "PubDecShitadorishaDaikoHiyo"}, _
+        {"TblDtShahanSubShokeihi", "ShitadoriSateiryo", "PubDecShitadoriSateiryo"}, _
+        {"TblDtShahanSubShokeihi", "ShitadoriAzukariKin", "PubDec下取車預法定費用"}, _
+        {"TblDtShahanSubShokeihi", "ShitadorishaMinoZeiKin", "PubDec下取車未納自動車税"}, _
+        {"TblDtShahanSubShokeihi", "JidoshaZeiStaMM", "PubInt自動車税開始月"}, _
+        {"TblDtShahanSubShokeihi", "JidoshaZeiKin", "PubDec自動車税額"}, _
+        {"TblDtShahanSubShokeihi", "JidoshaShtokuZeiKin", "PubDec自動車取得税"}, _
+        {"TblDtShahanSubShokeihi", "JidoushaJuryoZeiKin", "PubDec自動車重量税"}, _
+        {"TblDtShahanSubShokeihi", "JibaisekiHokenMM", "PubDec自賠責保険月数"}, _
+        {"TblDtShahanSubShokeihi", "JibaisekiHokenryoKin", "PubDec自賠責保険料"}, _
+        {"TblDtShahanSubShokeihi", "JafKanyuRyo", "PubDecJAF"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenKin", "PubDecW任意保険金合計"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenShurui", "PubStr任意保険種類"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenGenteiShurui", "PubStr任意保険年齢"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenSharyoKin", "PubDec任意車両保険金"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenSharyoMensekiKin", "PubDec任意車両免責"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenSharyoShurui", "PubInt任意車両種類"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenTaijinShurui", "PubInt任意対人種類"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenTaibutsuShurui", "PubInt任意対物種類"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenTojoshaKin", "PubDec任意搭乗者保険金"}, _
+        {"TblDtShahanSubShokeihi", "NiniHokenTojoshaShurui", "PubInt任意搭乗者種類"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiNm1", "PubStrShokeihiKazeiYobiNm1"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiKin1", "PubDecShokeihiKazeiYobiKin1"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiNm2", "PubStrShokeihiKazeiYobiNm2"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiKin2", "PubDecShokeihiKazeiYobiKin2"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiNm3", "PubStrShokeihiKazeiYobiNm3"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiKin3", "PubDecShokeihiKazeiYobiKin3"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiNm4", "PubStrShokeihiKazeiYobiNm4"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiKazeiYobiKin4", "PubDecShokeihiKazeiYobiKin4"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiNm1", "PubStr非課税他1名称"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiKin1", "PubDec非課税他1"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiNm2", "PubStr非課税他2名称"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiKin2", "PubDec非課税他2"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiNm3", "PubStr非課税他3名称"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiKin3", "PubDec非課税他3"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiNm4", "PubStr非課税他4名称"}, _
+        {"TblDtShahanSubShokeihi", "ShokeihiHiKazeiYobiKin4", "PubDec非課税他4"}, _
+        {"TblDtShahanSubFuzoku", "FusokuhinCD", "PubStrFusokuhinCD"}, _
+        {"TblDtShahanSubFuzoku", "FusokuhinNm", "PubStrFusokuhinNm"}, _
+        {"TblDtShahanSubFuzoku", "FusokuhinSU", "PubStrFusokuhinSU"}, _
+        {"TblDtShahanSubFuzoku", "FusokuhinUnitPrice", "PubStrFusokuhinUnitPrice"}, _
+        {"TblDtShahanSubFuzoku", "FusokuhinMeisaiKin", "PubStrFusokuhinMeisaiKin"}, _
+        {"TblDtShahanSubFuzoku", "FusokuGenkaUnit", "PubStrFusokuGenkaUnit"}, _
+        {"TblDtShahanSubFuzoku", "FusokuGenkaKei", "PubStrFusokuGenkaKei"}, _
+        {"TblDtShahanSubFuzoku", "FusokuGenkaTotal", "PubStrFusokuGenkaTotal"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuGenkaUnit", "PubStrFusokuGenkaUnitT"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuGenkaKei", "PubStrFusokuGenkaKeiT"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuGenkaTotal", "PubStrFusokuGenkaTotalT"}}
+
+    '車販データの表（どれも OrderNo ごとに 1 行）
+    Private Shared ReadOnly ObjStrTables As String() = { _
+        "TblDtShahanMain", "TblDtShahanSubSaleCar", "TblDtShahanSubNotes", "TblDtShahanSubKappu", _
+        "TblDtShahanSubShokeihi", "TblDtShahanSubFuzoku", "TblDtShahanSubFuzokuT"}
 
     Private Sub faMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
@@ -191,16 +291,28 @@ Public Class faMain
         Return GetType(MjVariable).GetField(InStrName)
     End Function
 
-    '車販データの読込（TblDtShahanMain / SubSaleCar / SubNotes → 作業領域の 1 番）
+    '作業領域の配列の行数（(1) は 1 行、明細 (1, n) は n + 1 行）と、その行の列名（明細は 1 からの行番号付き）
+    Private Shared Function P_WorkRows(ByVal InAry As Array) As Integer
+        If InAry.Rank = 1 Then Return 1
+        Return InAry.GetLength(1)
+    End Function
+
+    Private Shared Function P_WorkColumn(ByVal InIntMap As Integer, ByVal InAry As Array, ByVal InIntRow As Integer) As String
+        If InAry.Rank = 1 Then Return ObjStrSaveMap(InIntMap, 1)
+        Return ObjStrSaveMap(InIntMap, 1) & (InIntRow + 1)
+    End Function
+
+    '車販データの読込（ObjStrTables の各表 → 作業領域の 1 番）
     Friend Function P_ShahanRead(ByVal InStrOrderNo As String) As Boolean
         Dim IntCnt As Integer
+        Dim IntRow As Integer
         Dim BlnFound As Boolean = False
         Dim StrTable As String
 
         If IsNumeric(InStrOrderNo) = False Then Return False
         If P_JetMdbOpenDataMDB() = False Then Return False
         Try
-            For Each StrTable In New String() {"TblDtShahanMain", "TblDtShahanSubSaleCar", "TblDtShahanSubNotes"}
+            For Each StrTable In ObjStrTables
                 Dim Com1 As New OleDbCommand("SELECT * FROM " & StrTable & " WHERE OrderNo = ?", PubCnDat)
                 Com1.Parameters.Add(New OleDbParameter("OrderNo", CInt(InStrOrderNo)))
                 Dim Dr As OleDbDataReader = Com1.ExecuteReader()
@@ -208,13 +320,16 @@ Public Class faMain
                     If StrTable = "TblDtShahanMain" Then BlnFound = True
                     For IntCnt = 0 To ObjStrSaveMap.GetUpperBound(0)
                         If ObjStrSaveMap(IntCnt, 0) = StrTable Then
-                            Dim ObjVal As Object = Dr(ObjStrSaveMap(IntCnt, 1))
                             Dim Fld As System.Reflection.FieldInfo = P_WorkField(ObjStrSaveMap(IntCnt, 2))
                             Dim Ary As Array = CType(Fld.GetValue(Nothing), Array)
-                            If IsDBNull(ObjVal) Then
-                                If Ary.GetType().GetElementType() Is GetType(String) Then ObjVal = "" Else ObjVal = 0
-                            End If
-                            Ary.SetValue(Convert.ChangeType(ObjVal, Ary.GetType().GetElementType()), 1)
+                            For IntRow = 0 To P_WorkRows(Ary) - 1
+                                Dim ObjVal As Object = Dr(P_WorkColumn(IntCnt, Ary, IntRow))
+                                If IsDBNull(ObjVal) Then
+                                    If Ary.GetType().GetElementType() Is GetType(String) Then ObjVal = "" Else ObjVal = 0
+                                End If
+                                ObjVal = Convert.ChangeType(ObjVal, Ary.GetType().GetElementType())
+                                If Ary.Rank = 1 Then Ary.SetValue(ObjVal, 1) Else Ary.SetValue(ObjVal, 1, IntRow)
+                            Next IntRow
                         End If
                     Next IntCnt
                 End If
@@ -230,6 +345,7 @@ Public Class faMain
     '車販データの保存（№が空なら採番して追加、あれば置き換え）
     Friend Function P_ShahanSave() As Boolean
         Dim IntCnt As Integer
+        Dim IntRow As Integer
         Dim IntOrderNo As Integer
         Dim StrTable As String
 
@@ -245,7 +361,7 @@ Public Class faMain
             End If
 
             Tran = PubCnDat.BeginTransaction()
-            For Each StrTable In New String() {"TblDtShahanMain", "TblDtShahanSubSaleCar", "TblDtShahanSubNotes"}
+            For Each StrTable In ObjStrTables
                 Dim ComDel As New OleDbCommand("DELETE FROM " & StrTable & " WHERE OrderNo = ?", PubCnDat, Tran)
                 ComDel.Parameters.Add(New OleDbParameter("OrderNo", IntOrderNo))
                 ComDel.ExecuteNonQuery()
@@ -257,11 +373,14 @@ Public Class faMain
                 For IntCnt = 0 To ObjStrSaveMap.GetUpperBound(0)
                     If ObjStrSaveMap(IntCnt, 0) = StrTable Then
                         Dim Ary As Array = CType(P_WorkField(ObjStrSaveMap(IntCnt, 2)).GetValue(Nothing), Array)
-                        Dim ObjVal As Object = Ary.GetValue(1)
-                        If ObjVal Is Nothing Then ObjVal = ""
-                        StrCols = StrCols & ", " & ObjStrSaveMap(IntCnt, 1)
-                        StrVals = StrVals & ", ?"
-                        ComIns.Parameters.Add(New OleDbParameter(ObjStrSaveMap(IntCnt, 1), ObjVal))
+                        For IntRow = 0 To P_WorkRows(Ary) - 1
+                            Dim ObjVal As Object
+                            If Ary.Rank = 1 Then ObjVal = Ary.GetValue(1) Else ObjVal = Ary.GetValue(1, IntRow)
+                            If ObjVal Is Nothing Then ObjVal = ""
+                            StrCols = StrCols & ", " & P_WorkColumn(IntCnt, Ary, IntRow)
+                            StrVals = StrVals & ", ?"
+                            ComIns.Parameters.Add(New OleDbParameter(P_WorkColumn(IntCnt, Ary, IntRow), ObjVal))
+                        Next IntRow
                     End If
                 Next IntCnt
                 If StrTable = "TblDtShahanMain" Then
