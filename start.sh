@@ -16,7 +16,8 @@ make_data() {
   command -v sqlite3 >/dev/null || { echo "sqlite3 is not installed (apt-get install sqlite3)" >&2; exit 1; }
   for db in AllData PrtData ZdataLog PostNo; do
     if [ ! -f "$dir/$db.mdb" ]; then
-      sqlite3 "$dir/$db.mdb" < "data-schema/$db.sql"
+      # a Jet AutoNumber (COUNTER PRIMARY KEY) is SQLite's autoincrement key, as stubs/JetOleDb declares it
+      sed 's/ COUNTER PRIMARY KEY/ INTEGER PRIMARY KEY AUTOINCREMENT/' "data-schema/$db.sql" | sqlite3 "$dir/$db.mdb"
       echo "made $dir/$db.mdb"
     fi
   done
@@ -58,6 +59,8 @@ if [ ! -f bin/Data/AllData.mdb ] && ! grep -qs '^\[AllData.mdb\]' bin/Environ.in
   make_data
 fi
 export MONO_IOMAP=all
+# run from the program folder, as a Windows shortcut does: the programs start each other by bare file name
+cd bin && exe="$name.exe"
 if [ -z "${DISPLAY:-}" ]; then
   exec xvfb-run -a mono "$exe" "$@"
 fi

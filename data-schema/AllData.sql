@@ -770,7 +770,7 @@ CREATE TABLE TblMfCarEtc (
 );
 CREATE UNIQUE INDEX TblMfCarEtc_PrimaryKey ON TblMfCarEtc (GrpCd,DtlKey);
 
--- TblMfCarKind (columns as the code names them)
+-- TblMfCarKind (columns as the code names them; KindOfCarKey is the AutoNumber every INSERT leaves out)
 CREATE TABLE TblMfCarKind (
   CarName TEXT(255),
   CreateDay DATETIME,
@@ -793,7 +793,7 @@ CREATE TABLE TblMfCarKind (
   Katashiki TEXT(50),
   KatashikiNo TEXT(50),
   KindOfCar TEXT(50),
-  KindOfCarKey LONG,
+  KindOfCarKey COUNTER PRIMARY KEY,
   MadeCountry TEXT(50),
   NenryoKbnNo TEXT(50),
   NenryoShurui TEXT(50),
@@ -824,10 +824,10 @@ CREATE TABLE TblMfCarKind (
   sharyoSojuryo2 INTEGER
 );
 
--- TblMfCarName (columns as the code names them)
+-- TblMfCarName (columns as the code names them; CarNameKey is the AutoNumber every INSERT leaves out)
 CREATE TABLE TblMfCarName (
   CarName TEXT(255),
-  CarNameKey LONG,
+  CarNameKey COUNTER PRIMARY KEY,
   CarNameOld TEXT(255),
   CreateDay DATETIME,
   CreateUser LONGTEXT,
@@ -916,6 +916,30 @@ CREATE UNIQUE INDEX TblMfCustomer_PrimaryKey ON TblMfCustomer (CustomerCd);
 
 -- TblMfGrp2
 CREATE TABLE TblMfGrp2 (
+  GrpName TEXT(255),
+  OldName TEXT(255),
+  SortId LONG,
+  CreateDay DATETIME,
+  CreateUser CHAR(50),
+  UpdateDay DATETIME,
+  UpdateUser CHAR(50),
+  DeleteFlg CHAR(1)
+);
+
+-- TblMfGrp3 (CP8DB010 argument 3: 分類３設定; the layout of TblMfGrp2)
+CREATE TABLE TblMfGrp3 (
+  GrpName TEXT(255),
+  OldName TEXT(255),
+  SortId LONG,
+  CreateDay DATETIME,
+  CreateUser CHAR(50),
+  UpdateDay DATETIME,
+  UpdateUser CHAR(50),
+  DeleteFlg CHAR(1)
+);
+
+-- TblMfGrp4 (CP8DB010 argument 4: 分類４設定; the layout of TblMfGrp2)
+CREATE TABLE TblMfGrp4 (
   GrpName TEXT(255),
   OldName TEXT(255),
   SortId LONG,

@@ -1,128 +1,44 @@
 Option Strict Off
 Option Explicit On
 
-' Rpt_OrdHakushi1: InitializeComponentPart2 は呼ばれているがどこにもない。ここで名前を付けるだけの素朴な配置にする
-' （元の位置・大きさは分からないので、項目を縦に並べる。値は各 Format 処理が入れる）。
+' Rpt_OrdHakushi1: InitializeComponentPart2 は呼ばれているがどこにもない。ここでその項目の名前・位置・大きさを決める（値は各 Format 処理が入れる）。
+' 元の位置は分からないので、同じ様式の Rpt_EstHakushi1 で同じ名前の項目が置かれた位置に、行の高さの違いを合わせて置く。
+' それで決まらない項目は見出しの隣か空いた所に置き（注記あり）、置き場所の分からない線は長さ 0、役目の分からない空の見出しは大きさ 0 にする。
 ' 本文の項目を Detail に入れる処理もここにしかありえない（ほかの部品は ReportFooter1 だけを組む）。
 Partial Public Class Rpt_OrdHakushi1
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart2()
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Name = "lblShuHukuReki"
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Top = 0.10!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Name = "Label110"
-        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Top = 0.30!
-        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label110, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Name = "Label108"
-        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Top = 0.50!
-        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label108, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Name = "lblShitadori2"
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Top = 0.70!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Name = "lblShitadoriZansaiGaku"
-        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Top = 0.90!
-        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShitadoriZansaiGaku, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Name = "Label101"
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Top = 1.10!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Name = "Label93"
-        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Top = 1.30!
-        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label93, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Name = "Label134"
-        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Top = 1.50!
-        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label134, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Name = "Label126"
-        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Top = 1.70!
-        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label126, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Name = "Label129"
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Top = 1.90!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Name = "lbbShitadorisha"
-        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Top = 2.10!
-        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lbbShitadorisha, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Name = "lblPaperVersion"
-        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Top = 2.30!
-        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblPaperVersion, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Name = "Label14"
-        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Top = 2.50!
-        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label14, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Name = "lblPostNo"
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Top = 2.70!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Name = "Label3"
-        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Top = 2.90!
-        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label3, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Name = "lblKiboNokiDay"
-        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Top = 3.10!
-        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblKiboNokiDay, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Name = "Label5"
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Top = 3.30!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Name = "Label2"
-        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Top = 3.50!
-        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Name = "labelHyoukabanInfo"
-        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Top = 3.70!
-        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.labelHyoukabanInfo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Name = "Shape1"
-        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Top = 3.90!
-        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Shape1, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Name = "Label51"
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Top = 4.10!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Name = "Label122"
-        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Top = 4.30!
-        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label122, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Name = "lblSharyoHontaiKakaku"
-        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Top = 4.50!
-        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblSharyoHontaiKakaku, DataDynamics.ActiveReports.ARControl).Height = 0.19!
+        S_Place(Me.lblShuHukuReki, "lblShuHukuReki", 6.95!, 1.95!, 0.45!, 0.15!)
+        '下取の注記：下取明細の下の空いた行
+        S_Place(Me.Label110, "Label110", 4.16!, 6.62!, 3!, 0.12!)
+        S_Place(Me.Label108, "Label108", 0!, 0!, 0!, 0!)
+        S_Place(Me.lblShitadori2, "lblShitadori2", 0!, 7.75!, 0.15!, 0.155!)
+        S_Place(Me.lblShitadoriZansaiGaku, "lblShitadoriZansaiGaku", 1.5!, 7.9!, 1.05!, 0.15!)
+        S_Place(Me.Label101, "Label101", 0.15!, 7.75!, 1.35!, 0.15!)
+        S_Place(Me.Label93, "Label93", 2.6!, 7.75!, 0.9!, 0.15!)
+        S_Place(Me.Label134, "Label134", 0.15!, 8.2!, 0.15!, 0.225!)
+        S_Place(Me.Label126, "Label126", 0!, 8.2!, 0.15!, 0.19!)
+        S_Place(Me.Label129, "Label129", 0!, 8.575!, 0.15!, 0.19!)
+        S_Place(Me.lbbShitadorisha, "lbbShitadorisha", 1.5!, 8.5!, 1.05!, 0.15!)
+        '用紙の版：右下の空いた所
+        S_Place(Me.lblPaperVersion, "lblPaperVersion", 7.19!, 10.54!, 0.21!, 0.15!)
+        '役目の分からない空の見出し：大きさ 0
+        S_Place(Me.Label14, "Label14", 0!, 0!, 0!, 0!)
+        '購入者の郵便番号（2 行）：住所の見出し（Label10）と住所（lblAdress）の間
+        S_Place(Me.lblPostNo, "lblPostNo", 3.8!, 0.27!, 0.25!, 0.22!)
+        '注文日・納車希望日：売主欄の最下行（Line16–18 で区切られた 見出し｜値｜見出し｜値）
+        S_Place(Me.Label3, "Label3", 0!, 1.05!, 0.45!, 0.16!)
+        S_Place(Me.lblKiboNokiDay, "lblKiboNokiDay", 2.2!, 1.05!, 1.3!, 0.16!)
+        S_Place(Me.Label5, "Label5", 0!, 0!, 0!, 0!)
+        S_Place(Me.Label2, "Label2", 0!, 0!, 0!, 0!)
+        '評価版の表示：Rpt_EstHakushi1 の Format が置くのと同じ、本文に重ねる位置
+        S_Place(Me.labelHyoukabanInfo, "labelHyoukabanInfo", 2!, 0!, 4!, 10.69!)
+        '備考（lblBiko2）の枠
+        S_Place(Me.Shape1, "Shape1", 3.1!, 9.14!, 4.3!, 0.24!)
+        S_Place(Me.Label51, "Label51", 1.3!, 2.85!, 0.2!, 0.15!)
+        S_Place(Me.Label122, "Label122", 1.5!, 2.7!, 0.15!, 0.15!)
+        S_Place(Me.lblSharyoHontaiKakaku, "lblSharyoHontaiKakaku", 1.5!, 2.25!, 1.05!, 0.15!)
         '本文（Detail）: どの部品にも入れられていなかった項目をすべて入れる（位置は各部品が決めたもの）
         Me.PageHeader.Height = 0!
         Me.PageHeader.Name = "PageHeader"
@@ -213,6 +129,11 @@ Partial Public Class Rpt_OrdHakushi1
             Me.Line139, Me.Line222, Me.Line223})
         Me.Detail.Height = 10.69!
         Me.Detail.Name = "Detail"
+    End Sub
+
+    ''' <summary>項目に名前・位置・大きさ（インチ）を付ける。線は (Left, Top) から幅・高さだけ伸びる</summary>
+    Private Shared Sub S_Place(ByVal c As DataDynamics.ActiveReports.ARControl, ByVal name As String, ByVal l As Single, ByVal t As Single, ByVal w As Single, ByVal h As Single)
+        c.Name = name : c.Left = l : c.Top = t : c.Width = w : c.Height = h
     End Sub
 
 End Class

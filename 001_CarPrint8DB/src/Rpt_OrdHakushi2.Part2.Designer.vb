@@ -1,158 +1,46 @@
 Option Strict Off
 Option Explicit On
 
-' Rpt_OrdHakushi2: InitializeComponentPart2 は呼ばれているがどこにもない。ここで名前を付けるだけの素朴な配置にする
-' （元の位置・大きさは分からないので、項目を縦に並べる。値は各 Format 処理が入れる）。
+' Rpt_OrdHakushi2: InitializeComponentPart2 は呼ばれているがどこにもない。ここでその項目の名前・位置・大きさを決める（値は各 Format 処理が入れる）。
+' 元の位置は分からないので、同じ様式の Rpt_OrdHakushi1（なければ Rpt_EstHakushi1） で同じ名前の項目が置かれた位置に、行の高さの違いを合わせて置く。
+' それで決まらない項目は見出しの隣か空いた所に置き（注記あり）、置き場所の分からない線は長さ 0、役目の分からない空の見出しは大きさ 0 にする。
 ' 本文の項目を Detail に入れる処理もここにしかありえない（ほかの部品は ReportFooter1 だけを組む）。
 Partial Public Class Rpt_OrdHakushi2
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart2()
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Name = "lblShuHukuReki"
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Top = 0.10!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShuHukuReki, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Name = "Label101"
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Top = 0.30!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label101, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Name = "Label129"
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Top = 0.50!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label129, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label103, DataDynamics.ActiveReports.ARControl).Name = "Label103"
-        CType(Me.Label103, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label103, DataDynamics.ActiveReports.ARControl).Top = 0.70!
-        CType(Me.Label103, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label103, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Name = "lblShitadori2"
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Top = 0.90!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShitadori2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Name = "lblShitadoriRecycleKin2"
-        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Top = 1.10!
-        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblShitadoriRecycleKin2, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Shape3, DataDynamics.ActiveReports.ARControl).Name = "Shape3"
-        CType(Me.Shape3, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Shape3, DataDynamics.ActiveReports.ARControl).Top = 1.30!
-        CType(Me.Shape3, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Shape3, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblJidoshaJuryoZei, DataDynamics.ActiveReports.ARControl).Name = "lblJidoshaJuryoZei"
-        CType(Me.lblJidoshaJuryoZei, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblJidoshaJuryoZei, DataDynamics.ActiveReports.ARControl).Top = 1.50!
-        CType(Me.lblJidoshaJuryoZei, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblJidoshaJuryoZei, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblJidoshaZeiMikeikagaku, DataDynamics.ActiveReports.ARControl).Name = "lblJidoshaZeiMikeikagaku"
-        CType(Me.lblJidoshaZeiMikeikagaku, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblJidoshaZeiMikeikagaku, DataDynamics.ActiveReports.ARControl).Top = 1.70!
-        CType(Me.lblJidoshaZeiMikeikagaku, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblJidoshaZeiMikeikagaku, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label81, DataDynamics.ActiveReports.ARControl).Name = "Label81"
-        CType(Me.Label81, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label81, DataDynamics.ActiveReports.ARControl).Top = 1.90!
-        CType(Me.Label81, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label81, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Name = "lblPostNo"
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Top = 2.10!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblPostNo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Name = "lblContractInfo"
-        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Top = 2.30!
-        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblContractInfo, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Name = "Label5"
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Top = 2.50!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label5, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Name = "Label1"
-        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Top = 2.70!
-        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label1, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Name = "Label51"
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Top = 2.90!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label51, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.lblHokenryoView3, DataDynamics.ActiveReports.ARControl).Name = "lblHokenryoView3"
-        CType(Me.lblHokenryoView3, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.lblHokenryoView3, DataDynamics.ActiveReports.ARControl).Top = 3.10!
-        CType(Me.lblHokenryoView3, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.lblHokenryoView3, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Shape4, DataDynamics.ActiveReports.ARControl).Name = "Shape4"
-        CType(Me.Shape4, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Shape4, DataDynamics.ActiveReports.ARControl).Top = 3.30!
-        CType(Me.Shape4, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Shape4, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Label202, DataDynamics.ActiveReports.ARControl).Name = "Label202"
-        CType(Me.Label202, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Label202, DataDynamics.ActiveReports.ARControl).Top = 3.50!
-        CType(Me.Label202, DataDynamics.ActiveReports.ARControl).Width = 1.9!
-        CType(Me.Label202, DataDynamics.ActiveReports.ARControl).Height = 0.19!
-        CType(Me.Line203, DataDynamics.ActiveReports.ARControl).Name = "Line203"
-        CType(Me.Line203, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line203, DataDynamics.ActiveReports.ARControl).Top = 3.70!
-        CType(Me.Line203, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line203, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line206, DataDynamics.ActiveReports.ARControl).Name = "Line206"
-        CType(Me.Line206, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line206, DataDynamics.ActiveReports.ARControl).Top = 3.90!
-        CType(Me.Line206, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line206, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line209, DataDynamics.ActiveReports.ARControl).Name = "Line209"
-        CType(Me.Line209, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line209, DataDynamics.ActiveReports.ARControl).Top = 4.10!
-        CType(Me.Line209, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line209, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line1, DataDynamics.ActiveReports.ARControl).Name = "Line1"
-        CType(Me.Line1, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line1, DataDynamics.ActiveReports.ARControl).Top = 4.30!
-        CType(Me.Line1, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line1, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line5, DataDynamics.ActiveReports.ARControl).Name = "Line5"
-        CType(Me.Line5, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line5, DataDynamics.ActiveReports.ARControl).Top = 4.50!
-        CType(Me.Line5, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line5, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line190, DataDynamics.ActiveReports.ARControl).Name = "Line190"
-        CType(Me.Line190, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line190, DataDynamics.ActiveReports.ARControl).Top = 4.70!
-        CType(Me.Line190, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line190, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line213, DataDynamics.ActiveReports.ARControl).Name = "Line213"
-        CType(Me.Line213, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line213, DataDynamics.ActiveReports.ARControl).Top = 4.90!
-        CType(Me.Line213, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line213, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line117, DataDynamics.ActiveReports.ARControl).Name = "Line117"
-        CType(Me.Line117, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line117, DataDynamics.ActiveReports.ARControl).Top = 5.10!
-        CType(Me.Line117, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line117, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line114, DataDynamics.ActiveReports.ARControl).Name = "Line114"
-        CType(Me.Line114, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line114, DataDynamics.ActiveReports.ARControl).Top = 5.30!
-        CType(Me.Line114, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line114, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line85, DataDynamics.ActiveReports.ARControl).Name = "Line85"
-        CType(Me.Line85, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line85, DataDynamics.ActiveReports.ARControl).Top = 5.50!
-        CType(Me.Line85, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line85, DataDynamics.ActiveReports.ARControl).Height = 0.0!
-        CType(Me.Line87, DataDynamics.ActiveReports.ARControl).Name = "Line87"
-        CType(Me.Line87, DataDynamics.ActiveReports.ARControl).Left = 0.10!
-        CType(Me.Line87, DataDynamics.ActiveReports.ARControl).Top = 5.70!
-        CType(Me.Line87, DataDynamics.ActiveReports.ARControl).Width = 0.0!
-        CType(Me.Line87, DataDynamics.ActiveReports.ARControl).Height = 0.0!
+        S_Place(Me.lblShuHukuReki, "lblShuHukuReki", 6.95!, 1.95!, 0.45!, 0.15!)
+        S_Place(Me.Label101, "Label101", 0.15!, 8.12!, 1.35!, 0.18!)
+        S_Place(Me.Label129, "Label129", 0!, 9.13!, 0.15!, 0.225!)
+        S_Place(Me.Label103, "Label103", 0.15!, 7.94!, 1.35!, 0.18!)
+        S_Place(Me.lblShitadori2, "lblShitadori2", 0!, 8.12!, 0.15!, 0.18!)
+        S_Place(Me.lblShitadoriRecycleKin2, "lblShitadoriRecycleKin2", 1.5!, 8.12!, 1.05!, 0.18!)
+        '装備品（lblSobihin）の枠
+        S_Place(Me.Shape3, "Shape3", 3!, 8.7!, 4.4!, 0.6!)
+        S_Place(Me.lblJidoshaJuryoZei, "lblJidoshaJuryoZei", 1.5!, 5.28!, 1.05!, 0.15!)
+        S_Place(Me.lblJidoshaZeiMikeikagaku, "lblJidoshaZeiMikeikagaku", 5.08!, 6.11!, 0.31!, 0.18!)
+        S_Place(Me.Label81, "Label81", 6.21!, 3.62!, 0.29!, 0.2!)
+        '購入者の郵便番号（2 行）：住所の見出し（Label10）と住所（lblAdress）の間
+        S_Place(Me.lblPostNo, "lblPostNo", 3.8!, 0.27!, 0.25!, 0.22!)
+        '契約の文：Line4 と Line15 の間の枠（Shape4）の中
+        S_Place(Me.lblContractInfo, "lblContractInfo", 0.1!, 1.235!, 7.2!, 0.22!)
+        S_Place(Me.Label5, "Label5", 0!, 0!, 0!, 0!)
+        S_Place(Me.Label1, "Label1", 2.7!, 9.58!, 0.2!, 0.22!)
+        S_Place(Me.Label51, "Label51", 1.3!, 2.95!, 0.2!, 0.15!)
+        S_Place(Me.lblHokenryoView3, "lblHokenryoView3", 6.36!, 8.13!, 0.18!, 0.18!)
+        S_Place(Me.Shape4, "Shape4", 0.05!, 1.23!, 7.3!, 0.23!)
+        S_Place(Me.Label202, "Label202", 2!, 10.09!, 0.3!, 0.26!)
+        S_Place(Me.Line203, "Line203", 0!, 10.35!, 7.4!, 0!)
+        S_Place(Me.Line206, "Line206", 0.7!, 10.09!, 0!, 0.26!)
+        S_Place(Me.Line209, "Line209", 3.6!, 10.09!, 0!, 0.26!)
+        S_Place(Me.Line1, "Line1", 0!, 0.27!, 7.4!, 0!)
+        S_Place(Me.Line5, "Line5", 3.55!, 9.85!, 3.85!, 0!)
+        S_Place(Me.Line190, "Line190", 3.95!, 9.85!, 0!, 0.15!)
+        S_Place(Me.Line213, "Line213", 7.4!, 9.85!, 0!, 0.15!)
+        S_Place(Me.Line117, "Line117", 3.85!, 8.49!, 3.55!, 0!)
+        S_Place(Me.Line114, "Line114", 3.85!, 7.95!, 3.55!, 0!)
+        S_Place(Me.Line85, "Line85", 3.85!, 5.39!, 0!, 1.26!)
+        S_Place(Me.Line87, "Line87", 5.65!, 5.57!, 0!, 0.54!)
         '本文（Detail）: どの部品にも入れられていなかった項目をすべて入れる（位置は各部品が決めたもの）
         Me.PageHeader.Height = 0!
         Me.PageHeader.Name = "PageHeader"
@@ -243,6 +131,11 @@ Partial Public Class Rpt_OrdHakushi2
             Me.Line223, Me.Line222})
         Me.Detail.Height = 10.75!
         Me.Detail.Name = "Detail"
+    End Sub
+
+    ''' <summary>項目に名前・位置・大きさ（インチ）を付ける。線は (Left, Top) から幅・高さだけ伸びる</summary>
+    Private Shared Sub S_Place(ByVal c As DataDynamics.ActiveReports.ARControl, ByVal name As String, ByVal l As Single, ByVal t As Single, ByVal w As Single, ByVal h As Single)
+        c.Name = name : c.Left = l : c.Top = t : c.Width = w : c.Height = h
     End Sub
 
 End Class

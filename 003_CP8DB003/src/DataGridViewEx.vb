@@ -40,5 +40,15 @@ Public Class DataGridViewEx
         End If
         MyBase.OnUserAddedRow(e)
     End Sub
+
+    ' Mono 用（元のファイルには無い）: Mono は新規行に入ると「新規行を編集中」の印を立て、その行で編集を終えるか取り消すまで
+    ' 下ろさない。列を消して行を読み直す（AllowUserToAddRows を False にしてから True に戻す）間もその印が残ると、新しい空行が
+    ' 作られず、読み込んだ最後の行が新規行の扱いになって見えなくなる。新規行を止めたときに印を下ろす（.NET と同じ）。
+    Protected Overrides Sub OnAllowUserToAddRowsChanged(ByVal e As EventArgs)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not Me.AllowUserToAddRows Then
+            GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Me, False)
+        End If
+        MyBase.OnAllowUserToAddRowsChanged(e)
+    End Sub
 End Class
 #End Region

@@ -155,6 +155,11 @@ Public Class frm_Main
         End If
 
         Call ComMjVariable.S_InitializeGlobalGetOtherPath()
+        ' 車名・車種設定の画面（ComFrmShameiLine/ComFrmShashuLine）は大きさに PubDblAdjustFactor を掛ける。
+        ' 他のプログラムの起動フォームと同じく、ここで画面の DPI から比率を決める（元のファイルには無い）。
+        Using g As Graphics = Me.CreateGraphics()
+            Call ComMjVariable.S_SetDpiAdjustmentFactor(g.DpiX.ToString())
+        End Using
         If ObjIntMyJobControl = 1 Then '作業区分が 1入力の場合
             CmdBtn3.Visible = False
         End If

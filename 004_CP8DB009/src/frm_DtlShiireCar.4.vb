@@ -1,6 +1,7 @@
 Imports System.Object
 Imports CP8DB009.MjMyPrj
 Imports CP8DB009.ComCom
+Imports CP8DB009.ComMjConst.ComNumKbrFkey   'vbKeyF1～F12（上の ComCom はどこにも無い。同じ値の列挙は ComMjConst に在る）
 
 Partial Public Class frm_DtlShiireCar
     Inherits System.Windows.Forms.Form

@@ -3,7 +3,9 @@ Option Explicit On
 '----------------------------------------------------------------------
 ' frm_Main（仕入車両メンテ）の欠けていた部分
 '   起動（コマンドライン）、Ｆキー、P_DataCheck、P_FormSetTblDtZaikoCar、
-'   P_FormSetTblMfCustomerCarNew、P_UpdateTblMfCustomerCarNew(入力モード)、メニューの結合
+'   P_FormSetTblMfCustomerCarNew、P_UpdateTblMfCustomerCarNew(入力モード)、メニューの結合、
+'   Resize（Ｆキーの並び）、FormClosing、F7（仕入車両: 仕入詳細 frm_DtlShiireCar / 顧客車両: 印刷）、
+'   所有者・使用者・使用の本拠の位置の参照ボタン、関連顧客の名称・住所の表示
 '   （どこにも書かれていなかったものを、呼び出し側と同じフォルダのファイルから最も素直な形で補ったもの）
 ' 引数: 基本9項目 + Ctrl001 = "1" メンテ権限, Ctrl002 = "1" 仕入車両 / "2" 顧客車両,
 '       Ctrl003 = 期限日付, Ctrl004 = 顧客コード（顧客メンテから起動時のみ）
@@ -17,12 +19,18 @@ Partial Public Class frm_Main
         Dim strMsgString As String
 
         KeyPreview = True
+        '最小サイズ（frm_Main_Resize）
+        ObjIntMinWidth = Me.Width
+        ObjIntMinHeight = Me.Height
 
         'コマンドラインから、パラメータ取得
         shtCnt = MjComStringProc.P_GetCommandLineSplit(MjComStringProc.P_GetCommandLine)
 
         'グローバルパスを取得
         Call ComMjVariable.S_InitializeGlobalGetOtherPath()
+
+        '画面の DPI 補正係数（車名・車種の一覧などが PubDblAdjustFactor で大きさを決める）
+        Call ComMjVariable.S_SetDpiAdjustmentFactor(CurrentAutoScaleDimensions.Width.ToString())
 
         If shtCnt = Nothing Then
             strMsgString = "引数エラー 1"
@@ -45,6 +53,8 @@ Partial Public Class frm_Main
             Exit Sub
         End If
         MjMyPrj.PubIntTargetData = CInt(ComMjVariable.PubStrCtrl002)
+        '製品種別: 起動元（メインメニュー・P_GlobalMenuControlStart）は製品種別 4 の時だけこのプログラムを起動する
+        ComMjVariable.PubIntProductOfKind = 4
 
         If MjComStringProc.P_IsDate(ComMjVariable.PubStrCtrl003) = False Then
             strMsgString = "引数エラー 3"
@@ -61,6 +71,9 @@ Partial Public Class frm_Main
             Me.Close()
             Exit Sub
         End If
+
+        '消費税率・課税区分・端数処理（仕入詳細と税込⇔税抜の一括変換が使う）
+        ComMjVariable.PubDblTaxRitsu = MjComTranslator.P_GetZeiritu(1, ComMjVariable.PubIntZeiShori, ComMjVariable.PubIntHasuShori)
 
         'メニューの結合
         For Each TsmItem As System.Windows.Forms.ToolStripMenuItem In New System.Windows.Forms.ToolStripMenuItem() { _
@@ -84,7 +97,12 @@ Partial Public Class frm_Main
         CmdFkey4.Text = ""
         CmdFkey5.Text = "F5:顧客"
         CmdFkey6.Text = ""
-        CmdFkey7.Text = ""
+        If MjMyPrj.PubIntTargetData = 1 Then
+            CmdFkey7.Text = "F7:仕入詳細"   '照会中も開ける（S_FormReadOnly は仕入車両の F7 を触らない）
+            CmdFkey7.Enabled = True
+        Else
+            CmdFkey7.Text = "F7:印刷"       '照会中のみ（S_FormReadOnly）
+        End If
         CmdFkey8.Text = ""
         CmdFkey9.Text = "F9:削除"
         CmdFkey10.Text = "F10:更新"
@@ -101,12 +119,35 @@ Partial Public Class frm_Main
         '顧客メンテから起動：顧客コードを設定
         If Trim(ComMjVariable.PubStrCtrl004 & "") <> "" Then
             lblCustomerCd.Text = ComMjVariable.PubStrCtrl004
+            Call S_SetCustomerInfo()
         End If
 
     End Sub
 
     Private Sub frm_Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call ComMjOLE.S_JetMdbCloseDataMdb()
+    End Sub
+
+    '新規・変更の入力中は閉じない（F12 も入力中は使えない）
+    Private Sub frm_Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If MjMyPrj.PubIntEntryMode = 2 Or MjMyPrj.PubIntEntryMode = 3 Then
+            e.Cancel = True
+        End If
+    End Sub
+
+    '最小サイズを守り、Ｆキーボタン 12 個をパネルの幅に並べる（設計時の位置はパネルの外まで並んでいる）
+    Private Sub frm_Main_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If Me.Width < ObjIntMinWidth Then Me.Width = ObjIntMinWidth
+        If Me.Height < ObjIntMinHeight Then Me.Height = ObjIntMinHeight
+        Panel1.Left = 2
+        Panel1.Width = Me.Width - 14
+        Panel1.Height = 33
+        Dim ArFkey() As System.Windows.Forms.Button = {CmdFkey1, CmdFkey2, CmdFkey3, CmdFkey4, CmdFkey5, CmdFkey6, _
+                                                       CmdFkey7, CmdFkey8, CmdFkey9, CmdFkey10, CmdFkey11, CmdFkey12}
+        Dim IntWidth As Integer = CInt(Int((Panel1.Width - 65) / 12))
+        For IntIdx As Integer = 0 To ArFkey.Length - 1
+            ArFkey(IntIdx).SetBounds(5 + IntIdx * (IntWidth + 5), 5, IntWidth, 20)
+        Next
     End Sub
 
     Private Sub frm_Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -121,6 +162,7 @@ Partial Public Class frm_Main
             Case Keys.F2 : Call CmdFkey_Click(CmdFkey2, e)
             Case Keys.F3 : Call CmdFkey_Click(CmdFkey3, e)
             Case Keys.F5 : Call CmdFkey_Click(CmdFkey5, e)
+            Case Keys.F7 : Call CmdFkey_Click(CmdFkey7, e)
             Case Keys.F9 : Call CmdFkey_Click(CmdFkey9, e)
             Case Keys.F11 : Call CmdFkey_Click(CmdFkey11, e)
             Case Keys.F12 : Call CmdFkey_Click(CmdFkey12, e)
@@ -137,7 +179,8 @@ Partial Public Class frm_Main
     End Sub
 
     Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
-        CmdFkey1.Click, CmdFkey2.Click, CmdFkey3.Click, CmdFkey5.Click, CmdFkey9.Click, _
+        CmdFkey1.Click, CmdFkey2.Click, CmdFkey3.Click, CmdFkey4.Click, CmdFkey5.Click, CmdFkey6.Click, _
+        CmdFkey7.Click, CmdFkey8.Click, CmdFkey9.Click, _
         CmdFkey10.Click, CmdFkey11.Click, CmdFkey12.Click
 
         Dim CmdButton As System.Windows.Forms.Button = CType(sender, System.Windows.Forms.Button)
@@ -174,19 +217,33 @@ Partial Public Class frm_Main
                 Call S_FormClear(True)
                 If Trim(ComMjVariable.PubStrCtrl004 & "") <> "" Then
                     lblCustomerCd.Text = ComMjVariable.PubStrCtrl004
+                    Call S_SetCustomerInfo()
                 End If
                 MjMyPrj.PubIntEntryMode = 2
                 Call S_FormReadOnly(False)
                 Me.Text = strFrmTitla & " 新規 モード"
 
             Case CmdFkey5.Name   '顧客
-                ComMjVariable.PubStrSelectIndex1 = ""
-                Call ComFrmMfCustomerLine.ShowDialog()
-                Call ComFrmMsgDummy.ShowDialog()
-                Me.Activate()
-                If Trim(ComMjVariable.PubStrSelectIndex1 & "") <> "" Then
-                    lblCustomerCd.Text = ComMjVariable.PubStrSelectIndex1
+                Dim StrCustomerCd As String = P_SelectCustomerCd()
+                If StrCustomerCd <> "" Then
+                    lblCustomerCd.Text = StrCustomerCd
+                    Call S_SetCustomerInfo()
                 End If
+
+            Case CmdFkey7.Name   '仕入詳細 / 印刷
+                If MjMyPrj.PubIntTargetData = 1 Then
+                    '仕入詳細（frm_DtlShiireCar: 新規・変更中は入力、それ以外は照会。値は MjMyPrj の Pub* で受け渡す）
+                    Call frm_DtlShiireCar.ShowDialog()
+                    Me.Activate()
+                    Exit Sub
+                End If
+                If Trim(txtCarIdKey.Text & "") = "" Or Trim(txtCarIdKey.Text & "") = "0" Then
+                    Call ComMjMsgBox.S_MsgBox("印刷するデータを読み込んで下さい。", "S", 1)
+                    Exit Sub
+                End If
+                Call S_SetPrintTable()
+                Call ComRptFrmViewDtlShiireCar.ShowDialog()
+                Me.Activate()
 
             Case CmdFkey9.Name   '削除
                 If MjMyPrj.PubIntEntryMode <> 3 Then Exit Sub
@@ -220,6 +277,93 @@ Partial Public Class frm_Main
             Case CmdFkey12.Name  '終了
                 Me.Close()
         End Select
+    End Sub
+
+    '------------------------------------
+    ' 顧客車両の印刷値（RptViewMfCutomerCar.PageHeader_Format が読む PubStrArgTable1 の添字どおり）
+    '------------------------------------
+    Private Sub S_SetPrintTable()
+        ReDim ComMjVariable.PubStrArgTable1(53)
+        Dim ArValues() As String = { _
+            txtCarIdKey.Text, "", CmbRikuunKyoku.Text, txtNumber1.Text, txtNumberKigo.Text, txtNumber2.Text, _
+            txtDateToroku.Text, CStr(CmbGengo.SelectedIndex), txtNenshiki_KatashikiEE.Text, CmbNenshiki_KatashikiMM.Text, _
+            CmbJidoshaShubetsu.Text, CmbYouto.Text, CmbJikaJigyoKbn.Text, "", txtCarShamei.Text, txtCarShashu.Text, _
+            txtGradeType.Text, txtJoshaTeiin1.Text, txtJoshaTeiin2.Text, txtSadaiSekisai1.Text, txtSadaiSekisai2.Text, _
+            txtSharyoJuryo.Text, txtsharyoSojuryo1.Text, txtsharyoSojuryo2.Text, txtShadaiBango.Text, _
+            txtSizeNagasa.Text, txtSizeHaba.Text, txtSizeTakasa.Text, _
+            txtJikuJuMaeMae.Text, txtJikuJuMaeAto.Text, txtJikuJuAtoMae.Text, txtJikuJuAtoAto.Text, _
+            txtHaikiryo1.Text, CmbHaikiryoUnit1.Text, txtHaikiryo2.Text, CmbHaikiryoUnit2.Text, CmbHensokuki.Text, _
+            CmbNenryoShurui.Text, txtKatashikiNo.Text, txtRuibetsuNo.Text, txtOwnerName.Text, txtOwnerAddress.Text, _
+            txtOperaterName.Text, txtOperaterAddress.Text, txtSiyoHonkyoti.Text, txtShakenYukoKigen.Text, _
+            P_ConverNumricTypeDelComma(txtSokoKyori.Text), txtNotes.Text, txtSobihin.Text, "", _
+            txtKatashiki.Text, txtGendokiKatashiki.Text, txtColor.Text, ComMjComboBox.P_GetTextFrmComboBox(CmbShataiKeijo.Text & "")}
+        ArValues.CopyTo(ComMjVariable.PubStrArgTable1, 0)
+    End Sub
+
+    '------------------------------------
+    ' 顧客マスタから顧客を選ぶ（ComFrmMfCustomerLine、選んだ顧客コード。選ばなければ ""）
+    '------------------------------------
+    Private Function P_SelectCustomerCd() As String
+        ComMjVariable.PubIntCtrl002 = 0
+        ComMjVariable.PubStrSelectIndex1 = ""
+        Call ComFrmMfCustomerLine.ShowDialog()
+        Call ComFrmMsgDummy.ShowDialog()
+        Me.Activate()
+        Return Trim(ComMjVariable.PubStrSelectIndex1 & "")
+    End Function
+
+    '顧客の名称(0)と住所(1)
+    Private Function P_GetCustomerNameAddress(ByVal InStrCustomerCd As String) As String()
+        Return (MjComTranslator.P_GetTransCustomer(InStrCustomerCd, 5) & vbTab).Split(CChar(vbTab))
+    End Function
+
+    '関連顧客の名称・住所の表示
+    Private Sub S_SetCustomerInfo()
+        Dim ArInfo() As String = P_GetCustomerNameAddress(lblCustomerCd.Text)
+        lblCustomerName.Text = Trim(ArInfo(0))
+        lblCustomerAdress.Text = Trim(ArInfo(1))
+    End Sub
+
+    '------------------------------------
+    ' 所有者・使用者・使用の本拠の位置の参照ボタン（番号: 1 関連顧客に同じ 2 顧客MF参照 3 〒辞書参照 4 所有者に同じ 5 使用者に同じ）
+    '------------------------------------
+    Private Sub BtnOwnerUserState_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        BtnOwner1.Click, BtnOwner2.Click, BtnOwner3.Click, BtnUser1.Click, BtnUser2.Click, BtnUser3.Click, BtnUser4.Click, _
+        BtnState1.Click, BtnState2.Click, BtnState3.Click, BtnState4.Click, BtnState5.Click
+
+        Dim StrBtnName As String = CType(sender, System.Windows.Forms.Button).Name
+        Dim ArValue() As String = Nothing    '名称(0)・住所(1)
+
+        Select Case Microsoft.VisualBasic.Right(StrBtnName, 1)
+            Case "1"
+                ArValue = New String() {lblCustomerName.Text, lblCustomerAdress.Text}
+            Case "2"
+                Dim StrCustomerCd As String = P_SelectCustomerCd()
+                If StrCustomerCd = "" Then Exit Sub
+                ArValue = P_GetCustomerNameAddress(StrCustomerCd)
+            Case "3"
+                ComMjVariable.PubStrArg0 = ""
+                ComMjVariable.PubStrPostNo = ""
+                Call ComFrmPostLine.ShowDialog()
+                Me.Activate()
+                If Trim(ComMjVariable.PubStrPostNo & Space(1)) = "" Then Exit Sub
+                ArValue = New String() {Nothing, ComMjVariable.PubStrResultPrefNm & ComMjVariable.PubStrResultCityNm & ComMjVariable.PubStrResultChoiki}
+            Case "4"
+                ArValue = New String() {txtOwnerName.Text, txtOwnerAddress.Text}
+            Case "5"
+                ArValue = New String() {txtOperaterName.Text, txtOperaterAddress.Text}
+        End Select
+
+        If StrBtnName.StartsWith("BtnOwner") Then
+            If ArValue(0) IsNot Nothing Then txtOwnerName.Text = Trim(ArValue(0))
+            txtOwnerAddress.Text = Trim(ArValue(1))
+        ElseIf StrBtnName.StartsWith("BtnUser") Then
+            If ArValue(0) IsNot Nothing Then txtOperaterName.Text = Trim(ArValue(0))
+            txtOperaterAddress.Text = Trim(ArValue(1))
+        Else
+            '使用の本拠の位置は住所のみ
+            txtSiyoHonkyoti.Text = Trim(ArValue(1))
+        End If
     End Sub
 
     '------------------------------------
@@ -261,16 +405,23 @@ Partial Public Class frm_Main
             txtShadaiBango.Focus()
             Exit Function
         End If
-        For Each DateBox As System.Windows.Forms.TextBox In New System.Windows.Forms.TextBox() {txtDateNoki, txtDateToroku, txtShakenYukoKigen}
-            If Trim(DateBox.Text & "") <> "" Then
-                If MjComStringProc.P_IsDate(DateBox.Text) = False Then
-                    Call ComMjMsgBox.S_MsgBox("日付に誤りがあります。", "S", 1)
-                    DateBox.Focus()
-                    Exit Function
-                End If
-            End If
-        Next
+        Dim DateBox As System.Windows.Forms.TextBox = P_GetBadDateTextBox(New System.Windows.Forms.TextBox() {txtDateNoki, txtDateToroku, txtShakenYukoKigen})
+        If Not DateBox Is Nothing Then
+            Call ComMjMsgBox.S_MsgBox("日付に誤りがあります。", "S", 1)
+            DateBox.Focus()
+            Exit Function
+        End If
         P_DataCheck = True
+    End Function
+
+    '空欄でも日付でもない最初の入力欄（無ければ Nothing）: frm_Main と frm_DtlShiireCar の入力チェック用
+    Friend Shared Function P_GetBadDateTextBox(ByVal ParamArray InArBoxes()() As System.Windows.Forms.TextBox) As System.Windows.Forms.TextBox
+        For Each ArBoxes As System.Windows.Forms.TextBox() In InArBoxes
+            For Each DateBox As System.Windows.Forms.TextBox In ArBoxes
+                If Trim(DateBox.Text & "") <> "" AndAlso MjComStringProc.P_IsDate(DateBox.Text) = False Then Return DateBox
+            Next
+        Next
+        Return Nothing
     End Function
 
     Private Function P_ReadRow(ByVal InStrTable As String, ByVal InStrIndex As String) As System.Data.DataTable
@@ -301,7 +452,10 @@ Partial Public Class frm_Main
     '------------------------------------
     Private Sub S_FormSetCarCommon(ByVal InRow As System.Data.DataRow)
         txtCarIdKey.Text = P_Fld(InRow, "CustCarIdKey")
-        If P_FldNum(InRow, "CustomerCd") <> "0" Then lblCustomerCd.Text = P_Fld(InRow, "CustomerCd")
+        If P_FldNum(InRow, "CustomerCd") <> "0" Then
+            lblCustomerCd.Text = P_Fld(InRow, "CustomerCd")
+            Call S_SetCustomerInfo()
+        End If
         txtCarShamei.Text = P_Fld(InRow, "CarName")
         txtCarShashu.Text = P_Fld(InRow, "CarKindNm")
         txtGradeType.Text = P_Fld(InRow, "GradeType")
@@ -403,6 +557,18 @@ Partial Public Class frm_Main
         PubStrTxtDateSaled = P_Fld(InRow, "DateSaled")
         PubStrCmbStaffCd = P_FldNum(InRow, "StaffCd")
         PubStrCmbStaffName = P_Fld(InRow, "StaffName")
+        '他仕入（TblDtZaikoCarNewSub の 10 行）
+        Dim DtSub As System.Data.DataTable = P_ReadRow("TblDtZaikoCarNewSub", InStrIndex)
+        If DtSub.Rows.Count > 0 Then
+            For IntRec As Integer = 0 To UBound(PubStrTxtTaShireDate)
+                PubStrTxtTaShireDate(IntRec) = P_Fld(DtSub.Rows(0), "TaShireDate" & CStr(IntRec))
+                PubStrLblTaShiresakiCd(IntRec) = P_FldNum(DtSub.Rows(0), "TaShiresakiCd" & CStr(IntRec))
+                PubStrLblTaShiresakiName(IntRec) = P_Fld(DtSub.Rows(0), "TaShiresakiName" & CStr(IntRec))
+                PubStrCmbTaShireNaiyo(IntRec) = P_Fld(DtSub.Rows(0), "TaShireNaiyo" & CStr(IntRec))
+                PubStrTxtTaShireMoney(IntRec) = P_FldNum(DtSub.Rows(0), "TaShireMoney" & CStr(IntRec))
+                PubStrCmbTaShireTaxKbn(IntRec) = P_FldNum(DtSub.Rows(0), "TaShireTaxKbn" & CStr(IntRec))
+            Next
+        End If
         For IntRec As Integer = 1 To 5
             If PubStrPictureNameOLD(IntRec) <> "" Then
                 PubStrPictureDirOLD(IntRec) = ComMjVariable.PubStrDataPathPicOfSaleCar

@@ -92,8 +92,9 @@ Public Class FrmDtShahanLineCPDB15
         frm_Main.Show()
     End Sub
 
-    Private Sub FrmDtShahanLineCPDB15_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If ComMjOLE.PubBlnOpenModeData Then S_ListSet()
+    ' frm_Main が閉じるとこの一覧を Show し直す: そのとき読み直す（Activated はウィンドウマネージャの無い画面では起きない）
+    Private Sub FrmDtShahanLineCPDB15_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible AndAlso ComMjOLE.PubBlnOpenModeData Then S_ListSet()
     End Sub
 
     Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey12.Click

@@ -271,7 +271,7 @@ Partial Public Class frm_Main
         ObjCmdFkey(0).Left = 5     '最初の１つを設定
         ObjCmdFkey(0).Top = 5      '    〃
         ObjCmdFkey(0).Width = ObjCmdFkey_Width '    〃
-        ObjCmdFkey(0).Height = 20   '    〃
+        ObjCmdFkey(0).Height = 20 * CurrentAutoScaleDimensions.Height / 12   '    〃（Mono の大きい字で 20 では表示文字が消えるので、フォント比率を掛ける）
         ObjCmdFkey(0).TabStop = False
 
         '  ファンクションキーの２番目以降を設定（１番目の座標から連続で設定）
@@ -282,6 +282,18 @@ Partial Public Class frm_Main
             ObjCmdFkey(IntFKeyIndex + 1).Height = ObjCmdFkey(IntFKeyIndex).Height
         Next
 
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    '   表示後（元のファイルには無い）
+    '   Mono は Load の後でフォント比率の自動スケールを子コントロールに掛けるため、Load で決めた最小の幅と高さでは
+    '   ファンクションキー欄（Panel1）と右端の項目がフォームの外にはみ出る。最小値を同じ比率（設計時の
+    '   AutoScaleDimensions 7×12 に対する今の値）で広げ、もう一度同じ配置をする（.NET では比率 1 で変わらない）。
+    '-------------------------------------------------------------------------------
+    Private Sub frm_Main_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        IntMinWidth = IntMinWidth * CurrentAutoScaleDimensions.Width / 7
+        IntMinHeigt = IntMinHeigt * CurrentAutoScaleDimensions.Height / 12
+        Call frm_Main_Resize(sender, e)
     End Sub
 
     '-------------------------------------------------------------------------------

@@ -131,6 +131,8 @@ Public Class frm_Main
         '
         '************************************************************
         Me.KeyPreview = True
+        'DPI調整係数の設定（F5 の伝票一覧 ComFrmDtOrderLine が画面の大きさに使う。当フォームは AutoScaleMode.Font なので画面の DPI を渡す）
+        ComMjVariable.S_SetDpiAdjustmentFactor(CreateGraphics().DpiX.ToString)
 
         Dim StrSysDate(9) As Object
         Dim IntResult As Integer

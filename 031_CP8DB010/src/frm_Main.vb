@@ -205,6 +205,16 @@ Public Class frm_Main
         On Error GoTo 0
 
     End Sub
+    ''' <summary>
+    ''' Mono は Load の後でフォント比率の自動スケールを子コントロールに掛けるため、Load で決めた最小の幅と高さでは
+    ''' F1・F12 ボタンがフォームの外へはみ出る。表示後に最小値を同じ比率（設計時の AutoScaleDimensions 6×12 に対する今の値）で広げ、
+    ''' もう一度同じ配置をする（.NET では比率 1 で変わらない）。
+    ''' </summary>
+    Private Sub frm_Main_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ObjIntMinWidth = ObjIntMinWidth * CurrentAutoScaleDimensions.Width / 6
+        ObjIntMinHeight = ObjIntMinHeight * CurrentAutoScaleDimensions.Height / 12
+        Call frm_Main_Resize(sender, e)
+    End Sub
 
     Private Sub S_TextBoxSelectAll(ByVal eventSender As System.Object, ByVal e As System.EventArgs)
         Dim txtBox As TextBox = CType(eventSender, TextBox)

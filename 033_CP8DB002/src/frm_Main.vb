@@ -472,6 +472,16 @@ Public Class frm_Main
         DataGridViewEx1.Height = Me.Height - 105
         On Error GoTo 0
     End Sub
+    ''' <summary>
+    ''' Mono は Load の後でフォント比率の自動スケールを子コントロールに掛けるため、Load で決めた最小の幅と高さでは
+    ''' F12 ボタンがフォームの外へはみ出る。表示後に最小値を同じ比率（設計時の AutoScaleDimensions 6×12 に対する今の値）で広げ、
+    ''' もう一度同じ配置をする（.NET では比率 1 で変わらない）。
+    ''' </summary>
+    Private Sub f_SetHensokuki_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ObjIntMinWidth = ObjIntMinWidth * CurrentAutoScaleDimensions.Width / 6
+        ObjIntMinHeight = ObjIntMinHeight * CurrentAutoScaleDimensions.Height / 12
+        Call f_SetHensokuki_Resize(sender, e)
+    End Sub
     Private Sub S_TextBoxSelectAll(ByVal eventSender As System.Object, ByVal e As System.EventArgs) Handles txtSelString.Enter
         Dim TempTextBox As TextBox
         TempTextBox = CType(eventSender, TextBox)

@@ -13,6 +13,8 @@ Friend NotInheritable Class TestData
     Public ReadOnly Path As String
     Public ReadOnly Messages As New List(Of String)
     Public AnswerNo As Boolean = False
+    ''' <summary>Handed the next other modal form that opens (once).</summary>
+    Public OnForm As Action(Of Form)
     Private ReadOnly ObjTimer As New Timer()
 
     Public Sub New()
@@ -51,6 +53,11 @@ Friend NotInheritable Class TestData
                 Next
             ElseIf frm.Name = "ComFrmMsgDummy" Then
                 frm.Close()
+            ElseIf frm.Modal AndAlso OnForm IsNot Nothing Then
+                Dim frmTarget As Form = frm
+                Dim ActTarget As Action(Of Form) = OnForm
+                OnForm = Nothing
+                frm.BeginInvoke(New Action(Sub() ActTarget(frmTarget)))
             End If
         Next
     End Sub

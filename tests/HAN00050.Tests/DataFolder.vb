@@ -5,6 +5,7 @@ Imports System.Windows.Forms
 ''' テスト1件分のデータフォルダ（data-schema/*.sql から作る AllData / PostNo / TempDat1）。プログラムの共通変数をそこへ向け、
 ''' AllData を開き、メインメニューと同じテーブルチェック（TblDtUrikake* を作る）を行う。
 ''' 開いた ComFrmMsgBox は文言を控えて最初のボタン（はい／OK）で閉じ、OnForm に他のモーダル画面を渡す。
+''' HAN00050/70/80/90 の各テストが同じこのファイルを使う。Prg は各テストプロジェクトの Import 別名（そのプログラムのルート名前空間）。
 ''' </summary>
 Friend NotInheritable Class DataFolder
     Implements IDisposable
@@ -17,26 +18,26 @@ Friend NotInheritable Class DataFolder
 
     Public Sub New()
         Dim StrSchema As String = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(DataFolder).Assembly.Location), "..", "..", "..", "data-schema"))
-        Path = IO.Path.Combine(IO.Path.GetTempPath(), "han50test_" & Guid.NewGuid().ToString("N"))
+        Path = IO.Path.Combine(IO.Path.GetTempPath(), "hantest_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(Path, "TEMP"))
         System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, "AllData.sql"), IO.Path.Combine(Path, "AllData.mdb"))
         System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, "PostNo.sql"), IO.Path.Combine(Path, "PostNo.mdb"))
         System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, "TempDat1.sql"), IO.Path.Combine(Path, "TempDat1.mdb"))
         IO.File.Copy(IO.Path.Combine(Path, "TempDat1.mdb"), IO.Path.Combine(Path, "TEMP", "TempDat1.mdb"))
 
-        HAN00050.ComMjVariable.PubStrDataPath = Path & "\"
-        HAN00050.ComMjVariable.S_InitializeGlobalGetOtherPath()
-        HAN00050.ComMjVariable.PubStrCurrentPath = Path & "\"
-        HAN00050.ComMjVariable.PubStrPostNoPath = Path & "\"
-        HAN00050.ComMjVariable.PubStrTmpSourceName = Path & "\TempDat1.mdb"
-        HAN00050.ComMjVariable.PubStrTmpFullName1 = Path & "\TEMP\TempDat1.mdb"
-        HAN00050.ComMjVariable.PubStrUserId = "tester"
-        HAN00050.ComMjVariable.PubStrSelectIndex1 = ""
-        HAN00050.ComMjVariable.PubStrSelectIndex2 = ""
-        If HAN00050.ComMjOLE.PubBlnOpenModeData Then HAN00050.ComMjOLE.S_JetMdbCloseDataMdb()
-        If Not HAN00050.ComMjOLE.P_JetMdbOpenDataMDB() Then Throw New InvalidOperationException("AllData.mdb did not open")
-        HAN00050.ComMjTableCheck.AP_CheckMdbTableAndLayout()
-        If Not HAN00050.ComMjOLE.PubBlnOpenModeData Then HAN00050.ComMjOLE.P_JetMdbOpenDataMDB()
+        Prg.ComMjVariable.PubStrDataPath = Path & "\"
+        Prg.ComMjVariable.S_InitializeGlobalGetOtherPath()
+        Prg.ComMjVariable.PubStrCurrentPath = Path & "\"
+        Prg.ComMjVariable.PubStrPostNoPath = Path & "\"
+        Prg.ComMjVariable.PubStrTmpSourceName = Path & "\TempDat1.mdb"
+        Prg.ComMjVariable.PubStrTmpFullName1 = Path & "\TEMP\TempDat1.mdb"
+        Prg.ComMjVariable.PubStrUserId = "tester"
+        Prg.ComMjVariable.PubStrSelectIndex1 = ""
+        Prg.ComMjVariable.PubStrSelectIndex2 = ""
+        If Prg.ComMjOLE.PubBlnOpenModeData Then Prg.ComMjOLE.S_JetMdbCloseDataMdb()
+        If Not Prg.ComMjOLE.P_JetMdbOpenDataMDB() Then Throw New InvalidOperationException("AllData.mdb did not open")
+        Prg.ComMjTableCheck.AP_CheckMdbTableAndLayout()
+        If Not Prg.ComMjOLE.PubBlnOpenModeData Then Prg.ComMjOLE.P_JetMdbOpenDataMDB()
 
         AddHandler ObjTimer.Tick, AddressOf S_Tick
         ObjTimer.Start()
@@ -46,7 +47,7 @@ Friend NotInheritable Class DataFolder
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not frm.Visible Then Continue For
             If frm.Name = "ComFrmMsgBox" Then
-                Messages.Add(HAN00050.ComMjMsgBox.PubStrMsgBoxMsgString)
+                Messages.Add(Prg.ComMjMsgBox.PubStrMsgBoxMsgString)
                 For Each StrName As String In If(AnswerNo, New String() {"Button3", "Button2"}, New String() {"Button1", "Button2"})
                     Dim found As Control() = frm.Controls.Find(StrName, True)
                     If found.Length > 0 AndAlso found(0).Visible Then CType(found(0), Button).PerformClick() : Exit For
@@ -61,8 +62,8 @@ Friend NotInheritable Class DataFolder
 
     ''' <summary>プログラムが開いている AllData（ComMjOLE.PubCnDat）で SQL を実行する（プログラム内の OleDb 型を使う）。</summary>
     Private Function P_NewCommand(ByVal InStrSql As String) As Object
-        Dim TypCmd As Type = GetType(HAN00050.frm_Main).Assembly.GetType("System.Data.OleDb.OleDbCommand")
-        Return Activator.CreateInstance(TypCmd, New Object() {InStrSql, HAN00050.ComMjOLE.PubCnDat})
+        Dim TypCmd As Type = GetType(Prg.frm_Main).Assembly.GetType("System.Data.OleDb.OleDbCommand")
+        Return Activator.CreateInstance(TypCmd, New Object() {InStrSql, Prg.ComMjOLE.PubCnDat})
     End Function
 
     Public Function Scalar(ByVal InStrSql As String) As Object
@@ -80,7 +81,7 @@ Friend NotInheritable Class DataFolder
             frm.Dispose()
         Next
         Try
-            HAN00050.ComMjOLE.S_JetMdbCloseDataMdb()
+            Prg.ComMjOLE.S_JetMdbCloseDataMdb()
         Catch ex As Exception
         End Try
         Try

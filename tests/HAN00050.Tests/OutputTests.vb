@@ -58,4 +58,17 @@ Public Class OutputTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub F5_InCancelMode_OpensTheSlipListWith401_AndClosesAfterIt()
+        Using data As New DataFolder()
+            Dim opened As New List(Of String)
+            Dim frm As HAN00050.frm_Main = P_NewForm(data, opened)
+            '引数 "3"（NORRIDOR の 随時請求分請求書出力 取消）
+            GetType(HAN00050.frm_Main).GetField("ObjIntJobMode", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, 3)
+            frm.CmdFkey5.PerformClick()
+            Assert.StartsWith("401,", Assert.Single(opened))
+            Assert.False(frm.Visible)
+        End Using
+    End Sub
+
 End Class

@@ -32,14 +32,20 @@ Public Class AdjustTests
         Return frm
     End Function
 
+    ''' <summary>顧客 cd を F1 で読み、F2 変更にしたフォーム。</summary>
+    Private Shared Function P_ChangeMode(ByVal data As DataFolder, ByVal cd As Integer) As HAN00090.frm_Main
+        data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (" & cd & ", '1', '0')")
+        Dim frm As HAN00090.frm_Main = P_NewForm(data, cd.ToString())
+        frm.CmdFkey1.PerformClick()
+        frm.CmdFkey2.PerformClick()
+        Return frm
+    End Function
+
     <Fact>
     Public Sub F10_AddsTheAdjustmentRowAndTheReceivableTotal()
         Using data As New DataFolder()
-            data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (5, '1', '0')")
-            Dim frm As HAN00090.frm_Main = P_NewForm(data, "5")
-            frm.CmdFkey1.PerformClick()
+            Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 5)
             Assert.Equal("5", frm.txtCustomerCd.Text)
-            frm.CmdFkey2.PerformClick()
             frm.RadioButton1.Checked = True
             frm.txtEntryGaku.Text = "45000"
             Run(frm, "S_ReCalc")
@@ -54,10 +60,7 @@ Public Class AdjustTests
     <Fact>
     Public Sub F10_RefusesAZeroAdjustment_AndANegativeBalanceWhenAnsweredNo()
         Using data As New DataFolder()
-            data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (6, '1', '0')")
-            Dim frm As HAN00090.frm_Main = P_NewForm(data, "6")
-            frm.CmdFkey1.PerformClick()
-            frm.CmdFkey2.PerformClick()
+            Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 6)
             frm.RadioButton1.Checked = True
             '調整額 0 円: 保存しない
             frm.txtEntryGaku.Text = "0"
@@ -72,6 +75,37 @@ Public Class AdjustTests
             Assert.Contains(data.Messages, Function(m) m.Contains("マイナスになります。"))
             Assert.Equal(0L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeNyukinHan")))
             Assert.Equal(0L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeDataHan")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub F10_Method2_SavesTheFourComponentsAndTheirAdjustment()
+        Using data As New DataFolder()
+            Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 4)
+            frm.RadioButton2.Checked = True
+            frm.txtKonkaiMaeSeikyuKin.Text = "10000"    '④前回御請求額
+            frm.txtKonkaiNukinKin.Text = "3000"         '⑤御入金額
+            frm.txtKonkaiOkaiageKin.Text = "2000"       '⑥今回御買上額
+            frm.txtKonkaiSeikyuTaxKin.Text = "200"      '⑦消費税額
+            Run(frm, "S_ReCalc")
+            frm.CmdFkey10.PerformClick()
+            Assert.Equal(2000.0, CDbl(data.Scalar("SELECT KonkaiOkaiageKin FROM TblDtUrikakeDataHan WHERE CustomerCd = 4")))
+            '①今回御請求額 = ④ - ⑤ + ⑥ + ⑦（税区分 0）、調整額 = ① - 調整前の ①（0）
+            Assert.Equal(9200.0, CDbl(data.Scalar("SELECT KonkaiSeikyuKin FROM TblDtUrikakeDataHan WHERE CustomerCd = 4")))
+            Assert.Equal(9200.0, CDbl(data.Scalar("SELECT YobiDbl1 FROM TblDtUrikakeNyukinHan WHERE CustomerCd = 4")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub F11_CancelsTheChangeAndShowsTheCustomerAgain()
+        Using data As New DataFolder()
+            Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 3)
+            frm.txtEntryGaku.Text = "45000"
+            frm.CmdFkey11.PerformClick()
+            Assert.Contains("中止 しました。", data.Messages)
+            Assert.Equal("3", frm.txtCustomerCd.Text)
+            Assert.EndsWith("照会 モード", frm.Text)
+            Assert.Equal(0L, CLng(data.Scalar("SELECT COUNT(*) FROM TblDtUrikakeNyukinHan")))
         End Using
     End Sub
 

@@ -98,6 +98,26 @@ Public Class VersionUpTests
         Assert.Contains(messages, Function(m) m.Contains("環境設定ファイルがありません"))
     End Sub
 
+    <Fact>
+    Public Sub Closing_StartsTheProductAgain_NORRIDORForKind2()
+        Dim root As String = P_NewFolder()
+        Dim StrStarted As String = Path.Combine(root, "started")
+        '導入先の NORRIDOR.exe の代わり: 起動されたら印を作るスクリプト
+        File.WriteAllText(Path.Combine(root, "cur", "NORRIDOR.exe"), "#!/bin/sh" & vbLf & "touch '" & StrStarted & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x '" & Path.Combine(root, "cur", "NORRIDOR.exe") & "'").WaitForExit()
+        WiseVeUp.ComMjVariable.PubIntProductOfKind = 2     '引数 2（NORRIDOR の バージョンアップ）
+        Dim frm As New WiseVeUp.frmMain()
+        RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "frmMain_Load"), EventHandler)
+        S_Set(frm, "ObjCurrentPath", Path.Combine(root, "cur") & "\")
+        frm.Show()
+        frm.Close()
+        Dim DteLimit As DateTime = DateTime.Now.AddSeconds(10)
+        Do While Not File.Exists(StrStarted) AndAlso DateTime.Now < DteLimit
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.True(File.Exists(StrStarted))
+    End Sub
+
 End Class
 
 ''' <summary>開いた ComFrmMsgBox の文言を控え、OK（はい）で閉じる。</summary>
