@@ -145,10 +145,8 @@ Partial Public Class frm_Main
         Dim ArFkey() As System.Windows.Forms.Button = {CmdFkey1, CmdFkey2, CmdFkey3, CmdFkey4, CmdFkey5, CmdFkey6, _
                                                        CmdFkey7, CmdFkey8, CmdFkey9, CmdFkey10, CmdFkey11, CmdFkey12}
         Dim IntWidth As Integer = CInt(Int((Panel1.Width - 65) / 12))
-        '高さは 20（Mono では字の高さが 20 に収まらないと表示文字が消えるので、字の高さ＋余白が大きければそれ）
-        Dim IntHeight As Integer = Math.Max(20, CmdFkey1.Font.Height + 10)
         For IntIdx As Integer = 0 To ArFkey.Length - 1
-            ArFkey(IntIdx).SetBounds(5 + IntIdx * (IntWidth + 5), 5, IntWidth, IntHeight)
+            ArFkey(IntIdx).SetBounds(5 + IntIdx * (IntWidth + 5), 5, IntWidth, 20)
         Next
     End Sub
 

@@ -392,7 +392,7 @@ Handles BtnF3.Click _
 
     End Sub 'ファンクションボタンのイベント
 
-    Private Sub TextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCarShamei.TextChanged
+    Private Sub TextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCarShamei.TextChanged, txtSokoKyori.TextChanged
 
 
     End Sub

@@ -271,7 +271,7 @@ Partial Public Class frm_Main
         ObjCmdFkey(0).Left = 5     '最初の１つを設定
         ObjCmdFkey(0).Top = 5      '    〃
         ObjCmdFkey(0).Width = ObjCmdFkey_Width '    〃
-        ObjCmdFkey(0).Height = 20 * CurrentAutoScaleDimensions.Height / 12   '    〃（Mono の大きい字で 20 では表示文字が消えるので、フォント比率を掛ける）
+        ObjCmdFkey(0).Height = 20   '    〃
         ObjCmdFkey(0).TabStop = False
 
         '  ファンクションキーの２番目以降を設定（１番目の座標から連続で設定）
