@@ -16,6 +16,7 @@ Public Class OutputTests
         Dim frm As New HAN00050.frm_Main
         RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "frm_Main_Load"), EventHandler)
         GetType(HAN00050.frm_Main).GetField("ObjIntJobMode", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, 1)
+        HAN00050.ComMjVariable.S_SetDpiAdjustmentFactor(frm.CreateGraphics().DpiX.ToString)
         frm.CmdFkey5.Text = "F5:開始"
         frm.Show()
         Application.DoEvents()
