@@ -468,7 +468,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">イベントを発生させたオブジェクト</param>
     ''' <param name="e">イベントデータをもつイベント</param>
     ''' <remarks></remarks>
-    Private Sub txtImeControlGotFosuc(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtImeControlGotFosuc(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNyukinDay.GotFocus, txtNyukinGaku.GotFocus, CmbJishaFutanKbn.GotFocus, txtJishaFutanKin.GotFocus, CmbYobiTxt2.GotFocus, txtYobiTxt1.GotFocus
 
         Dim W_strCntType, W_strCntName As String
 
@@ -524,7 +524,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">イベントを発生させたオブジェクト</param>
     ''' <param name="e">イベントデータをもつイベント</param>
     ''' <remarks></remarks>
-    Private Sub S_EnterKeyToNextControl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub S_EnterKeyToNextControl(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNyukinDay.KeyPress, txtNyukinGaku.KeyPress, CmbJishaFutanKbn.KeyPress, txtJishaFutanKin.KeyPress, CmbYobiTxt2.KeyPress, txtYobiTxt1.KeyPress
 
         If e.KeyChar = CType(ChrW(Keys.Enter), Char) Then
             'フォーカスを次のコントロールに移す
@@ -541,7 +541,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">イベントを発生させたオブジェクト</param>
     ''' <param name="e">イベントデータをもつイベント</param>
     ''' <remarks></remarks>
-    Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNyukinDay.Enter, txtNyukinGaku.Enter, CmbJishaFutanKbn.Enter, txtJishaFutanKin.Enter, CmbYobiTxt2.Enter, txtYobiTxt1.Enter
 
         Dim W_strCntType As String
 
@@ -619,7 +619,7 @@ Partial Public Class frm_Main
     ''' <param name="sender">イベントを発生させたオブジェクト</param>
     ''' <param name="e">イベントデータをもつイベント</param>
     ''' <remarks></remarks>
-    Private Sub FpSpread1_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs)
+    Private Sub FpSpread1_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles FpSpread1.ButtonClicked
         ' Only clicks on the select button column of a data row (row index 0 or more) select a
         ' line.
         If e.Column = 0 Then
