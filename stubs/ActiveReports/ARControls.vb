@@ -222,8 +222,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Overridable Property Text As String = ""
         Public Property MultiLine As Boolean = True
         Public Property CanGrow As Boolean = True
-        Public Property CanShrink As Boolean
-        Public Property WrapMode As Integer
         Public Property ForeColor As Color = Color.Black
 
         Public Property Style As String
@@ -330,7 +328,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property SummaryGroup As String = ""
         Public Property SummaryRunning As SummaryRunning
         Public Property SummaryFunc As SummaryFunc
-        Public Property DistinctField As String = ""
 
         ''' <summary>値（設定すると Text も書式付きで変わる）</summary>
         Public Property Value As Object
@@ -422,7 +419,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Shadows Property Style As BarCodeStyle = BarCodeStyle.Code39
         Public Property CaptionPosition As BarCodeCaptionPosition
         Public Property CheckSumEnabled As Boolean
-        Public Property BarWidth As Single
 
         Friend Overrides Sub SetBoundValue(ByVal v As Object)
             Text = If(v Is Nothing OrElse TypeOf v Is DBNull, "", v.ToString())
@@ -530,7 +526,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property LineWeight As Single = 1
         Public Property LineColor As Color = Color.Black
         Public Property LineStyle As LineStyle
-        Public Property AnchorBottom As Boolean
 
         ' 位置と大きさは両端 (X1,Y1)-(X2,Y2) から決まる
         Public Overrides Property Left As Single
@@ -596,7 +591,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property LineWeight As Single = 1
         Public Property LineColor As Color = Color.Black
         Public Property LineStyle As LineStyle
-        Public Property PictureAlignment As Integer
 
         Public WriteOnly Property ImageData As System.IO.Stream
             Set(ByVal value As System.IO.Stream)

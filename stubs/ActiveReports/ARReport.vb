@@ -37,7 +37,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property Name As String = ""
         Public Property Height As Single
         Public Property CanGrow As Boolean = True
-        Public Property CanShrink As Boolean
         Public Property Visible As Boolean = True
         Public Property BackColor As Color = Color.Transparent
         Public Property KeepTogether As Boolean
@@ -84,8 +83,6 @@ Namespace Global.DataDynamics.ActiveReports
     Public Class GroupHeader
         Inherits Section
         Public Property DataField As String = ""
-        Public Property GroupKeepTogether As Integer
-        Public Property RepeatStyle As Integer
     End Class
     Public Class GroupFooter
         Inherits Section
@@ -157,13 +154,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property PaperHeight As Single = 11.0!
         Public Property Orientation As DataDynamics.ActiveReports.Document.PageOrientation
         Public Property Margins As New Margins
-        Public Property DefaultPaperSize As Boolean = True
-        Public Property PaperName As String = ""
-        Public Property Collate As Integer
-        Public Property Duplex As System.Drawing.Printing.Duplex = System.Drawing.Printing.Duplex.Default
-        Public Property Gutter As Single
-        Public Property MirrorMargins As Boolean
-        Public Property PaperSource As System.Drawing.Printing.PaperSourceKind
 
         ''' <summary>実際の用紙の幅と高さ（向きを含む）</summary>
         Friend Function ActualSize() As SizeF
@@ -216,8 +206,6 @@ Namespace Global.DataDynamics.ActiveReports
         Public Property DataSource As Object
         Public Property DataMember As String = ""
         Public Property MasterReport As Boolean = True
-        Public Property UserData As Object
-        Public Property ShowParameterUI As Boolean
         Public Property Name As String = ""
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
