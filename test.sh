@@ -1,16 +1,25 @@
 #!/usr/bin/env bash
 # Builds the solution and runs every test project under Mono; ends with "N passed, N failed".
+# ./test.sh NAME...  runs only tests/NAME.Tests, without building.
 set -euo pipefail
 cd "$(dirname "$0")"
 export FONTCONFIG_FILE="$PWD/fonts/fonts.conf"   # Windows Japanese font names -> IPA fonts (fonts/fonts.conf)
-dotnet build Enterprise.sln -nologo -v q || dotnet build Enterprise.sln -nologo -v q   # once more after a parallel copy race into bin/
+if [ $# -eq 0 ]; then
+  dotnet build Enterprise.sln -nologo -v q || dotnet build Enterprise.sln -nologo -v q   # once more after a parallel copy race into bin/
+  set -- $(ls tests/*/*.Tests.vbproj | xargs -n1 basename | sed 's/\.Tests\.vbproj$//')
+fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all
+# under the runner a program's folder (Application.StartupPath) is the runner's: each test project runs a copy of the
+# runner from a scratch folder of its own, with the TempDat1.mdb template, so that nothing is written beside the package
+scratch=$(mktemp -d); trap 'rm -rf "$scratch"' EXIT
 passed=0; failed=0; total=0
-for proj in tests/*/*.Tests.vbproj; do
-  name=$(basename "$proj" .vbproj)
-  dll="$(dirname "$proj")/bin/$name.dll"
-  out=$(timeout 600 xvfb-run -a mono "$runner" "$dll" -noappdomain -parallel none 2>&1 || true)
+for name in "$@"; do
+  name=$name.Tests
+  dll="$PWD/tests/$name/bin/$name.dll"
+  rm -rf "$scratch/runner"; cp -r "$(dirname "$runner")" "$scratch/runner"
+  sqlite3 "$scratch/runner/TempDat1.mdb" < data-schema/TempDat1.sql
+  out=$(cd "$scratch/runner" && timeout 600 xvfb-run -a mono ./xunit.console.exe "$dll" -noappdomain -parallel none 2>&1 || true)
   echo "$out"
   line=$(echo "$out" | grep -E "^\s+$name\s+Total:" || true)
   t=$(echo "$line" | sed -nE 's/.*Total: ([0-9]+).*/\1/p'); t=${t:-0}

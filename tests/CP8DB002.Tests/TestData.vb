@@ -22,8 +22,8 @@ Friend NotInheritable Class TestData
         Path = IO.Path.Combine(IO.Path.GetTempPath(), GetType(frm_Main).Assembly.GetName().Name.ToLower() & "test_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Path)
         System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, "AllData.sql"), IO.Path.Combine(Path, "AllData.mdb"))
-        ' exe\TempDat1.mdb: the template the start copies to TEMP\
-        Dim StrTemp As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frm_Main).Assembly.Location), "TempDat1.mdb")
+        ' exe\TempDat1.mdb: the template the start copies to TEMP\ (the exe's folder is the runner's, Application.StartupPath)
+        Dim StrTemp As String = IO.Path.Combine(Application.StartupPath, "TempDat1.mdb")
         If Not IO.File.Exists(StrTemp) Then System.Data.OleDb.JetData.MakeDatabase(IO.Path.Combine(StrSchema, "TempDat1.sql"), StrTemp)
         ComMjVariable.PubStrDataPath = Path & "\"
         ComMjVariable.PubStrUserId = "tester"
