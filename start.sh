@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Starts a program by name with its arguments: ./start.sh CarPrint8DB [args...]
 # Makes the data folder:                        ./start.sh --data [DIR]   (DIR defaults to bin/Data)
+# Sets up the printer (root, once):             ./start.sh --printer
 set -euo pipefail
 cd "$(dirname "$0")"
 export FONTCONFIG_FILE="$PWD/fonts/fonts.conf"   # Windows Japanese font names -> IPA fonts (fonts/fonts.conf)
@@ -48,6 +49,23 @@ if [ "${1:-}" = "--data" ]; then
   exit 0
 fi
 
+# --- printer: a CUPS queue PDF writing PDF files into ~/PDF (Debian cups, printer-driver-cups-pdf) --------------
+# Without systemd nothing starts cupsd: root starts it here. ./start.sh --printer (root) also adds the queue and makes
+# it the default printer (the print settings forms and printing read printers through libcups).
+start_cups() {
+  { [ "$(id -u)" = 0 ] && [ -x /usr/sbin/cupsd ]; } || return 0
+  [[ $(lpstat -r 2>/dev/null) == *'is running'* ]] && return 0
+  /usr/sbin/cupsd
+  for _ in $(seq 50); do [[ $(lpstat -r 2>/dev/null) == *'is running'* ]] && return 0; sleep 0.2; done
+}
+if [ "${1:-}" = "--printer" ]; then
+  start_cups
+  lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+  lpadmin -d PDF
+  lpstat -d
+  exit 0
+fi
+
 name=${1:?usage: ./start.sh NAME [arguments...]   or   ./start.sh --data [DIR]}; shift
 exe="bin/$name.exe"
 if [ ! -f "$exe" ]; then
@@ -58,6 +76,9 @@ fi
 if [ ! -f bin/Data/AllData.mdb ] && ! grep -qs '^\[AllData.mdb\]' bin/Environ.ini; then
   make_data
 fi
+start_cups
+[[ $(lpstat -d 2>/dev/null) == *'destination:'* ]] ||
+  echo "no default printer: the print settings forms need one (as root: ./start.sh --printer)" >&2
 export MONO_IOMAP=all
 # run from the program folder, as a Windows shortcut does: the programs start each other by bare file name
 cd bin && exe="$name.exe"

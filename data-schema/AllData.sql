@@ -439,21 +439,27 @@ CREATE TABLE TblDtShahanMain (
   Yobi2TaxRitsu DOUBLE
 );
 
--- TblDtShahanSubFuzoku (columns as the code names them; one row per OrderNo: the accessory lines 1-18 of fAccessories
+-- TblDtShahanSubFuzoku (columns as the code names them; one row per OrderNo: the accessory lines 1-9 of fAccessories
 -- as faMain saves them; the cost lines FusokuGenkaUnit/Kei1-9 and FusokuGenkaTotal are added by the table check,
 -- 012 ComMjTableCheck.8.vb, to this table and to TblDtShahanSubFuzokuT)
 CREATE TABLE TblDtShahanSubFuzoku (
   OrderNo LONG,
-  FusokuhinCD1 LONG, FusokuhinCD2 LONG, FusokuhinCD3 LONG, FusokuhinCD4 LONG, FusokuhinCD5 LONG, FusokuhinCD6 LONG, FusokuhinCD7 LONG, FusokuhinCD8 LONG, FusokuhinCD9 LONG, FusokuhinCD10 LONG, FusokuhinCD11 LONG, FusokuhinCD12 LONG, FusokuhinCD13 LONG, FusokuhinCD14 LONG, FusokuhinCD15 LONG, FusokuhinCD16 LONG, FusokuhinCD17 LONG, FusokuhinCD18 LONG,
-  FusokuhinNm1 TEXT(255), FusokuhinNm2 TEXT(255), FusokuhinNm3 TEXT(255), FusokuhinNm4 TEXT(255), FusokuhinNm5 TEXT(255), FusokuhinNm6 TEXT(255), FusokuhinNm7 TEXT(255), FusokuhinNm8 TEXT(255), FusokuhinNm9 TEXT(255), FusokuhinNm10 TEXT(255), FusokuhinNm11 TEXT(255), FusokuhinNm12 TEXT(255), FusokuhinNm13 TEXT(255), FusokuhinNm14 TEXT(255), FusokuhinNm15 TEXT(255), FusokuhinNm16 TEXT(255), FusokuhinNm17 TEXT(255), FusokuhinNm18 TEXT(255),
-  FusokuhinSU1 DOUBLE, FusokuhinSU2 DOUBLE, FusokuhinSU3 DOUBLE, FusokuhinSU4 DOUBLE, FusokuhinSU5 DOUBLE, FusokuhinSU6 DOUBLE, FusokuhinSU7 DOUBLE, FusokuhinSU8 DOUBLE, FusokuhinSU9 DOUBLE, FusokuhinSU10 DOUBLE, FusokuhinSU11 DOUBLE, FusokuhinSU12 DOUBLE, FusokuhinSU13 DOUBLE, FusokuhinSU14 DOUBLE, FusokuhinSU15 DOUBLE, FusokuhinSU16 DOUBLE, FusokuhinSU17 DOUBLE, FusokuhinSU18 DOUBLE,
-  FusokuhinUnitPrice1 DOUBLE, FusokuhinUnitPrice2 DOUBLE, FusokuhinUnitPrice3 DOUBLE, FusokuhinUnitPrice4 DOUBLE, FusokuhinUnitPrice5 DOUBLE, FusokuhinUnitPrice6 DOUBLE, FusokuhinUnitPrice7 DOUBLE, FusokuhinUnitPrice8 DOUBLE, FusokuhinUnitPrice9 DOUBLE, FusokuhinUnitPrice10 DOUBLE, FusokuhinUnitPrice11 DOUBLE, FusokuhinUnitPrice12 DOUBLE, FusokuhinUnitPrice13 DOUBLE, FusokuhinUnitPrice14 DOUBLE, FusokuhinUnitPrice15 DOUBLE, FusokuhinUnitPrice16 DOUBLE, FusokuhinUnitPrice17 DOUBLE, FusokuhinUnitPrice18 DOUBLE,
-  FusokuhinMeisaiKin1 DOUBLE, FusokuhinMeisaiKin2 DOUBLE, FusokuhinMeisaiKin3 DOUBLE, FusokuhinMeisaiKin4 DOUBLE, FusokuhinMeisaiKin5 DOUBLE, FusokuhinMeisaiKin6 DOUBLE, FusokuhinMeisaiKin7 DOUBLE, FusokuhinMeisaiKin8 DOUBLE, FusokuhinMeisaiKin9 DOUBLE, FusokuhinMeisaiKin10 DOUBLE, FusokuhinMeisaiKin11 DOUBLE, FusokuhinMeisaiKin12 DOUBLE, FusokuhinMeisaiKin13 DOUBLE, FusokuhinMeisaiKin14 DOUBLE, FusokuhinMeisaiKin15 DOUBLE, FusokuhinMeisaiKin16 DOUBLE, FusokuhinMeisaiKin17 DOUBLE, FusokuhinMeisaiKin18 DOUBLE
+  FusokuhinCD1 LONG, FusokuhinCD2 LONG, FusokuhinCD3 LONG, FusokuhinCD4 LONG, FusokuhinCD5 LONG, FusokuhinCD6 LONG, FusokuhinCD7 LONG, FusokuhinCD8 LONG, FusokuhinCD9 LONG,
+  FusokuhinNm1 TEXT(255), FusokuhinNm2 TEXT(255), FusokuhinNm3 TEXT(255), FusokuhinNm4 TEXT(255), FusokuhinNm5 TEXT(255), FusokuhinNm6 TEXT(255), FusokuhinNm7 TEXT(255), FusokuhinNm8 TEXT(255), FusokuhinNm9 TEXT(255),
+  FusokuhinSU1 DOUBLE, FusokuhinSU2 DOUBLE, FusokuhinSU3 DOUBLE, FusokuhinSU4 DOUBLE, FusokuhinSU5 DOUBLE, FusokuhinSU6 DOUBLE, FusokuhinSU7 DOUBLE, FusokuhinSU8 DOUBLE, FusokuhinSU9 DOUBLE,
+  FusokuhinUnitPrice1 DOUBLE, FusokuhinUnitPrice2 DOUBLE, FusokuhinUnitPrice3 DOUBLE, FusokuhinUnitPrice4 DOUBLE, FusokuhinUnitPrice5 DOUBLE, FusokuhinUnitPrice6 DOUBLE, FusokuhinUnitPrice7 DOUBLE, FusokuhinUnitPrice8 DOUBLE, FusokuhinUnitPrice9 DOUBLE,
+  FusokuhinMeisaiKin1 DOUBLE, FusokuhinMeisaiKin2 DOUBLE, FusokuhinMeisaiKin3 DOUBLE, FusokuhinMeisaiKin4 DOUBLE, FusokuhinMeisaiKin5 DOUBLE, FusokuhinMeisaiKin6 DOUBLE, FusokuhinMeisaiKin7 DOUBLE, FusokuhinMeisaiKin8 DOUBLE, FusokuhinMeisaiKin9 DOUBLE
 );
 
--- TblDtShahanSubFuzokuT (columns as the code names them)
+-- TblDtShahanSubFuzokuT (columns as the code names them; one row per OrderNo: the special-specification lines 10-18
+-- of fAccessories as faMain saves them, numbered 1-9 as the old-data export, MjMyPrj P_DeleteOldDataSubPutShahanDat, reads them)
 CREATE TABLE TblDtShahanSubFuzokuT (
-  OrderNo LONG
+  OrderNo LONG,
+  FusokuhinCD1 LONG, FusokuhinCD2 LONG, FusokuhinCD3 LONG, FusokuhinCD4 LONG, FusokuhinCD5 LONG, FusokuhinCD6 LONG, FusokuhinCD7 LONG, FusokuhinCD8 LONG, FusokuhinCD9 LONG,
+  FusokuhinNm1 TEXT(255), FusokuhinNm2 TEXT(255), FusokuhinNm3 TEXT(255), FusokuhinNm4 TEXT(255), FusokuhinNm5 TEXT(255), FusokuhinNm6 TEXT(255), FusokuhinNm7 TEXT(255), FusokuhinNm8 TEXT(255), FusokuhinNm9 TEXT(255),
+  FusokuhinSU1 DOUBLE, FusokuhinSU2 DOUBLE, FusokuhinSU3 DOUBLE, FusokuhinSU4 DOUBLE, FusokuhinSU5 DOUBLE, FusokuhinSU6 DOUBLE, FusokuhinSU7 DOUBLE, FusokuhinSU8 DOUBLE, FusokuhinSU9 DOUBLE,
+  FusokuhinUnitPrice1 DOUBLE, FusokuhinUnitPrice2 DOUBLE, FusokuhinUnitPrice3 DOUBLE, FusokuhinUnitPrice4 DOUBLE, FusokuhinUnitPrice5 DOUBLE, FusokuhinUnitPrice6 DOUBLE, FusokuhinUnitPrice7 DOUBLE, FusokuhinUnitPrice8 DOUBLE, FusokuhinUnitPrice9 DOUBLE,
+  FusokuhinMeisaiKin1 DOUBLE, FusokuhinMeisaiKin2 DOUBLE, FusokuhinMeisaiKin3 DOUBLE, FusokuhinMeisaiKin4 DOUBLE, FusokuhinMeisaiKin5 DOUBLE, FusokuhinMeisaiKin6 DOUBLE, FusokuhinMeisaiKin7 DOUBLE, FusokuhinMeisaiKin8 DOUBLE, FusokuhinMeisaiKin9 DOUBLE
 );
 
 -- TblDtShahanSubKappu (columns as the code names them)
@@ -1173,3 +1179,27 @@ INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, Y
 WITH RECURSIVE n(k) AS (SELECT 1 UNION ALL SELECT k + 1 FROM n WHERE k < 18)
 INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg)
 SELECT g, k, '0', '', 0, 0, '', 0, k, '0' FROM n, (SELECT 101 AS g UNION ALL SELECT 102);
+-- 重量税照会 ComFrmJuryoZei (menu SHIFT+F9; fShokeihi F6 picks from it): its Load fills the reduction kinds from the
+-- groups 5000-5050 (until 2016/04), 15000-15070 (until 2017/04), 16000-16050 (new registration from 2017/05) and
+-- 16100-16150 (continued inspection from 2017/05), one group a kind (Name1), and selects the kind at index 0, 2, 4, 2
+-- of them; each group holds rows by car type (Name2; 乗用(定員10人以下) is selected) and weight (YobiTxt), with the
+-- weight tax for 3, 2 and 1 years in Kingaku, Suryo, YobiDbl: yen a year per 0.5 t (軽自動車: per car) times weight
+-- and years, reduced amounts rounded down to 100 yen.
+WITH k(g, nm, car, kei) AS (VALUES
+  (5000, 'エコカー外', 4100, 3300), (5010, '13年経過', 5400, 3900), (5020, '18年経過', 6300, 4400),
+  (5030, '免税', 0, 0), (5040, '75%減税', 625, 625), (5050, '50%減税', 1250, 1250),
+  (15000, '免税', 0, 0), (15010, '本則税率', 2500, 2500), (15020, 'エコカー外', 4100, 3300),
+  (15030, '13年経過', 5700, 4100), (15040, '18年経過', 6300, 4400), (15050, '75%減税', 625, 625),
+  (15060, '50%減税', 1250, 1250), (15070, '25%減税', 1875, 1875),
+  (16000, '免税', 0, 0), (16010, '75%減税', 625, 625), (16020, '50%減税', 1250, 1250), (16030, '25%減税', 1875, 1875),
+  (16040, 'エコカー外', 4100, 3300),
+  (16100, '免税', 0, 0), (16110, '本則税率', 2500, 2500), (16120, 'エコカー外', 4100, 3300),
+  (16130, '13年経過', 5700, 4100), (16140, '18年経過', 6300, 4400)),
+w(u, jo, txt) AS (VALUES (1, 1, '0.5t以下'), (2, 1, '1.0t以下'), (3, 1, '1.5t以下'), (4, 1, '2.0t以下'),
+  (5, 1, '2.5t以下'), (6, 1, '3.0t以下'), (7, 0, '―'))
+INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, Kingaku, Suryo, YobiTxt, YobiDbl, SORT_ID, DeleteFlg)
+SELECT g, u, nm, CASE jo WHEN 1 THEN '乗用(定員10人以下)' ELSE '軽自動車' END,
+  (CASE jo WHEN 1 THEN car * u ELSE kei END) * 3 / 100 * 100,
+  (CASE jo WHEN 1 THEN car * u ELSE kei END) * 2 / 100 * 100, txt,
+  (CASE jo WHEN 1 THEN car * u ELSE kei END) / 100 * 100, 0, '0'
+FROM k, w;

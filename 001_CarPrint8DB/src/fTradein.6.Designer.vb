@@ -133,35 +133,34 @@ Partial Class fTradein
         Me.mSetEtc.DropDownItems.Add(Me.mSetEtcShireCarMente)
         Me.mSetEtc.DropDownItems.Add(Me.mSetEtcCustomerCarMente)
         Me.mSetEtc.Name = "mSetEtc"
-        Me.mSetEtc.Text = "mSetEtc"
         Me.mSetEtcLoan.Name = "mSetEtcLoan"
-        Me.mSetEtcLoan.Text = "mSetEtcLoan"
+        Me.mSetEtcLoan.Text = "割賦手数料設定(&B)"
         Me.mSetEtcStaff.Name = "mSetEtcStaff"
-        Me.mSetEtcStaff.Text = "mSetEtcStaff"
+        Me.mSetEtcStaff.Text = "担当者設定(&C)"
         Me.mSetEtcFuzoku.Name = "mSetEtcFuzoku"
-        Me.mSetEtcFuzoku.Text = "mSetEtcFuzoku"
+        Me.mSetEtcFuzoku.Text = "付属品設定(&D)"
         Me.mSetEtcShokeihi.Name = "mSetEtcShokeihi"
-        Me.mSetEtcShokeihi.Text = "mSetEtcShokeihi"
+        Me.mSetEtcShokeihi.Text = "諸経費既定値設定(&E)"
         Me.mSetEtcJibaiSet.Name = "mSetEtcJibaiSet"
-        Me.mSetEtcJibaiSet.Text = "mSetEtcJibaiSet"
+        Me.mSetEtcJibaiSet.Text = "自賠責データ更新(&G)"
         Me.mSetEtcSetRikuunkyoku.Name = "mSetEtcSetRikuunkyoku"
-        Me.mSetEtcSetRikuunkyoku.Text = "mSetEtcSetRikuunkyoku"
+        Me.mSetEtcSetRikuunkyoku.Text = "陸運局設定(&H)"
         Me.mSetEtcSetHensokuki.Name = "mSetEtcSetHensokuki"
-        Me.mSetEtcSetHensokuki.Text = "mSetEtcSetHensokuki"
+        Me.mSetEtcSetHensokuki.Text = "変速器設定(&I)"
         Me.mSetEtcSetNiniShurui.Name = "mSetEtcSetNiniShurui"
-        Me.mSetEtcSetNiniShurui.Text = "mSetEtcSetNiniShurui"
+        Me.mSetEtcSetNiniShurui.Text = "任意保険種類設定(&J)"
         Me.mSetEtcSetNiniNenrei.Name = "mSetEtcSetNiniNenrei"
-        Me.mSetEtcSetNiniNenrei.Text = "mSetEtcSetNiniNenrei"
+        Me.mSetEtcSetNiniNenrei.Text = "任意保険運転者限定種類設定(&K)"
         Me.mSetEtcSetSobihin.Name = "mSetEtcSetSobihin"
-        Me.mSetEtcSetSobihin.Text = "mSetEtcSetSobihin"
+        Me.mSetEtcSetSobihin.Text = "装備品種類設定(&L)"
         Me.mSetEtcSetHaikiryoUnit.Name = "mSetEtcSetHaikiryoUnit"
-        Me.mSetEtcSetHaikiryoUnit.Text = "mSetEtcSetHaikiryoUnit"
+        Me.mSetEtcSetHaikiryoUnit.Text = "排気量単位設定(&M)"
         Me.mSetEtcSetCarName.Name = "mSetEtcSetCarName"
-        Me.mSetEtcSetCarName.Text = "mSetEtcSetCarName"
+        Me.mSetEtcSetCarName.Text = "車名・車種設定(&N)"
         Me.mSetEtcShireCarMente.Name = "mSetEtcShireCarMente"
-        Me.mSetEtcShireCarMente.Text = "mSetEtcShireCarMente"
+        Me.mSetEtcShireCarMente.Text = "仕入車両設定(&O)"
         Me.mSetEtcCustomerCarMente.Name = "mSetEtcCustomerCarMente"
-        Me.mSetEtcCustomerCarMente.Text = "mSetEtcCustomerCarMente"
+        Me.mSetEtcCustomerCarMente.Text = "顧客車両設定(&P)"
         Me.mSetEtc.Text = "その他設定(&S)"
         Me.txtShitadoriCarDaikoHiyo.Name = "txtShitadoriCarDaikoHiyo"
         Me.txtShitadoriCarDaikoHiyo.Location = New System.Drawing.Point(8, 32)
@@ -351,12 +350,12 @@ Partial Class fTradein
         Me.CmdCancel.Name = "CmdCancel"
         Me.CmdCancel.Location = New System.Drawing.Point(168, 344)
         Me.CmdCancel.Size = New System.Drawing.Size(100, 21)
-        Me.CmdCancel.Text = "CmdCancel"
+        Me.CmdCancel.Text = "F9:中止"
         Me.Controls.Add(Me.CmdCancel)
         Me.CmdExit.Name = "CmdExit"
         Me.CmdExit.Location = New System.Drawing.Point(168, 368)
         Me.CmdExit.Size = New System.Drawing.Size(100, 21)
-        Me.CmdExit.Text = "CmdExit"
+        Me.CmdExit.Text = "F12:Exit"
         Me.Controls.Add(Me.CmdExit)
         Me.CmbShitadoriCarNoRikuun.Name = "CmbShitadoriCarNoRikuun"
         Me.CmbShitadoriCarNoRikuun.Location = New System.Drawing.Point(168, 392)
@@ -365,32 +364,32 @@ Partial Class fTradein
         Me.CmdSateiryo1.Name = "CmdSateiryo1"
         Me.CmdSateiryo1.Location = New System.Drawing.Point(168, 416)
         Me.CmdSateiryo1.Size = New System.Drawing.Size(100, 21)
-        Me.CmdSateiryo1.Text = "CmdSateiryo1"
+        Me.CmdSateiryo1.Text = "F1:査定料既定値(普通)"
         Me.Controls.Add(Me.CmdSateiryo1)
         Me.CmdSateiryo2.Name = "CmdSateiryo2"
         Me.CmdSateiryo2.Location = New System.Drawing.Point(168, 440)
         Me.CmdSateiryo2.Size = New System.Drawing.Size(100, 21)
-        Me.CmdSateiryo2.Text = "CmdSateiryo2"
+        Me.CmdSateiryo2.Text = "F2:査定料既定値(軽四)"
         Me.Controls.Add(Me.CmdSateiryo2)
         Me.CmdShitadoriDaiko1.Name = "CmdShitadoriDaiko1"
         Me.CmdShitadoriDaiko1.Location = New System.Drawing.Point(168, 464)
         Me.CmdShitadoriDaiko1.Size = New System.Drawing.Size(100, 21)
-        Me.CmdShitadoriDaiko1.Text = "CmdShitadoriDaiko1"
+        Me.CmdShitadoriDaiko1.Text = "F5:代行費用既定値(普通)"
         Me.Controls.Add(Me.CmdShitadoriDaiko1)
         Me.CmdShitadoriDaiko2.Name = "CmdShitadoriDaiko2"
         Me.CmdShitadoriDaiko2.Location = New System.Drawing.Point(168, 488)
         Me.CmdShitadoriDaiko2.Size = New System.Drawing.Size(100, 21)
-        Me.CmdShitadoriDaiko2.Text = "CmdShitadoriDaiko2"
+        Me.CmdShitadoriDaiko2.Text = "F6:代行費用既定値(軽四)"
         Me.Controls.Add(Me.CmdShitadoriDaiko2)
         Me.CmdShitadoriHoteiHiyo1.Name = "CmdShitadoriHoteiHiyo1"
         Me.CmdShitadoriHoteiHiyo1.Location = New System.Drawing.Point(168, 512)
         Me.CmdShitadoriHoteiHiyo1.Size = New System.Drawing.Size(100, 21)
-        Me.CmdShitadoriHoteiHiyo1.Text = "CmdShitadoriHoteiHiyo1"
+        Me.CmdShitadoriHoteiHiyo1.Text = "F7:預り法定費用既定値(普通)"
         Me.Controls.Add(Me.CmdShitadoriHoteiHiyo1)
         Me.CmdShitadoriHoteiHiyo2.Name = "CmdShitadoriHoteiHiyo2"
         Me.CmdShitadoriHoteiHiyo2.Location = New System.Drawing.Point(168, 536)
         Me.CmdShitadoriHoteiHiyo2.Size = New System.Drawing.Size(100, 21)
-        Me.CmdShitadoriHoteiHiyo2.Text = "CmdShitadoriHoteiHiyo2"
+        Me.CmdShitadoriHoteiHiyo2.Text = "F8:預り法定費用既定値(軽四)"
         Me.Controls.Add(Me.CmdShitadoriHoteiHiyo2)
         Me.txtShitadoriCarAzukariHoteiHiyo.Name = "txtShitadoriCarAzukariHoteiHiyo"
         Me.txtShitadoriCarAzukariHoteiHiyo.Location = New System.Drawing.Point(168, 560)
@@ -422,7 +421,7 @@ Partial Class fTradein
         Me.CmdGetCustomerCar.Name = "CmdGetCustomerCar"
         Me.CmdGetCustomerCar.Location = New System.Drawing.Point(328, 56)
         Me.CmdGetCustomerCar.Size = New System.Drawing.Size(100, 21)
-        Me.CmdGetCustomerCar.Text = "CmdGetCustomerCar"
+        Me.CmdGetCustomerCar.Text = "SHIFT+F5:顧客車両参照"
         Me.Controls.Add(Me.CmdGetCustomerCar)
         Me.txtShitadoriRecycleKin.Name = "txtShitadoriRecycleKin"
         Me.txtShitadoriRecycleKin.Location = New System.Drawing.Point(328, 80)
@@ -527,7 +526,7 @@ Partial Class fTradein
         Me.CmdGetShadaiHead.Name = "CmdGetShadaiHead"
         Me.CmdGetShadaiHead.Location = New System.Drawing.Point(328, 608)
         Me.CmdGetShadaiHead.Size = New System.Drawing.Size(100, 21)
-        Me.CmdGetShadaiHead.Text = "CmdGetShadaiHead"
+        Me.CmdGetShadaiHead.Text = "F3:型式から車台番号頭取得"
         Me.Controls.Add(Me.CmdGetShadaiHead)
         Me.txtShitadoriOwnewAddress.Name = "txtShitadoriOwnewAddress"
         Me.txtShitadoriOwnewAddress.Location = New System.Drawing.Point(328, 632)
@@ -589,6 +588,7 @@ Partial Class fTradein
         Me.Label44.Size = New System.Drawing.Size(150, 21)
         Me.Label44.AutoSize = False
         Me.Controls.Add(Me.Label44)
+        Call S_SetCaptions()
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.ClientSize = New System.Drawing.Size(658, 704)
@@ -598,6 +598,49 @@ Partial Class fTradein
         Me.Text = "下取車"
         Me.ResumeLayout(False)
         Me.PerformLayout()
+    End Sub
+
+    ' 各欄の見出し：空のラベル（Label1…37）に欄の名前を書いて欄の左に置き、欄は Load のタブ順に 2 列で並べる。
+    ' 見出しは同じ項目の諸経費画面・帳票の見出しに合わせる。ボタンは欄の下に並べ、余ったラベルは出さない
+    Private Sub S_SetCaptions()
+        Dim ObjRows As Object(,) = { _
+            {Label1, "査定日", txtShitadoriCarSateiDay}, {Label2, "下取車査定料", txtShitadoriCarSateiryokin}, _
+            {Label3, "下取車諸手続代行費用", txtShitadoriCarDaikoHiyo}, {Label4, "下取車(預法定費用)", txtShitadoriCarAzukariHoteiHiyo}, _
+            {Label5, "型式指定番号", txtKatashikiNo}, {Label6, "類別区分番号", txtRuibetsuNo}, _
+            {Label7, "車名", txtShidaroriCarShamei}, {Label8, "車種", txtShidaroriCarShashu}, _
+            {Label9, "型式", txtShitadoriCarKatashiki}, {Label10, "車台番号", txtShitadoriCarShdaiNo}, _
+            {Label11, "登録番号(陸運局)", CmbShitadoriCarNoRikuun}, {Label12, "登録番号(分類番号)", txtShitadoriCarNo1}, _
+            {Label13, "登録番号(かな)", txtShitadoriCarNoKigo}, {Label14, "登録番号(一連番号)", txtShitadoriCarNo2}, _
+            {Label15, "年式(元号)", CmbShitadoriCarGengo}, {Label16, "年式(年)", txtShitadoriCarNenshiki}, _
+            {Label17, "年式(月)", CmbShitadoriNenshikiMM}, {Label18, "登録年月日", txtShitadoriDateToroku}, _
+            {Label19, "車検満了日", txtShitadoriCarShakenDay}, {Label20, "走行距離", txtShitadoriCarSokoKyori}, _
+            {Label21, "自賠責未経過額", txtShitadoriCarJibaisekiZan}, {Label22, "自動車税未経過額", txtShitadoriCarJidoshaZeiZan}, _
+            {Label23, "リサイクル預託金", txtShitadoriRecycleKin}, {Label24, "未経過額等合計", lblShitadoriCarZanTotal}, _
+            {Label25, "査定額", txtShitadoriCarSateigaku}, {Label26, "下取車残債額", txtShitadoriCarZansaigaku}, _
+            {Label27, "残債支払方法", txtShitadoriCarZansaiPayHoho}, {Label28, "下取車価格", lblShitadoriCarKakaku}, _
+            {Label29, "課税事業者区分", CmbKazeiJigyoshaKbn}, {Label30, "消費税対象額", lblShitadoriCarKakaku2}, _
+            {Label31, "消費税率", txtShitadoriCarTaxRitsu}, {Label32, "消費税額", txtShitadoriCarTax}, _
+            {Label33, "所有者名", txtShitadoriCarShoyusha}, {Label34, "所有者住所", txtShitadoriOwnewAddress}, _
+            {Label35, "使用者名", txtShitadoriCarShiyosha}, {Label36, "使用者住所", txtShitadoriOperatorAddress}, _
+            {Label37, "顧客車両キー", txtShiadoriCustCarIdKey}}
+        Dim ObjBtns As System.Windows.Forms.Button() = {CmdSateiryo1, CmdSateiryo2, CmdGetShadaiHead, CmdShitadoriDaiko1, CmdShitadoriDaiko2, _
+            CmdShitadoriHoteiHiyo1, CmdShitadoriHoteiHiyo2, CmdCancel, CmdExit, CmdGetCustomerCar}
+        Dim IntCnt As Integer
+        For IntCnt = 0 To ObjRows.GetUpperBound(0)
+            Dim IntX As Integer = 8 + (IntCnt \ 19) * 324
+            Dim IntY As Integer = 32 + (IntCnt Mod 19) * 24
+            CType(ObjRows(IntCnt, 0), System.Windows.Forms.Label).Text = ObjRows(IntCnt, 1)
+            CType(ObjRows(IntCnt, 0), System.Windows.Forms.Label).SetBounds(IntX, IntY + 3, 120, 18)
+            CType(ObjRows(IntCnt, 2), System.Windows.Forms.Control).SetBounds(IntX + 122, IntY, 190, 21)
+            If TypeOf ObjRows(IntCnt, 2) Is System.Windows.Forms.Label Then CType(ObjRows(IntCnt, 2), System.Windows.Forms.Label).BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Next IntCnt
+        For IntCnt = 0 To ObjBtns.Length - 1
+            ObjBtns(IntCnt).SetBounds(8 + (IntCnt Mod 3) * 216, 496 + (IntCnt \ 3) * 30, 210, 26)
+        Next IntCnt
+        CmdGetCustomerCar.Height = 48       '顧客関連車両の台数を 3 行で出す（Load）
+        For Each Lbl As System.Windows.Forms.Label In {Label38, Label39, Label40, Label41, Label42, Label43, Label44, Label45}
+            Lbl.Visible = False
+        Next Lbl
     End Sub
 
 End Class

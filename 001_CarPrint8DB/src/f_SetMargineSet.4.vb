@@ -4,7 +4,7 @@ Option Explicit On
 ' f_SetMargineSet（見積書・注文書出力詳細及び初期値等設定）: 画面の定義だけがあり、処理がどこにもない。
 ' 読み書きする先は P_GetPrintMarginInfo が読む CarPrn05.dat（実行フォルダ、UTF-16、1 行 1 項目、行番号 = 欄の番号）。
 ' 欄の番号は各テキストボックス名の末尾の数字（txtMargineSet_01 … txt31）。ラジオボタンは同じ枠の隠しテキストに
-' 値を持つ（名前の数字、True = 1 / False = 0）。終了時に保存する。
+' 値を持つ（Yes / True = 1、No / False = 0、ほかは名前の数字）。新中区分は 1 = 新車 / 2 = 中古車。終了時に保存する。
 Partial Friend Class f_SetMargineSet
 
     '既定値（P_GetPrintMarginInfo の初期値と同じ並び。0 番は空き）
@@ -64,18 +64,20 @@ Partial Friend Class f_SetMargineSet
                 Rbtn.Checked = (P_RadioValue(Rbtn) = Trim(ObjTextBoxWork(ObjGrp(IntCnt, 1)).Text))
             Next Rbtn
         Next IntCnt
-        If txt28.Text = "0" Or txt28.Text = "1" Then CmbShinChuKbnNm.SelectedIndex = CInt(txt28.Text)
+        If txt28.Text = "1" Or txt28.Text = "2" Then CmbShinChuKbnNm.SelectedIndex = CInt(txt28.Text) - 1
 
     End Sub
 
-    'ラジオボタンの値：名前の最後の数字（Rbtn_A4OrderNo0 は 0）、数字がなければ True = 1 / False = 0
+    'ラジオボタンの値（帳票は 1 = する と読む）：名前が Yes / True で終われば 1（RbtnDateOutEst0Yes も 1）、
+    'No / False で終われば 0、ほかは名前の最後の数字（Rbtn_A4OrderNo0 は 0）
     Private Function P_RadioValue(ByVal InRbtn As RadioButton) As String
         Dim StrName As String = InRbtn.Name
         Dim IntCnt As Integer
+        If StrName.EndsWith("Yes") Or StrName.EndsWith("True") Then Return "1"
+        If StrName.EndsWith("No") Or StrName.EndsWith("False") Then Return "0"
         For IntCnt = Len(StrName) To 1 Step -1
             If IsNumeric(Mid(StrName, IntCnt, 1)) Then Return Mid(StrName, IntCnt, 1)
         Next IntCnt
-        If StrName.EndsWith("True") Then Return "1"
         Return "0"
     End Function
 
@@ -89,7 +91,7 @@ Partial Friend Class f_SetMargineSet
                 If Rbtn.Checked Then ObjTextBoxWork(ObjGrp(IntCnt, 1)).Text = P_RadioValue(Rbtn)
             Next Rbtn
         Next IntCnt
-        If CmbShinChuKbnNm.SelectedIndex >= 0 Then txt28.Text = CStr(CmbShinChuKbnNm.SelectedIndex)
+        If CmbShinChuKbnNm.SelectedIndex >= 0 Then txt28.Text = CStr(CmbShinChuKbnNm.SelectedIndex + 1)
 
         Dim StrLines(ObjCnTextMax - 1) As String
         For IntCnt = 1 To ObjCnTextMax

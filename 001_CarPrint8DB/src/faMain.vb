@@ -5,7 +5,8 @@ Imports System.Data.OleDb
 
 ''' <summary>
 ''' faMain: the car-sale estimate/order data form the main menu opens (Btn1_01 with PubIntCtrl002 = 1, Btn1_02S with 32;
-''' ComFrmDtShahanLine opens it with 3, 4, 11 for the deal in PubStrSelectIndex1). It stands nowhere in the source;
+''' ComFrmDtShahanLine opens it with 3, 4, 11 for the deal in PubStrSelectIndex1, and with 0, 2, 31 for a new deal copied
+''' from it). It stands nowhere in the source;
 ''' this is its plainest working form, written from its callers and the files beside it:
 ''' the car-sale data lives in MjVariable's slot-1 globals (S_WorkInit / S_SetForm_fMainFrmWork / S_WorkSetFrmMainForm /
 ''' S_ReCalc_fMain), the sub-forms fSalecar, fTradein, fAccessories, fShokeihi, fKappu read and write them, the tables
@@ -17,6 +18,7 @@ Public Class faMain
     Private ObjIntMode As Integer
 
     '保存する列と MjVariable の変数（表名, 列名, 変数名）。明細の配列 (1, n) は列名に 1 からの行番号を付けた列に入る
+    '（付属品の 18 行は 9 行ずつ TblDtShahanSubFuzoku と TblDtShahanSubFuzokuT に分かれる: P_WorkRowFrom）
     Private Shared ReadOnly ObjStrSaveMap As String(,) = { _
         {"TblDtShahanMain", "DateEstimate", "PubStr見積日付"}, _
         {"TblDtShahanMain", "DateOrder", "PubStr注文日付"}, _
@@ -157,6 +159,11 @@ Public Class faMain
         {"TblDtShahanSubFuzoku", "FusokuhinSU", "PubStrFusokuhinSU"}, _
         {"TblDtShahanSubFuzoku", "FusokuhinUnitPrice", "PubStrFusokuhinUnitPrice"}, _
         {"TblDtShahanSubFuzoku", "FusokuhinMeisaiKin", "PubStrFusokuhinMeisaiKin"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuhinCD", "PubStrFusokuhinCD"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuhinNm", "PubStrFusokuhinNm"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuhinSU", "PubStrFusokuhinSU"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuhinUnitPrice", "PubStrFusokuhinUnitPrice"}, _
+        {"TblDtShahanSubFuzokuT", "FusokuhinMeisaiKin", "PubStrFusokuhinMeisaiKin"}, _
         {"TblDtShahanSubFuzoku", "FusokuGenkaUnit", "PubStrFusokuGenkaUnit"}, _
         {"TblDtShahanSubFuzoku", "FusokuGenkaKei", "PubStrFusokuGenkaKei"}, _
         {"TblDtShahanSubFuzoku", "FusokuGenkaTotal", "PubStrFusokuGenkaTotal"}, _
@@ -182,6 +189,18 @@ Public Class faMain
                 '新規（1:見積, 32:注文）
                 PubIntJobMode = 2
                 If ObjIntMode = 32 Then PubStr注文日付(1) = MjComStringProc.P_DateFormat(4, Date.Today)
+            Case 0, 2, 31
+                '一覧で選択された№を元に新規（0:見積コピー, 2:見積から注文, 31:注文コピー）。保存で新しい№
+                PubIntJobMode = 2
+                If P_ShahanRead(Trim(PubStrSelectIndex1 & "")) = False Then
+                    MsgBox("車販データが見つかりません。", MsgBoxStyle.Exclamation)
+                End If
+                PubStr_OrderNo(1) = ""
+                If ObjIntMode = 0 Then
+                    PubStr見積日付(1) = MjComStringProc.P_DateFormat(4, Date.Today)
+                Else
+                    PubStr注文日付(1) = MjComStringProc.P_DateFormat(4, Date.Today)
+                End If
             Case Else
                 '変更・参照（選択された№）
                 PubIntJobMode = 3
@@ -190,7 +209,7 @@ Public Class faMain
                 End If
         End Select
 
-        If ObjIntMode = 32 Or ObjIntMode = 4 Then
+        If ObjIntMode = 32 Or ObjIntMode = 4 Or ObjIntMode = 2 Or ObjIntMode = 31 Then
             Me.Text = "車販注文データ"
         Else
             Me.Text = "車販見積データ"
@@ -202,10 +221,15 @@ Public Class faMain
     End Sub
 
     Private Sub faMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        'メニューは開く前に隠れているので、閉じたらメニューに戻る（開いているメニューを表に出す）
+        '開いた画面は開く前に隠れているので、閉じたらそこに戻る：一覧が開いた変更・照会（3, 4, 11）は一覧
+        '（選択の前に一覧を空にしている。F1 で表示し直す）、ほかはメニュー
         Dim Frm As Form
         For Each Frm In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf Frm Is faMainMenu Then Frm.Show()
+            If ObjIntMode = 3 Or ObjIntMode = 4 Or ObjIntMode = 11 Then
+                If TypeOf Frm Is ComFrmDtShahanLine Then Frm.Show()
+            ElseIf TypeOf Frm Is faMainMenu Then
+                Frm.Show()
+            End If
         Next Frm
         '次に開くときは新しい画面で Load から始める
         Me.Dispose()
@@ -291,6 +315,11 @@ Public Class faMain
         Return GetType(MjVariable).GetField(InStrName)
     End Function
 
+    '日付の列（TblDtShahanMain の DateEstimate / DateOrder）
+    Private Shared Function P_IsDateColumn(ByVal InIntMap As Integer) As Boolean
+        Return ObjStrSaveMap(InIntMap, 1) = "DateEstimate" Or ObjStrSaveMap(InIntMap, 1) = "DateOrder"
+    End Function
+
     '作業領域の配列の行数（(1) は 1 行、明細 (1, n) は n + 1 行）と、その行の列名（明細は 1 からの行番号付き）
     Private Shared Function P_WorkRows(ByVal InAry As Array) As Integer
         If InAry.Rank = 1 Then Return 1
@@ -299,7 +328,19 @@ Public Class faMain
 
     Private Shared Function P_WorkColumn(ByVal InIntMap As Integer, ByVal InAry As Array, ByVal InIntRow As Integer) As String
         If InAry.Rank = 1 Then Return ObjStrSaveMap(InIntMap, 1)
-        Return ObjStrSaveMap(InIntMap, 1) & (InIntRow + 1)
+        Return ObjStrSaveMap(InIntMap, 1) & (InIntRow - P_WorkRowFrom(InIntMap, InAry) + 1)
+    End Function
+
+    '表に入る明細の行：付属品の 18 行は 1～9 行目（付属品）が TblDtShahanSubFuzoku、10～18 行目（特別仕様）が
+    'TblDtShahanSubFuzokuT の 1～9 列に入る（旧データ削除の出力が読む形）
+    Private Shared Function P_WorkRowFrom(ByVal InIntMap As Integer, ByVal InAry As Array) As Integer
+        If InAry.Rank = 2 AndAlso InAry.GetLength(1) = 18 AndAlso ObjStrSaveMap(InIntMap, 0) = "TblDtShahanSubFuzokuT" Then Return 9
+        Return 0
+    End Function
+
+    Private Shared Function P_WorkRowTo(ByVal InIntMap As Integer, ByVal InAry As Array) As Integer
+        If InAry.Rank = 2 AndAlso InAry.GetLength(1) = 18 Then Return P_WorkRowFrom(InIntMap, InAry) + 8
+        Return P_WorkRows(InAry) - 1
     End Function
 
     '車販データの読込（ObjStrTables の各表 → 作業領域の 1 番）
@@ -308,9 +349,13 @@ Public Class faMain
         Dim IntRow As Integer
         Dim BlnFound As Boolean = False
         Dim StrTable As String
+        Dim BlnOpenDB As Boolean = False      'ここで開いたときだけ閉じる（一覧が開いたままのこともある）
 
         If IsNumeric(InStrOrderNo) = False Then Return False
-        If P_JetMdbOpenDataMDB() = False Then Return False
+        If PubBlnOpenModeData = False Then
+            If P_JetMdbOpenDataMDB() = False Then Return False
+            BlnOpenDB = True
+        End If
         Try
             For Each StrTable In ObjStrTables
                 Dim Com1 As New OleDbCommand("SELECT * FROM " & StrTable & " WHERE OrderNo = ?", PubCnDat)
@@ -322,11 +367,13 @@ Public Class faMain
                         If ObjStrSaveMap(IntCnt, 0) = StrTable Then
                             Dim Fld As System.Reflection.FieldInfo = P_WorkField(ObjStrSaveMap(IntCnt, 2))
                             Dim Ary As Array = CType(Fld.GetValue(Nothing), Array)
-                            For IntRow = 0 To P_WorkRows(Ary) - 1
+                            For IntRow = P_WorkRowFrom(IntCnt, Ary) To P_WorkRowTo(IntCnt, Ary)
                                 Dim ObjVal As Object = Dr(P_WorkColumn(IntCnt, Ary, IntRow))
                                 If IsDBNull(ObjVal) Then
                                     If Ary.GetType().GetElementType() Is GetType(String) Then ObjVal = "" Else ObjVal = 0
                                 End If
+                                '見積日付・注文日付は画面の和暦（R08/12/15）に戻す
+                                If P_IsDateColumn(IntCnt) Then ObjVal = MjComStringProc.P_DateFormat2(CStr(ObjVal), 2)
                                 ObjVal = Convert.ChangeType(ObjVal, Ary.GetType().GetElementType())
                                 If Ary.Rank = 1 Then Ary.SetValue(ObjVal, 1) Else Ary.SetValue(ObjVal, 1, IntRow)
                             Next IntRow
@@ -337,7 +384,7 @@ Public Class faMain
             Next StrTable
             If BlnFound Then PubStr_OrderNo(1) = InStrOrderNo
         Finally
-            Call S_JetMdbCloseDataMdb()
+            If BlnOpenDB = True Then Call S_JetMdbCloseDataMdb()
         End Try
         Return BlnFound
     End Function
@@ -348,8 +395,12 @@ Public Class faMain
         Dim IntRow As Integer
         Dim IntOrderNo As Integer
         Dim StrTable As String
+        Dim BlnOpenDB As Boolean = False      'ここで開いたときだけ閉じる（一覧が開いたままのこともある）
 
-        If P_JetMdbOpenDataMDB() = False Then Return False
+        If PubBlnOpenModeData = False Then
+            If P_JetMdbOpenDataMDB() = False Then Return False
+            BlnOpenDB = True
+        End If
         Dim Tran As OleDbTransaction = Nothing
         Try
             If IsNumeric(PubStr_OrderNo(1)) Then
@@ -373,10 +424,12 @@ Public Class faMain
                 For IntCnt = 0 To ObjStrSaveMap.GetUpperBound(0)
                     If ObjStrSaveMap(IntCnt, 0) = StrTable Then
                         Dim Ary As Array = CType(P_WorkField(ObjStrSaveMap(IntCnt, 2)).GetValue(Nothing), Array)
-                        For IntRow = 0 To P_WorkRows(Ary) - 1
+                        For IntRow = P_WorkRowFrom(IntCnt, Ary) To P_WorkRowTo(IntCnt, Ary)
                             Dim ObjVal As Object
                             If Ary.Rank = 1 Then ObjVal = Ary.GetValue(1) Else ObjVal = Ary.GetValue(1, IntRow)
                             If ObjVal Is Nothing Then ObjVal = ""
+                            '見積日付・注文日付は列と他の読み手の形（yyyy/MM/dd）で保存する
+                            If P_IsDateColumn(IntCnt) Then ObjVal = MjComStringProc.P_DateFormat2(CStr(ObjVal), 0)
                             StrCols = StrCols & ", " & P_WorkColumn(IntCnt, Ary, IntRow)
                             StrVals = StrVals & ", ?"
                             ComIns.Parameters.Add(New OleDbParameter(P_WorkColumn(IntCnt, Ary, IntRow), ObjVal))
@@ -404,7 +457,7 @@ Public Class faMain
             MsgBox("保存できませんでした。" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
             Return False
         Finally
-            Call S_JetMdbCloseDataMdb()
+            If BlnOpenDB = True Then Call S_JetMdbCloseDataMdb()
         End Try
     End Function
 

@@ -5,6 +5,8 @@ Imports DataDynamics.ActiveReports
 '   New と InitializeComponent（宣言されたコントロールの生成、PageHeader への登録、
 '   InitializeComponentPart2～Part4 の呼び出し）。どこにも書かれていなかったものを最も素直な形で補ったもの。
 '   ページヘッダーの高さは配置された項目の下端、用紙は横向き。印字する値は PubStrArgTable1（frm_Main の F7 が設定）。
+'   位置の書かれた部分（Part2～Part4）に無い項目は S_SetPos / S_SetCaption で Part2～4 の罫線の枠に置く
+'   （見出しの文字は無い部分にあったので、枠に合う車検証の項目名を入れる）。
 '----------------------------------------------------------------------
 Partial Public Class RptViewMfCutomerCar
     Inherits DataDynamics.ActiveReports.ActiveReport3
@@ -177,6 +179,39 @@ Partial Public Class RptViewMfCutomerCar
         Call InitializeComponentPart2()
         Call InitializeComponentPart3()
         Call InitializeComponentPart4()
+        '１段目（見出し 0.3～0.45、値 0.45～0.7）: 登録番号・登録年月日・初度登録年月、値のある種別・用途・自家用事業用・形状の見出し
+        S_SetCaption(Label1, "自動車登録番号", 0.0!, 0.3!, 2.9!, 0.15!, "7.5pt")
+        S_SetCaption(Label2, "登録年月日", 2.9!, 0.3!, 1.05!, 0.15!, "7.5pt")
+        S_SetCaption(Label3, "初度登録年月", 3.95!, 0.3!, 1.05!, 0.15!, "7.5pt")
+        S_SetCaption(Label4, "自動車の種別", 5.0!, 0.3!, 1.05!, 0.15!, "7.5pt")
+        S_SetCaption(Label5, "用途", 6.05!, 0.3!, 0.5!, 0.15!, "7.5pt")
+        S_SetCaption(Label6, "自家用・事業用", 6.55!, 0.3!, 0.95!, 0.15!, "7.5pt")
+        S_SetCaption(Label7, "車体の形状", 7.5!, 0.3!, 2.55!, 0.15!, "7.5pt")
+        S_SetPos(lblTorokuNo, 0.05!, 0.45!, 2.8!, 0.25!, "center")
+        S_SetPos(lblTorokuDate, 2.9!, 0.45!, 1.05!, 0.25!, "center")
+        S_SetPos(lblHatuTorokuYYMM, 3.95!, 0.45!, 1.05!, 0.25!, "center")
+        '所有者の氏名又は名称（1.9～2.2、値は lblOwnerName）
+        S_SetCaption(Label9, "所有者の氏名又は名称", 0.0!, 1.9!, 1.3!, 0.3!, "9pt")
+        '有効期間の満了する日の段（3.4～3.7）: 満了日、見出しと値の組で グレード（「ード」は Label39）・車体色・変速機・走行距離（「距離」は Label19）
+        S_SetPos(lblShakenbi, 1.3!, 3.4!, 1.05!, 0.3!, "center")
+        S_SetCaption(Label11, "グレ", 2.35!, 3.4!, 0.35!, 0.15!, "8pt")
+        S_SetPos(lblGrade, 2.75!, 3.4!, 2.2!, 0.3!, "left")
+        S_SetCaption(Label14, "車体色", 5.0!, 3.4!, 0.4!, 0.3!, "8pt")
+        S_SetPos(lblColor, 5.45!, 3.4!, 1.1!, 0.3!, "left")
+        S_SetCaption(Label16, "変速機", 6.6!, 3.4!, 0.4!, 0.3!, "8pt")
+        S_SetPos(lblHensokuki, 7.05!, 3.4!, 1.75!, 0.3!, "left")
+        S_SetCaption(Label17, "走行", 8.85!, 3.4!, 0.4!, 0.15!, "8pt")
+        S_SetPos(lblSokoKyori, 9.25!, 3.4!, 0.65!, 0.3!, "right")
+        '備考の枠（3.7～6.6）
+        S_SetCaption(Label18, "備考", 0.0!, 3.7!, 1.3!, 0.15!, "7.5pt")
+        S_SetPos(lblNote, 0.05!, 3.85!, 9.95!, 2.7!, "left")
+        lblNote.Style = lblNote.Style.Replace("vertical-align: middle", "vertical-align: top")
+        '枠の上: 印刷日と管理CD
+        S_SetPos(lblCarID, 0.0!, 0.05!, 10.05!, 0.2!, "right")
+        '評価版の表示（PageHeader_Format が体験版の時だけ見せる位置と大きさ）
+        S_SetPos(labelHyoukabanInfo, 0.0!, 0.3!, 10.0!, 4.5!, "center")
+        labelHyoukabanInfo.Style = "color: Silver; text-align: center; font-weight: bold; font-size: 120pt; font-family: ＭＳ Ｐ明朝; vertical-align: middle; "
+        labelHyoukabanInfo.Text = "評価版"
         '配置された項目の下端（Label8: Top 6.65 + Height 0.15）
         Me.PageHeader.Height = 6.8!
         '印字幅 10.1 インチ（Part4 の PrintWidth）が収まる横向き
@@ -185,6 +220,22 @@ Partial Public Class RptViewMfCutomerCar
         Me.PageSettings.Margins.Right = 0.5!
         Me.PageSettings.Margins.Top = 0.5!
         Me.PageSettings.Margins.Bottom = 0.5!
+    End Sub
+
+    '値の項目を置く（文字は Part2～4 の値の項目と同じ明朝 9pt）
+    Private Sub S_SetPos(ByVal InCtl As DataDynamics.ActiveReports.Label, ByVal InSngLeft As Single, ByVal InSngTop As Single, ByVal InSngWidth As Single, ByVal InSngHeight As Single, ByVal InStrAlign As String)
+        InCtl.Left = InSngLeft
+        InCtl.Top = InSngTop
+        InCtl.Width = InSngWidth
+        InCtl.Height = InSngHeight
+        InCtl.Style = "text-align: " & InStrAlign & "; font-weight: normal; font-size: 9pt; font-family: ＭＳ Ｐ明朝; vertical-align: middle; "
+    End Sub
+
+    '見出しを置く（網掛けと文字は Part2～4 の見出しと同じ）
+    Private Sub S_SetCaption(ByVal InCtl As DataDynamics.ActiveReports.Label, ByVal InStrText As String, ByVal InSngLeft As Single, ByVal InSngTop As Single, ByVal InSngWidth As Single, ByVal InSngHeight As Single, ByVal InStrFontSize As String)
+        S_SetPos(InCtl, InSngLeft, InSngTop, InSngWidth, InSngHeight, "center")
+        InCtl.Style = "color: Black; text-align: center; font-weight: normal; background-color: #E0E0E0; font-size: " & InStrFontSize & "; font-family: ＭＳ Ｐゴシック; vertical-align: middle; "
+        InCtl.Text = InStrText
     End Sub
 
 End Class

@@ -81,6 +81,10 @@ Partial Public Class frm_Entry
         If InStrField = "BoughtPrice" Or InStrField = "SaledPrice" Then
             Return P_ConverNumricTypeDelComma(InCtl.Text & "")
         End If
+        '日付は画面の和暦表示（R06/06/10）から YYYY/MM/DD にして保存する（台帳の印刷は日付の値だけを出す）
+        If InStrField = "BoughtDate" Or InStrField = "SaledDate" Then
+            Return P_ConvertDateType(InCtl.Text & "")
+        End If
         Return InCtl.Text & ""
     End Function
 
@@ -126,6 +130,7 @@ Partial Public Class frm_Entry
             End If
         Next
         txtSuryo.Text = "1"
+        lblInfo.Text = ""
         If InClearMode = True Then
             txtIdKey.Text = ""
         End If

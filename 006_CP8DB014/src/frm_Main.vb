@@ -71,7 +71,8 @@ Public Class frm_Main
         Dim shtCnt As Integer
         Dim strMsgString As String
 
-        Call ComMjVariable.S_SetDpiAdjustmentFactor(CurrentAutoScaleDimensions.Width.ToString())
+        'DPI調整係数の設定（F8 顧客・F9 郵便・F7 下取りの一覧が画面の大きさに使う。当フォームは AutoScaleMode を持たないので画面の DPI を渡す）
+        Call ComMjVariable.S_SetDpiAdjustmentFactor(CreateGraphics().DpiX.ToString())
 
         'コマンドラインから、パラメータ取得
         shtCnt = MjComStringProc.P_GetCommandLineSplit(MjComStringProc.P_GetCommandLine)

@@ -15,6 +15,16 @@ Partial Public Class frm_Main
         txtOrderNo.Text = ""
         txtDateOrder.Text = ""
         txtCustomerName.Text = ""
+        txtCustomerPostNo.Text = ""
+        txtCustomerAdress1.Text = ""
+        txtCustomerAdress2.Text = ""
+        txtCustomerTel.Text = ""
+        txtCustomerFax.Text = ""
+        txtCarShamei.Text = ""
+        txtCarShashu.Text = ""
+        txtShadaiBango.Text = ""
+        txtTradeinCarNm.Text = ""
+        lblInfo.Text = ""
         txtPayGenkin.Text = ""
         txtPayShitadoriCarKin.Text = ""
         lblPayKappuKin.Text = ""
@@ -49,13 +59,16 @@ Partial Public Class frm_Main
     End Sub
 
     '-------------------------------------------------------------------------------
-    '   画面表示（受注番号の１件を読む）
+    '   画面表示（受注番号の１件を読む。顧客の住所・電話と下取車名は TblDtShahanSubNotes、車名・車種・車台番号は
+    '   TblDtShahanSubSaleCar にある）
     '-------------------------------------------------------------------------------
     Private Function P_FormSet(ByVal InStrOrderNo As String) As Boolean
         P_FormSet = False
         If Not IsNumeric(InStrOrderNo) Then Exit Function
 
-        Dim cmd As New OleDb.OleDbCommand("SELECT * FROM TblDtShahanMain WHERE OrderNo = ? AND (DeleteFlg IS NULL OR DeleteFlg <> '1')", PubCnDat)
+        Dim cmd As New OleDb.OleDbCommand("SELECT TblDtShahanMain.*, S.CarName, S.CarKindNm, S.ShadaiBango, N.ShitadoriCarName, N.CutomerPostNo, N.CutomerPrefName, N.CutomerCityName, N.CutomerChoikiName, N.CutomerBanchi, N.CutomerBuillName, N.CutomerRoomNo, N.CutomerTelNo, N.CutomerTel_FaxNo " & _
+            "FROM (TblDtShahanMain LEFT JOIN TblDtShahanSubSaleCar AS S ON TblDtShahanMain.OrderNo = S.OrderNo) LEFT JOIN TblDtShahanSubNotes AS N ON TblDtShahanMain.OrderNo = N.OrderNo " & _
+            "WHERE TblDtShahanMain.OrderNo = ? AND (TblDtShahanMain.DeleteFlg IS NULL OR TblDtShahanMain.DeleteFlg <> '1')", PubCnDat)
         cmd.Parameters.AddWithValue("OrderNo", CInt(InStrOrderNo))
         Dim rd As OleDb.OleDbDataReader = cmd.ExecuteReader()
         Try
@@ -63,6 +76,16 @@ Partial Public Class frm_Main
             txtOrderNo.Text = rd("OrderNo").ToString()
             txtDateOrder.Text = rd("DateOrder").ToString()
             txtCustomerName.Text = rd("CutomerName").ToString()
+            txtCustomerPostNo.Text = rd("CutomerPostNo").ToString()
+            ' 住所は見積書・注文書と同じく 都道府県～番地 と ビル名・部屋番号 の２行
+            txtCustomerAdress1.Text = rd("CutomerPrefName").ToString() & rd("CutomerCityName").ToString() & rd("CutomerChoikiName").ToString() & rd("CutomerBanchi").ToString()
+            txtCustomerAdress2.Text = rd("CutomerBuillName").ToString() & rd("CutomerRoomNo").ToString()
+            txtCustomerTel.Text = rd("CutomerTelNo").ToString()
+            txtCustomerFax.Text = rd("CutomerTel_FaxNo").ToString()
+            txtCarShamei.Text = rd("CarName").ToString()
+            txtCarShashu.Text = rd("CarKindNm").ToString()
+            txtShadaiBango.Text = rd("ShadaiBango").ToString()
+            txtTradeinCarNm.Text = rd("ShitadoriCarName").ToString()
             txtPayGenkin.Text = rd("PayGenKin").ToString()
             txtPayShitadoriCarKin.Text = rd("ShitadoriKakaku").ToString()
             lblPayKappuKin.Text = rd("PayKappuMotoKin").ToString()

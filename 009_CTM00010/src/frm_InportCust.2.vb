@@ -449,7 +449,8 @@ Partial Public Class frm_InportCust
                     Call P_CheckBillKubun3BillingCode(True)
             End Select
             ' After success the form closes; after an error it stays open and is enabled again
-            ' below.
+            ' below. It is enabled before Close: a disabled form is not closed (Mono).
+            Me.Enabled = True
             Me.Close()
         End If
 

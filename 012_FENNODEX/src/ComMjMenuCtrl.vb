@@ -527,7 +527,7 @@ Module ComMjMenuCtrl
                 ' Appending a space before Trim makes a Nothing or blank value compare as "", so
                 ' no launch is tried for it.
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -545,7 +545,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -563,7 +563,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -581,7 +581,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -599,7 +599,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -619,7 +619,7 @@ Module ComMjMenuCtrl
                         On Error Resume Next
 
                         If Trim(StrUrlAddress & Space(1)) <> "" Then
-                            Process.Start(StrUrlAddress)
+                            Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                         End If
 
                         On Error GoTo 0
@@ -634,7 +634,7 @@ Module ComMjMenuCtrl
                         On Error Resume Next
 
                         If Trim(StrUrlAddress & Space(1)) <> "" Then
-                            Process.Start(StrUrlAddress)
+                            Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                         End If
 
                         On Error GoTo 0
@@ -663,7 +663,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -686,7 +686,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -707,7 +707,7 @@ Module ComMjMenuCtrl
 
                 ' There is no blank check here. An empty value reaches Process.Start, and the
                 ' error it raises is swallowed by On Error Resume Next.
-                Process.Start(StrUrlAddress)
+                Process.Start(P_ShellOpenForProcess(StrUrlAddress))
 
                 On Error GoTo 0
 
@@ -745,7 +745,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -765,7 +765,7 @@ Module ComMjMenuCtrl
                 On Error Resume Next
 
                 If Trim(StrUrlAddress & Space(1)) <> "" Then
-                    Process.Start(StrUrlAddress)
+                    Process.Start(P_ShellOpenForProcess(StrUrlAddress))
                 End If
 
                 On Error GoTo 0
@@ -805,7 +805,7 @@ Module ComMjMenuCtrl
 
                 End If
 
-                Process.Start(StrFileName)
+                Process.Start(P_ShellOpenForProcess(StrFileName))
 
             Case "hVersion"
                 '----------------------------
@@ -907,7 +907,7 @@ Module ComMjMenuCtrl
         On Error Resume Next
 
         ' z=16 fixes the map zoom level. A launch failure is ignored under On Error Resume Next.
-        Process.Start("https://maps.google.co.jp/maps?q=" & StrAryAddress & "&z=16")
+        Process.Start(P_ShellOpenForProcess("https://maps.google.co.jp/maps?q=" & StrAryAddress & "&z=16"))
 
         On Error GoTo 0
 
@@ -947,7 +947,7 @@ Module ComMjMenuCtrl
         On Error Resume Next
 
         If Trim(StrInterNetURL & Space(1)) <> "" Then
-            Process.Start(StrInterNetURL)
+            Process.Start(P_ShellOpenForProcess(StrInterNetURL))
         End If
 
         On Error GoTo 0

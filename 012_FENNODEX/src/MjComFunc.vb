@@ -1125,6 +1125,8 @@ Jump:
 
         '画面を非表示とする。
         Call InFormObject.Hide()
+        '非表示とメニューを閉じるのを待機の前に画面へ反映させる
+        System.Windows.Forms.Application.DoEvents()
 
         myPro = New System.Diagnostics.Process()
 
@@ -1166,6 +1168,17 @@ Jump:
             Return InStrExeName
         End If
         Return InStrExeName.Replace("\", "/")
+    End Function
+
+    ' 機能：URL・文書（ヘルプの PDF など）を開く起動情報。Windows はそのまま渡す（シェルが既定のアプリで開く）。
+    '       Mono の Process.Start(URL・文書) は開けない（文書は実行しようとする）ので、デスクトップの開き役
+    '       xdg-open に渡す（パスの \ は / にする）。
+    Public Function P_ShellOpenForProcess(ByVal InStrTarget As String) As System.Diagnostics.ProcessStartInfo
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            Return New System.Diagnostics.ProcessStartInfo(InStrTarget)
+        End If
+        P_ShellOpenForProcess = New System.Diagnostics.ProcessStartInfo("xdg-open", P_ArgStringForProcess(P_ExeNameForProcess(InStrTarget)))
+        P_ShellOpenForProcess.UseShellExecute = False
     End Function
 
     ' 機能：起動するプログラムに渡す引数文字列（タブ区切りの1行）をそのまま届ける。

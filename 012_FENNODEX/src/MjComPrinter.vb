@@ -1303,7 +1303,8 @@ PRE_CHK_ANS:
         ' Sets the Windows default printer through the WScript.Network COM object, called
         ' late-bound. Returns True when the printer was already the default or the change left a
         ' default printer in place.
-        Dim typ As Type = Type.GetTypeFromProgID("WScript.Network")   '---プリンタを設定する
+        ' Mono has no COM WScript.Network (GetTypeFromProgID throws): stubs/Wsh's WshNetworkCups stands in for it.
+        Dim typ As Type = If(Type.GetType("Mono.Runtime") Is Nothing, Type.GetTypeFromProgID("WScript.Network"), GetType(WshNetworkCups))   '---プリンタを設定する
         Dim wsh As Object = Activator.CreateInstance(typ)
         Dim Dp As Object
 

@@ -1690,7 +1690,8 @@ Exit_Function:
         wwflgEndFLG = False
         For wwI = wwPathLen To 1 Step -1
             wwStr = Mid(InStrFullName, wwI, 1)
-            If wwStr = "\" Or wwStr = ":" Then
+            ' Mono のファイル選択ダイアログは / 区切りのパスを返すので、/ でも区切る
+            If wwStr = "\" Or wwStr = "/" Or wwStr = ":" Then
                 '終了処理
                 wwflgEndFLG = True
             Else
@@ -1704,8 +1705,8 @@ Exit_Function:
                 Exit For
             End If
         Next
-        ' Returns the directory with its trailing '\': 'C:\a\b.txt' → 'C:\a\'. A bare file name
-        ' gives an empty string.
+        ' Returns the directory with its trailing '\' (or '/'): 'C:\a\b.txt' → 'C:\a\', '/a/b.txt' → '/a/'. A
+        ' bare file name gives an empty string.
         WW_Ret = Left(InStrFullName, wwI)
 
 Exit_Function:

@@ -310,7 +310,8 @@ Partial Public Class frm_InportGoods
                                         Continue For
 
                                     Else
-                                        FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, 25).Value = "1" 'データ取込新規登録
+                                        '取込対象とするのは品名のある行だけ（社内名称・備考では取込不可を覆さない）
+                                        If ObjIntTblID(Col) = 5 Then FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, 25).Value = "1" 'データ取込新規登録
                                         ' Name, in-house name and remark are cut to 125
                                         ' characters.
                                         If WorkCode.Length > 125 Then   '文字列超過?
@@ -516,6 +517,10 @@ Partial Public Class frm_InportGoods
                                 Case Else
                                     FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, ObjIntTblID(Col)).Value = WorkCode
                             End Select
+                        Next
+                        'ファイルに無い数値項目は、空欄の項目と同じく 0 とする
+                        For Each Col In New Integer() {9, 10, 12, 13, 17}
+                            If Trim(FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, Col).Value & "") = "" Then FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, Col).Value = "0"
                         Next
                         ' Tax class default: category codes "10" and "50" give "0", and every
                         ' other code, including none, gives "1".

@@ -71,6 +71,8 @@ Partial Public Class frm_Main
         ' KeyPreview lets frm_Main_KeyDown see the function keys even while a child control has
         ' focus.
         Me.KeyPreview = True
+        'DPI調整係数の設定（F1 の顧客検索 ComFrmMfCustomerLine が画面の大きさに使う。当フォームは AutoScaleMode.Font なので画面の DPI を渡す）
+        ComMjVariable.S_SetDpiAdjustmentFactor(CreateGraphics().DpiX.ToString)
 
         Dim Kcntn As Integer
         'プロダクト区分取得

@@ -148,8 +148,8 @@ Partial Public Class frm_Main
                 '表示項目のセット
                 txtCustomerCd.Text = InStrIndex                                                             '得意先CD
                 txtKbnTraide.Text = P_GetTransCommonKbnTraide(ObjDr("KbnTraide").ToString, 0)                      '取引区分
-                txtKbnCustomer.Text = P_GetTransCommonKbnTraide(ObjDr("KbnCustomer").ToString, 0)              '得意先区分
-                txtBillKubun.Text = P_GetTransCommonKbnTraide(ObjDr("BillKubun").ToString, 0)                      '請求区分
+                txtKbnCustomer.Text = P_GetTransCommonKbnCustomer(ObjDr("KbnCustomer").ToString, 0)              '得意先区分
+                txtBillKubun.Text = P_GetTransCommonBillKubun(ObjDr("BillKubun").ToString, 0)                      '請求区分
                 txtCutomerName.Text = ObjDr("CutomerName").ToString                                             '得意先名
                 'グループ名・担当者名の値がある場合最終行に書き加える
                 If Trim(ObjDr("CustomerGroupName").ToString + Space(1)) <> "" Then

@@ -472,7 +472,7 @@ Partial Public Class ComFrmDtOrderLine
                 StrWhere = StrWhere & "  OR  (" & ObjStrTargetDataMain & ".DateNyukinKanryo Is Null)) "
                 StrWhere = StrWhere & " AND (" & ObjStrTargetDataMain & ".TotalNyukinGaku = 0) "
                 StrWhere = StrWhere & " AND ((" & ObjStrTargetDataNyukin & ".OrderNo Is Null)" & _
-                                      "       Or (TRIM(" & ObjStrTargetDataNyukin & ".OrderNo='')) "
+                                      "       Or (TRIM(" & ObjStrTargetDataNyukin & ".OrderNo)='')) "
 
                 Select Case ObjIntMode
                     Case 401, 411

@@ -140,6 +140,8 @@ Public Class frm_Main
 
         ' Lets the form see function keys before the viewer does.
         Me.KeyPreview = True
+        'DPI調整係数の設定（余白変更の ComFrmSetMargine が画面の大きさに使う。当フォームは AutoScaleMode.Font なので画面の DPI を渡す）
+        S_SetDpiAdjustmentFactor(CreateGraphics().DpiX.ToString)
 
         ReDim StrArgList(9)
         For LngArgCount = 0 To 9

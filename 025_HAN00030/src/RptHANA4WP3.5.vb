@@ -219,6 +219,7 @@ Partial Public Class RptHANA4WP3
         Me.txtDateShaken.DataField = "DateShaken"
         Me.txtGendokiKatashiki.DataField = "GendokiKatashiki"
         Me.txtDateToroku.DataField = "DateToroku"
+        Me.txtTorokuNo.DataField = "TorokuNo"
 
         Me.txtCustomerCd.DataField = "CustomerCd"
         Me.txtCutomerName.DataField = "CutomerName"

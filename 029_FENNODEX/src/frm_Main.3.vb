@@ -30,6 +30,8 @@ Partial Public Class frm_Main
         Dim tmpstr As String
 
         KeyPreview = True                               'このフォームでキーイベントを作動させる
+        'DPI調整係数の設定（F8 の顧客検索 ComFrmMfCustomerLine などが画面の大きさに使う。当フォームは AutoScaleMode.Font なので画面の DPI を渡す）
+        S_SetDpiAdjustmentFactor(CreateGraphics().DpiX.ToString)
 
         '初期値設定処理
         ObjIntJobMode = C_JOBNON

@@ -913,8 +913,8 @@ Public Class ComFrmDtUrikakeNrkLine
         rtn = False
 
         For I = 0 To ObjCmbSel.Length - 1
-            If ObjCmbSel(I).SelectedIndex <> 0 Then
-                Select Case Trim(ObjCmbSel(I).Text & Space(1))
+            If ObjCmbSel(I).SelectedIndex <> 0 And Trim(ObjTxtSel(I).Text & Space(1)) <> "" Then   'キーワードが空の欄は条件にならない（P_FormSet と同じ）
+                Select Case P_GetTextFrmComboBox(ObjCmbSel(I).Text & "")
                     Case "顧客CD"
                         If IsNumeric(Trim(ObjTxtSel(I).Text & Space(1))) = False Then
                             Call S_MsgBox("顧客コード で抽出する場合は 半角数値 を設定して下さい。", "S", 1)

@@ -112,8 +112,8 @@ Partial Public Class frm_Main
                 '  ヘッダー部分セット
                 txtCustomerCd.Text = InStrIndex
                 txtKbnTraide.Text = P_GetTransCommonKbnTraide(RsDtUrikakeSub("KbnTraide").ToString, 0)                              ' 取引区分
-                txtKbnCustomer.Text = P_GetTransCommonKbnTraide(RsDtUrikakeSub("KbnCustomer").ToString, 0)                          ' 顧客区分
-                txtBillKubun.Text = P_GetTransCommonKbnTraide(RsDtUrikakeSub("BillKubun").ToString, 0)                              ' 請求書区分
+                txtKbnCustomer.Text = P_GetTransCommonKbnCustomer(RsDtUrikakeSub("KbnCustomer").ToString, 0)                          ' 顧客区分
+                txtBillKubun.Text = P_GetTransCommonBillKubun(RsDtUrikakeSub("BillKubun").ToString, 0)                              ' 請求書区分
                 txtCutomerName.Text = RsDtUrikakeSub("CutomerName").ToString                                                        ' 顧客氏名
                 ' Appending a space and then trimming turns a null or blank value into an empty
                 ' string. The group name is added on its own line only when it has text.

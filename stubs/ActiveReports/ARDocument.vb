@@ -116,7 +116,8 @@ Namespace Global.DataDynamics.ActiveReports.Document
                             End Select
                             If Not it.MultiLine Then sf.FormatFlags = StringFormatFlags.NoWrap
                             Dim f As Font = it.Font
-                            If u <> 100.0! AndAlso g.PageUnit = GraphicsUnit.Pixel Then f = New Font(it.Font.FontFamily, it.Font.SizeInPoints * u / 96.0!, it.Font.Style, GraphicsUnit.Point)
+                            ' Mono は文字のポイントを 96/インチの画素で描くので、画面（Pixel）もプリンタ（Point）も単位に合わせて直す
+                            If u <> 100.0! AndAlso g.PageUnit <> GraphicsUnit.Display Then f = New Font(it.Font.FontFamily, it.Font.SizeInPoints * u / 96.0!, it.Font.Style, GraphicsUnit.Point)
                             g.DrawString(it.Text, f, b, New RectangleF(x, y, w, h), sf)
                             If f IsNot it.Font Then f.Dispose()
                         End Using
@@ -207,6 +208,12 @@ Namespace Global.DataDynamics.ActiveReports.Document
                     If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
                 End Using
             End If
+            ' 用紙はページの大きさ（プリンタに同じ寸法の用紙があればそれ、無ければ寸法指定）、向きはその縦横
+            Dim w As Integer = CInt(Math.Min(Pages(0).Width, Pages(0).Height) * 100), h As Integer = CInt(Math.Max(Pages(0).Width, Pages(0).Height) * 100)
+            Printer.DefaultPageSettings.PaperSize = New PaperSize("Custom", w, h)
+            For Each ps As PaperSize In Printer.PrinterSettings.PaperSizes
+                If Math.Abs(ps.Width - w) <= 2 AndAlso Math.Abs(ps.Height - h) <= 2 Then Printer.DefaultPageSettings.PaperSize = ps : Exit For
+            Next
             Printer.DefaultPageSettings.Landscape = Pages(0).Width > Pages(0).Height
             Printer.PrintController = New StandardPrintController
             Printer.Print()
@@ -218,7 +225,9 @@ Namespace Global.DataDynamics.ActiveReports.Document
             If e.PageSettings Is Nothing Then
                 Pages(m_PrintIndex).Draw(e.Graphics, 100.0!, 0, 0)
             Else
-                Pages(m_PrintIndex).Draw(e.Graphics, 100.0!, -e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
+                ' プリンタ（Mono の libgdiplus）は Display 単位だと枠付きの文字を落とすので、ポイント単位（72/インチ）で描く
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                Pages(m_PrintIndex).Draw(e.Graphics, 72.0!, -e.PageSettings.HardMarginX * 0.72!, -e.PageSettings.HardMarginY * 0.72!)
             End If
             m_PrintIndex += 1
             e.HasMorePages = m_PrintIndex < Pages.Count

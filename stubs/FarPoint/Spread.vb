@@ -837,7 +837,8 @@ Namespace Global.FarPoint.Win.Spread
                 Dim cbt As ComboBoxCellType = CType(ct, ComboBoxCellType)
                 Dim cb As New FarPoint.Win.FpCombo
                 cb.DropDownStyle = If(cbt.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-                If cbt.Items IsNot Nothing Then cb.Items.AddRange(cbt.Items)
+                ' an item left Nothing is an empty choice, as the real grid shows it (the WinForms list refuses Nothing)
+                If cbt.Items IsNot Nothing Then cb.Items.AddRange(Array.ConvertAll(cbt.Items, Function(t) If(t, "")))
                 cb.MaxDropDownItems = Math.Max(1, cbt.MaxDrop)
                 Dim txt As String = CellTypeBase.FormatValue(ct, value)
                 Dim i As Integer = cb.Items.IndexOf(txt)

@@ -314,6 +314,24 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>J_TOCOLUMN(declared type, text) (JetSql.NumericTexts): a numeric column takes numeric text as the number,
+    ''' as Jet converts it (rounded for the whole-number types); any other column takes the text.</summary>
+    <SqliteFunction(Name:="J_TOCOLUMN", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class JetFnToColumn
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Dim d As Double
+            If Not Double.TryParse(JetFunctions.Str(args(1)), NumberStyles.Float Or NumberStyles.AllowThousands, JetFunctions.Inv, d) Then Return args(1)
+            Select Case JetValues.KindOfDeclared(JetFunctions.Str(args(0)))
+                Case JetKind.Int32, JetKind.Int16, JetKind.Byte
+                    Return CLng(Math.Round(d, MidpointRounding.ToEven))
+                Case JetKind.Double, JetKind.Single, JetKind.Decimal
+                    Return d
+            End Select
+            Return args(1)
+        End Function
+    End Class
+
     <SqliteFunction(Name:="J_CLNG", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class JetFnCLng
         Inherits SqliteFunction

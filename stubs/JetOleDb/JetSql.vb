@@ -795,6 +795,7 @@ Namespace Global.System.Data.OleDb
             ConcatChains(toks)
             FixDelete(toks)
             FixUpdate(toks)
+            NumericTexts(toks)
             Return Join(toks)
         End Function
 
@@ -1101,6 +1102,35 @@ Namespace Global.System.Data.OleDb
             Dim sql As String = "UPDATE " & target & " SET " & setPart & " FROM " & other & " WHERE (" & cond & ")" & If(wherePart <> "", " AND (" & wherePart & ")", "")
             toks.Clear()
             toks.Add(New Tok(TokKind.Word, sql))
+        End Sub
+
+        ''' <summary>INSERT INTO t [(c, ...)] VALUES (v, ...): Jet stores numeric text given to a numeric column as the number
+        ''' ('105,000' into a DOUBLE is 105000), where SQLite keeps text with thousands separators as text. Such a value
+        ''' goes through J_TOCOLUMN with the declared type of its column.</summary>
+        Private Shared Sub NumericTexts(ByVal toks As List(Of Tok))
+            Dim nw As List(Of Tok) = NonWs(toks)
+            If nw.Count < 5 OrElse Not nw(0).IsWord("INSERT") OrElse Not nw(1).IsWord("INTO") Then Return
+            Dim cols As List(Of List(Of Tok)) = Nothing
+            Dim v As Integer = 3
+            If nw(3).Kind = TokKind.LParen Then
+                cols = SplitTopCommas(nw.GetRange(4, MatchParen(nw, 3) - 4))
+                v = MatchParen(nw, 3) + 1
+            End If
+            If v + 1 >= nw.Count OrElse Not nw(v).IsWord("VALUES") OrElse nw(v + 1).Kind <> TokKind.LParen Then Return
+            Dim vals As List(Of List(Of Tok)) = SplitTopCommas(nw.GetRange(v + 2, MatchParen(nw, v + 1) - v - 2))
+            For i As Integer = 0 To vals.Count - 1
+                If vals(i).Count <> 1 OrElse vals(i)(0).Kind <> TokKind.Str OrElse Not vals(i)(0).Text.Contains(",") Then Continue For
+                Dim t As Tok = vals(i)(0)
+                Dim d As Double
+                If Not Double.TryParse(t.Text.Substring(1, t.Text.Length - 2), NumberStyles.Float Or NumberStyles.AllowThousands, Inv, d) Then Continue For
+                Dim col As String = "cid = " & i.ToString(Inv)
+                If cols IsNot Nothing Then
+                    If i >= cols.Count OrElse cols(i).Count = 0 Then Continue For
+                    col = "name = '" & Unquote(cols(i).Last()).Replace("'", "''") & "' COLLATE NOCASE"
+                End If
+                t.Kind = TokKind.Word
+                t.Text = "J_TOCOLUMN((SELECT type FROM pragma_table_info('" & Unquote(nw(2)).Replace("'", "''") & "') WHERE " & col & "), " & t.Text & ")"
+            Next
         End Sub
 
 #End Region

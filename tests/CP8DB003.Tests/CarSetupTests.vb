@@ -57,21 +57,26 @@ Public Class CarSetupTests
         End Using
     End Sub
 
-    ''' <summary>F2: a car model typed in the spare last row is added on F12 as a model of its own (KatashikiNo 000000 / RuibetsuNo 999999).</summary>
+    ''' <summary>F2: a car model typed in the spare last row and given its car name through the 車名 cell's list (the cell's
+    ''' editor, which ended the program) is added on F12 as a model of its own (KatashikiNo 000000 / RuibetsuNo 999999).</summary>
     <Fact>
     Public Sub F2_AddsCarModel()
         Using data As New TestData("2", "0")
             Dim frm As frm_Main = P_Menu(data)
+            data.Exec("INSERT INTO TblMfCarName (CarName, CarNameOld, SortId, DeleteFlg) VALUES ('ホンダ', 'ホンダ', 2, '0')")
             data.Exec("INSERT INTO TblMfCarKind (CarName, KindOfCar, KatashikiNo, RuibetsuNo, SortId, DeleteFlg) VALUES ('トヨタ', 'カローラ', '000000', '999999', 1, '0')")
             data.OnForm = Sub(dlg As Form)
                               Dim d As ComFrmShashuLine = CType(dlg, ComFrmShashuLine)
                               Dim sh = d.FpSpread1.ActiveSheet
-                              sh.Cells(sh.RowCount - 1, COL_CARNAME).Value = "トヨタ"
                               sh.Cells(sh.RowCount - 1, COL_KIND).Value = "プリウス"
+                              sh.SetActiveCell(sh.RowCount - 1, COL_CARNAME)
+                              d.FpSpread1.EditMode = True         ' the cell's list, as a click on the cell opens it
+                              CType(d.FpSpread1.EditingControl, ComboBox).SelectedItem = "ホンダ"
+                              d.FpSpread1.EditMode = False
                               d.CmdExit.PerformClick()
                           End Sub
             frm.CmdBtn2.PerformClick()
-            Assert.Equal("トヨタ/000000/999999/0", data.Scalar("SELECT CarName || '/' || KatashikiNo || '/' || RuibetsuNo || '/' || DeleteFlg FROM TblMfCarKind WHERE KindOfCar='プリウス' AND KindOfCarKey IS NOT NULL").ToString())
+            Assert.Equal("ホンダ/000000/999999/0", data.Scalar("SELECT CarName || '/' || KatashikiNo || '/' || RuibetsuNo || '/' || DeleteFlg FROM TblMfCarKind WHERE KindOfCar='プリウス' AND KindOfCarKey IS NOT NULL").ToString())
             frm.Close()
         End Using
     End Sub

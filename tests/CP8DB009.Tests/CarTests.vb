@@ -141,12 +141,18 @@ Public Class CarTests
             frm.txtCarShamei.Text = "フィット"
             frm.txtShadaiBango.Text = "GK3-300"
             frm.txtOwnerName.Text = "所有 太郎"
+            frm.txtGradeType.Text = "RS"
+            frm.txtColor.Text = "白"
+            frm.txtSokoKyori.Text = "12345"
+            frm.txtNotes.Text = "ワンオーナー"
             TestData.Run(frm, "S_CmdF10KeyRun")
 
             Dim StrPage As String = Nothing
+            Dim ObjPage As DataDynamics.ActiveReports.Document.Page = Nothing
             data.OnForm = Sub(f As System.Windows.Forms.Form)
                               Try
-                                  StrPage = CType(f, ComRptFrmViewDtlShiireCar).ObjRpt.Document.Pages(0).Text
+                                  ObjPage = CType(f, ComRptFrmViewDtlShiireCar).ObjRpt.Document.Pages(0)
+                                  StrPage = ObjPage.Text
                               Finally
                                   f.Close()
                               End Try
@@ -157,6 +163,12 @@ Public Class CarTests
             Assert.Contains("フィット", StrPage)
             Assert.Contains("GK3-300", StrPage)
             Assert.Contains("所有 太郎", StrPage)
+            'グレード・色・走行距離は「有効期間の満了する日」の段に左から各々の枠に、備考はその下の枠に印字される
+            Dim FncAt = Function(t As String) ObjPage.Items.First(Function(i) i.Kind = "Text" AndAlso i.Text.Contains(t))
+            Dim SngRow As Single = FncAt("有効期間の満了する日").Y
+            Assert.Equal({SngRow, SngRow, SngRow}, {FncAt("RS").Y, FncAt("白").Y, FncAt("12,345").Y})
+            Assert.True(FncAt("RS").X < FncAt("白").X AndAlso FncAt("白").X < FncAt("12,345").X)
+            Assert.True(FncAt("ワンオーナー").Y > SngRow)
         End Using
     End Sub
 

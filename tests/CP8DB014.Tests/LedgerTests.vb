@@ -5,16 +5,21 @@ Imports CP8DB014
 
 ''' <summary>
 ''' CP8DB014 古物台帳: 台帳データの入力・保存(F10)・読込と、受入日付の上限（使用有効期限＋1ケ月）。
-''' frm_Entry は起動引数を読まないので表示して使う。閉じると My.Forms.frm_Main を表示するので、その Load
-''' （起動引数を読む）は外しておく。
+''' frm_Entry は起動引数を読まないので表示して使う。その前に一覧 My.Forms.frm_Main を起動する（Load が DPI 係数を決め、
+''' 入力画面の一覧画面はその大きさで開く）: Load は起動引数をプロセスのコマンド行から読み、試験のコマンド行にはタブが
+''' 無いので、メインメニューの引数（1 = メンテ, 期限日付）はここで置いた値を使う（AllData / PrtData は Load が開く）。
 ''' </summary>
 <Collection("CP8DB014 forms")>
 Public Class LedgerTests
 
     Private Shared Function P_OpenEntry(ByVal InStrIndex As String) As frm_Entry
-        Dim frmMain As frm_Main = Global.CP8DB014.My.MyProject.Forms.frm_Main
-        RemoveHandler frmMain.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frmMain, "frm_Main_Load"), EventHandler)
-        frmMain.ObjBlnMenteAccount = True
+        ComMjVariable.PubStrCtrl001 = "1"
+        ComMjVariable.PubStrCtrl002 = ComMjVariable.PubStrLimitMaxDate
+        ComMjOLE.S_JetMdbCloseDataMdb()
+        ComMjOLE.S_JetMdbCloseDataMdbPrtData()
+        Global.CP8DB014.My.MyProject.Forms.frm_Main = Nothing
+        Global.CP8DB014.My.MyProject.Forms.frm_Main.Show()
+        Global.CP8DB014.My.MyProject.Forms.frm_Main.Hide()
         ComMjVariable.PubStrSelectIndex1 = InStrIndex
         Dim frm As New frm_Entry
         frm.Show()
@@ -102,6 +107,8 @@ Public Class LedgerTests
             Dim ent As frm_Entry = P_OpenEntry("")
             ent.ChkFlg1.Checked = True
             ent.txtBoughtDate.Text = "2024/06/10"
+            TestData.Run(ent, "Control_LeaveProc", ent.txtBoughtDate, EventArgs.Empty)    '項目を離れると和暦表示
+            Assert.Equal("R06/06/10", ent.txtBoughtDate.Text)
             ent.CmbBoughtKbn.Text = "買取"
             ent.txtCarShameiBoughtName1.Text = "プリウス"
             ent.txtShadaiBangoBoushtNotes1.Text = "ZVW30-1234"
@@ -109,6 +116,7 @@ Public Class LedgerTests
             ent.txtKakuninMethod2.Text = "運転免許証"
             TestData.Run(ent, "S_CmdF10KeyRun")
             Assert.Contains(data.Messages, Function(m) m.StartsWith("追加 しました。"))
+            Assert.Equal(1L, P_Count("SELECT COUNT(*) FROM TblDtKobutsuDaicho WHERE BoughtDate = '2024/06/10'"))
 
             Dim frm As frm_Main = P_OpenMain()
             Dim StrPage As String = Nothing
@@ -124,6 +132,7 @@ Public Class LedgerTests
             Assert.Contains("プリウス", StrPage)
             Assert.Contains("ZVW30-1234", StrPage)
             Assert.Contains("古物 花子", StrPage)
+            Assert.Contains("R06" & vbCrLf & "06/10", StrPage)                               '受入日付（年月日の欄）
             frm.Hide()
         End Using
     End Sub
@@ -136,8 +145,10 @@ Public Class LedgerTests
             data.Scalar("INSERT INTO TblMfCustomer (CustomerCd, CutomerName, CustomerKana, KbnTraide, KbnCustomer, BillKubun, TelNo, DeleteFlg) VALUES (502, '鈴木 次郎', 'ｽｽﾞｷ ｼﾞﾛｳ', '1', '1', '1', '03-3333-4444', '0')")
             Dim ent As frm_Entry = P_OpenEntry("")
             Dim IntRows As Integer = -1
+            Dim SizList As System.Drawing.Size
             data.OnForm = Sub(f As Form)
                               Dim cus As ComFrmMfCustomerLine = CType(f, ComFrmMfCustomerLine)
+                              SizList = cus.Size
                               cus.CmbSelField1.SelectedIndex = 2                  '顧客名
                               cus.txtSelString1.Text = "山田"
                               cus.CmdFkey1.PerformClick()
@@ -146,10 +157,49 @@ Public Class LedgerTests
                               cus.CmdFkey5.PerformClick()
                           End Sub
             ent.CmdFkey8.PerformClick()
+            Assert.InRange(SizList.Width, 700, 2000)
+            Assert.InRange(SizList.Height, 500, 2000)
             Assert.Equal(1, IntRows)
             Assert.Equal("501", ent.txtBoughtCustomerCd.Text)
             Assert.Equal("山田 太郎", ent.txtBoughtCutomerName.Text)
             Assert.Equal("03-1111-2222", ent.txtBoughtTelNo.Text)
+            ent.Hide()
+        End Using
+    End Sub
+
+    ''' <summary>F9（郵便）で郵便番号辞書を開くと郵便番号が一覧に出て、選んだ（F5）住所が受入相手に入る。</summary>
+    <Fact>
+    Public Sub F9_PostcodeDictionary_ListsPostcodesAndFillsTheSellersAddress()
+        Using data As New TestData()
+            Dim ent As frm_Entry = P_OpenEntry("")
+            Dim IntRows As Integer = -1
+            data.OnForm = Sub(f As Form)
+                              Dim post As ComFrmPostLine = CType(f, ComFrmPostLine)
+                              IntRows = post.DataGridPostNo.Rows.Count
+                              post.CmdFkey5.PerformClick()
+                          End Sub
+            ent.CmdFkey9.PerformClick()
+            Assert.True(IntRows > 0)
+            Assert.Equal("0600000|北海道", ent.txtBoughtPostNo.Text & "|" & ent.txtBoughtPrefName.Text)
+            ent.Hide()
+        End Using
+    End Sub
+
+    ''' <summary>F7（下取）で車販データの下取車一覧が F キーの列ごと開く。</summary>
+    <Fact>
+    Public Sub F7_TradeInList_OpensWithItsFunctionKeys()
+        Using data As New TestData()
+            Dim ent As frm_Entry = P_OpenEntry("")
+            Dim RctKeys As System.Drawing.Rectangle
+            Dim SizList As System.Drawing.Size
+            data.OnForm = Sub(f As Form)
+                              Dim lst As ComFrmDtShahanLine = CType(f, ComFrmDtShahanLine)
+                              RctKeys = lst.Panel1.Bounds
+                              SizList = lst.ClientSize
+                              lst.CmdFkey12.PerformClick()
+                          End Sub
+            ent.CmdFkey7.PerformClick()
+            Assert.True(RctKeys.Height > 20 AndAlso RctKeys.Bottom <= SizList.Height, RctKeys.ToString() & " in " & SizList.ToString())
             ent.Hide()
         End Using
     End Sub

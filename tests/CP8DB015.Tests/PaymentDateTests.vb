@@ -58,6 +58,23 @@ Public Class PaymentDateTests
         End Using
     End Sub
 
+    ''' <summary>The opened order shows its customer (post code, address in two lines, TEL, FAX: TblDtShahanSubNotes) and
+    ''' its cars (car name, model, chassis number: TblDtShahanSubSaleCar; trade-in car name), and no designer text.</summary>
+    <Fact>
+    Public Sub OpenedOrder_ShowsCustomerAndCars()
+        Using data As New TestData("1", "2099/12/31")
+            data.Exec("INSERT INTO TblDtShahanSubNotes (OrderNo, CutomerPostNo, CutomerPrefName, CutomerCityName, CutomerChoikiName, CutomerBanchi, CutomerBuillName, CutomerRoomNo, CutomerTelNo, CutomerTel_FaxNo, ShitadoriCarName) " &
+                      "VALUES (7, '100-0001', '東京都', '千代田区', '千代田', '1-1', '千代田ビル', '101', '03-1111-2222', '03-1111-3333', 'カローラ')")
+            data.Exec("INSERT INTO TblDtShahanSubSaleCar (OrderNo, CarName, CarKindNm, ShadaiBango) VALUES (7, 'トヨタ', 'プリウス', 'ZVW30-1234567')")
+            Dim frm As frm_Main = P_Open(data, C_ORDER7)
+            Assert.Equal("100-0001/東京都千代田区千代田1-1/千代田ビル101/03-1111-2222/03-1111-3333", String.Join("/", frm.txtCustomerPostNo.Text, frm.txtCustomerAdress1.Text, frm.txtCustomerAdress2.Text, frm.txtCustomerTel.Text, frm.txtCustomerFax.Text))
+            Assert.Equal("トヨタ/プリウス/ZVW30-1234567/カローラ", String.Join("/", frm.txtCarShamei.Text, frm.txtCarShashu.Text, frm.txtShadaiBango.Text, frm.txtTradeinCarNm.Text))
+            Assert.Equal("", frm.lblInfo.Text)
+            frm.Close()
+            List.Close()
+        End Using
+    End Sub
+
     ''' <summary>Without the maintenance flag (argument 10 other than "1") F2 refuses the change.</summary>
     <Fact>
     Public Sub F2_RefusedWithoutMaintenanceFlag()

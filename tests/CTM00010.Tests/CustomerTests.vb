@@ -113,7 +113,13 @@ Public Class CustomerTests
                 CTM00010.ComMjVariable.PubIntProductOfKind = IntKind
                 Dim frm = c.NewScreen()
                 frm.txtCustomerCd.Text = "7"
-                Customer.Call0(frm, "ToolStripMenu_Click", frm.TSM_11Hanbairireki, EventArgs.Empty)
+                'マウスで選んだ時のように、開いたメニューの項目を押す。押す前から待っているメッセージ（非表示・メニューを
+                '閉じる描画など）は、起動したプログラムを待つ前に処理される
+                Dim IntLogged As Integer = -1
+                frm.TSM_10.ShowDropDown()
+                frm.TSM_10.DropDown.BeginInvoke(New Action(Sub() IntLogged = If(IO.File.Exists(StrLog), IO.File.ReadAllLines(StrLog).Length, 0)))
+                frm.TSM_11Hanbairireki.PerformClick()
+                Assert.Equal(IntLogged + 1, IO.File.ReadAllLines(StrLog).Length)
             Next
 
             Dim lines = IO.File.ReadAllLines(StrLog)
@@ -121,6 +127,24 @@ Public Class CustomerTests
             Assert.EndsWith(vbTab & "515" & vbTab & "2099/12/31" & vbTab & "2" & vbTab & "7", lines(0))
             Assert.EndsWith(vbTab & "505" & vbTab & "2099/12/31" & vbTab & "1" & vbTab & "7", lines(1))
             Assert.Equal(13, lines(0).Split(CChar(vbTab)).Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextImportAddsTheCustomerAndClosesTheForm()
+        Using c As New Customer()
+            Dim StrFile As String = IO.Path.Combine(c.Path, "cust.txt")
+            IO.File.WriteAllText(StrFile, "C001" & vbTab & "C002" & vbTab & "C003" & vbTab & "C004" & vbTab & "C010" & vbCrLf &
+                                          "5" & vbTab & "0" & vbTab & "0" & vbTab & "取込太郎" & vbTab & "" & vbCrLf, Text.Encoding.GetEncoding("Shift-JIS"))
+            '各種設定 > 他データ取込 > テキスト顧客データ: F1 (after the file dialog) reads the file, F10 imports
+            Dim frm As New CTM00010.frm_InportCust
+            frm.Show()
+            Customer.Call0(frm, "P_ReadFile", StrFile)
+            Customer.Call0(frm, "S_SetDblCodeOnSpread")
+            Customer.Call0(frm, "CmdFkey_Click", frm.CmdFkey10, EventArgs.Empty)
+            Assert.Contains(c.Messages, Function(m) m.EndsWith("終了します。"))
+            Assert.Equal(1L, CLng(c.Sql("SELECT COUNT(*) FROM TblMfCustomer WHERE CutomerName = '取込太郎'")))
+            Assert.True(frm.IsDisposed)                            'closed after its last message
         End Using
     End Sub
 

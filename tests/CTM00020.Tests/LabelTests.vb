@@ -79,17 +79,40 @@ Public Class LabelTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' frm_Main を起動し（Load: 引数と画面の DPI 係数。試験のコマンド行にはタブが無いので、引数 1 = A4 12面, 期限日付,
+    ''' 製品区分 4 はここで置いた値を使う）、余白変更で開く余白設定（ComFrmSetMargine, 帳票 301）に上余白 10 mm を入れて
+    ''' 閉じると、作り直したラベルのシートはその余白で出る。Load はプログラムのフォルダ（試験では実行器のフォルダ）の
+    ''' TEMP\TempDat1.mdb を読み、余白設定は margine.ini をそこに書く。
+    ''' </summary>
     <Fact>
-    Public Sub LabelSheetTakesTheMarginsSetFor301()
+    Public Sub MarginButton_OpensTheMarginDialog_AndTheLabelSheetTakesTheMargin()
         Using df As New DataFolder(1)
-            '余白変更 (ComFrmSetMargine, 帳票 301) が margine.ini に書く値: 上 10 mm, 左 5 mm
-            CTM00020.ComMjAPI.P_IniWrite(df.Path & "\margine.ini", "HAN-MARGINE-301", "UPPER", "10")
-            CTM00020.ComMjAPI.P_IniWrite(df.Path & "\margine.ini", "HAN-MARGINE-301", "LEFT", "5")
-            Assert.Equal(1, P_MakeSheets(1))
-            Dim rpt As New CTM00020.RptCustomerA4_12
-            rpt.Run(False)
-            Assert.Equal(0.3937, rpt.PageSettings.Margins.Top, 3)
-            Assert.Equal(0.19685, rpt.PageSettings.Margins.Left, 3)
+            CTM00020.ComMjVariable.PubStrCtrl001 = "1"
+            CTM00020.ComMjVariable.PubStrCtrl002 = "2099/12/31"
+            CTM00020.ComMjVariable.PubStrCtrl003 = "4"
+            CTM00020.ComMjVariable.S_InitializeGlobalGetOtherPath()
+            Dim StrTemp As String = CTM00020.ComMjVariable.PubStrTmpFullName1.Replace("\", "/")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(StrTemp))
+            IO.File.Copy(IO.Path.Combine(df.Path, "TEMP", "TempDat1.mdb"), StrTemp, True)
+            Dim frm As CTM00020.frm_Main = CTM00020.My.MyProject.Forms.frm_Main
+            frm.Show()
+            Dim SizDialog As Drawing.Size
+            frm.BeginInvoke(New Windows.Forms.MethodInvoker(
+                Sub()
+                    Dim dlg As CTM00020.ComFrmSetMargine = Windows.Forms.Application.OpenForms.OfType(Of CTM00020.ComFrmSetMargine)().First()
+                    SizDialog = dlg.Size
+                    dlg.FpSpread1.ActiveSheet.Cells(0, 1).Value = 10
+                    dlg.CmdExit.PerformClick()
+                End Sub))
+            frm.Button1.PerformClick()
+            Assert.InRange(SizDialog.Width, 700, 2000)
+            Assert.InRange(SizDialog.Height, 400, 2000)
+            '作り直したシートの最初のラベルは上余白 10 mm（0.3937 インチ）から
+            Dim ItmTop = frm.Viewer1.Document.Pages(0).Items.Where(Function(it) it.Kind = "Text").OrderBy(Function(it) it.Y).First()
+            Assert.Equal(0.3937, ItmTop.Y, 3)
+            Assert.Contains("顧客1", ItmTop.Text)
+            frm.Hide()
         End Using
     End Sub
 

@@ -6,15 +6,15 @@ Imports CarPrint8DB.MjVariable
 ''' <summary>Issue #16: the car-sale data form faMain and what it opens, reached from the main menu as the user does.</summary>
 Public Class CarSaleTests
 
-    Private Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Control
+    Friend Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Control
         Return frm.Controls.Find(name, True)(0)
     End Function
 
-    Private Shared Function Steps(ParamArray acts As Action(Of Form)()) As Queue(Of Action(Of Form))
+    Friend Shared Function Steps(ParamArray acts As Action(Of Form)()) As Queue(Of Action(Of Form))
         Return New Queue(Of Action(Of Form))(acts)
     End Function
 
-    Private Shared Function Scalar(ByVal mdb As String, ByVal sql As String) As Object
+    Friend Shared Function Scalar(ByVal mdb As String, ByVal sql As String) As Object
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & mdb)
             cn.Open()
             Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)

@@ -21,16 +21,19 @@ Public Class PickTests
     End Sub
 
     ''' <summary>F8 on a 入荷 line opens the customer list on suppliers; the one chosen (F1 list, F5 select) fills the
-    ''' line's supplier code and name, and the line saves with it.</summary>
+    ''' line's supplier code and name, and the line saves with it. The list opens at the size of the screen's DPI factor,
+    ''' which frm_Main's Load sets.</summary>
     <Fact>
     Public Sub F8PicksTheSupplierOfAnArrivalLine()
         Using dlg As New Dialogs(), df As New DataFolder()
             S_SeedMasters(df)
             S_SeedSupplier(df)
             Dim IntRows As Integer = -1
+            Dim SizList As Drawing.Size
             dlg.OnForm = Sub(f As Form)
                              Dim cus As FENNODEX.ComFrmMfCustomerLine = TryCast(f, FENNODEX.ComFrmMfCustomerLine)
                              If cus Is Nothing Then Return
+                             SizList = cus.Size
                              cus.CmdFkey1.PerformClick()
                              IntRows = cus.FpSpread1.ActiveSheet.RowCount
                              cus.FpSpread1.ActiveSheet.SetActiveCell(0, 1)
@@ -44,6 +47,8 @@ Public Class PickTests
             frm.CmdFkey8.PerformClick()
             Application.DoEvents()
             Assert.Empty(dlg.Errors)
+            Assert.InRange(SizList.Width, 700, 2000)
+            Assert.InRange(SizList.Height, 500, 2000)
             Assert.Equal(1, IntRows)
             Assert.Equal("500", CStr(frm.FpSpread1.ActiveSheet.Cells(0, 16).Value))
             Assert.Equal("山田部品商会", CStr(frm.FpSpread1.ActiveSheet.Cells(0, 24).Value))

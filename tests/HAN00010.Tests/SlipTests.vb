@@ -217,6 +217,37 @@ Public Class SlipTests
     End Sub
 
     <Fact>
+    Public Sub ListReportI_ShowsEachUnpaidAmountAndTheTotalInFull()
+        Using data As New DataFolder(1, 1), dlg As New Dialogs()
+            Dim frm As frm_Main = P_RegisterEstimate(dlg, "一覧 五郎")
+            Dim StrUnpaid As String = CDbl(data.Scalar("SELECT TotalGokeiGaku FROM TblDtOrderMain")).ToString()   '入金なし: 未入金額 = 税込合計
+            frm.CmdFkey12.PerformClick()
+            Application.DoEvents()
+
+            '販売データ一覧：F1 表示、F8 出力で「販売データ一覧表Ⅰ型」を選んで F10
+            ComMjVariable.PubStrCtrl001 = "2"
+            Dim lst As ComFrmDtOrderLine = Global.HAN00010.My.MyProject.Forms.ComFrmDtOrderLine
+            lst.Show()
+            Application.DoEvents()
+            lst.CmdFkey1.PerformClick()
+            Dim StrReport As String = ""
+            dlg.OnForm = Sub(f As Form)
+                             If f.Name = "ComFrmEtcSelect" Then
+                                 CType(f.Controls.Find("Rbtn1", True)(0), RadioButton).Checked = True
+                                 CType(f.Controls.Find("CmdFkey10", True)(0), Button).PerformClick()
+                             ElseIf f.Name = "ComRptDtOrderLineForm" Then
+                                 StrReport = String.Join(vbLf, CType(f, ComRptDtOrderLineForm).Viewer1.Document.Pages.Select(Function(p) p.Text))
+                                 f.Close()
+                             End If
+                         End Sub
+            lst.CmdFkey8.PerformClick()
+            '未入金額 (書式なしで印字) は伝票の行と合計行に全額で出る
+            Assert.Equal(2, StrReport.Split(ChrW(10)).Count(Function(l) l = StrUnpaid))
+            lst.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintEstimate_BuildsTheReportDataForTheSlip()
         Using data As New DataFolder(1, 1), dlg As New Dialogs()
             Dim frm As frm_Main = P_RegisterEstimate(dlg, "印刷 四郎")

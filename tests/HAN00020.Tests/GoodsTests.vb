@@ -84,6 +84,38 @@ Public Class GoodsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImportOfAFileWithoutOptionalColumnsTakesOnlyRowsWithAName()
+        Using d As New GoodsFolder()
+            Dim StrFile As String = IO.Path.Combine(d.Path, "goods2.txt")
+            ' header H001-H004 and H007-H009 only (販売品CD, 分類1, 分類2, 品名, 備考, 単価, 原価); 302 has no 品名, only a 備考
+            IO.File.WriteAllText(StrFile, String.Join(vbTab, {"H001", "H002", "H003", "H004", "H007", "H008", "H009"}) & vbCrLf &
+                                          "301" & vbTab & "" & vbTab & "オイル" & vbTab & "エンジンオイル" & vbTab & "5W-30" & vbTab & "2000" & vbTab & "1000" & vbCrLf &
+                                          "302" & vbTab & "" & vbTab & "オイル" & vbTab & "" & vbTab & "備考だけ" & vbTab & "1500" & vbTab & "800" & vbCrLf &
+                                          "303" & vbTab & "" & vbTab & "オイル" & vbTab & "ブレーキ液" & vbTab & "" & vbTab & "1500" & vbTab & "800" & vbCrLf,
+                                 New Text.UTF8Encoding(True))
+            Dim BlnEnabled As Boolean = False
+            d.OnForm = Sub(frm)
+                           Try
+                               GoodsFolder.[Call](frm, "P_ReadFile", StrFile, New IO.FileStream(StrFile, IO.FileMode.Open, IO.FileAccess.Read))
+                               GoodsFolder.[Call](frm, "S_SetDblCodeOnSpread")
+                               GoodsFolder.[Call](frm, "S_SetOutPutCheckBox")
+                               GoodsFolder.[Call](frm, "CmdFkey_Click", frm.Controls.Find("CmdFkey10", True)(0), EventArgs.Empty)   ' F10 取込
+                           Catch ex As Exception                    ' (a failed F10 leaves the form disabled: checked below)
+                           End Try
+                           BlnEnabled = frm.Enabled
+                           frm.Enabled = True                       ' Mono closes no disabled form
+                           frm.Close()
+                       End Sub
+            GoodsFolder.[Call](d.Main, "TSM_21TankaChange_Click", d.Main.TSM_23_1GetGoodsTextData, EventArgs.Empty)
+            Assert.True(d.Messages.Exists(Function(m) m.StartsWith("販売品マスタを 2 件追加しました。")), String.Join("|", d.Messages))
+            Assert.True(BlnEnabled)
+            Assert.Equal(0L, d.Scalar("SELECT COUNT(*) FROM TblMfShohinHan WHERE IdKey = 302 OR HINMEI = ''"))
+            Assert.Equal("5W-30|2000.0|1000.0|0.0|0|0", CStr(d.Scalar("SELECT HINMEI_NOTE || '|' || PRICE || '|' || GENKA || '|' || MIN_UNIT || '|' || MAX_SHOSU || '|' || SortId FROM TblMfShohinHan WHERE HINMEI = 'エンジンオイル'")))
+            Assert.Equal(1L, d.Scalar("SELECT COUNT(*) FROM TblMfShohinHan WHERE HINMEI = 'ブレーキ液'"))
+        End Using
+    End Sub
+
     Private Shared Sub S_AddGoods(ByVal d As GoodsFolder, ByVal key As Integer, ByVal name As String, ByVal zaiko As Integer, Optional ByVal del As String = "0")
         d.Scalar("INSERT INTO TblMfShohinHan (IdKey, Grp1, Grp2, HINMEI, HINMEI_KANA, PRICE, SP_PRICE1, SP_PRICE2, GENKA, UNIT_NM, MIN_UNIT, MAX_SHOSU, KazeiKbn, TaxHoho, TaxRitsu, ZikoKanriKbn, SortId, DeleteFlg) " &
                  "VALUES (" & key & ", '', '', '" & name & "', '', 1000, 0, 0, 500, '', 1, 0, 1, 0, 8, " & zaiko & ", 1, '" & del & "')")

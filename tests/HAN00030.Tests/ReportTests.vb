@@ -14,6 +14,15 @@ Public Class ReportTests
         GetType(frm_Main).GetMethod(InStrName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
     End Sub
 
+    ''' <summary>F5 as the user presses it; with a printer (a CUPS queue) the print dialog shows and is answered OK.</summary>
+    Private Shared Sub S_PressF5(ByVal f As frm_Main)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Text = "Print").ToList().ForEach(Sub(o) CType(o.AcceptButton, Button).PerformClick())
+            t.Start()
+            S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5))
+        End Using
+    End Sub
+
     Private Shared Function P_MakeView() As frm_Main
         Dim f As New frm_Main
         S_Call(f, "S_MakeReortView")
@@ -41,6 +50,16 @@ Public Class ReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub VehicleEstimate_PrintsThePlateNumber()
+        Using d As New SlipData(13, 4)
+            d.Exec("TEMP\TempDat1.mdb", "UPDATE TmpRptHANA4WPMain SET TorokuNo='品川 300 あ 12-34'")
+            Dim StrText As String = String.Join(vbLf, P_MakeView().Viewer1.Document.Pages.Select(Function(p) p.Text))
+            '一般:車両付 (RptHANA4WP3) の登録番号欄
+            Assert.Contains("品川 300 あ 12-34", StrText)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData(11, "DatePrintEstimate")>
     <InlineData(22, "DatePrintSeikyusho")>
@@ -48,7 +67,7 @@ Public Class ReportTests
     Public Sub F5Print_WritesThePrintDateOfThePrintedOrder(ByVal InIntType As Integer, ByVal InStrField As String)
         Using d As New SlipData(InIntType, 4)
             Dim f = P_MakeView()
-            S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5))
+            S_PressF5(f)
             '製品種別 4 は TblDtOrderMain
             Assert.Equal(Format(Now, "yyyy/MM/dd"), Left(d.Scalar("SELECT " & InStrField & " FROM TblDtOrderMain WHERE OrderNo=" & SlipData.OrderNo).ToString, 10))
             Assert.True(IsDBNull(d.Scalar("SELECT " & InStrField & " FROM TblDtOrderHanMain WHERE OrderNo=" & SlipData.OrderNo)))

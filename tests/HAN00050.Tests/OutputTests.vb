@@ -72,4 +72,39 @@ Public Class OutputTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CancelMode_ListsThePrintedBills_AndF5ClearsTheBillPrintDate()
+        Using data As New DataFolder()
+            Dim StrToday As String = Date.Today.ToString("yyyy/MM/dd")
+            '請求書出力済の売上: 1 は発生都度請求(掛け)、2 はＢ請求(一括請求)
+            For Each StrRow As String In New String() {"1, '0'", "2, '2'"}
+                data.Exec("INSERT INTO TblDtOrderHanMain (OrderNo, BillKubun, YobiNum1, YobiNum3, DeleteFlg, DateSaled, DatePrintSeikyusho, DateNyukinKanryo, TotalNyukinGaku, TotalGokeiGaku) " &
+                          "VALUES (" & StrRow & ", 0, 0, '0', '" & StrToday & "', '" & StrToday & "', '', 0, 11000)")
+            Next
+            Dim listed As List(Of String) = Nothing
+            Dim frm As HAN00050.frm_Main = P_NewForm(data, New List(Of String))
+            '伝票一覧での操作はタイマーの外で行う（F5 の結果メッセージを後のタイマーが閉じる）
+            data.OnForm = Sub(dlg As Form)
+                              If dlg.Name <> "ComFrmDtOrderLine" OrElse listed IsNot Nothing Then Exit Sub
+                              listed = New List(Of String)
+                              Dim lst As HAN00050.ComFrmDtOrderLine = CType(dlg, HAN00050.ComFrmDtOrderLine)
+                              lst.BeginInvoke(New Action(Sub()
+                                                             lst.CmdFkey1.PerformClick()                              'F1:表示
+                                                             For IntRow As Integer = 0 To lst.FpSpread1.ActiveSheet.RowCount - 1
+                                                                 listed.Add(lst.FpSpread1.ActiveSheet.Cells(IntRow, 2).Value.ToString())
+                                                                 lst.FpSpread1.ActiveSheet.Cells(IntRow, 1).Value = True
+                                                             Next
+                                                             lst.CmdFkey5.PerformClick()                              'F5:取消
+                                                             lst.Close()
+                                                         End Sub))
+                          End Sub
+            GetType(HAN00050.frm_Main).GetField("ObjIntJobMode", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, 3)
+            frm.CmdFkey5.PerformClick()
+            Assert.Equal(New String() {"1"}, listed.ToArray())
+            HAN00050.ComMjOLE.P_JetMdbOpenDataMDB()                                    'frm_Main の終了で閉じた AllData を開き直して確かめる
+            Assert.Equal("", data.Scalar("SELECT DatePrintSeikyusho FROM TblDtOrderHanMain WHERE OrderNo = 1").ToString())
+            Assert.Equal(StrToday, data.Scalar("SELECT DatePrintSeikyusho FROM TblDtOrderHanMain WHERE OrderNo = 2").ToString())
+        End Using
+    End Sub
+
 End Class

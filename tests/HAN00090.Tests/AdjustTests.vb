@@ -5,8 +5,8 @@ Imports Xunit
 
 ''' <summary>
 ''' HAN00090 一括請求売掛残額調整入力: F1 読込（顧客選択）→ F2 変更 → 調整方法1で金額入力 → F10 更新。
-''' 画面は frm_Main（表示する）。Load は起動引数をプロセスのコマンド行から読むので外し、Load が引数 "1","2"
-''' （NORRIDOR の起動）で作る状態（製品区分 2 = HHK、顧客入力区分 "1000"）をここで作る。
+''' 画面は frm_Main（表示し、Load も通す）。Load は起動引数をプロセスのコマンド行から読む: 試験のコマンド行にはタブが
+''' 無いので、NORRIDOR の起動引数 "1","2" はここで置いた値を Load が使う（AllData は Load が開く）。
 ''' </summary>
 Public Class AdjustTests
 
@@ -14,17 +14,20 @@ Public Class AdjustTests
         Return GetType(HAN00090.frm_Main).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, args)
     End Function
 
+    '開いた顧客選択画面の大きさ
+    Private Shared ObjSizSearch As Drawing.Size
+
     Private Shared Function P_NewForm(ByVal data As DataFolder, ByVal InStrCustomerCd As String) As HAN00090.frm_Main
-        HAN00090.ComMjVariable.PubIntProductOfKind = 2
-        HAN00090.ComMjVariable.PubStrProductNameShort = "HHK"
+        HAN00090.ComMjVariable.PubStrCtrl001 = "1"
+        HAN00090.ComMjVariable.PubStrCtrl002 = "2"
+        HAN00090.ComMjOLE.S_JetMdbCloseDataMdb()
         Dim frm As New HAN00090.frm_Main
-        RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "frm_Main_Load"), EventHandler)
-        GetType(HAN00090.frm_Main).GetField("ObjStrEntryAreaKbn", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "1000")
         frm.Show()
         Application.DoEvents()
         '顧客選択画面（ComFrmMfCustomerLine）では InStrCustomerCd を選ぶ
         data.OnForm = Sub(dlg As Form)
                           If dlg.Name = "ComFrmMfCustomerLine" Then
+                              ObjSizSearch = dlg.Size
                               HAN00090.ComMjVariable.PubStrSelectIndex2 = InStrCustomerCd
                               dlg.Close()
                           End If
@@ -34,7 +37,7 @@ Public Class AdjustTests
 
     ''' <summary>顧客 cd を F1 で読み、F2 変更にしたフォーム。</summary>
     Private Shared Function P_ChangeMode(ByVal data As DataFolder, ByVal cd As Integer) As HAN00090.frm_Main
-        data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, DeleteFlg) VALUES (" & cd & ", '1', '0')")
+        data.Exec("INSERT INTO TblMfCustomer (CustomerCd, KbnTraide, KbnCustomer, BillKubun, DeleteFlg) VALUES (" & cd & ", '1', '2', '2', '0')")
         Dim frm As HAN00090.frm_Main = P_NewForm(data, cd.ToString())
         frm.CmdFkey1.PerformClick()
         frm.CmdFkey2.PerformClick()
@@ -45,7 +48,11 @@ Public Class AdjustTests
     Public Sub F10_AddsTheAdjustmentRowAndTheReceivableTotal()
         Using data As New DataFolder()
             Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 5)
+            '顧客選択画面は画面の DPI の大きさ（Load が決める係数）で開き、選んだ顧客の区分はそれぞれの名称で出る
+            Assert.InRange(ObjSizSearch.Width, 700, 2000)
+            Assert.InRange(ObjSizSearch.Height, 500, 2000)
             Assert.Equal("5", frm.txtCustomerCd.Text)
+            Assert.Equal("得意先|法人|月次一括請求", frm.txtKbnTraide.Text & "|" & frm.txtKbnCustomer.Text & "|" & frm.txtBillKubun.Text)
             frm.RadioButton1.Checked = True
             frm.txtEntryGaku.Text = "45000"
             Run(frm, "S_ReCalc")

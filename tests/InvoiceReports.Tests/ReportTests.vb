@@ -22,6 +22,15 @@ Public Class ReportTests
         Return f
     End Function
 
+    ''' <summary>F5 as the user presses it; with a printer (a CUPS queue) the print dialog shows and is answered OK.</summary>
+    Private Shared Sub S_PressF5(ByVal f As frm_Main)
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Text = "Print").ToList().ForEach(Sub(o) CType(o.AcceptButton, Button).PerformClick())
+            t.Start()
+            S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5))
+        End Using
+    End Sub
+
     Private Shared Function P_PagesText(ByVal f As frm_Main) As String
         Return String.Join(vbLf, f.Viewer1.Document.Pages.Select(Function(p) p.Text))
     End Function
@@ -54,7 +63,7 @@ Public Class ReportTests
     Public Sub F5Print_WritesThePrintDateOfThePrintedOrder(ByVal InIntType As Integer, ByVal InStrField As String)
         Using d As New SlipData(InIntType)
             Dim f = P_MakeView(False)
-            S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5))
+            S_PressF5(f)
             '製品種別 2 は TblDtOrderHanMain
             Assert.Equal(Format(Now, "yyyy/MM/dd"), Left(d.Scalar("SELECT " & InStrField & " FROM TblDtOrderHanMain WHERE OrderNo=" & SlipData.OrderNo).ToString, 10))
             Assert.True(IsDBNull(d.Scalar("SELECT " & InStrField & " FROM TblDtOrderMain WHERE OrderNo=" & SlipData.OrderNo)))
@@ -82,7 +91,7 @@ Public Class ReportTests
     Public Sub F5Print_BulkBillTypesWriteNoPrintDate()
         Using d As New SlipData(202)
             Dim f = P_MakeView(False)
-            S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5))
+            S_PressF5(f)
             Assert.True(IsDBNull(d.Scalar("SELECT DatePrintSeikyusho FROM TblDtOrderHanMain WHERE OrderNo=" & SlipData.OrderNo)))
         End Using
     End Sub

@@ -52,15 +52,20 @@ Public Class ListTests
             Dim f = m.ShowMenu()
             Try
                 m.Sql("AllData.mdb", "INSERT INTO TblMfCustomer (CustomerCd, CutomerName, DeleteFlg) VALUES (7, '山田商店', '0')")
-                m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeNyukinHan (CustomerCd, NyukinDay, BlcNo, NyukinGaku, JishaFutanKin, TotalKin, KasanFlg, DeleteFlg) VALUES (7, '20261120', 1, 5000, 0, 5000, '0', '0')")
+                m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeNyukinHan (CustomerCd, NyukinDay, BlcNo, NyukinGaku, JishaFutanKin, TotalKin, KasanFlg, DeleteFlg) VALUES (7, '" & Date.Today.ToString("yyyyMMdd") & "', 1, 5000, 0, 5000, '0', '0')")
                 Dim csv As String = m.Exe("UrNuKn.csv")
                 Dim rows As Integer = -1
+                Dim refused As Integer = -1
                 Dim printed As Boolean = False
                 m.OnForm("ComRptUrikakeNyukinDataForm") = Sub(frm)
                                                               printed = True
                                                               frm.Close()
                                                           End Sub
                 m.OnForm("ComFrmDtUrikakeNrkLine") = Sub(frm)
+                                                         frm.Controls.Find("txtSelString1", True)(0).Text = "abc"   ' 顧客CD (first field)
+                                                         S_Key(frm, "CmdFkey1")
+                                                         refused = CType(frm.Controls.Find("FpSpread1", True)(0), FarPoint.Win.Spread.FpSpread).ActiveSheet.RowCount
+                                                         frm.Controls.Find("txtSelString1", True)(0).Text = ""   ' an empty keyword: no condition
                                                          S_Key(frm, "CmdFkey1")
                                                          rows = CType(frm.Controls.Find("FpSpread1", True)(0), FarPoint.Win.Spread.FpSpread).ActiveSheet.RowCount
                                                          P_Call(frm, "P_PutCsvData", csv, 0)
@@ -68,6 +73,8 @@ Public Class ListTests
                                                          frm.Close()
                                                      End Sub
                 MenuFolder.Press(f.BtnN2_10)
+                Assert.Equal(0, refused)
+                Assert.Contains("顧客コード で抽出する場合は 半角数値 を設定して下さい。", m.Messages)
                 Assert.Equal(1, rows)
                 Assert.True(printed)
                 Assert.Contains("5000", IO.File.ReadAllText(csv, Text.Encoding.Unicode).Replace(",", ""))

@@ -1,0 +1,201 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+Imports CarPrint8DB
+
+''' <summary>Issue #21: the main menu's start check, weight-tax lookup, version list, old-data deletion, database location and links.</summary>
+Public Class MainMenuJobTests
+
+    Private Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Control
+        Return frm.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Function Bin(ByVal name As String) As String
+        Return Path.Combine(MenuFolder.RepoRoot, "bin", name)
+    End Function
+
+    Private Shared Function Scalar(ByVal mdb As String, ByVal sql As String) As Object
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & mdb)
+            cn.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>With the built HAN00010.exe, CTM00010.exe and CP8GETE2 beside it, the start shows no pair-version message.</summary>
+    <Fact>
+    Public Sub StartFindsTheCompanionProgramsNewEnough()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            For Each name As String In {"HAN00010.exe", "CTM00010.exe", "CP8GETE2.DLL"}
+                File.Copy(Bin(name), m.Exe(name))
+            Next
+            Dim f As faMainMenu = m.ShowMenu()
+            Try
+                Assert.True(f.Visible)
+                Assert.DoesNotContain(dlg.Messages, Function(s) s.Contains("プログラムバージョンが古すぎます") OrElse s.Contains("プログラムが有りません"))
+                Assert.True(ComMjVariable.P_CheckPairPrgVersion(1, False))    ' the gate of the HAN00010 buttons
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>SHIFT+F9 重量税照会: continued inspection from 2017/05, 13年経過, 乗用: 1.5 t for 2 years = 5,700 × 3 × 2.</summary>
+    <Fact>
+    Public Sub WeightTaxLookupShowsTheTaxForAWeightAndYears()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim f As faMainMenu = m.ShowMenu()
+            Dim seen As String = ""
+            Try
+                dlg.Steps("ComFrmJuryoZei") = New Queue(Of Action(Of Form))({
+                    Sub(frm)
+                        CType(Ctl(frm, "CmbGenmenType"), ComboBox).SelectedIndex = 3
+                        Dim sh = CType(Ctl(frm, "FpSpread1"), FarPoint.Win.Spread.FpSpread).Sheets(0)
+                        For r As Integer = 0 To sh.RowCount - 1
+                            If sh.Cells(r, 3).Value & "" = "1.5t以下" Then seen = Ctl(frm, "CmbGenmenType").Text.Split(" "c)(0) & " " & sh.Cells(r, 5).Value
+                        Next
+                        frm.Close()
+                    End Sub})
+                MenuFolder.Press(f.Btn1_09S)
+                Assert.Equal("13年経過 34,200", seen)
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>管理 F2: the version list on the desktop names each file of CP8DB_VU.dat with its version or presence.</summary>
+    <Fact>
+    Public Sub VersionListNamesEachProgramWithItsVersion()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            File.Copy(Bin("CP8DB_VU.dat"), m.Exe("CP8DB_VU.dat"))
+            Dim desk As String = m.Exe("Desktop")
+            Directory.CreateDirectory(desk)
+            Dim oldDesk As String = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", desk)
+            Dim f As faMainMenu = m.ShowMenu()
+            Try
+                MenuFolder.Press(f.Btn6_02)
+                Dim lines As String() = File.ReadAllLines(Directory.GetFiles(desk, "C8DVI*.txt").Single(), Text.Encoding.GetEncoding("SHIFT-JIS"))
+                Dim ver As String = Diagnostics.FileVersionInfo.GetVersionInfo(m.Exe("CarPrint8DB.exe")).FileVersion
+                Assert.Contains(m.Folder & "\CarPrint8DB.exe  =  Ver." & ver, lines)
+                Assert.Contains(m.Folder & "\CP8GETE2.dll  =  Ver.8.20.1.5", lines)
+                Assert.Contains(m.Folder & "\HAN00010.exe  =  Ver.", lines)          ' listed, not in this folder
+                Assert.Contains(m.Folder & "\Data\PrtData.mdb  =  有り", lines)
+            Finally
+                Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", oldDesk)
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' 管理 SHIFT+F8 旧データ削除 a year back: of two deals saved by faMain with an accessory (line 1) and a special-spec line
+    ''' (line 10), the one paid two years ago is written to the text files and deleted, the one paid last month is kept.
+    ''' </summary>
+    <Fact>
+    Public Sub OldDataDeleteRemovesTheOldPaidDealAndKeepsTheOther()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim mdb As String = Path.Combine(m.DataDir, "AllData.mdb")
+            Dim outDir As String = m.Exe("Out")
+            Directory.CreateDirectory(outDir)
+            ComMjAPI.P_IniWrite(m.Exe("Environ.ini"), "AllData.mdb", "DELETE-OUT-DIR", outDir)
+            Dim f As faMainMenu = m.ShowMenu()
+            Try
+                Using fm As New faMain()
+                    For Each paid As Date In {Today.AddYears(-2), Today.AddMonths(-1)}
+                        MjVariable.S_WorkInit(1)
+                        MjVariable.PubStrFusokuhinNm(1, 0) = "フロアマット"
+                        MjVariable.PubStrFusokuhinNm(1, 9) = "寒冷地仕様"
+                        Assert.True(fm.P_ShahanSave())
+                        ' the payments are completed in 車販入金管理 (CP8DB015)
+                        Scalar(mdb, "UPDATE TblDtShahanMain SET DateNyukinComplete = '" & Format(paid, "yyyy/MM/dd") & "' WHERE OrderNo = " & MjVariable.PubStr_OrderNo(1))
+                    Next
+                End Using
+                dlg.Steps("ComFrmFileSelect") = New Queue(Of Action(Of Form))({
+                    Sub(frm)
+                        Ctl(frm, "txtEntDate").Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
+                        Dialogs.Click(Ctl(frm, "CmdKey10"))
+                    End Sub})
+                MenuFolder.Press(f.Btn6_08S)
+                Assert.Contains(dlg.Messages, Function(s) s.StartsWith("車 販 注 文 デ ー タ  を 1 件削除しました。"))
+                Assert.Equal("2", Scalar(mdb, "SELECT group_concat(OrderNo) FROM TblDtShahanMain") & "")
+                Assert.Equal("寒冷地仕様", Scalar(mdb, "SELECT FusokuhinNm1 FROM TblDtShahanSubFuzokuT WHERE OrderNo = 2"))
+                Dim line As String = File.ReadAllLines(Directory.GetFiles(outDir, "ShimeCarF*.CSV").Single(), Text.Encoding.Unicode)(1)
+                Assert.StartsWith("1" & vbTab & "フロアマット" & vbTab, line)
+                Assert.Contains(vbTab & "寒冷地仕様" & vbTab, line)
+                Assert.Single(Directory.GetFiles(outDir, "ShimeCarD*.CSV"))
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>管理 SHIFT+F11 データベース指定: an AllData.mdb chosen in the file dialog (a / path here) names its folder.</summary>
+    <Fact>
+    Public Sub DatabaseLocationTakesTheChosenFolder()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim second As String = m.Exe("Data2")
+            Directory.CreateDirectory(second)
+            File.Copy(Path.Combine(m.DataDir, "AllData.mdb"), Path.Combine(second, "AllData.mdb"))
+            Dim f As faMainMenu = m.ShowMenu()
+            Dim shown As String = ""
+            Try
+                Dim fileForm As Form = Nothing
+                dlg.Steps("ComFrmFileSelect") = New Queue(Of Action(Of Form))({
+                    Sub(frm)
+                        fileForm = frm
+                        Dialogs.Click(Ctl(frm, "CmdKey5"))      ' F5:指定 opens the file dialog; the step below answers it
+                        shown = Ctl(frm, "lblInfo3").Text
+                        frm.Close()
+                    End Sub})
+                dlg.Steps("DialogForm") = New Queue(Of Action(Of Form))({
+                    Sub(frm)
+                        Dim fd As Object = fileForm.GetType().GetProperty("OpenFileDialog1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(fileForm)
+                        Dim field = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(fd)
+                        CType(field("fileNameComboBox"), ComboBox).Text = Path.Combine(second, "AllData.mdb")
+                        Dialogs.Click(CType(field("openSaveButton"), Button))
+                    End Sub})
+                MenuFolder.Press(f.Btn6_11S)
+                Assert.Equal("選択した新しいデータベースファイル" & vbCrLf & second & "/AllData.mdb", shown)
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>データ入力 F10 (recycle site) hands its URL, F11 (offline help) the help file, to xdg-open.</summary>
+    <Fact>
+    Public Sub LinkAndHelpButtonsHandTheirTargetToTheDesktopOpener()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim opened As String = m.Exe("opened.txt")
+            File.WriteAllText(m.Exe("xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
+            Diagnostics.Process.Start("chmod", "+x '" & m.Exe("xdg-open") & "'").WaitForExit()
+            File.WriteAllText(m.Exe("CP8DBHELP.pdf"), "%PDF-1.4")
+            Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+            Environment.SetEnvironmentVariable("PATH", m.Folder & ":" & oldPath)
+            Dim f As faMainMenu = m.ShowMenu()
+            Try
+                MenuFolder.Press(f.Btn1_10)
+                MenuFolder.Press(f.Btn1_11)
+                For i As Integer = 1 To 50
+                    If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= 2 Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.Equal({"http://www.jars.gr.jp/", m.Folder & "/CP8DBHELP.pdf"}, File.ReadAllLines(opened).OrderBy(Function(s) s.Length).ToArray())
+                Assert.True(f.Visible)
+            Finally
+                Environment.SetEnvironmentVariable("PATH", oldPath)
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+End Class
