@@ -481,6 +481,7 @@ Partial Public Class frm_InportGoods
                 Case 4 'CP8DB
                 Case 3
             End Select
+            Me.Enabled = True   '無効のままの画面は閉じない（Mono）ので、閉じる前に有効に戻す
             Me.Close()
         End If
 

@@ -38,7 +38,7 @@ Public Class CarSaleListTests
     End Function
 
     Private Shared Function Btn(ByVal f As faMainMenu, ByVal name As String) As Button
-        Return CType(f.Controls.Find(name, True)(0), Button)
+        Return CType(Ctl(f, name), Button)
     End Function
 
     ''' <summary>
@@ -50,9 +50,8 @@ Public Class CarSaleListTests
     <InlineData("Btn1_01", "Btn1_02")>
     <InlineData("Btn1_02S", "Btn1_04")>
     Public Sub DealChosenInTheChangeListIsChangedAndF12BringsTheMenuBack(ByVal newButton As String, ByVal listButton As String)
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
+        MenuFolder.WithMenu(
+            Sub(m, f, dlg)
                 NewDeal(dlg, Btn(f, newButton), "山田太郎", "1,000,000")
                 NewDeal(dlg, Btn(f, newButton), "鈴木花子", "2,000,000")
                 Dim rows As Integer, seen As String = ""
@@ -70,11 +69,7 @@ Public Class CarSaleListTests
                 Assert.Equal("山田一郎", Scalar(mdb, "SELECT CutomerName FROM TblDtShahanMain WHERE OrderNo = 1"))
                 Assert.Equal(StrToday, Scalar(mdb, "SELECT DateEstimate FROM TblDtShahanMain WHERE OrderNo = 1"))
                 Assert.True(f.Visible)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
+            End Sub)
     End Sub
 
     ''' <summary>
@@ -87,9 +82,8 @@ Public Class CarSaleListTests
     <InlineData("Btn1_01", "Btn1_03", True)>
     <InlineData("Btn1_02S", "Btn1_03S", True)>
     Public Sub DealChosenInACopyListIsSavedAsANewNumber(ByVal newButton As String, ByVal listButton As String, ByVal isOrder As Boolean)
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
+        MenuFolder.WithMenu(
+            Sub(m, f, dlg)
                 NewDeal(dlg, Btn(f, newButton), "山田太郎", "1,000,000")
                 dlg.Steps("faMain") = Steps(Sub(frm)
                                                 Dialogs.Click(Ctl(frm, "CmdSave"))
@@ -101,11 +95,7 @@ Public Class CarSaleListTests
                 Assert.Equal("山田太郎|1000000", Scalar(mdb, "SELECT CutomerName || '|' || CAST(SharyoHontaiKin AS INTEGER) FROM TblDtShahanMain WHERE OrderNo = 2"))
                 Assert.Equal(If(isOrder, StrToday, ""), Scalar(mdb, "SELECT DateOrder FROM TblDtShahanMain WHERE OrderNo = 2"))
                 Assert.True(f.Visible)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
+            End Sub)
     End Sub
 
     ''' <summary>
@@ -116,10 +106,9 @@ Public Class CarSaleListTests
     <InlineData("RbtnDateOutEst0Yes", True)>
     <InlineData("RbtnDateOutEst1No", False)>
     Public Sub PrintDateOptionAndNewUsedDefaultReachANewEstimate(ByVal dateRadio As String, ByVal printsDate As Boolean)
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Dim pages As String = ""
-            Try
+        MenuFolder.WithMenu(
+            Sub(m, f, dlg)
+                Dim pages As String = ""
                 dlg.Steps("f_SetMargineSet") = Steps(Sub(frm)
                                                          CType(Ctl(frm, dateRadio), RadioButton).Checked = True
                                                          CType(Ctl(frm, "CmbShinChuKbnNm"), ComboBox).SelectedIndex = 0     ' 新車
@@ -137,11 +126,7 @@ Public Class CarSaleListTests
                 MenuFolder.Press(f.Btn1_01)
                 Assert.Equal(printsDate, pages.Contains(MjComStringProc.P_DateFormat2(StrToday, 14)))
                 Assert.Contains("◎　新　車　◎", pages)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
+            End Sub)
     End Sub
 
     Private Shared Function All(ByVal ctl As Control) As IEnumerable(Of Control)
@@ -151,15 +136,14 @@ Public Class CarSaleListTests
     ''' <summary>faMain and its trade-in form fTradein (with its その他設定 menu) show captions, not control names; no field caption of fTradein is blank.</summary>
     <Fact>
     Public Sub FaMainAndTradeInShowCaptionsNotControlNames()
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Dim named As New List(Of String), blank As Integer = -1
-            Dim check = Sub(frm As Form, items As IEnumerable(Of ToolStripItem))
-                            Dim names = All(frm).Select(Function(c) c.Name).Concat(items.Select(Function(i) i.Name)).ToList()
-                            named.AddRange(All(frm).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is Button).Select(Function(c) c.Text) _
-                                           .Concat(items.Select(Function(i) i.Text)).Where(Function(t) t <> "" AndAlso names.Contains(t)))
-                        End Sub
-            Try
+        MenuFolder.WithMenu(
+            Sub(m, f, dlg)
+                Dim named As New List(Of String), blank As Integer = -1
+                Dim check = Sub(frm As Form, items As IEnumerable(Of ToolStripItem))
+                                Dim names = All(frm).Select(Function(c) c.Name).Concat(items.Select(Function(i) i.Name)).ToList()
+                                named.AddRange(All(frm).Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is Button).Select(Function(c) c.Text) _
+                                               .Concat(items.Select(Function(i) i.Text)).Where(Function(t) t <> "" AndAlso names.Contains(t)))
+                            End Sub
                 dlg.Steps("fTradein") = Steps(Sub(frm)
                                                   check(frm, CType(frm, fTradein).mSetEtc.DropDownItems.Cast(Of ToolStripItem)())
                                                   blank = All(frm).OfType(Of Label)().Count(Function(l) l.Visible AndAlso l.Text = "")
@@ -173,10 +157,6 @@ Public Class CarSaleListTests
                 MenuFolder.Press(f.Btn1_01)
                 Assert.Empty(named)
                 Assert.Equal(0, blank)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
+            End Sub)
     End Sub
 End Class

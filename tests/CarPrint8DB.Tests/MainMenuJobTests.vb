@@ -2,43 +2,23 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 Imports CarPrint8DB
+Imports CarPrint8DB.Tests.CarSaleTests
 
 ''' <summary>Issue #21: the main menu's start check, weight-tax lookup, version list, old-data deletion, database location and links.</summary>
 Public Class MainMenuJobTests
-
-    Private Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Control
-        Return frm.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Function Bin(ByVal name As String) As String
-        Return Path.Combine(MenuFolder.RepoRoot, "bin", name)
-    End Function
-
-    Private Shared Function Scalar(ByVal mdb As String, ByVal sql As String) As Object
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & mdb)
-            cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
 
     ''' <summary>With the built HAN00010.exe, CTM00010.exe and CP8GETE2 beside it, the start shows no pair-version message.</summary>
     <Fact>
     Public Sub StartFindsTheCompanionProgramsNewEnough()
         Using m As New MenuFolder(), dlg As New Dialogs()
             For Each name As String In {"HAN00010.exe", "CTM00010.exe", "CP8GETE2.DLL"}
-                File.Copy(Bin(name), m.Exe(name))
+                File.Copy(MenuFolder.Bin(name), m.Exe(name))
             Next
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
+            m.WithMenu(Sub(f)
                 Assert.True(f.Visible)
                 Assert.DoesNotContain(dlg.Messages, Function(s) s.Contains("プログラムバージョンが古すぎます") OrElse s.Contains("プログラムが有りません"))
                 Assert.True(ComMjVariable.P_CheckPairPrgVersion(1, False))    ' the gate of the HAN00010 buttons
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -46,9 +26,8 @@ Public Class MainMenuJobTests
     <Fact>
     Public Sub WeightTaxLookupShowsTheTaxForAWeightAndYears()
         Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Dim seen As String = ""
-            Try
+            m.WithMenu(Sub(f)
+                Dim seen As String = ""
                 dlg.Steps("ComFrmJuryoZei") = New Queue(Of Action(Of Form))({
                     Sub(frm)
                         CType(Ctl(frm, "CmbGenmenType"), ComboBox).SelectedIndex = 3
@@ -60,10 +39,7 @@ Public Class MainMenuJobTests
                     End Sub})
                 MenuFolder.Press(f.Btn1_09S)
                 Assert.Equal("13年経過 34,200", seen)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -71,24 +47,23 @@ Public Class MainMenuJobTests
     <Fact>
     Public Sub VersionListNamesEachProgramWithItsVersion()
         Using m As New MenuFolder(), dlg As New Dialogs()
-            File.Copy(Bin("CP8DB_VU.dat"), m.Exe("CP8DB_VU.dat"))
+            File.Copy(MenuFolder.Bin("CP8DB_VU.dat"), m.Exe("CP8DB_VU.dat"))
             Dim desk As String = m.Exe("Desktop")
             Directory.CreateDirectory(desk)
             Dim oldDesk As String = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
             Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", desk)
-            Dim f As faMainMenu = m.ShowMenu()
             Try
-                MenuFolder.Press(f.Btn6_02)
-                Dim lines As String() = File.ReadAllLines(Directory.GetFiles(desk, "C8DVI*.txt").Single(), Text.Encoding.GetEncoding("SHIFT-JIS"))
-                Dim ver As String = Diagnostics.FileVersionInfo.GetVersionInfo(m.Exe("CarPrint8DB.exe")).FileVersion
-                Assert.Contains(m.Folder & "\CarPrint8DB.exe  =  Ver." & ver, lines)
-                Assert.Contains(m.Folder & "\CP8GETE2.dll  =  Ver.8.20.1.5", lines)
-                Assert.Contains(m.Folder & "\HAN00010.exe  =  Ver.", lines)          ' listed, not in this folder
-                Assert.Contains(m.Folder & "\Data\PrtData.mdb  =  有り", lines)
+                m.WithMenu(Sub(f)
+                    MenuFolder.Press(f.Btn6_02)
+                    Dim lines As String() = File.ReadAllLines(Directory.GetFiles(desk, "C8DVI*.txt").Single(), Text.Encoding.GetEncoding("SHIFT-JIS"))
+                    Dim ver As String = Diagnostics.FileVersionInfo.GetVersionInfo(m.Exe("CarPrint8DB.exe")).FileVersion
+                    Assert.Contains(m.Folder & "\CarPrint8DB.exe  =  Ver." & ver, lines)
+                    Assert.Contains(m.Folder & "\CP8GETE2.dll  =  Ver.8.20.1.5", lines)
+                    Assert.Contains(m.Folder & "\HAN00010.exe  =  Ver.", lines)          ' listed, not in this folder
+                    Assert.Contains(m.Folder & "\Data\PrtData.mdb  =  有り", lines)
+                End Sub)
             Finally
                 Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", oldDesk)
-                f.Close()
-                f.Dispose()
             End Try
         End Using
     End Sub
@@ -104,8 +79,7 @@ Public Class MainMenuJobTests
             Dim outDir As String = m.Exe("Out")
             Directory.CreateDirectory(outDir)
             ComMjAPI.P_IniWrite(m.Exe("Environ.ini"), "AllData.mdb", "DELETE-OUT-DIR", outDir)
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
+            m.WithMenu(Sub(f)
                 Using fm As New faMain()
                     For Each paid As Date In {Today.AddYears(-2), Today.AddMonths(-1)}
                         MjVariable.S_WorkInit(1)
@@ -129,10 +103,7 @@ Public Class MainMenuJobTests
                 Assert.StartsWith("1" & vbTab & "フロアマット" & vbTab, line)
                 Assert.Contains(vbTab & "寒冷地仕様" & vbTab, line)
                 Assert.Single(Directory.GetFiles(outDir, "ShimeCarD*.CSV"))
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -143,9 +114,8 @@ Public Class MainMenuJobTests
             Dim second As String = m.Exe("Data2")
             Directory.CreateDirectory(second)
             File.Copy(Path.Combine(m.DataDir, "AllData.mdb"), Path.Combine(second, "AllData.mdb"))
-            Dim f As faMainMenu = m.ShowMenu()
-            Dim shown As String = ""
-            Try
+            m.WithMenu(Sub(f)
+                Dim shown As String = ""
                 Dim fileForm As Form = Nothing
                 dlg.Steps("ComFrmFileSelect") = New Queue(Of Action(Of Form))({
                     Sub(frm)
@@ -163,10 +133,7 @@ Public Class MainMenuJobTests
                     End Sub})
                 MenuFolder.Press(f.Btn6_11S)
                 Assert.Equal("選択した新しいデータベースファイル" & vbCrLf & second & "/AllData.mdb", shown)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
+            End Sub)
         End Using
     End Sub
 
@@ -180,20 +147,19 @@ Public Class MainMenuJobTests
             File.WriteAllText(m.Exe("CP8DBHELP.pdf"), "%PDF-1.4")
             Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
             Environment.SetEnvironmentVariable("PATH", m.Folder & ":" & oldPath)
-            Dim f As faMainMenu = m.ShowMenu()
             Try
-                MenuFolder.Press(f.Btn1_10)
-                MenuFolder.Press(f.Btn1_11)
-                For i As Integer = 1 To 50
-                    If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= 2 Then Exit For
-                    Threading.Thread.Sleep(100)
-                Next
-                Assert.Equal({"http://www.jars.gr.jp/", m.Folder & "/CP8DBHELP.pdf"}, File.ReadAllLines(opened).OrderBy(Function(s) s.Length).ToArray())
-                Assert.True(f.Visible)
+                m.WithMenu(Sub(f)
+                    MenuFolder.Press(f.Btn1_10)
+                    MenuFolder.Press(f.Btn1_11)
+                    For i As Integer = 1 To 50
+                        If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= 2 Then Exit For
+                        Threading.Thread.Sleep(100)
+                    Next
+                    Assert.Equal({"http://www.jars.gr.jp/", m.Folder & "/CP8DBHELP.pdf"}, File.ReadAllLines(opened).OrderBy(Function(s) s.Length).ToArray())
+                    Assert.True(f.Visible)
+                End Sub)
             Finally
                 Environment.SetEnvironmentVariable("PATH", oldPath)
-                f.Close()
-                f.Dispose()
             End Try
         End Using
     End Sub

@@ -22,13 +22,17 @@ Friend NotInheritable Class MenuFolder
         End Get
     End Property
 
+    ''' <summary>A file of the build's bin/.</summary>
+    Public Shared Function Bin(ByVal name As String) As String
+        Return Path.Combine(RepoRoot, "bin", name)
+    End Function
+
     Public Sub New(Optional ByVal withCP8DB011 As Boolean = True)
-        Dim bin As String = Path.Combine(RepoRoot, "bin")
         File.Copy(GetType(CarPrint8DB.faMainMenu).Assembly.Location, Exe("CarPrint8DB.exe"))
         For Each name As String In {"CP8GETE2.dll", "CP8GETNTP.dll", "Mono.Data.Sqlite.dll"}
-            File.Copy(Path.Combine(bin, name), Exe(name))
+            File.Copy(Bin(name), Exe(name))
         Next
-        If withCP8DB011 Then File.Copy(Path.Combine(bin, "CP8DB011.exe"), Exe("CP8DB011.exe"))
+        If withCP8DB011 Then File.Copy(Bin("CP8DB011.exe"), Exe("CP8DB011.exe"))
         Directory.CreateDirectory(DataDir)
         Schema("TempDat1", Exe("TempDat1.mdb"))
         For Each db As String In {"AllData", "PrtData", "ZdataLog", "PostNo"}
@@ -79,6 +83,24 @@ Friend NotInheritable Class MenuFolder
         Windows.Forms.Application.DoEvents()
         Return f
     End Function
+
+    ''' <summary>Shows the main menu (<see cref="ShowMenu"/>), runs a test's steps with it up and closes it afterwards.</summary>
+    Public Sub WithMenu(ByVal act As Action(Of CarPrint8DB.faMainMenu))
+        Dim f As CarPrint8DB.faMainMenu = ShowMenu()
+        Try
+            act(f)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Runs a test's steps with the main menu up (its start makes the tables) and closes the menu afterwards.</summary>
+    Public Shared Sub WithMenu(ByVal act As Action(Of MenuFolder, CarPrint8DB.faMainMenu, Dialogs))
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            m.WithMenu(Sub(f) act(m, f, dlg))
+        End Using
+    End Sub
 
     ''' <summary>Presses a menu button as a click does (also when its tab is not the one on view).</summary>
     Public Shared Sub Press(ByVal btn As Windows.Forms.Button)

@@ -12,9 +12,8 @@ Public Class PrintLayoutTests
     ''' </summary>
     <Fact>
     Public Sub LayoutSavedOnF12IsShownAgainAndUsedByTheEstimate()
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
+        MenuFolder.WithMenu(
+            Sub(m, f, dlg)
                 Dim printer As String = MjComPrinter.P_PrinterGetUsing()   ' the default CUPS queue (none: the form could not close)
                 Assert.NotEqual("", printer)
                 Dim shown As New List(Of String)
@@ -46,10 +45,6 @@ Public Class PrintLayoutTests
                 Dim name = rpt.Document.Pages(0).Items.First(Function(i) i.Text = ComMjVariable.PubStr_UserName1)
                 Assert.Equal("IPAGothic", name.Font.Name)
                 Assert.Equal(14.0!, name.Font.SizeInPoints)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
+            End Sub)
     End Sub
 End Class

@@ -22,24 +22,11 @@ Public Class SettingsTests
         Return String.Join(vbLf, Enumerable.Range(0, rpt.Document.Pages.Count).Select(Function(i) rpt.Document.Pages(i).Text))
     End Function
 
-    ''' <summary>Runs a test's steps with the main menu up (its start makes the tables) and closes the menu afterwards.</summary>
-    Private Shared Sub WithMenu(ByVal act As Action(Of MenuFolder, faMainMenu, Dialogs))
-        Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim f As faMainMenu = m.ShowMenu()
-            Try
-                act(m, f, dlg)
-            Finally
-                f.Close()
-                f.Dispose()
-            End Try
-        End Using
-    End Sub
-
     ''' <summary>Btn2_10S's path (P_MyMenuControlStart "mSetEtcSetDefault") → f_SetDefault: the new/used default chosen is saved
     ''' on exit (CarPrn17.ini) and a new deal starts with it.</summary>
     <Fact>
     Public Sub DefaultSavedByTheFormIsTheNewDealsDefault()
-        WithMenu(
+        MenuFolder.WithMenu(
             Sub(m, f, dlg)
                 dlg.Steps("f_SetDefault") = New Queue(Of Action(Of Form))({
                     Sub(frm)
@@ -57,7 +44,7 @@ Public Class SettingsTests
     ''' back page "しない" (Rbtn_A4OrderNo0) is the "0" that the order reports read as a provisional order (line 25).</summary>
     <Fact>
     Public Sub RadioChoiceOfTheMarginFormIsSavedAndShownAgain()
-        WithMenu(
+        MenuFolder.WithMenu(
             Sub(m, f, dlg)
                 Dim seen As Boolean = False
                 dlg.Steps("f_SetMargineSet") = New Queue(Of Action(Of Form))({
@@ -81,7 +68,7 @@ Public Class SettingsTests
     ''' that the company-name settings (CP8DB004) save in Name2 say so: position 1 car order, position 2 car estimate.</summary>
     <Fact>
     Public Sub InvoiceNumberIsPrintedOnTheEstimateAsSet()
-        WithMenu(
+        MenuFolder.WithMenu(
             Sub(m, f, dlg)
                 Dim mdb As String = IO.Path.Combine(m.DataDir, "AllData.mdb")
                 Sql(mdb, "INSERT INTO TblMfCarEtc (GrpCd, DtlKey, Name1, Name2, DeleteFlg) VALUES (10, 18, ?, ?, '0')", "T1234567890123", "100000000")
@@ -95,7 +82,7 @@ Public Class SettingsTests
     ''' <summary>The stock-car list run on the stock cars in AllData: its pages hold each car (name, chassis number, purchase price).</summary>
     <Fact>
     Public Sub StockCarListPagesHoldTheCars()
-        WithMenu(
+        MenuFolder.WithMenu(
             Sub(m, f, dlg)
                 Dim ins As String = "INSERT INTO TblDtZaikoCarNew (CustCarIdKey, CarName, CarKindNm, ShadaiBango, DateShiire, ShirePrice, ShireTax, DeleteFlg) " &
                                     "VALUES (?, ?, ?, ?, ?, ?, ?, '0')"
