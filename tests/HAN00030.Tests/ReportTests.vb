@@ -14,13 +14,9 @@ Public Class ReportTests
         GetType(frm_Main).GetMethod(InStrName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
     End Sub
 
-    ''' <summary>F5 as the user presses it; with a printer (a CUPS queue) the print dialog shows and is answered OK.</summary>
+    ''' <summary>F5 as the user presses it (the print dialog, where a printer shows one, answered OK).</summary>
     Private Shared Sub S_PressF5(ByVal f As frm_Main)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Text = "Print").ToList().ForEach(Sub(o) CType(o.AcceptButton, Button).PerformClick())
-            t.Start()
-            S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5))
-        End Using
+        SlipData.PressAnsweringPrintDialog(Sub() S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5)))
     End Sub
 
     Private Shared Function P_MakeView() As frm_Main

@@ -22,13 +22,9 @@ Public Class ReportTests
         Return f
     End Function
 
-    ''' <summary>F5 as the user presses it; with a printer (a CUPS queue) the print dialog shows and is answered OK.</summary>
+    ''' <summary>F5 as the user presses it (the print dialog, where a printer shows one, answered OK).</summary>
     Private Shared Sub S_PressF5(ByVal f As frm_Main)
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Text = "Print").ToList().ForEach(Sub(o) CType(o.AcceptButton, Button).PerformClick())
-            t.Start()
-            S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5))
-        End Using
+        SlipData.PressAnsweringPrintDialog(Sub() S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5)))
     End Sub
 
     Private Shared Function P_PagesText(ByVal f As frm_Main) As String

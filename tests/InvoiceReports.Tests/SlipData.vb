@@ -99,4 +99,13 @@ Friend NotInheritable Class SlipData
         Catch
         End Try
     End Sub
+    ''' <summary>Runs a key press that prints; with a printer (a CUPS queue) the print dialog shows and is answered OK.</summary>
+    Public Shared Sub PressAnsweringPrintDialog(ByVal InPress As Action)
+        Using t As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub() System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(o) o.Visible AndAlso o.Text = "Print").ToList().ForEach(Sub(o) CType(o.AcceptButton, System.Windows.Forms.Button).PerformClick())
+            t.Start()
+            InPress()
+        End Using
+    End Sub
+
 End Class
