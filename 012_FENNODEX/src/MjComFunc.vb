@@ -1151,6 +1151,13 @@ Jump:
         'プログラムが終了するまで待機 （起動したＥＸＥが終了するまでは，スタート元は待機）
         myPro.WaitForExit()
 
+        ' Mono (X11)：Shift・Ctrl・Alt の押下は Mono が自分で覚えていて、画面が X のフォーカスを失った時にだけ消す
+        ' （X11Keyboard.ResetKeyState）。ウィンドウマネージャの無い X では非表示の間にその時が来ず、起動した画面が
+        ' 出るまで押していた Shift の離しはそのプログラムに届くので、戻った画面の次の F キーが SHIFT+F キーになる。
+        ' フォーカスを失った時と同じく消してから画面を戻す（Windows・X11 以外では objKeyboard が Nothing）。
+        Dim objKeyboard As Object = Type.GetType("System.Windows.Forms.XplatUIX11, " & GetType(System.Windows.Forms.Form).Assembly.FullName)?.GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        If objKeyboard IsNot Nothing Then Call objKeyboard.ResetKeyState(IntPtr.Zero, Nothing)
+
         ' Reached only after the started program has exited; the calling thread is blocked until
         ' then, and the form is re-enabled here.
         InFormObject.Enabled = True

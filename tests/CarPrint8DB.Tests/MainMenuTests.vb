@@ -62,6 +62,30 @@ Public Class MainMenuTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue #31: 各種設定1 SHIFT+F5 starts CP8DB002 for 付属品設定 (…1, 6). Shift is let go while that program is up, so the
+    ''' hidden menu never gets its key-up; the next plain F6 still starts 装備品種類設定 (…1, 7), not SHIFT+F6's (…1, 1).
+    ''' </summary>
+    <Fact>
+    Public Sub PlainFKeyAfterAShiftFKeyStartStartsItsOwnJob()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            IO.File.Copy(m.Exe("CP8DB011.exe"), m.Exe("CP8DB002.exe"))    ' the CP8DB011 stand-in logs the line it got
+            m.WithMenu(Sub(f)
+                f.TabControl1.SelectedIndex = 1
+                Const NP As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+                ' Shift pressed on the menu, in Mono's (X11) own key table that KeyEventArgs.Modifiers come from
+                Dim kb As Object = Type.GetType("System.Windows.Forms.XplatUIX11, " & GetType(Windows.Forms.Form).Assembly.FullName).GetField("Keyboard", NP).GetValue(Nothing)
+                CType(kb.GetType().GetField("key_state_table", NP).GetValue(kb), Byte())(Windows.Forms.Keys.ShiftKey) = &H80
+                For Each k As Windows.Forms.Keys In {Windows.Forms.Keys.F5, Windows.Forms.Keys.F6}   ' as the menu's window gets them
+                    GetType(Windows.Forms.Control).GetMethod("WndProc", NP).Invoke(f, {Windows.Forms.Message.Create(f.Handle, &H100, New IntPtr(k), IntPtr.Zero)})
+                Next
+                Dim lines As String() = IO.File.ReadAllLines(m.Exe("CP8DB011_LOG.TXT"), Text.Encoding.UTF8).Where(Function(l) l.Contains(vbTab)).ToArray()
+                Assert.EndsWith(vbTab & "1" & vbTab & "6", lines(lines.Length - 2).Trim(""""c))
+                Assert.EndsWith(vbTab & "1" & vbTab & "7", lines.Last().Trim(""""c))
+            End Sub)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BackupThenRestoreBringsAllDataBack()
         Using m As New MenuFolder(), dlg As New Dialogs()
