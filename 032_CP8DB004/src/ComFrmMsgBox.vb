@@ -516,7 +516,9 @@ Public Class ComFrmMsgBox
                 End Select
         End Select
 
-        ' Close raises FormClosed, which disposes the form.
+        ' DialogResult ends ShowDialog also when Mono takes the calling modal list as the active form
+        ' and ignores Close; either way FormClosed disposes the form.
+        Me.DialogResult = DialogResult.OK
         Me.Close()
 
     End Sub

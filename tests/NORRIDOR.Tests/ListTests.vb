@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 Imports Xunit
 Imports NORRIDOR
@@ -13,6 +14,21 @@ Public Class ListTests
     Private Shared Function P_Call(ByVal frm As Form, ByVal name As String, ParamArray args() As Object) As Object
         Return frm.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, args)
     End Function
+
+    <DllImport("libX11.so.6")> Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11.so.6")> Private Shared Function XSetInputFocus(ByVal dpy As IntPtr, ByVal win As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
+    End Function
+    <DllImport("libX11.so.6")> Private Shared Function XCloseDisplay(ByVal dpy As IntPtr) As Integer
+    End Function
+
+    ''' <summary>Gives the X keyboard focus to a window, as a window manager does to the window it keeps active (1: back
+    ''' to the pointer's window); Mono takes that window's form as Form.ActiveForm.</summary>
+    Private Shared Sub S_XFocus(ByVal win As IntPtr)
+        Dim dpy As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XSetInputFocus(dpy, win, 1, IntPtr.Zero)
+        XCloseDisplay(dpy)
+    End Sub
 
     <Fact>
     Public Sub ReceivablesListShowsExportsAndPrintsTheRows()
@@ -79,6 +95,44 @@ Public Class ListTests
                 Assert.True(printed)
                 Assert.Contains("5000", IO.File.ReadAllText(csv, Text.Encoding.Unicode).Replace(",", ""))
             Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>The payments list's F1 key refuses a non-numeric 顧客CD while the list (itself a ShowDialog) stays the
+    ''' active window: one OK closes the message, the focus is back in the box, and the list lists again.</summary>
+    <Fact>
+    Public Sub PaymentsListRefusalClosesWithOneOkWhileTheListIsActive()
+        Using m As New MenuFolder()
+            Dim f = m.ShowMenu()
+            Try
+                For Each d As Integer In {5, 12}                           ' customer d paid d days ago
+                    m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeNyukinHan (CustomerCd, NyukinDay, BlcNo, NyukinGaku, JishaFutanKin, TotalKin, KasanFlg, DeleteFlg) VALUES (" & d & ", '" & Date.Today.AddDays(-d).ToString("yyyyMMdd") & "', 1, 1000, 0, 1000, '0', '0')")
+                Next
+                Dim focused As String = "", listed As String = ""
+                Dim guard As New Timer() With {.Interval = 5000}
+                AddHandler guard.Tick, Sub() S_XFocus(New IntPtr(1))   ' lets the answer through when OK did not close the box
+                m.OnForm("ComFrmDtUrikakeNrkLine") = Sub(frm)
+                                                         S_XFocus(frm.Handle)
+                                                         frm.Controls.Find("txtSelString1", True)(0).Text = "abc"
+                                                         guard.Start()
+                                                         P_Call(frm, "ComFrmDtUrikakeNrkLine_KeyDown", frm, New KeyEventArgs(Keys.F1))
+                                                         guard.Stop()
+                                                         focused = frm.ActiveControl.Name
+                                                         frm.Controls.Find("txtSelString1", True)(0).Text = ""
+                                                         frm.Controls.Find("txtDateSta", True)(0).Text = Date.Today.AddDays(-7).ToString("yyyy/MM/dd")
+                                                         P_Call(frm, "ComFrmDtUrikakeNrkLine_KeyDown", frm, New KeyEventArgs(Keys.F1))
+                                                         Dim sheet = CType(frm.Controls.Find("FpSpread1", True)(0), FarPoint.Win.Spread.FpSpread).ActiveSheet
+                                                         listed = sheet.RowCount & ":" & sheet.Cells(0, 8).Value
+                                                         frm.Close()
+                                                     End Sub
+                MenuFolder.Press(f.BtnN2_10)
+                Assert.Equal(1, m.Messages.Count)                          ' the box was answered once
+                Assert.Equal("txtSelString1", focused)
+                Assert.Equal("1:5", listed)
+            Finally
+                S_XFocus(New IntPtr(1))
                 f.Close()
             End Try
         End Using
