@@ -73,10 +73,15 @@ Partial Public Class faMainMenu
                         Call S_CmdF10KeyRun()
 
 
-                        ' Every F10 branch sends ESC afterwards, and a SendKeys error is ignored
-                        ' so the key handler still finishes.
+                        ' Every F10 branch sends ESC afterwards, on Windows only (it closes the menu
+                        ' that Windows opens on F10), and a SendKeys error is ignored so the key
+                        ' handler still finishes. Mono opens no such menu, and its SendKeys makes the
+                        ' ESC a key with key code 0, which libX11's input method takes for a composed
+                        ' string of its own and can crash the program on.
                         On Error Resume Next
-                        SendKeys.Send("{ESC}")
+                        If Type.GetType("Mono.Runtime") Is Nothing Then
+                            SendKeys.Send("{ESC}")
+                        End If
                         On Error GoTo 0
 
                     Case Keys.F11
@@ -122,7 +127,9 @@ Partial Public Class faMainMenu
 
 
                         On Error Resume Next
-                        SendKeys.Send("{ESC}")
+                        If Type.GetType("Mono.Runtime") Is Nothing Then
+                            SendKeys.Send("{ESC}")
+                        End If
                         On Error GoTo 0
 
                     Case Keys.F11
@@ -164,7 +171,9 @@ Partial Public Class faMainMenu
 
 
                     On Error Resume Next
-                    SendKeys.Send("{ESC}")
+                    If Type.GetType("Mono.Runtime") Is Nothing Then
+                        SendKeys.Send("{ESC}")
+                    End If
                     On Error GoTo 0
 
                 Case Keys.F11

@@ -141,27 +141,63 @@ Public Class MainMenuJobTests
     <Fact>
     Public Sub LinkAndHelpButtonsHandTheirTargetToTheDesktopOpener()
         Using m As New MenuFolder(), dlg As New Dialogs()
-            Dim opened As String = m.Exe("opened.txt")
-            File.WriteAllText(m.Exe("xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
-            Diagnostics.Process.Start("chmod", "+x '" & m.Exe("xdg-open") & "'").WaitForExit()
             File.WriteAllText(m.Exe("CP8DBHELP.pdf"), "%PDF-1.4")
-            Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
-            Environment.SetEnvironmentVariable("PATH", m.Folder & ":" & oldPath)
-            Try
-                m.WithMenu(Sub(f)
-                    MenuFolder.Press(f.Btn1_10)
-                    MenuFolder.Press(f.Btn1_11)
-                    For i As Integer = 1 To 50
-                        If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= 2 Then Exit For
-                        Threading.Thread.Sleep(100)
-                    Next
-                    Assert.Equal({"http://www.jars.gr.jp/", m.Folder & "/CP8DBHELP.pdf"}, File.ReadAllLines(opened).OrderBy(Function(s) s.Length).ToArray())
-                    Assert.True(f.Visible)
-                End Sub)
-            Finally
-                Environment.SetEnvironmentVariable("PATH", oldPath)
-            End Try
+            m.WithOpener(Sub(opened) m.WithMenu(Sub(f)
+                MenuFolder.Press(f.Btn1_10)
+                MenuFolder.Press(f.Btn1_11)
+                Assert.Equal({"http://www.jars.gr.jp/", m.Folder & "/CP8DBHELP.pdf"}, opened(2).OrderBy(Function(s) s.Length).ToArray())
+                Assert.True(f.Visible)
+            End Sub))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' #31: データ入力 SHIFT+F10 (お問合せ), through the menu's KeyDown with the menu the active window, hands its URL to
+    ''' xdg-open and puts no key into the menu's message loop. (Mono's SendKeys can only make the ESC a key with key code 0,
+    ''' which libX11's input method takes for a composed string of its own and may crash the menu on.)
+    ''' </summary>
+    <Fact>
+    Public Sub ShiftF10InquiryHandsTheUrlOnAndSendsTheMenuNoKey()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            m.WithOpener(Sub(opened) m.WithMenu(Sub(f)
+                Dim display = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+                XSetInputFocus(CType(display, IntPtr), f.Handle, 1, IntPtr.Zero)   ' as a window manager does (RevertToPointerRoot)
+                S_Pump(Function() f.ContainsFocus)
+                Assert.True(f.ContainsFocus)
+                Dim sent As New KeyMessages()
+                Application.AddMessageFilter(sent)
+                Dialogs.CallPrivate(f, "faMainMenu_KeyDown", f, New KeyEventArgs(Keys.Shift Or Keys.F10))
+                Assert.Equal({"http://www.vendor.example/downloadCPsendmail.html"}, opened(1))
+                S_Pump(Function() sent.Seen.Count > 0)
+                Application.RemoveMessageFilter(sent)
+                Assert.Empty(sent.Seen)
+                Assert.True(f.Visible)
+            End Sub))
+        End Using
+    End Sub
+
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XSetInputFocus(ByVal display As IntPtr, ByVal w As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
+    End Function
+
+    ''' <summary>Lets the message loop run until the condition holds, 2 s at the most.</summary>
+    Private Shared Sub S_Pump(ByVal until As Func(Of Boolean))
+        For i As Integer = 1 To 40
+            Application.DoEvents()
+            If until() Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
+
+    ''' <summary>The key and input-method messages (WM_KEYDOWN to WM_IME_COMPOSITION) the message loop hands on.</summary>
+    Private NotInheritable Class KeyMessages
+        Implements IMessageFilter
+        Public ReadOnly Seen As New List(Of Integer)
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            If m.Msg >= &H100 AndAlso m.Msg <= &H10F Then Seen.Add(m.Msg)
+            Return False
+        End Function
+    End Class
 
 End Class

@@ -102,6 +102,29 @@ Friend NotInheritable Class MenuFolder
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs a test's steps with a desktop opener xdg-open of this folder first on PATH, which writes each target it is
+    ''' handed (a URL, a file) as a line; the steps get a reader of those lines that waits up to 5 s for as many as asked.
+    ''' </summary>
+    Public Sub WithOpener(ByVal act As Action(Of Func(Of Integer, String())))
+        Dim opened As String = Exe("opened.txt")
+        File.WriteAllText(Exe("xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x '" & Exe("xdg-open") & "'").WaitForExit()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Folder & ":" & oldPath)
+        Try
+            act(Function(n)
+                    For i As Integer = 1 To 50
+                        If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length >= n Then Exit For
+                        Threading.Thread.Sleep(100)
+                    Next
+                    Return If(File.Exists(opened), File.ReadAllLines(opened), New String() {})
+                End Function)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
+    End Sub
+
     ''' <summary>Presses a menu button as a click does (also when its tab is not the one on view).</summary>
     Public Shared Sub Press(ByVal btn As Windows.Forms.Button)
         GetType(Windows.Forms.Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btn, New Object() {EventArgs.Empty})
