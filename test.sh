@@ -19,7 +19,9 @@ for name in "$@"; do
   dll="$PWD/tests/$name/bin/$name.dll"
   rm -rf "$scratch/runner"; cp -r "$(dirname "$runner")" "$scratch/runner"
   sqlite3 "$scratch/runner/TempDat1.mdb" < data-schema/TempDat1.sql
-  out=$(cd "$scratch/runner" && timeout 600 xvfb-run -a mono ./xunit.console.exe "$dll" -noappdomain -parallel none 2>&1 || true)
+  # -noreset: Xvfb resets when its last client leaves, and GDI+'s short DPI connection can be that client just before
+  # WinForms connects ("Could not open display", issue #32)
+  out=$(cd "$scratch/runner" && timeout 600 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono ./xunit.console.exe "$dll" -noappdomain -parallel none 2>&1 || true)
   echo "$out"
   line=$(echo "$out" | grep -E "^\s+$name\s+Total:" || true)
   t=$(echo "$line" | sed -nE 's/.*Total: ([0-9]+).*/\1/p'); t=${t:-0}
