@@ -334,7 +334,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
 
                             Me.lblSokoKyori.Text = P_GetStringRight(Space(10) & P_NumFormatVB(CDbl(Trim(CStr(Me.txtAll_TotalKin.Value & ""))).ToString, "#,###"), 10)
 
-                            Me.lblSokoKyori.Text = Me.lblSokoKyori.Text & "(" & Space(10) & ")"
+                            Me.lblSokoKyori.Text = Me.lblSokoKyori.Text & "(" & Space(9) & ")"
 
                         End If
                     Else
