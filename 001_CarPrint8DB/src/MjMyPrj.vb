@@ -132,6 +132,7 @@ Partial Module MjMyPrj
         '日付の型変換
         InStrDate = MjComStringProc.P_DateFormat2(InStrDate, 0)
         Dim StrGrpOrderNo As String = ""
+        Try
         ' Each export call writes its files and also returns the order numbers that are deleted
         ' below, so no order is deleted that was not first written out. Mode 1 selects vehicle
         ' sales orders whose full-payment date is on or before InStrDate; mode 2 selects those
@@ -301,12 +302,14 @@ Partial Module MjMyPrj
         ' or directly from the zero-count branch, which never started a transaction.
         TRAN.Dispose()
 EndSub:    '例外処理の終端
+        Finally
 
         ' Closes the connection only when it was opened at the start of this call.
         If BlnOpenDB = True Then
             'PubCnDatがOpenされていかの確認
             ComMjOLE.S_JetMdbCloseDataMdb()
         End If
+        End Try
     End Function
 #End Region
 
@@ -864,6 +867,13 @@ EndSub:    '例外処理の終端
         Dim drSaleDai As System.Data.OleDb.OleDbDataReader = cmdSaleDai.ExecuteReader()
         '出力ファイル指定
         Dim arrStrDir(2) As String
+        Dim objWriter1 As System.IO.StreamWriter = Nothing
+        Dim objWriter2 As System.IO.StreamWriter = Nothing
+        Dim objWriter3 As System.IO.StreamWriter = Nothing
+        Dim IntAllCnt As Integer = 0
+        Dim IntCntM1 As Integer = 0
+        Dim IntCntM2 As Integer = 0
+        Try
         If InIntMode = 1 Then
             arrStrDir(0) = InStrOutDir + "ShimeHanD" + InStrYYMMDD + ".CSV"
         Else
@@ -872,25 +882,22 @@ EndSub:    '例外処理の終端
         ' The writers open in append mode with UTF-16 encoding. A second run with the same time
         ' stamp adds its rows, including another header row, after the existing content. The files
         ' have a .CSV name but hold tab-separated fields.
-        Dim objWriter1 As New System.IO.StreamWriter(arrStrDir(0), True, System.Text.Encoding.GetEncoding("unicode"))
+        objWriter1 = New System.IO.StreamWriter(arrStrDir(0), True, System.Text.Encoding.GetEncoding("unicode"))
         '出力ファイル指定
         If InIntMode = 1 Then
             arrStrDir(1) = InStrOutDir + "ShimeHanM" + InStrYYMMDD + ".CSV"
         Else
             arrStrDir(1) = InStrOutDir + "DelHanM" + InStrYYMMDD + ".CSV"
         End If
-        Dim objWriter2 As New System.IO.StreamWriter(arrStrDir(1), True, System.Text.Encoding.GetEncoding("unicode"))
+        objWriter2 = New System.IO.StreamWriter(arrStrDir(1), True, System.Text.Encoding.GetEncoding("unicode"))
         '出力ファイル指定
         If InIntMode = 1 Then
             arrStrDir(2) = InStrOutDir + "ShimeHanP" + InStrYYMMDD + ".CSV"
         Else
             arrStrDir(2) = InStrOutDir + "DelHanP" + InStrYYMMDD + ".CSV"
         End If
-        Dim objWriter3 As New System.IO.StreamWriter(arrStrDir(2), True, System.Text.Encoding.GetEncoding("unicode"))
+        objWriter3 = New System.IO.StreamWriter(arrStrDir(2), True, System.Text.Encoding.GetEncoding("unicode"))
         Dim StrArray() As String
-        Dim IntAllCnt As Integer = 0
-        Dim IntCntM1 As Integer = 0
-        Dim IntCntM2 As Integer = 0
         While drSaleDai.Read()
             Dim StrBuf As String = ""
             ' The header is written when the first order is read, so a run that finds nothing
@@ -1159,16 +1166,18 @@ EndSub:    '例外処理の終端
             End If
             '
         End While
+        Finally
         ' All three files are closed before any of them is deleted below, since a file held open
         ' by a writer cannot be removed.
-        objWriter1.Close()
-        objWriter1.Dispose()
+        If objWriter1 IsNot Nothing Then objWriter1.Close()
+        If objWriter1 IsNot Nothing Then objWriter1.Dispose()
         drSaleDai.Close()
         cmdSaleDai.Dispose()
-        objWriter2.Close()
-        objWriter2.Dispose()
-        objWriter3.Close()
-        objWriter3.Dispose()
+        If objWriter2 IsNot Nothing Then objWriter2.Close()
+        If objWriter2 IsNot Nothing Then objWriter2.Dispose()
+        If objWriter3 IsNot Nothing Then objWriter3.Close()
+        If objWriter3 IsNot Nothing Then objWriter3.Dispose()
+        End Try
 
         ' This field keeps text from earlier calls. Two line breaks separate this call's text from
         ' it, so both modes' results end up in one message.
@@ -1343,19 +1352,23 @@ EndSub:    '例外処理の終端
             arrStrDir(0) = InStrOutDir + "DelCarD" + InStrYYMMDD + ".CSV"
         End If
         Dim objWriter1 As New System.IO.StreamWriter(arrStrDir(0), True, System.Text.Encoding.GetEncoding("unicode"))
+        Dim objWriter2 As System.IO.StreamWriter = Nothing
+        Dim cmdSaleDai As System.Data.OleDb.OleDbCommand = Nothing
+        Dim drSaleDai As System.Data.OleDb.OleDbDataReader = Nothing
+        Try
         '出力ファイル指定
         If InIntMode = 1 Then
             arrStrDir(1) = InStrOutDir + "ShimeCarF" + InStrYYMMDD + ".CSV"
         Else
             arrStrDir(1) = InStrOutDir + "DelCarF" + InStrYYMMDD + ".CSV"
         End If
-        Dim objWriter2 As New System.IO.StreamWriter(arrStrDir(1), True, System.Text.Encoding.GetEncoding("unicode"))
-        Dim cmdSaleDai As New System.Data.OleDb.OleDbCommand(StrSqlDat, PubCnDat)
+        objWriter2 = New System.IO.StreamWriter(arrStrDir(1), True, System.Text.Encoding.GetEncoding("unicode"))
+        cmdSaleDai = New System.Data.OleDb.OleDbCommand(StrSqlDat, PubCnDat)
         If InIntMode = 1 Then
             cmdSaleDai.Parameters.AddWithValue("@InStrDate", InStrDate)
         End If
         'データセットクラスへの格納
-        Dim drSaleDai As System.Data.OleDb.OleDbDataReader = cmdSaleDai.ExecuteReader()
+        drSaleDai = cmdSaleDai.ExecuteReader()
         IntCnt = 0
         While drSaleDai.Read()
             If IntCnt = 0 Then
@@ -1760,13 +1773,15 @@ EndSub:    '例外処理の終端
                 OutStrGrpOrderNo = OutStrGrpOrderNo + vbTab + drSaleDai("OrderNo").ToString + ""
             End If
         End While
+        Finally
         ' Closed before the cleanup below, which may delete these files.
         objWriter1.Close()
         objWriter1.Dispose()
-        objWriter2.Close()
-        objWriter2.Dispose()
-        drSaleDai.Close()
-        cmdSaleDai.Dispose()
+        If objWriter2 IsNot Nothing Then objWriter2.Close()
+        If objWriter2 IsNot Nothing Then objWriter2.Dispose()
+        If drSaleDai IsNot Nothing Then drSaleDai.Close()
+        If cmdSaleDai IsNot Nothing Then cmdSaleDai.Dispose()
+        End Try
         '
         If Trim(ObjStrPutShahanInfo + "") <> "" Then
             ObjStrPutShahanInfo = ObjStrPutShahanInfo + vbCrLf + vbCrLf
