@@ -35,7 +35,7 @@ Partial Module MjMyPrj
         Dim ArrStrPath3() As String
         Dim ArrStrPath4() As String
         Dim StrZipVer As String
-        Dim objFile As System.IO.StreamWriter
+        Dim objFile As System.IO.StreamWriter = Nothing
         Dim IntCnt As Integer
         Dim StrZDL As String
         Dim StrTmpDat2 As String
@@ -190,6 +190,12 @@ Partial Module MjMyPrj
             Next
             objFile.Close()
         Catch ex As Exception
+            If objFile IsNot Nothing Then
+                Try
+                    objFile.Close()
+                Catch
+                End Try
+            End If
             StrZDL = ex.Message + " P_OutPutVersionFile Write"
             Dim StrStyle As String = "S"
             Dim line As Int32 = 1
