@@ -320,10 +320,10 @@ Partial Module MjVariable
         PubStrGendokiKatashiki(InIntTargetIndex) = ""
         PubDblSoHaikiryo1(InIntTargetIndex) = 0.0#
         PubStrSoHaikiryoView1(InIntTargetIndex) = ""
-        PubStrHaikiryoUnit1(InIntTargetIndex) = ""
+        PubStrHaikiryoUnit1(InIntTargetIndex) = MjComTranslator.P_TransGetInitTblMfCarEtc(1)
         PubDblSoHaikiryo2(InIntTargetIndex) = 0.0#
         PubStrSoHaikiryoView2(InIntTargetIndex) = ""
-        PubStrHaikiryoUnit2(InIntTargetIndex) = ""
+        PubStrHaikiryoUnit2(InIntTargetIndex) = MjComTranslator.P_TransGetInitTblMfCarEtc(1)
 
         ' Copied at reset time, so later changes to the module settings do not reach this slot
         ' until it is reset again.
