@@ -103,11 +103,11 @@ Partial Module MjVariable
         WW_Tax += PubDec非課税他2(IntTbl)
         WW_Tax += PubDec非課税他3(IntTbl)
         WW_Tax += PubDec非課税他4(IntTbl)
-        ' The combined total below is always written to slot 1, whatever IntTbl is.
+        ' The combined total below is written to slot IntTbl.
         PubDecShohiyoHikazeiTotalKin(IntTbl) = WW_Tax
 
         '消費税課税対象金額計＋消費税非課税対象金額計
-        PubDecShohiyoAllTotalKin(1) = PubDecShohiyoKazeiTotalKin(IntTbl) + PubDecShohiyoHikazeiTotalKin(IntTbl)
+        PubDecShohiyoAllTotalKin(IntTbl) = PubDecShohiyoKazeiTotalKin(IntTbl) + PubDecShohiyoHikazeiTotalKin(IntTbl)
     End Sub
 
     '****************************************************************************************************
@@ -192,12 +192,13 @@ Partial Module MjVariable
             faMain.txtGoyosanKin.BackColor = System.Drawing.Color.White
         End If
 
-        ' With InBlnErrMsg False the method continues despite errors, and the first CDbl on a
-        ' non-numeric box throws InvalidCastException. Callers passing False must supply
-        ' numeric inputs.
-        If WW_ErrCnt > 0 And InBlnErrMsg = True Then
-            ComMjMsgBox.S_MsgBox("数値以外の入力値があります。" & vbCrLf &
-                          "再計算ができませんでした。", "S", 1)
+        ' With InBlnErrMsg False the method still stops on errors, only without showing the
+        ' message.
+        If WW_ErrCnt > 0 Then
+            If InBlnErrMsg = True Then
+                ComMjMsgBox.S_MsgBox("数値以外の入力値があります。" & vbCrLf &
+                              "再計算ができませんでした。", "S", 1)
+            End If
             Exit Sub
         End If
 
