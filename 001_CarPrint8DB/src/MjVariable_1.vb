@@ -282,8 +282,8 @@ Partial Module MjVariable
                 ' Fee tax is taken once on the nine-item total rather than per item, so rounding
                 ' applies once.
                 wIntTaxKin = MjComFunc.P_GetShohizeigaku(PubDecShohiyoKazeiTotalKin(1), PubDblShohiyouKazeiTaxRitsu(1), InIntNewTaxHasuShori, InIntNewTaxShori)
-                ' The total tax built below subtracts the trade-in tax already held. This branch
-                ' sets the trade-in rate but leaves that tax amount as it was.
+                ' The total tax built below subtracts the trade-in tax. This branch sets the
+                ' trade-in rate and recomputes that tax amount.
                 PubDecShohiyoKazeiTaxKin(1) = wIntTaxKin
 
                 ' 消費税額計（非課税）の再計算
@@ -291,6 +291,15 @@ Partial Module MjVariable
 
                 ' 下取車消費税率設定
                 PubDblShitadoriTaxRitsu(1) = InDblNewTaxRitsu
+
+                ' 下取車消費税額再計算
+                If (PubDecW下取車査定額(1) <> 0 And PubStr課税事業者区分(1) <> "0") Then
+                    ''表示の消費税金額にリサイクル預託金は反映させない
+                    PubDecShitadorishaTaxKin(1) = MjComFunc.P_GetShohizeigaku(PubDecW下取車査定額(1) - PubDecShitadoriRecycleKin(1), PubDblShitadoriTaxRitsu(1), InIntNewTaxHasuShori, InIntNewTaxShori)
+                Else
+                    '査定額が 0 の時は、消費税も 0 とする
+                    PubDecShitadorishaTaxKin(1) = 0
+                End If
 
                 ' 消費税額計の再計算
                 PubDecTaxAllTotalKin(1) = PubDecSharyoHontaiTaxKin(1) + PubDecFuzokuhinTaxKin(1) + PubDecTokubetsuTaxKin(1) + PubDecYobi2TaxKin(1) + PubDecShohiyoKazeiTaxKin(1) - PubDecShitadorishaTaxKin(1)
@@ -501,8 +510,8 @@ Partial Module MjVariable
 
                 If (IsNumeric(PubDecShitadoriSateiryo(1))) Then
                     wKin1 = CDbl(PubDecShitadoriSateiryo(1))
-                    wIntTaxKin = MjComFunc.P_GetShohizeigaku(wKin1, PubDblShohiyouKazeiTaxRitsu(1), InIntNewTaxHasuShori, "0")
-                    PubDecShitadoriSateiryo(1) = CDec(wKin1 + wIntTaxKin)
+                    wIntTaxKin = MjComFunc.P_GetShohizeigaku(wKin1, wDblTaxRitsu, InIntOldTaxHasuShori, InIntOldTaxShori)
+                    PubDecShitadoriSateiryo(1) = CDec(wKin1 - wIntTaxKin)
                 Else
                     PubDecShitadoriSateiryo(1) = 0
                 End If
@@ -886,10 +895,10 @@ Partial Module MjVariable
 
             ' 下取車消費税額再計算
             If (PubDecW下取車査定額(1) <> 0 And PubStr課税事業者区分(1) <> "0") Then
-                ' Here the whole assessed value is taxed, while the other two recalculating paths
-                ' subtract the recycle deposit first. A zero assessed value or a business flag of
+                ' As in the other recalculating paths, the recycle deposit is subtracted first. A
+                ' zero assessed value or a business flag of
                 ' "0" gives 0 tax.
-                PubDecShitadorishaTaxKin(1) = MjComFunc.P_GetShohizeigaku(PubDecW下取車査定額(1), PubDblShitadoriTaxRitsu(1), InIntNewTaxHasuShori, InIntNewTaxShori)
+                PubDecShitadorishaTaxKin(1) = MjComFunc.P_GetShohizeigaku(PubDecW下取車査定額(1) - PubDecShitadoriRecycleKin(1), PubDblShitadoriTaxRitsu(1), InIntNewTaxHasuShori, InIntNewTaxShori)
             Else
                 '査定額が 0 の時は、消費税も 0 とする
                 PubDecShitadorishaTaxKin(1) = 0
