@@ -333,7 +333,7 @@ AlarmReturn:
 		'(4)	下取車に含む消費税及び地方消費税額	事業者が個人のユーザーは０，
 		'法人、個人事業者は(3)の下取車査定額×5％※
 		'※消費税及び地方消費税の税率は、平成26年3月31日までの取引については５％（消費税４％及び地方消費税１％）、平成26年4月1日以後の取引については８％（消費税６．３％及び地方消費税１．７％）となります。
-		If PubStr課税事業者区分(J) = 0 Then
+		If Trim(PubStr課税事業者区分(J) & "") = "" OrElse PubStr課税事業者区分(J) = 0 Then
 			' PubStr課税事業者区分 is compared with the number 0 under Option Strict Off, so "0" means no
 			' trade-in tax. Any other number charges the trade-in assessment times the body rate.
 			PubDecShitadorishaTaxKin(J) = 0
