@@ -244,9 +244,9 @@ Inherits System.Windows.Forms.Form
 
         Dim PsuRptobj As DataDynamics.ActiveReports.ActiveReport3
 
-        ' Errors while building are skipped. An unknown PubIntReportType leaves the viewer's
+        ' Errors while building are shown to the user. An unknown PubIntReportType leaves the viewer's
         ' document unchanged.
-        On Error Resume Next
+        On Error GoTo ErrMakeReport
         Select Case PubIntReportType '' 今は、見積書,発注書,請書,依頼書,その他
 
             Case 1
@@ -291,6 +291,10 @@ Inherits System.Windows.Forms.Form
                 Viewer1.ReportViewer.Zoom = -2 '2010.04.03
 
         End Select
+
+        Exit Sub
+ErrMakeReport:
+        Call S_MsgBox("帳票の作成に失敗しました。" & vbNewLine & Err.Description, "S", 1)
 
     End Sub
 
