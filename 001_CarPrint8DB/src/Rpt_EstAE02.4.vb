@@ -86,7 +86,7 @@ Partial Public Class Rpt_EstAE02
                 strFontName = PubStrFontNameAdrs
                 ' The address font settings apply the same way to both address lines. Keep
                 ' this block and the one for the second line in step.
-                sngFontSize = CShort(PubDblFontSizeAdrs)
+                sngFontSize = CSng(PubDblFontSizeAdrs)
                 If PubBlnFontBoldAdrs = True Then
                     If PubBlnFontItalicAdrs = True Then
                         ' Bold and Italic combine into one style value, because this Font
@@ -111,7 +111,7 @@ Partial Public Class Rpt_EstAE02
             If Trim(Me.lblUserAdress2.Text & "") <> "" Then
                 Me.lblUserAdress2.Visible = True
                 strFontName = PubStrFontNameAdrs
-                sngFontSize = CShort(PubDblFontSizeAdrs)
+                sngFontSize = CSng(PubDblFontSizeAdrs)
                 If PubBlnFontBoldAdrs = True Then
                     If PubBlnFontItalicAdrs = True Then
                         fntStyle = System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic
@@ -328,7 +328,7 @@ Partial Public Class Rpt_EstAE02
             Me.lblShuHukuReki.Text = ""
         End If
 
-        If PubStrShuHukuUmu(1) = 2 Then
+        If IsNumeric(Trim(PubStrShuHukuUmu(1) & Space(1))) AndAlso PubStrShuHukuUmu(1) = 2 Then
             Me.lblShuText.Visible = False
         Else
             Me.lblShuText.Visible = True
@@ -685,7 +685,7 @@ Partial Public Class Rpt_EstAE02
         ' The end date is appended after 6 spaces only when it validates. Otherwise nothing is
         ' added after the start part.
         If P_IsDate(Trim(PubStrW支払満了日付(1) & Space(1)) & "/01") = True Then
-            If Trim(strJishaInfo) <> "" Then
+            If Trim(PubStrW支払満了日付(1) & Space(1)) <> "" Then
                 strJishaInfo = P_DateFormat2((PubStrW支払満了日付(1) & "/01"), 2)
                 strJishaInfo = strJishaInfo.Replace("/", vbTab)
                 strPrn = strJishaInfo.Split(Chr(9))
