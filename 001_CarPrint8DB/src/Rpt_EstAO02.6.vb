@@ -306,7 +306,7 @@ Partial Public Class Rpt_EstAO02
         Else
             lblShuHukuReki.Text = ""
         End If
-        If CDbl(MjVariable.PubStrShuHukuUmu(1)) = 2 Then
+        If IsNumeric(VB.Trim(MjVariable.PubStrShuHukuUmu(1) & Space(1))) = True AndAlso CDbl(MjVariable.PubStrShuHukuUmu(1)) = 2 Then
             lblShuText.Visible = False
         Else
             lblShuText.Visible = True
@@ -651,8 +651,8 @@ Partial Public Class Rpt_EstAO02
             strKikan = Space(8)
         End If
         If MjComStringProc.P_IsDate(VB.Trim(MjVariable.PubStrW支払満了日付(1) & Space(1)) & "/01") = True Then
+            stcstrYMD = MjComStringProc.P_DateFormat2(MjVariable.PubStrW支払満了日付(1) & "/01", 2)
             If VB.Trim(stcstrYMD) <> "" Then
-                stcstrYMD = MjComStringProc.P_DateFormat2(MjVariable.PubStrW支払満了日付(1) & "/01", 2)
                 stcstrYMD = stcstrYMD.Replace("/", vbTab)
                 strYM = stcstrYMD.Split(CChar(vbTab))
                 ' The end year and month are appended after a 5-space gap. An invalid end date
