@@ -212,7 +212,7 @@ Partial Public Class Rpt_EstHakushi1
 					Me.lblHaikiryo.Text = Me.lblHaikiryo.Text & PubDblSoHaikiryo2(1) & "" & Space(1) & PubStrHaikiryoUnit2(1)
 				End If
 			End If
-		ElseIf PubDblSoHaikiryo2(1) = 0 And Trim("" & PubStrSoHaikiryoView2(0) & Space(1)) = "" Then
+		ElseIf PubDblSoHaikiryo2(1) = 0 And Trim("" & PubStrSoHaikiryoView2(1) & Space(1)) = "" Then
 			If Trim(PubStrSoHaikiryoView1(1) & Space(1)) <> "" Then
 				Me.lblHaikiryo.Text = Me.lblHaikiryo.Text & PubStrSoHaikiryoView1(1) & "" & Space(1) & PubStrHaikiryoUnit1(1)
 			Else
@@ -568,7 +568,7 @@ Partial Public Class Rpt_EstHakushi1
 			If Trim(StrWork) <> "" Then
 				StrWork = StrWork & P_DateFormat2(PubStrW支払満了日付(1) & "/01", 212)
 			Else '一方が無い場合もきちんと"～"を印字するため
-				StrWork = StrWork & "～" & PubStrW支払満了日付(1)
+				StrWork = StrWork & "～" & P_DateFormat2(PubStrW支払満了日付(1) & "/01", 212)
 			End If
 		End If
 		Me.lblKappuKikan.Text = StrWork & ""
