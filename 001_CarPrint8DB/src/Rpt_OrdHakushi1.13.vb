@@ -27,7 +27,7 @@ Partial Public Class Rpt_OrdHakushi1
                                       "正式な注文書を受取られたら正式な注文書の内容、注意書、特約事項等をよくお読み下さい。"
             Me.lblContractInfo.Font = New System.Drawing.Font(Me.lblContractInfo.Font.Name, 7, System.Drawing.FontStyle.Regular)
         Else
-            Me.lblContractInfo.Text = "この注文書および別この注文書および別添の契約書（割賦販売の場合）記載の約款は" _
+            Me.lblContractInfo.Text = "この注文書および別添の契約書（割賦販売の場合）記載の約款は" _
  & "売買の条件を記載したものですから、これらの事項をよく読んで十分納得した上で署名（記名捺印）して下さい。" _
  & "なお、現金販売の場合はこの注文書（お客様控）が契約書になります。" _
  & "特約事項は裏面に記載されています。" _
