@@ -117,7 +117,6 @@ Partial Public Class Rpt_OrdHakushi1
         tmpMemo = tmpMemo + "　 (注)未経過月数は満月数、1000円未満は四捨五入" + vbCrLf
         tmpMemo = tmpMemo + "　 下取車の納付済み自動車税の期日未経過分は、下取車の引渡" + vbCrLf
         tmpMemo = tmpMemo + "　 しおよび登録名義変更手続完了の翌月分から、月割りで算出" + vbCrLf
-        tmpMemo = tmpMemo + vbCrLf
         tmpMemo = tmpMemo + "　 されるものとします。" + vbCrLf
         tmpMemo = tmpMemo + vbCrLf
         tmpMemo = tmpMemo + "12.車輌が中古自動車である場合、価格ステッカー、車両状態説" + vbCrLf
