@@ -44,7 +44,7 @@ Partial Public Class Rpt_OrdHakushi2
             strWork = "この注文書は正式な注文書を作成する間の仮の注文書です。" & vbNewLine & "正式な注文書を受取られたら正式な注文書の内容、注意書、特約事項等をよくお読み下さい。"
             lblContractInfo.Font = New System.Drawing.Font(lblContractInfo.Font.Name, 7, Drawing.FontStyle.Regular)
         Else
-            strWork = "この注文書および別この注文書および別添の契約書（割賦販売の場合）記載の約款は売買の条件を記載したものですから、これらの事項をよく読んで十分納得した上で署名（記名捺印）して下さい。なお、現金販売の場合はこの注文書（お客様控）が契約書になります。特約事項は裏面に記載されています。また訪問販売の場合であっても、自動車にはクーリング・オフの適用はありません。"
+            strWork = "この注文書および別添の契約書（割賦販売の場合）記載の約款は売買の条件を記載したものですから、これらの事項をよく読んで十分納得した上で署名（記名捺印）して下さい。なお、現金販売の場合はこの注文書（お客様控）が契約書になります。特約事項は裏面に記載されています。また訪問販売の場合であっても、自動車にはクーリング・オフの適用はありません。"
             lblContractInfo.Font = New System.Drawing.Font(lblContractInfo.Font.Name, 5.5, Drawing.FontStyle.Regular)
         End If
         lblContractInfo.Text = strWork
