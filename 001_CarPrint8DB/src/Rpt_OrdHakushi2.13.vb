@@ -90,7 +90,7 @@ Partial Public Class Rpt_OrdHakushi2
 			StrSWork = StrSWork & "　 　　　　　　　　　(1か月の解約保険料)×(未経過月数－2)" & vbCrLf
 			StrSWork = StrSWork & "　 (注)未経過月数は満月数、1000円未満は四捨五入" & vbCrLf
 			StrSWork = StrSWork & "　 下取車の納付済み自動車税の期日未経過分は、下取車の引渡" & vbCrLf
-			StrSWork = StrSWork & "　 しおよび登録名義変更手続完了の翌月分から、月割りで算出" & vbCrLf & vbCrLf
+			StrSWork = StrSWork & "　 しおよび登録名義変更手続完了の翌月分から、月割りで算出" & vbCrLf
 			StrSWork = StrSWork & "　 されるものとします。" & vbCrLf & vbCrLf
 			StrSWork = StrSWork & "12.車輌が中古自動車である場合、価格ステッカー、車両状態説" & vbCrLf
 			StrSWork = StrSWork & "　 明書もしくは整備明細書に記載された前使用者の使用の態様" & vbCrLf
