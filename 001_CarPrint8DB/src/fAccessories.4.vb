@@ -379,11 +379,12 @@ Partial Friend Class fAccessories
             lblFusokuGenkaTotal.Text = MjComStringProc.P_NumFormatVB(dblWk001.ToString, "#,##0")
             lblFusokuGenkaTotalT.Text = MjComStringProc.P_NumFormatVB(dblWk002.ToString, "#,##0")
 
-            ' In tax mode 0, tax on both extra-cost totals is taken at the rate in txt特別仕様率. In
+            ' In tax mode 0, tax on the normal extra-cost total is taken at the rate in
+            ' txt付属品特別仕様率, and on the special total at the rate in txt特別仕様率. In
             ' other modes the totals are shown without tax.
             If PubInt税処理(1) = 0 Then
                 '-- 税額を求める --
-                dblWk003 = P_GetShohizeigaku(dblWk001, txt特別仕様率.Text, _
+                dblWk003 = P_GetShohizeigaku(dblWk001, txt付属品特別仕様率.Text, _
                         PubInt端数処理(1), PubInt税処理(1))
                 lblFusokuGenkaIncTotal.Text = MjComStringProc.P_NumFormatVB((dblWk003 + dblWk001).ToString, "#,##0")
 
