@@ -335,7 +335,7 @@ Partial Friend Class fAccessories
         On Error Resume Next
         If ActiveControl Is Nothing Then
             ' 何もしない
-        ElseIf ActiveControl.GetType.ToString = "TextBox" Then
+        ElseIf ActiveControl.GetType.Name = "TextBox" Then
             ActiveControl.ImeMode = System.Windows.Forms.ImeMode.Disable
         End If
         On Error GoTo 0
