@@ -180,6 +180,9 @@ Partial Friend Class fKappu
         If VB.IsNumeric(Trim(txtPayKin1.Text & "")) = False Then '金額
             txtPayKin1.Text = "0"
         End If
+        If VB.IsNumeric(Trim(txtPayKin2.Text & "")) = False Then '金額
+            txtPayKin2.Text = "0"
+        End If
         If VB.IsNumeric(Trim(txtPayKinBonus.Text & "")) = False Then '金額
             txtPayKinBonus.Text = "0"
         End If
