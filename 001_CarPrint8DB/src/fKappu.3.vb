@@ -399,17 +399,18 @@ Partial Friend Class fKappu
             strErrMsg = strErrMsg & "割賦元金に設定があるのに支払回数が対象外です。" & vbCrLf
         End If
         'ﾛ-ﾝ無しの場合の処理
-        If WDblKappuMotoKin <= 0 And WDblKappuRound <= 0 Then
+        If WDblKappuMotoKin <= 0 And WDblKappuRound > 0 Then
             strErrMsg = strErrMsg & "割賦元金に設定が無いのに支払回数が設定されてます。" & vbCrLf
         End If
 
         'AryTableNum 選択された回数に相当する配列の指す場所
         If Rbtn_Type1A.Checked = True Then
-            ' Combo item 0 is "00", so index 1 maps to table row 0. With "00" the result is -1,
+            ' Combo item 0 is "00" and rows with rate 0 are not listed, so the listed rows are
+            ' counted to find the table row. With "00" the result is -1,
             ' and the range check below skips the table read.
-            AryTableNum = 0 + CmbPayRound.SelectedIndex - 1
+            AryTableNum = P_GetTableNumFromCmbIndex(0, CmbPayRound.SelectedIndex)
         Else
-            AryTableNum = ObjCnIntDtlCdEnd + CmbPayRound.SelectedIndex - 1
+            AryTableNum = P_GetTableNumFromCmbIndex(ObjCnIntDtlCdEnd, CmbPayRound.SelectedIndex)
         End If
 
         If AryTableNum >= 0 And AryTableNum <= UBound(ObjTblDblKappuRitsu) Then
@@ -647,6 +648,19 @@ Partial Friend Class fKappu
         P_GetCmbRoundSelectedIndex = WIntRet
     End Function
 
+    Private Function P_GetTableNumFromCmbIndex(ByVal InIntStartIndex As Integer, ByVal InIntCmbIndex As Integer) As Integer
+        Dim I As Integer
+        Dim WIntCnt As Integer = 0
+        If InIntCmbIndex <= 0 Then Return -1
+        For I = InIntStartIndex To UBound(ObjTblDblKappuRitsu)
+            If ObjTblDblKappuRitsu(I) <> 0 Then
+                WIntCnt += 1
+                If WIntCnt = InIntCmbIndex Then Return I
+            End If
+        Next
+        Return -1
+    End Function
+
     ''' <summary>
     ''' txtPayStaDate holds a year and month, and "/1" makes it a full date. The last month is the
     ''' start plus count - 1 months, so 24 payments end 23 months after the start.
@@ -676,7 +690,7 @@ Partial Friend Class fKappu
         End If
 
         '回数から月の数に変更(1回の場合は支払開始月と同一となる)
-        If myWLastRound - 1 > 0 Then
+        If myWLastRound > 0 Then
             myWLastDate = txtPayStaDate.Text & "/1"
             myWDate = P_GetDateAddMonth(myWLastRound - 1, myWLastDate)
             lblPayEndDate.Text = MjComStringProc.P_DateFormat2(myWDate, 214)
