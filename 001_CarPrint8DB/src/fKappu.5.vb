@@ -232,17 +232,17 @@ Partial Friend Class fKappu
         P_CheckChange = True
 
         '変更チェック１
-        If CStr(PubDecW割賦元金(1)) <> txtPayKappuKin.Text Then GoTo StepCheck_1
-        If CStr(PubDecW第1回分割支払金(1)) <> txtPayKin1.Text Then GoTo StepCheck_1
+        If P_NumFormatVB(PubDecW割賦元金(1), "#,##0") <> txtPayKappuKin.Text Then GoTo StepCheck_1
+        If P_NumFormatVB(PubDecW第1回分割支払金(1), "#,##0") <> txtPayKin1.Text Then GoTo StepCheck_1
         If CStr(PubIntW第1回分割支払回数(1)) <> lblPayRound1.Text Then GoTo StepCheck_1
-        If CStr(PubDecW第2回分割支払金(1)) <> txtPayKin2.Text Then GoTo StepCheck_1
+        If P_NumFormatVB(PubDecW第2回分割支払金(1), "#,##0") <> txtPayKin2.Text Then GoTo StepCheck_1
         If CStr(PubIntW第2回分割支払回数(1)) <> lblPayRound2.Text Then GoTo StepCheck_1
-        If CStr(PubDecW賞与月加算分割支払金(1)) <> txtPayKinBonus.Text Then GoTo StepCheck_1
+        If P_NumFormatVB(PubDecW賞与月加算分割支払金(1), "#,##0") <> txtPayKinBonus.Text Then GoTo StepCheck_1
         If CStr(PubIntW賞与月加算分割支払回数(1)) <> txtPayRoundBonus.Text Then GoTo StepCheck_1
         If CStr(PubIntW賞与通常回数(1)) <> lblBonusNormalRound.Text Then GoTo StepCheck_1
         If CStr(PubIntWボーナス返済月1(1)) <> txtPayBonus1.Text Then GoTo StepCheck_1
         If CStr(PubIntボーナス返済月2(1)) <> txtPayBonus2.Text Then GoTo StepCheck_1
-        If CStr(PubDecW割賦手数料(1)) <> txtKappuTesuryoKin.Text Then GoTo StepCheck_1
+        If P_NumFormatVB(PubDecW割賦手数料(1), "#,##0") <> txtKappuTesuryoKin.Text Then GoTo StepCheck_1
         ' The payment day must hold a number here, or CDbl throws before any later field is
         ' compared.
         If PubStrW支払日(1) <> CDbl(txtPayDay.Text) Then GoTo StepCheck_1
