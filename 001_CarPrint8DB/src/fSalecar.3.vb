@@ -169,7 +169,7 @@ Partial Class fSalecar
         ' Appending a space before Trim turns Nothing into an empty string, so an unset entry
         ' counts as blank. Display text wins over the number; a number of 0 shows as blank.
         If Trim(PubStrSoHaikiryoView1(1) & Space(1)) <> "" Then
-            txtHaikiryo.Text = PubStrSoHaikiryoView1(1) & "" & Space(1)  '総排気量(実数)   2008/09/01
+            txtHaikiryo.Text = PubStrSoHaikiryoView1(1) & ""  '総排気量(実数)   2008/09/01
         ElseIf PubDblSoHaikiryo1(1) <> 0 Then
             txtHaikiryo.Text = PubDblSoHaikiryo1(1)  '総排気量              2008/09/01
         Else
