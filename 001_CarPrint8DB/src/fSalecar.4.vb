@@ -147,8 +147,9 @@ Partial Friend Class fSalecar
             W_ErrMsg2 = W_ErrMsg2 & "本体価格は数値を設定して下さい。" & vbNewLine
             W_Ctl.BackColor = System.Drawing.Color.Red
             W_Ctl.Focus()
-            ' Exit here returns False before the message step, so the reasons gathered so far are
-            ' not shown. A blank price counts as not numeric and takes this path.
+            ' Exit here returns False after showing the reasons gathered so far. A blank price
+            ' counts as not numeric and takes this path.
+            ComMjMsgBox.S_MsgBox(W_ErrMsg2, "S", 1)
             Exit Function
         Else
             W_Ctl.Text = Trim(W_Ctl.Text)
@@ -168,8 +169,10 @@ Partial Friend Class fSalecar
             W_ErrMsg2 = W_ErrMsg2 & "自動車取得税は数値を設定して下さい。" & vbNewLine
             W_Ctl.BackColor = System.Drawing.Color.Red
             W_Ctl.Focus()
-            ' As with the body price, a blank or non-numeric tax ends the check with False and no
-            ' message. A tax of 0 passes without a question; only a negative amount asks.
+            ' As with the body price, a blank or non-numeric tax ends the check with False after
+            ' showing the reasons gathered so far. A tax of 0 passes without a question; only a
+            ' negative amount asks.
+            ComMjMsgBox.S_MsgBox(W_ErrMsg2, "S", 1)
             Exit Function
         Else
             W_Ctl.Text = Trim(W_Ctl.Text)
@@ -531,6 +534,9 @@ Partial Friend Class fSalecar
                         Case 3
                             '      H1年（1989年）
                             If Val(Me.txtNenshiki_Katashiki.Text) > CDbl(P_DateFormat2(PubStrLimitMaxDate, 213)) Then
+                                CmbGengo.BackColor = System.Drawing.Color.Red
+                                txtNenshiki_Katashiki.BackColor = System.Drawing.Color.Red
+                                txtNenshiki_Katashiki.Focus()
                                 W_ErrMsg2 = W_ErrMsg2 & "年式の元号と年の関係に誤りがあります。" & vbNewLine
                             End If
                     End Select
@@ -622,10 +628,12 @@ Partial Friend Class fSalecar
         End If
 
 
-        ' Any plate flag ends the check here with False, before the message step. Neither the
-        ' plate problem nor anything gathered in W_ErrMsg2 is shown in a box; only the red fields
-        ' mark it.
+        ' Any plate flag ends the check here with False. The plate check has shown its own message;
+        ' anything gathered in W_ErrMsg2 is shown in a box before leaving.
         If W_strErr.Substring(0, 1) = "1" Or W_strErr.Substring(1, 1) = "1" Or W_strErr.Substring(2, 1) = "1" Or W_strErr.Substring(3, 1) = "1" Or W_strErr.Substring(4, 1) = "1" Then
+            If W_ErrMsg2 <> "" Then
+                ComMjMsgBox.S_MsgBox(W_ErrMsg2, "S", 1)
+            End If
             Exit Function
         End If
 
