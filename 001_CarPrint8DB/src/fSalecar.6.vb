@@ -84,7 +84,7 @@ Partial Friend Class fSalecar
                 txtHaikiryo.Text = AryList(52)
                 CmbHaikiryoUnit.SelectedIndex = ComMjComboBox.P_SearchComboText(CmbHaikiryoUnit, (AryList(53)))
                 txtHaikiryo2.Text = AryList(55)
-                CmbHaikiryoUnit2.SelectedIndex = ComMjComboBox.P_SearchComboText(CmbHaikiryoUnit, (AryList(56)))
+                CmbHaikiryoUnit2.SelectedIndex = ComMjComboBox.P_SearchComboText(CmbHaikiryoUnit2, (AryList(56)))
                 txtColor.Text = AryList(45)
 
                 ' A non-numeric door count keeps whatever the form already showed.
