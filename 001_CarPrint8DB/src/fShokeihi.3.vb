@@ -725,7 +725,7 @@ Partial Friend Class fShokeihi
         On Error Resume Next
         If Me.ActiveControl Is Nothing Then
         Else
-            If Me.ActiveControl.GetType().ToString = "TextBox" Then
+            If Me.ActiveControl.GetType().Name = "TextBox" Then
                 Me.ActiveControl().ImeMode = Windows.Forms.ImeMode.Disable
             End If
         End If
