@@ -26,6 +26,7 @@ Partial Friend Class fShokeihi
         Dim IntCount As Integer
         Dim StrSplitData As String
         Dim StrSplited() As String
+        On Error GoTo ErrorHandler
         ' The trade-in fees are saved before the loops overwrite them, so they can be put back if
         ' the user declines below.
         WorkKaStn2 = txtShitadoriCarTetudukiHiyo.Text & ""
@@ -101,6 +102,9 @@ Next_非課税項目設定Shok:
         End If
         If IsNumeric(WorkKaShin2) = False Then
             WorkKaShin2 = "0"
+        End If
+        If IsNumeric(WorkCrSatei2) = False Then
+            WorkCrSatei2 = "0"
         End If
         '下取車関連項目のチェック
         If ((Trim(PubStr下取車名(1) & Space(1)) = "" And Trim(PubStr下取車種(1) & Space(1)) = "" And WorkKaStn2 = "0" And WorkKaShin2 = "0" And WorkCrSatei2 = "0") And (((CDbl(txtShitadoriCarTetudukiHiyo.Text) <> 0) Or (CDbl(txtShitadoriCarSateiRyo.Text) <> 0) Or (CDbl(txtShitadoriCarAzukariHoteiHiyo.Text) <> 0)))) Then
