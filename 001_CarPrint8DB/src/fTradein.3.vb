@@ -177,9 +177,16 @@ P_FormSet_Err:
         If PubStr下取車種(1) <> txtShidaroriCarShashu.Text Then
             Exit Function
         End If
-        ' The stored era code is compared with the selected index as text, so only a code stored
-        ' as that index digit compares equal.
-        If PubStr下取車年式元号(1) <> CStr(CmbShitadoriCarGengo.SelectedIndex) Then
+        ' The stored era code is compared with the selected index as text, the letter codes "S" and
+        ' "H" being read as the index the fill selects for them.
+        Dim strGengoIdx As String = PubStr下取車年式元号(1)
+        Select Case strGengoIdx
+            Case "S"
+                strGengoIdx = "1"
+            Case "H"
+                strGengoIdx = "2"
+        End Select
+        If strGengoIdx <> CStr(CmbShitadoriCarGengo.SelectedIndex) Then
             Exit Function
         End If
         If PubStr下取車年式(1) <> txtShitadoriCarNenshiki.Text Then
