@@ -194,6 +194,7 @@ Partial Friend Class fTradein
 
         '陸運局等登録事務所の名称 
         objItem = CmbShitadoriCarNoRikuun
+        objItem.BackColor = Color.White
         ' Trims the combo text in place, so surrounding spaces count neither in the length check
         ' nor in the value P_Update saves.
         objItem.Text = Trim(objItem.Text & Space(1))
@@ -208,7 +209,6 @@ Partial Friend Class fTradein
         Dim NoKigo As String
         Dim No2 As String
 
-        CmbShitadoriCarNoRikuun.BackColor = Color.White
         txtShitadoriCarNo1.BackColor = Color.White
         txtShitadoriCarNoKigo.BackColor = Color.White
         txtShitadoriCarNo2.BackColor = Color.White
@@ -246,12 +246,15 @@ Partial Friend Class fTradein
 
         '1つでも他項目未設定時は空欄とする
         If wk_str.Substring(0, 1) = "1" Or wk_str.Substring(1, 1) = "1" Or wk_str.Substring(2, 1) = "1" Or wk_str.Substring(3, 1) = "1" Or wk_str.Substring(4, 1) = "1" Then
+            If ErrWk1 <> "" Then
+                Call S_MsgBox(ErrWk1, "S", 1)
+            End If
         Else
             '車台番号
             objItem = txtShitadoriCarShdaiNo
             ' Reached only when no plate flag is set. With any flag set, every check below is
-            ' skipped, along with the message box and the True result. The method then returns
-            ' False with only the red marks, and messages gathered above are not shown.
+            ' skipped, along with the True result. The method then returns False with the red
+            ' marks, and messages gathered above are shown.
             objItem.BackColor = Color.White
             If (P_CheckLengthOutMsg(objItem.Text, 50, ErrPrevWk)) = False Then
                 objItem.BackColor = Color.Red
@@ -461,8 +464,7 @@ Partial Friend Class fTradein
                 ErrWk1 += "使用者住所 に誤りがあります。" & vbCrLf & ErrPrevWk & vbCrLf
             End If
 
-            ' All messages are shown together once, and only when the plate flags allowed the
-            ' checks to run.
+            ' All messages are shown together once.
             If ErrWk1 <> "" Then
                 Call S_MsgBox(ErrWk1, "S", 1)
             Else
