@@ -43,7 +43,11 @@ Partial Friend Class fTradein
 
         ' This price is the assessed amount minus the recycle amount, not minus the outstanding
         ' balance used above.
-        Me.lblShitadoriCarKakaku2.Text = P_NumFormatVB((CDbl(Me.txtShitadoriCarSateigaku.Text) - CDbl(Trim(Me.txtShitadoriRecycleKin.Text & ""))).ToString, "#,##0")
+        If IsNumeric(Trim(Me.txtShitadoriCarSateigaku.Text & Space(1))) = True Then
+            Me.lblShitadoriCarKakaku2.Text = P_NumFormatVB((CDbl(Me.txtShitadoriCarSateigaku.Text) - CDbl(Trim(Me.txtShitadoriRecycleKin.Text & ""))).ToString, "#,##0")
+        Else
+            Me.lblShitadoriCarKakaku2.Text = 0
+        End If
         ' At index 0 the tax is forced to 0 whatever the flag says, and the method ends here.
         If Me.CmbKazeiJigyoshaKbn.SelectedIndex = 0 Then
             Me.txtShitadoriCarTax.Text = 0
