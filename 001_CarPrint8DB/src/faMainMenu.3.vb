@@ -895,6 +895,8 @@ Partial Public Class faMainMenu
                 Call S_PutLogCP8DB011Control()
                 Call S_MsgBox("データベースOPENエラー" + vbNewLine + "処理を中止します。", "S", 1)
                 ' The open failure ends Load here.
+                ObjBlnNoCheckEnd = True
+                Call Me.Close()
                 Exit Sub
             End If
             BlnWork1 = True
@@ -908,6 +910,9 @@ Partial Public Class faMainMenu
                 'メニューリンクログ書込み
                 Call S_PutLogCP8DB011Control()
                 Call S_MsgBox("TEMP1データベースOPENエラー" + vbNewLine + "処理を中止します。", "S", 1)
+                If BlnWork1 = True Then
+                    Call S_JetMdbCloseDataMdb() 'MDB-DBCLOSE
+                End If
                 Exit Sub
             End If
             BlnWork2 = True
