@@ -135,6 +135,7 @@ Partial Public Class faMainMenu
     ''' to F12 have no case here and do nothing.
     ''' </summary>
     Private Sub CmdFkey_ClickControl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFkey12.Click, CmdFkey11.Click, CmdFkey10.Click, CmdFkey9.Click, CmdFkey8.Click, CmdFkey7.Click, CmdFkey6.Click, CmdFkey5.Click, CmdFkey4.Click, CmdFkey3.Click, CmdFkey2.Click, CmdFkey1.Click
+        If Not TypeOf e Is KeyEventArgs AndAlso (ModifierKeys And Keys.Control) <> Keys.Control Then Exit Sub
         Select Case DirectCast(sender, System.Windows.Forms.Button).Name
             Case CmdFkey1.Name : TabControl1.SelectedIndex = 0
             Case CmdFkey2.Name : TabControl1.SelectedIndex = 1
@@ -152,6 +153,7 @@ Partial Public Class faMainMenu
     ''' handler.
     ''' </summary>
     Private Sub CmdFkey_ClickShift(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFkey12.Click, CmdFkey11.Click, CmdFkey10.Click, CmdFkey9.Click, CmdFkey8.Click, CmdFkey7.Click, CmdFkey6.Click, CmdFkey5.Click, CmdFkey4.Click, CmdFkey3.Click, CmdFkey2.Click, CmdFkey1.Click
+        If Not TypeOf e Is KeyEventArgs AndAlso (ModifierKeys And Keys.Shift) <> Keys.Shift Then Exit Sub
         Select Case DirectCast(sender, System.Windows.Forms.Button).Name
             Case CmdFkey1.Name
                 Select Case TabControl1.SelectedTab.Name
