@@ -165,9 +165,10 @@ Public Class frmShameiBatchChange
         ' トランザクション開始
         Dim myTrans As System.Data.OleDb.OleDbTransaction = PubCnDat.BeginTransaction(System.Data.IsolationLevel.ReadCommitted)
         ' Commit runs only after ExecuteNonQuery succeeds; any exception leaves P_Update False.
+        Dim myCmd As OleDb.OleDbCommand = Nothing
         Try
             ' コマンドオブジェクト作成
-            Dim myCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(SqlStr, PubCnDat)
+            myCmd = New OleDb.OleDbCommand(SqlStr, PubCnDat)
             myCmd.Parameters.AddWithValue("@NewCarName", Trim(CmbCarName2.Text & Space(1)))
             myCmd.Parameters.AddWithValue("@OldCarName", Trim(CmbCarName1.Text & Space(1)))
 
@@ -186,8 +187,15 @@ Public Class frmShameiBatchChange
             P_Update = True
 
         Catch ex As Exception
+            Try
+                myTrans.Rollback()
+            Catch
+            End Try
             ' The SQL shown holds ? placeholders, not the names.
             S_MsgBox(ex.Message.ToString & vbNewLine & "P_Update Error" & vbNewLine & SqlStr, "S", 1)
+        Finally
+            If myCmd IsNot Nothing Then myCmd.Dispose()
+            myTrans.Dispose()
         End Try
 
 
