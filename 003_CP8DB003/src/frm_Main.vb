@@ -128,11 +128,12 @@ Public Class frm_Main
             Exit Sub
         End If
 
-        ' A blank role leaves ObjIntMyJobControl at 0, and since only 1 hides CmdBtn3 and blocks
-        ' the bulk change, the button stays available.
+        ' A blank role is an argument error and ends startup, like a missing argument.
         If Trim(ComMjVariable.PubStrCtrl001 + Space(1)) = "" Then
             ''エラー 10 自分の作業区分(1) 空白時（初期値）
+            Me.Close()
             ComMjMsgBox.S_MsgBox("引数エラー 2", "S", 1)
+            Exit Sub
         Else
             ' Any value other than "1" is treated as approval.
             If ComMjVariable.PubStrCtrl001 = "1" Then '入力
@@ -207,9 +208,8 @@ Public Class frm_Main
                 ComMjVariable.PubIntCtrl001 = ObjIntMyJobControl
                 ComFrmShameiLine.ShowInTaskbar = False
                 ComFrmShameiLine.ShowDialog()
-                ' Any nonzero start value, not just 1 or 2, closes the menu after the first
-                ' screen.
-                If ObjintFirstJob <> 0 Then
+                ' Only a start value of 1 or 2 closes the menu after the first screen.
+                If ObjintFirstJob = 1 Or ObjintFirstJob = 2 Then
                     Me.Close()
                 End If
                 Exit Sub
@@ -217,7 +217,7 @@ Public Class frm_Main
                 ComMjVariable.PubIntCtrl001 = ObjIntMyJobControl
                 ComFrmShashuLine.ShowInTaskbar = False
                 ComFrmShashuLine.ShowDialog()
-                If ObjintFirstJob <> 0 Then
+                If ObjintFirstJob = 1 Or ObjintFirstJob = 2 Then
                     Me.Close()
                 End If
                 Exit Sub
