@@ -116,10 +116,10 @@ Partial Public Class frm_Main
                                         Else
                                             CmbGengo.SelectedIndex = 0
                                         End If
-                                        ' Takes the two characters after the leading era letter as
-                                        ' the year.
-                                        txtNenshiki_KatashikiEE.Text = P_GetStringMid(objVal.Text, 2, 2)
                                     End If
+                                    ' Takes the two characters after the leading era letter as
+                                    ' the year.
+                                    txtNenshiki_KatashikiEE.Text = P_GetStringMid(objVal.Text, 2, 2)
 
                                 End If
                                 ' The month is set only while the combo has no selection (-1) or
