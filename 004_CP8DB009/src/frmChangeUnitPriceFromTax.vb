@@ -316,6 +316,9 @@ Public Class frmChangeUnitPriceFromTax
             ErrPrefix = "S"
             ErrLevel = 1
             ComMjMsgBox.S_MsgBox(ErrMessage, ErrPrefix, ErrLevel)
+            rd.Close()
+            cmd.Dispose()
+            Exit Sub
         End Try
 
         ' All UPDATE statements are built in memory first, so this reader is closed before the
