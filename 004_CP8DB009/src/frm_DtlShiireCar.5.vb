@@ -284,12 +284,12 @@ Partial Public Class frm_DtlShiireCar
         PubStrCtrl001 = ObjStrPicDir(index)                                                 ' ＰＩＣディレクトリバッファにセット
         PubStrCtrl002 = ObjStrPicFileName(index)                                            ' ＰＩＣファイル名バッファにセット
         If Not ObjBlnNeedUpdate Then                                                         ' 照会モードの場合
-            ' The title carries the 0-based index, so BtnPic1 shows "(顧客車両画像(0)照会)". PubBlnCtrl001
+            ' The title carries the 1-based image number, so BtnPic1 shows "(顧客車両画像(1)照会)". PubBlnCtrl001
             ' False opens the dialog for viewing only.
-            PubStrCtrl003 = "(顧客車両画像(" & index & ")照会)"                               ' タイトルに画像１（照会時）など表示
+            PubStrCtrl003 = "(顧客車両画像(" & (index + 1) & ")照会)"                         ' タイトルに画像１（照会時）など表示
             PubBlnCtrl001 = False                                                           ' 照会モードにセット
         Else                                                                                ' 照会モードでない場合
-            PubStrCtrl003 = "(顧客車両画像(" & index & ")設定)"                               ' タイトルに画像１（設定時）など表示
+            PubStrCtrl003 = "(顧客車両画像(" & (index + 1) & ")設定)"                         ' タイトルに画像１（設定時）など表示
             PubBlnCtrl001 = True                                                            ' 更新モードにセット
         End If
         ' The selection form reports back through these shared fields. The result code must be
@@ -407,14 +407,14 @@ Partial Public Class frm_DtlShiireCar
     Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
              txtHoshoMonths.Enter, txtHoshoKyori.Enter, CmbConfirmDoc.Enter, CmbTaShireNaiyo1.Enter, CmbTaShireNaiyo2.Enter, CmbTaShireNaiyo3.Enter, _
              CmbTaShireNaiyo4.Enter, CmbTaShireNaiyo5.Enter, CmbTaShireNaiyo6.Enter, CmbTaShireNaiyo7.Enter, _
-            CmbTaShireNaiyo8.Enter, CmbTaShireNaiyo0.Enter, _
+            CmbTaShireNaiyo8.Enter, CmbTaShireNaiyo9.Enter, CmbTaShireNaiyo0.Enter, _
             txtTaShireDate1.Enter, txtTaShireDate2.Enter, txtTaShireDate3.Enter, txtTaShireDate4.Enter, txtTaShireDate5.Enter, txtTaShireDate6.Enter, txtTaShireDate7.Enter, _
              txtTaShireDate8.Enter, txtTaShireDate9.Enter, txtTaShireDate0.Enter, txtSokoKyoriShiire.Enter, txtOrderNo.Enter, txtDateEstimate.Enter, _
              txtDateOrder.Enter, txtDateSaled.Enter, txtJidoshaShutokuZei.Enter, txtSeibiHiyo.Enter, _
                   txtSalePrice2.Enter, txtShireTaxRitsu.Enter, txtHontaiShirePrice.Enter, _
                   txtSalePrice.Enter, txtUnpanHiyo.Enter, txtMichokaJidoshaZei.Enter, txtRecycleDepoMoney.Enter, txtHokenRyo.Enter, _
                   txtRakusatsuRyo.Enter, txtSecretNotes.Enter, txtTaShireMoney1.Enter, txtTaShireMoney2.Enter, txtTaShireMoney3.Enter, txtTaShireMoney4.Enter, txtTaShireMoney5.Enter, _
-                  txtTaShireMoney6.Enter, txtTaShireMoney7.Enter, txtTaShireMoney8.Enter, txtTaShireMoney9.Enter
+                  txtTaShireMoney6.Enter, txtTaShireMoney7.Enter, txtTaShireMoney8.Enter, txtTaShireMoney9.Enter, txtTaShireMoney0.Enter
 
         Dim cmbSelectAll As ComboBox                                                        ' handleするコントロールがComboBoxの場合
         Dim txtSelectAll As TextBox                                                         ' handleするコントロールがTextBoxの場合
