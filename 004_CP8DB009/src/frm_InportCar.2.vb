@@ -236,6 +236,7 @@ Partial Public Class frm_InportCar
             '   データベースをオープンする
             If ComMjOLE.P_JetMdbOpenPostNoMDB() = False Then 'ADODB化対応による変更 2014/06/02
                 Call ComMjMsgBox.S_MsgBox("データベースOPENエラー" & Chr(13) & Chr(10) & "処理を中止します。", "S", 1)
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 ' Returning here skips everything below, including the minimum size, the button
                 ' labels, ObjShtEntryMode and the title.
                 Exit Sub
