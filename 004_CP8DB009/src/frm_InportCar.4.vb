@@ -629,9 +629,6 @@ Partial Public Class frm_InportCar
             ProgressBar1.Value = (IntRowCounter) + 1
         Next IntRowCounter
 
-        If ObjBlnIsOpened = True Then
-            ComMjOLE.S_JetMdbCloseDataMdb()
-        End If
         '更新処理開始
 
         Dim ObjTransaction_Date As OleDbTransaction
@@ -759,6 +756,9 @@ Partial Public Class frm_InportCar
         Else
             ObjTransaction_Date.Rollback()
         End If
+        If ObjBlnIsOpened = True Then
+            ComMjOLE.S_JetMdbCloseDataMdb()
+        End If
         If ObjBlnIsAddingOverLimit = True Then
             If ObjBlnIsAddingStopped = True Then
                 Dim ObjStrMsg As String
@@ -830,7 +830,7 @@ Partial Public Class frm_InportCar
     '数値項目をSQLに設定します。数値以外は文字列として設定します。
     Private Function P_GetForDbSetNumber(ByVal StrValue As String) As String
         If IsNumeric(StrValue) Then
-            P_GetForDbSetNumber = StrValue
+            P_GetForDbSetNumber = StrValue.Replace(",", "")
         Else
             P_GetForDbSetNumber = "'" & MjComStringProc.P_GetForDbSetString(StrValue) & "'"
         End If
