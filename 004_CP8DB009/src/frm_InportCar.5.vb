@@ -417,6 +417,10 @@ Partial Public Class frm_InportCar
                             lblInfo.ForeColor = Color.Red
                             OpenFile.Close()                                              'ファイルクローズ
                             OpenFile.Dispose()                        'オブジェクトの廃棄
+                            If BlnImageCopyFlg Then
+                                'PostNo辞書をクローズ
+                                ComMjOLE.S_JetMdbClosePostNoMdb()
+                            End If
                             GoTo exit_proc
                         Else
                             'ヘッダー記号無し１行目から項目表示
