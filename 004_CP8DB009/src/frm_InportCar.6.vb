@@ -221,9 +221,9 @@ Partial Public Class frm_InportCar
                             If StrTyp <> "" Then
                                 FpSpread1.ActiveSheet.Cells(LineCnt, 87).Value = StrTyp
                             Else
-                                FpSpread1.ActiveSheet.Cells(LineCnt, 87).Value = MjComTranslator.P_GetTransTblMfCarEtc(3100, CInt(Int(Trim(FpSpread1.ActiveSheet.Cells(LineCnt, i).Value & ""))), 0)                              '変換
                                 FpSpread1.ActiveSheet.Cells(LineCnt, 0).Value = FpSpread1.ActiveSheet.Cells(LineCnt, 0).Value & "車体形状範囲外の為、箱型を設定 読込値=" & Trim(FpSpread1.ActiveSheet.Cells(LineCnt, i).Value & "") & vbCrLf                 '処理ｽﾃｰﾀｽ（Note）
                                 FpSpread1.ActiveSheet.Cells(LineCnt, i).Value = "1"
+                                FpSpread1.ActiveSheet.Cells(LineCnt, 87).Value = MjComTranslator.P_GetTransTblMfCarEtc(3100, CInt(Int(Trim(FpSpread1.ActiveSheet.Cells(LineCnt, i).Value & ""))), 0)                              '変換
                             End If
                         Else
                             ' Non-numeric input falls back to code "1". The note is written before
