@@ -266,7 +266,7 @@ Partial Class frm_InportCar
         Me.GroupBox1.Controls.Add(Me.Rbtn1Skip)
         Me.GroupBox1.Location = New System.Drawing.Point(420, 25)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(180, ObjCnIntRecUp)
+        Me.GroupBox1.Size = New System.Drawing.Size(180, 50)
         Me.GroupBox1.TabIndex = 269
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "同一車台番号が既存データに存在する場合の処理(背景赤行)"
@@ -366,7 +366,7 @@ Partial Class frm_InportCar
         Me.GroupBox2.Controls.Add(Me.RbtnDbl2_1Skip)
         Me.GroupBox2.Location = New System.Drawing.Point(605, 25)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(180, ObjCnIntRecUp)
+        Me.GroupBox2.Size = New System.Drawing.Size(180, 50)
         Me.GroupBox2.TabIndex = 275
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "取込データに同一車台番号が存在する場合の処理(背景黄行)"
