@@ -134,63 +134,63 @@ Partial Public Class frm_Main
 		PubStrCmbStaffCd = P_ConverNumricTypeDelComma(PubStrCmbStaffCd)
 
 		'2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-		PubStrHoshoKbn = P_GetForDbSetString(Trim(PubStrHoshoKbn & Space(1)))
+		PubStrHoshoKbn = Trim(PubStrHoshoKbn & Space(1))
 
 		PubStrHoshoMonths = P_ConverNumricTypeDelComma(PubStrHoshoMonths)
 		PubStrHoshoKyori = P_ConverNumricTypeDelComma(PubStrHoshoKyori)
 
 		PubStrOrderNo = P_ConverNumricTypeDelComma(PubStrOrderNo)
 
-		txtKatashikiNo.Text = P_GetForDbSetString(Trim(txtKatashikiNo.Text & Space(1)))
-		txtRuibetsuNo.Text = P_GetForDbSetString(Trim(txtRuibetsuNo.Text & Space(1)))
+		txtKatashikiNo.Text = Trim(txtKatashikiNo.Text & Space(1))
+		txtRuibetsuNo.Text = Trim(txtRuibetsuNo.Text & Space(1))
 		PubStrRikuunKyoku = P_GetForDbSetString(Trim(CmbRikuunKyoku.Text & Space(1)))
-		txtNumber1.Text = P_GetForDbSetString(Trim(txtNumber1.Text & Space(1)))
-		txtNumberKigo.Text = P_GetForDbSetString(Trim(txtNumberKigo.Text & Space(1)))
-		txtNumber2.Text = P_GetForDbSetString(Trim(txtNumber2.Text & Space(1)))
+		txtNumber1.Text = Trim(txtNumber1.Text & Space(1))
+		txtNumberKigo.Text = Trim(txtNumberKigo.Text & Space(1))
+		txtNumber2.Text = Trim(txtNumber2.Text & Space(1))
 		'2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 		PubStrJidoshaShubetsu = P_GetForDbSetString(Trim(CmbJidoshaShubetsu.Text & Space(1)))
 		PubStrYouto = P_GetForDbSetString(Trim(CmbYouto.Text & Space(1)))
 		PubStrJikaJigyoKbn = P_GetForDbSetString(Trim(CmbJikaJigyoKbn.Text & Space(1)))
-		txtCarShamei.Text = P_GetForDbSetString(Trim(txtCarShamei.Text & Space(1)))
-		txtCarShashu.Text = P_GetForDbSetString(Trim(txtCarShashu.Text & Space(1)))
-		txtKatashiki.Text = P_GetForDbSetString(Trim(txtKatashiki.Text & Space(1)))
+		txtCarShamei.Text = Trim(txtCarShamei.Text & Space(1))
+		txtCarShashu.Text = Trim(txtCarShashu.Text & Space(1))
+		txtKatashiki.Text = Trim(txtKatashiki.Text & Space(1))
 
-		txtShadaiBango.Text = P_GetForDbSetString(Trim(txtShadaiBango.Text & Space(1)))
+		txtShadaiBango.Text = Trim(txtShadaiBango.Text & Space(1))
 
-		txtGendokiKatashiki.Text = P_GetForDbSetString(Trim(txtGendokiKatashiki.Text & Space(1)))
-		txtHaikiryo1.Text = P_GetForDbSetString(Trim(txtHaikiryo1.Text & Space(1)))
+		txtGendokiKatashiki.Text = Trim(txtGendokiKatashiki.Text & Space(1))
+		txtHaikiryo1.Text = Trim(txtHaikiryo1.Text & Space(1))
 		PubStrHaikiryoUnit1 = P_GetForDbSetString(Trim(CmbHaikiryoUnit1.Text & Space(1)))
-		txtHaikiryo2.Text = P_GetForDbSetString(Trim(txtHaikiryo2.Text & Space(1)))
+		txtHaikiryo2.Text = Trim(txtHaikiryo2.Text & Space(1))
 		PubStrHaikiryoUnit2 = P_GetForDbSetString(Trim(CmbHaikiryoUnit2.Text & Space(1)))
 		PubStrNenryoShurui = P_GetForDbSetString(Trim(CmbNenryoShurui.Text & Space(1)))
-		txtOwnerName.Text = P_GetForDbSetString(Trim(txtOwnerName.Text & Space(1)))
-		txtOwnerAddress.Text = P_GetForDbSetString(Trim(txtOwnerAddress.Text & Space(1)))
-		txtOperaterName.Text = P_GetForDbSetString(Trim(txtOperaterName.Text & Space(1)))
-		txtOperaterAddress.Text = P_GetForDbSetString(Trim(txtOperaterAddress.Text & Space(1)))
-		txtSiyoHonkyoti.Text = P_GetForDbSetString(Trim(txtSiyoHonkyoti.Text & Space(1)))
-		txtNotes.Text = P_GetForDbSetString(Trim(txtNotes.Text & Space(1)))
-		txtGradeType.Text = P_GetForDbSetString(Trim(txtGradeType.Text & Space(1)))
-		txtColor.Text = P_GetForDbSetString(Trim(txtColor.Text & Space(1)))
+		txtOwnerName.Text = Trim(txtOwnerName.Text & Space(1))
+		txtOwnerAddress.Text = Trim(txtOwnerAddress.Text & Space(1))
+		txtOperaterName.Text = Trim(txtOperaterName.Text & Space(1))
+		txtOperaterAddress.Text = Trim(txtOperaterAddress.Text & Space(1))
+		txtSiyoHonkyoti.Text = Trim(txtSiyoHonkyoti.Text & Space(1))
+		txtNotes.Text = Trim(txtNotes.Text & Space(1))
+		txtGradeType.Text = Trim(txtGradeType.Text & Space(1))
+		txtColor.Text = Trim(txtColor.Text & Space(1))
 
 		PubStrHensokuki = P_GetForDbSetString(Trim(CmbHensokuki.Text & Space(1)))
-		txtSobihin.Text = P_GetForDbSetString(Trim(txtSobihin.Text & Space(1)))
+		txtSobihin.Text = Trim(txtSobihin.Text & Space(1))
 
-		PubStrLblShiresakiName = P_GetForDbSetString(Trim(PubStrLblShiresakiName & Space(1)))
+		PubStrLblShiresakiName = Trim(PubStrLblShiresakiName & Space(1))
 
 
-		PubStrSecretNotes = P_GetForDbSetString(Trim(PubStrSecretNotes & Space(1)))
+		PubStrSecretNotes = Trim(PubStrSecretNotes & Space(1))
 		For IntRec = 0 To UBound(PubStrLblTaShiresakiCd)
-			PubStrLblTaShiresakiName(IntRec) = P_GetForDbSetString(PubStrLblTaShiresakiName(IntRec))
-			PubStrCmbTaShireNaiyo(IntRec) = P_GetForDbSetString(PubStrCmbTaShireNaiyo(IntRec))
+			PubStrLblTaShiresakiName(IntRec) = PubStrLblTaShiresakiName(IntRec) & ""
+			PubStrCmbTaShireNaiyo(IntRec) = PubStrCmbTaShireNaiyo(IntRec) & ""
 		Next 
-		PubStrCmbStaffName = P_GetForDbSetString(Trim(PubStrCmbStaffName & Space(1)))
-		PubStrCmbConfirmDoc = P_GetForDbSetString(Trim(PubStrCmbConfirmDoc & Space(1)))
+		PubStrCmbStaffName = Trim(PubStrCmbStaffName & Space(1))
+		PubStrCmbConfirmDoc = Trim(PubStrCmbConfirmDoc & Space(1))
 
-		PubStrPictureNameNEW(1) = P_GetForDbSetString(Trim(PubStrPictureNameNEW(1) & Space(1)))
-		PubStrPictureNameNEW(2) = P_GetForDbSetString(Trim(PubStrPictureNameNEW(2) & Space(1)))
-		PubStrPictureNameNEW(3) = P_GetForDbSetString(Trim(PubStrPictureNameNEW(3) & Space(1)))
-		PubStrPictureNameNEW(4) = P_GetForDbSetString(Trim(PubStrPictureNameNEW(4) & Space(1)))
-		PubStrPictureNameNEW(5) = P_GetForDbSetString(Trim(PubStrPictureNameNEW(5) & Space(1)))
+		PubStrPictureNameNEW(1) = Trim(PubStrPictureNameNEW(1) & Space(1))
+		PubStrPictureNameNEW(2) = Trim(PubStrPictureNameNEW(2) & Space(1))
+		PubStrPictureNameNEW(3) = Trim(PubStrPictureNameNEW(3) & Space(1))
+		PubStrPictureNameNEW(4) = Trim(PubStrPictureNameNEW(4) & Space(1))
+		PubStrPictureNameNEW(5) = Trim(PubStrPictureNameNEW(5) & Space(1))
 
 
 		StrSql = ""
@@ -337,7 +337,7 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtDateNoki.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtSokoKyoriShiire) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrCmbShireKbn) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & PubStrHoshoKbn & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(PubStrHoshoKbn) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrHoshoMonths) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrHoshoKyori) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'', "
@@ -353,7 +353,7 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrCmbCarPrice) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtSeibiHiyo) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrLblShiresakiCd) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & PubStrLblShiresakiName & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(PubStrLblShiresakiName) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrLblShirePrice) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrLblShireTax) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtShireTaxRitsu) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
@@ -367,27 +367,27 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtHokenRyo) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtRecycleDepoMoney) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'0', "
-				StrSql = StrSql & "'" & PubStrCmbConfirmDoc & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(PubStrCmbConfirmDoc) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtDateEstimate) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtDateOrder) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrTxtDateSaled) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtCarShamei.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtCarShashu.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtGradeType.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtColor.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtKatashiki.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtGendokiKatashiki.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtCarShamei.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtCarShashu.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtGradeType.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtColor.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtKatashiki.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtGendokiKatashiki.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtDoor.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtKatashikiNo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtRuibetsuNo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtKatashikiNo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtRuibetsuNo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrSoHaikiryo1) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtHaikiryo1.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtHaikiryo1.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrHaikiryoUnit1 & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrSoHaikiryo2) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtHaikiryo2.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtHaikiryo2.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrHaikiryoUnit2 & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrHensokuki & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtSobihin.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtSobihin.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrJidoshaShubetsu & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrYouto & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrJikaJigyoKbn & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
@@ -412,27 +412,27 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtNenshiki_KatashikiEE.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, CmbNenshiki_KatashikiMM.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtDateToroku.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtShadaiBango.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtShadaiBango.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & PubStrRikuunKyoku & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtNumber1.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtNumberKigo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtNumber2.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtNumber1.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtNumberKigo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtNumber2.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtShakenYukoKigen.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, txtSokoKyori.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtOwnerName.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtOwnerAddress.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtOperaterName.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtOperaterAddress.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtSiyoHonkyoti.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtOwnerName.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtOwnerAddress.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtOperaterName.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtOperaterAddress.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtSiyoHonkyoti.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & txtNotes.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & PubStrSecretNotes & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(txtNotes.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(PubStrSecretNotes) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				For IntRec = 1 To 5
 					If Trim(PubStrPictureNameNEW(IntRec) & Space(1)) <> "" Then
 						StrSql = StrSql & "'" & txtCarIdKey.Text & "_" & CStr(IntRec) & "." _
-							& P_GetFileExtMark(PubStrPictureNameNEW(IntRec)) & "', "
+							& P_GetForDbSetString(P_GetFileExtMark(PubStrPictureNameNEW(IntRec))) & "', "
 					Else
 						StrSql = StrSql & "'', "
 					End If
@@ -448,12 +448,12 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "0, "
 				StrSql = StrSql & "'', "
 				StrSql = StrSql & "" & P_AddSqlParam(LstSqlParams, PubStrCmbStaffCd) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "'" & PubStrCmbStaffName & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(PubStrCmbStaffName) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "0, "
 				StrSql = StrSql & "'" & P_GetDayOfNow(1) & "',"
-				StrSql = StrSql & "'" & P_GetForDbSetString(P_GetForDbSetString(Trim(ComMjVariable.PubStrUserId & Space(1)))) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(Trim(ComMjVariable.PubStrUserId & Space(1))) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'" & P_GetDayOfNow(1) & "',"
-				StrSql = StrSql & "'" & P_GetForDbSetString(P_GetForDbSetString(Trim(ComMjVariable.PubStrUserId & Space(1)))) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "'" & P_GetForDbSetString(Trim(ComMjVariable.PubStrUserId & Space(1))) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "'0' "
 				StrSql = StrSql & ")"
 				
@@ -470,7 +470,7 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "DateShiire=" & P_AddSqlParam(LstSqlParams, txtDateNoki.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SokoKyoriShiire=" & P_AddSqlParam(LstSqlParams, PubStrTxtSokoKyoriShiire) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShireKbn=" & P_AddSqlParam(LstSqlParams, PubStrCmbShireKbn) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "HoshoKbn='" & PubStrHoshoKbn & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "HoshoKbn='" & P_GetForDbSetString(PubStrHoshoKbn) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "HoshoMonths=" & P_AddSqlParam(LstSqlParams, PubStrHoshoMonths) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "HoshoKyori=" & P_AddSqlParam(LstSqlParams, PubStrHoshoKyori) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SalePrice=" & P_AddSqlParam(LstSqlParams, PubStrTxtSalePrice) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
@@ -484,7 +484,7 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "CarPriceKbn=" & P_AddSqlParam(LstSqlParams, PubStrCmbCarPrice) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SeibiHiyo=" & P_AddSqlParam(LstSqlParams, PubStrTxtSeibiHiyo) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShiresakiCd=" & P_AddSqlParam(LstSqlParams, PubStrLblShiresakiCd) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "ShiresakiName='" & PubStrLblShiresakiName & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "ShiresakiName='" & P_GetForDbSetString(PubStrLblShiresakiName) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShirePrice=" & P_AddSqlParam(LstSqlParams, PubStrLblShirePrice) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShireTax=" & P_AddSqlParam(LstSqlParams, PubStrLblShireTax) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShireTaxRitsu=" & P_AddSqlParam(LstSqlParams, PubStrTxtShireTaxRitsu) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
@@ -497,27 +497,27 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "RakusatsuRyoTaxKbn=" & P_AddSqlParam(LstSqlParams, PubStrCmbRakusatsuRyoTaxKbn) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "HokenRyo=" & P_AddSqlParam(LstSqlParams, PubStrTxtHokenRyo) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "RecycleDepoMoney=" & P_AddSqlParam(LstSqlParams, PubStrTxtRecycleDepoMoney) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "ConfirmDoc='" & PubStrCmbConfirmDoc & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "ConfirmDoc='" & P_GetForDbSetString(PubStrCmbConfirmDoc) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "DateEstimate=" & P_AddSqlParam(LstSqlParams, PubStrTxtDateEstimate) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "DateOrder=" & P_AddSqlParam(LstSqlParams, PubStrTxtDateOrder) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "DateSaled=" & P_AddSqlParam(LstSqlParams, PubStrTxtDateSaled) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "CarName='" & txtCarShamei.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "CarKindNm='" & txtCarShashu.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "GradeType='" & txtGradeType.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "BodyColor='" & txtColor.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "Katashiki='" & txtKatashiki.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "GendokiKatashiki='" & txtGendokiKatashiki.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "CarName='" & P_GetForDbSetString(txtCarShamei.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "CarKindNm='" & P_GetForDbSetString(txtCarShashu.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "GradeType='" & P_GetForDbSetString(txtGradeType.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "BodyColor='" & P_GetForDbSetString(txtColor.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "Katashiki='" & P_GetForDbSetString(txtKatashiki.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "GendokiKatashiki='" & P_GetForDbSetString(txtGendokiKatashiki.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "Doors=" & P_AddSqlParam(LstSqlParams, txtDoor.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "KatashikiNo='" & txtKatashikiNo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "RuibetsuNo='" & txtRuibetsuNo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "KatashikiNo='" & P_GetForDbSetString(txtKatashikiNo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "RuibetsuNo='" & P_GetForDbSetString(txtRuibetsuNo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SoHaikiryo1=" & P_AddSqlParam(LstSqlParams, PubStrSoHaikiryo1) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "SoHaikiryoView1='" & txtHaikiryo1.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "SoHaikiryoView1='" & P_GetForDbSetString(txtHaikiryo1.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "HaikiryoUnit1='" & PubStrHaikiryoUnit1 & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SoHaikiryo2=" & P_AddSqlParam(LstSqlParams, PubStrSoHaikiryo2) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "SoHaikiryoView2='" & txtHaikiryo2.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "SoHaikiryoView2='" & P_GetForDbSetString(txtHaikiryo2.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "HaikiryoUnit2='" & PubStrHaikiryoUnit2 & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "Hensokuki='" & PubStrHensokuki & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "Sobihin='" & txtSobihin.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "Sobihin='" & P_GetForDbSetString(txtSobihin.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "JidoshaShubetsu='" & PubStrJidoshaShubetsu & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "Youto='" & PubStrYouto & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "JikaJigyoKbn='" & PubStrJikaJigyoKbn & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
@@ -541,32 +541,32 @@ Partial Public Class frm_Main
 				StrSql = StrSql & "ShonenNen=" & P_AddSqlParam(LstSqlParams, txtNenshiki_KatashikiEE.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "ShonenTuki=" & P_AddSqlParam(LstSqlParams, CmbNenshiki_KatashikiMM.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "DateToroku=" & P_AddSqlParam(LstSqlParams, txtDateToroku.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "ShadaiBango='" & txtShadaiBango.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "ShadaiBango='" & P_GetForDbSetString(txtShadaiBango.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "RikuunKyoku='" & PubStrRikuunKyoku & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "NumPlateNum1='" & txtNumber1.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "NumPlateKigo='" & txtNumberKigo.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "NumPlateNum2='" & txtNumber2.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "NumPlateNum1='" & P_GetForDbSetString(txtNumber1.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "NumPlateKigo='" & P_GetForDbSetString(txtNumberKigo.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "NumPlateNum2='" & P_GetForDbSetString(txtNumber2.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "DateShaken=" & P_AddSqlParam(LstSqlParams, txtShakenYukoKigen.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "SokoKyori=" & P_AddSqlParam(LstSqlParams, txtSokoKyori.Text) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "OwnerName='" & txtOwnerName.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "OwnerAddress='" & txtOwnerAddress.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "OperaterName='" & txtOperaterName.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "OperaterAddress='" & txtOperaterAddress.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "SiyoHonkyoti='" & txtSiyoHonkyoti.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "Notes='" & txtNotes.Text & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "SecretNotes='" & PubStrSecretNotes & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "OwnerName='" & P_GetForDbSetString(txtOwnerName.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "OwnerAddress='" & P_GetForDbSetString(txtOwnerAddress.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "OperaterName='" & P_GetForDbSetString(txtOperaterName.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "OperaterAddress='" & P_GetForDbSetString(txtOperaterAddress.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "SiyoHonkyoti='" & P_GetForDbSetString(txtSiyoHonkyoti.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "Notes='" & P_GetForDbSetString(txtNotes.Text) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "SecretNotes='" & P_GetForDbSetString(PubStrSecretNotes) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				For IntRec = 1 To 5
 					If Trim(PubStrPictureNameNEW(IntRec) & Space(1)) = Trim(PubStrPictureNameOLD(IntRec) & Space(1)) And Trim(PubStrPictureDirNEW(IntRec) & Space(1)) = Trim(PubStrPictureDirOLD(IntRec) & Space(1)) Then
 						
 					ElseIf Trim(PubStrPictureNameNEW(IntRec) & Space(1)) <> "" Then 
 						StrSql = StrSql & "PictureName" & CStr(IntRec) & "='" & txtCarIdKey.Text & "_" & CStr(IntRec) & "." _
-							& P_GetFileExtMark(PubStrPictureNameNEW(IntRec)) & "', "
+							& P_GetForDbSetString(P_GetFileExtMark(PubStrPictureNameNEW(IntRec))) & "', "
 					Else
 						StrSql = StrSql & "PictureName" & CStr(IntRec) & "='', "
 					End If
 				Next 
 				StrSql = StrSql & "StaffCd=" & P_AddSqlParam(LstSqlParams, PubStrCmbStaffCd) & ", " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-				StrSql = StrSql & "StaffName='" & PubStrCmbStaffName & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
+				StrSql = StrSql & "StaffName='" & P_GetForDbSetString(PubStrCmbStaffName) & "', " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "UpdateDay='" & P_GetDayOfNow(1) & "', "
 				StrSql = StrSql & "UpdateUser='" & P_GetForDbSetString(Trim(ComMjVariable.PubStrUserId & Space(1))) & "' " '2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 				StrSql = StrSql & "WHERE CustCarIdKey= " & CStr(CLng(txtCarIdKey.Text)) & " "
@@ -600,9 +600,9 @@ Partial Public Class frm_Main
 						StrSqlSub = StrSqlSub & "TaShireDate" & CStr(IntRec) & "=" & P_AddSqlParam(LstSqlSubParams, PubStrTxtTaShireDate(IntRec)) & ", "
 						StrSqlSub = StrSqlSub & "TaShiresakiCd" & CStr(IntRec) & "=" & P_AddSqlParam(LstSqlSubParams, PubStrLblTaShiresakiCd(IntRec)) & ", "
 						'2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-						StrSqlSub = StrSqlSub & "TaShiresakiName" & CStr(IntRec) & "='" & PubStrLblTaShiresakiName(IntRec) & "', "
+						StrSqlSub = StrSqlSub & "TaShiresakiName" & CStr(IntRec) & "='" & P_GetForDbSetString(PubStrLblTaShiresakiName(IntRec)) & "', "
 						'2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
-						StrSqlSub = StrSqlSub & "TaShireNaiyo" & CStr(IntRec) & "='" & PubStrCmbTaShireNaiyo(IntRec) & "', "
+						StrSqlSub = StrSqlSub & "TaShireNaiyo" & CStr(IntRec) & "='" & P_GetForDbSetString(PubStrCmbTaShireNaiyo(IntRec)) & "', "
 						StrSqlSub = StrSqlSub & "TaShireMoney" & CStr(IntRec) & "=" & P_AddSqlParam(LstSqlSubParams, PubStrTxtTaShireMoney(IntRec)) & ", "
 						'2012/02/02 Edit Reason:B-1_99_基本機能_005_0012
 						StrSqlSub = StrSqlSub & "TaShireTaxKbn" & CStr(IntRec) & "=" & P_AddSqlParam(LstSqlSubParams, PubStrCmbTaShireTaxKbn(IntRec)) & ", "
@@ -686,8 +686,8 @@ Partial Public Class frm_Main
 					For IntRec = 0 To UBound(PubStrTxtTaShireDate)
 						StrSqlSub = StrSqlSub & "" & P_AddSqlParam(LstSqlSubParams, PubStrTxtTaShireDate(IntRec)) & ", "
 						StrSqlSub = StrSqlSub & "" & P_AddSqlParam(LstSqlSubParams, PubStrLblTaShiresakiCd(IntRec)) & ", "
-						StrSqlSub = StrSqlSub & "'" & PubStrLblTaShiresakiName(IntRec) & "', "
-						StrSqlSub = StrSqlSub & "'" & PubStrCmbTaShireNaiyo(IntRec) & "', "
+						StrSqlSub = StrSqlSub & "'" & P_GetForDbSetString(PubStrLblTaShiresakiName(IntRec)) & "', "
+						StrSqlSub = StrSqlSub & "'" & P_GetForDbSetString(PubStrCmbTaShireNaiyo(IntRec)) & "', "
 						StrSqlSub = StrSqlSub & "" & P_AddSqlParam(LstSqlSubParams, PubStrTxtTaShireMoney(IntRec)) & ", "
 						StrSqlSub = StrSqlSub & "" & P_AddSqlParam(LstSqlSubParams, PubStrCmbTaShireTaxKbn(IntRec)) & ", "
 					Next IntRec
@@ -713,6 +713,7 @@ Partial Public Class frm_Main
 			OleDbCommand.ExecuteNonQuery()
 			OleDbCommand.Dispose()
 		Catch OleExcept
+			If OleDbCommand IsNot Nothing Then OleDbCommand.Dispose()
 			OleDbTransaction.Rollback()
 			StrMsg = OleExcept.Message.ToString() & vbCrLf & "P_Update Error" & vbCrLf & StrSql
 			StrMsgTitle = "S"
@@ -733,13 +734,14 @@ Partial Public Class frm_Main
 					OleDbCommand.ExecuteNonQuery()
 					OleDbCommand.Dispose()
 				Catch OleExcept
+					If OleDbCommand IsNot Nothing Then OleDbCommand.Dispose()
 					OleDbTransaction.Rollback()
-					StrMsg = OleExcept.Message.ToString() & vbCrLf & "P_Update Error2 " & vbCrLf & StrSql
+					StrMsg = OleExcept.Message.ToString() & vbCrLf & "P_Update Error2 " & vbCrLf & StrSqlSub
 					StrMsgTitle = "S"
 					IntRepCd = 1
 					Call S_MsgBox(StrMsg, StrMsgTitle, IntRepCd)
 					S_DebugPrintCommon(OleExcept.Message.ToString() & "P_Update Error2" _
-						 & vbCrLf & StrSql)
+						 & vbCrLf & StrSqlSub)
 					BlnUpdateRec = False
 				End Try
 			End If
@@ -748,6 +750,7 @@ Partial Public Class frm_Main
 			OleDbTransaction.Commit()
 			P_UpdateTblDtZaikoCar = True
 		End If
+		OleDbTransaction.Dispose()
 		
 		If BlnUpdateRec = True Then
 			'元の画像が有れば削除
