@@ -166,6 +166,7 @@ Partial Public Class frm_Main
                 ObjIntJobMode = 4
                 BlnRtn = P_Update()
                 If Not BlnRtn Then
+                    ObjIntJobMode = 3
                     lblInfo.Text = "エラーが発生しました。 再度削除要求するか中止終了して下さい。"
                     lblInfo.ForeColor = System.Drawing.Color.Red
                     Exit Sub
@@ -327,7 +328,8 @@ Handles BtnF3.Click _
                 PubStrPostNo = ""
                 PubStrArg0 = "1"
                 ComFrmPostLine.ShowDialog()
-                If Trim(PubStrPostNo & Space(1)) <> "" Then
+                If Trim(PubStrPostNo & Space(1)) = "" Then
+                    Exit Sub
                 End If
 
                 Select Case CType(sender, System.Windows.Forms.Button).Name
