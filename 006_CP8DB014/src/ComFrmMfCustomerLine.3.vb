@@ -819,7 +819,7 @@ Partial Public Class ComFrmMfCustomerLine
                 ' when it is not numeric. With "3" (designated billing), columns 18, 80 and 81
                 ' come from the billing customer joined on BillingCd. With any other value,
                 ' column 18 is blank, 81 is "0" and 80 is blank.
-                Dim billKbnSub As String = Trim(myReader("BillKubun").ToString() & "")
+                Dim billKbnSub As String = If(PubStrCustomerEntryAreaKbn.Substring(2, 1) = "0", Trim(myReader("BillKubun").ToString() & ""), "")
                 If billKbnSub = "2" Then
                     '締日ごと
                     FpSpread1.ActiveSheet.Cells(intMaxRow1 - 1, 18).Value = ""
@@ -887,6 +887,7 @@ Partial Public Class ComFrmMfCustomerLine
             ProgressBar1.Value = 0
 
         Catch ex As Exception
+            If Not myReader Is Nothing AndAlso Not myReader.IsClosed Then myReader.Close()
             ' The message includes the full SQL text. Rows already added before the error stay
             ' in the grid, and the function still returns True.
             S_MsgBox(ex.Message.ToString() & Chr(13) & Chr(10) & "P_FormSet" & " strSql=" & strSqlF, "S", 1)
