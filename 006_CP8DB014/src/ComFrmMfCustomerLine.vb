@@ -36,6 +36,7 @@ Partial Public Class ComFrmMfCustomerLine
             ' itself.
             If ComMjOLE.P_JetMdbOpenPostNoMDB() = False Then
                 Call ComMjMsgBox.S_MsgBox("データベースOPENエラー" & vbCrLf & "処理を中止します。", "S", 1)
+                Me.Close()
                 Exit Sub
             Else
                 ObjblnPostNoMdbMyOpen = True
