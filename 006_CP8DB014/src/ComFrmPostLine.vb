@@ -44,7 +44,7 @@ Public Class ComFrmPostLine
     Private Sub ComFrmPostLine_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Dim StrSelCd As String
         ' Only mode 2 saves the current list choices as defaults to Environ.ini.
-        If ObjIntJobMode = 2 Then
+        If ObjIntJobMode = 2 AndAlso ListBoxPref.Items.Count > 0 Then
             If ListBoxPref.SelectedIndex >= 0 Then
                 ' The stored prefecture code is the index plus 1, e.g. index 12 is saved as "13";
                 ' with no selection "1" is saved.
