@@ -402,23 +402,26 @@ Public Class ComFrmPostMultiResult
     End Function
 
     ''' <summary>
-    ''' Reads columns 1 to 5 as the query's POST_NO, CHOIKI_NM, CITY_NM, PREF_NM and CITY_CD, which
-    ''' holds only while the button column sits at index 0. A negative row, as from a header click,
-    ''' is ignored and the form stays open.
+    ''' Reads the query's POST_NO, CHOIKI_NM, CITY_NM, PREF_NM and CITY_CD from columns 1 to 5
+    ''' when the button column sits at index 0, and from columns 0 to 4 in mode 0. A negative row,
+    ''' as from a header click, is ignored and the form stays open.
     ''' </summary>
     Private Function P_Selected(ByVal InRow As Integer) As Boolean
 
+        Dim IntCol As Integer
+        If ObjIntJobMode = 0 Then IntCol = 0 Else IntCol = 1
+
         If InRow >= 0 Then
             '郵便番号 取得
-            ComMjVariable.PubStrPostNo = Me.DataGridPostNo.Item(1, InRow).Value.ToString
+            ComMjVariable.PubStrPostNo = Me.DataGridPostNo.Item(IntCol, InRow).Value.ToString
             '住所 以降の住所
-            ComMjVariable.PubStrResultChoiki = Me.DataGridPostNo.Item(2, InRow).Value.ToString
+            ComMjVariable.PubStrResultChoiki = Me.DataGridPostNo.Item(IntCol + 1, InRow).Value.ToString
             '住所 郡市区町村
-            ComMjVariable.PubStrResultCityNm = Me.DataGridPostNo.Item(3, InRow).Value.ToString
+            ComMjVariable.PubStrResultCityNm = Me.DataGridPostNo.Item(IntCol + 2, InRow).Value.ToString
             '住所 都道府県
-            ComMjVariable.PubStrResultPrefNm = Me.DataGridPostNo.Item(4, InRow).Value.ToString
+            ComMjVariable.PubStrResultPrefNm = Me.DataGridPostNo.Item(IntCol + 3, InRow).Value.ToString
             '郡市区町村コード
-            ComMjVariable.PubStrCITY_CD = Me.DataGridPostNo.Item(5, InRow).Value.ToString
+            ComMjVariable.PubStrCITY_CD = Me.DataGridPostNo.Item(IntCol + 4, InRow).Value.ToString
 
             ' This placeholder town-area text is handed back as an empty town area.
             If ComMjVariable.PubStrResultChoiki = "以下に掲載がない場合" Then
