@@ -1062,7 +1062,7 @@ Friend Class ComFrmSetMargine
             '部品が生成した.iniファイルの読み込みから書き込みへ 2006/11/1
             If ComMjAPI.P_IniWrite(ComMjVariable.PubStrCurrentPath & "margine.ini", ObjStrKey, ObjCnKeyUeYohaku, ObjStrUp) = False Then
                 If ObjStrNameErr = "" Then
-                    ObjStrNameErr = "設定失敗 HAN-MARGINE-" & ObjStrID(ObjIntCount) & "-UPPER=" & ObjStrUp
+                    ObjStrNameErr = "設定失敗 " & ObjStrKey & "-UPPER=" & ObjStrUp
                 Else
                     ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 " & ObjStrKey & "-UPPER DAT=" & ObjStrUp
                 End If
@@ -1071,13 +1071,13 @@ Friend Class ComFrmSetMargine
                 If ObjStrNameErr = "" Then
                     ObjStrNameErr = "設定失敗 " & ObjStrKey & "-LEFT=" & ObjStrLeft
                 Else
-                    ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 HAN-MARGINE-" & ObjStrID(ObjIntCount) & "-LEFT DAT=" & ObjStrLeft
+                    ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 " & ObjStrKey & "-LEFT DAT=" & ObjStrLeft
                 End If
             End If
 
             If ComMjAPI.P_IniWrite(ComMjVariable.PubStrCurrentPath & "margine.ini", ObjStrKey, ObjCnKeyPrinter, ObjStrPrinter) = False Then
                 If ObjStrNameErr = "" Then
-                    ObjStrNameErr = "設定失敗 HAN-MARGINE-" & ObjStrID(ObjIntCount) & "-PRINTER=" & ObjStrPrinter
+                    ObjStrNameErr = "設定失敗 " & ObjStrKey & "-PRINTER=" & ObjStrPrinter
                 Else
                     ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 " & ObjStrKey & "-PRINTER DAT=" & ObjStrPrinter
                 End If
@@ -1085,7 +1085,7 @@ Friend Class ComFrmSetMargine
 
             If ComMjAPI.P_IniWrite(ComMjVariable.PubStrCurrentPath & "margine.ini", ObjStrKey, ObjCnKeyTopStringUmu, ObjStrTopStringUmu) = False Then
                 If ObjStrNameErr = "" Then
-                    ObjStrNameErr = "設定失敗 HAN-MARGINE-" & ObjStrID(ObjIntCount) & "-TOP_STRING=" & ObjStrTopStringUmu
+                    ObjStrNameErr = "設定失敗 " & ObjStrKey & "-TOP_STRING=" & ObjStrTopStringUmu
                 Else
                     ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 " & ObjStrKey & "-TOP_STRING DAT=" & ObjStrTopStringUmu
                 End If
@@ -1093,7 +1093,7 @@ Friend Class ComFrmSetMargine
 
             If ComMjAPI.P_IniWrite(ComMjVariable.PubStrCurrentPath & "margine.ini", ObjStrKey, ObjCnKeyRptType, ObjStrReportType) = False Then
                 If ObjStrNameErr = "" Then
-                    ObjStrNameErr = "設定失敗 HAN-MARGINE-" & ObjStrID(ObjIntCount) & "-RPT_TYPE=" & ObjStrReportType
+                    ObjStrNameErr = "設定失敗 " & ObjStrKey & "-RPT_TYPE=" & ObjStrReportType
                 Else
                     ObjStrNameErr = ObjStrNameErr & vbCrLf & "設定失敗 " & ObjStrKey & "-RPT_TYPE DAT=" & ObjStrReportType
                 End If
@@ -1105,6 +1105,8 @@ Friend Class ComFrmSetMargine
         ' Prefixes the collected failures with the file path.
         If ObjStrNameErr <> "" Then
             ObjStrNameErr = "設定値の書込みに失敗しました。下記ファイルの書込み権限が無い可能性があります。" & vbCrLf & ComMjVariable.PubStrCurrentPath & "margine.ini" & vbCrLf & ObjStrNameErr
+            Call ComMjMsgBox.S_MsgBox(ObjStrNameErr, "S", 1)
+            Exit Function
         End If
 
         P_Update = True
