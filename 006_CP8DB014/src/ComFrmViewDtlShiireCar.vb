@@ -501,14 +501,14 @@ Public Class ComFrmViewDtlShiireCar
                 txtDoor.Text = ""
             End If
 
-            ' A field value of "0" is shown as empty, but a blank value passes the test. Example:
+            ' A field value of "0" is shown as empty, and a blank second value is skipped. Example:
             ' "5" and "2" display as "5(2)", and "0" and "2" display as "(2)".
             If Trim(StrSplitData(67) & "") <> "0" And Trim(StrSplitData(67) & "") <> "0" Then
                 txtTeiin.Text = StrSplitData(67)
             Else
                 txtTeiin.Text = ""
             End If
-            If Trim(StrSplitData(68) & "") <> "0" And Trim(StrSplitData(68) & "") <> "0" Then
+            If Trim(StrSplitData(68) & "") <> "0" And Trim(StrSplitData(68) & "") <> "" Then
                 txtTeiin.Text = txtTeiin.Text & "(" & StrSplitData(68) & ")"
             End If
 
@@ -537,10 +537,10 @@ Public Class ComFrmViewDtlShiireCar
                     Call S_PicControlChange(0, LoopIndex, "")
                 End If
             Next
+            P_FormSet = True
         End If
-        ' This is also reached when the lookup returns an empty line. In that case the designer's
-        ' sample texts stay on screen and True is still returned.
-        P_FormSet = True
+        ' When the lookup returns an empty line, the designer's sample texts stay on screen and
+        ' False is returned.
     End Function
 
     '******************************************************************************
@@ -555,7 +555,7 @@ Public Class ComFrmViewDtlShiireCar
     '******************************************************************************
     Private Sub S_PicControlChange(ByVal InIntShoriMode As Integer, ByVal InIntIndex As Integer, ByVal InStrFileName As String)
 
-        Dim objImgFileStr As System.IO.FileStream
+        Dim objImgFileStr As System.IO.FileStream = Nothing
         Dim objImg As Image
         Dim strErrDsp As String
 
@@ -592,7 +592,9 @@ Public Class ComFrmViewDtlShiireCar
                         End If
                         'ImageControlにセットする為のちゃんとしたイメージフォームに表示
                         objImgFileStr = New System.IO.FileStream(InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        objImg = Image.FromStream(objImgFileStr)
+                        Using objSrcImg As Image = Image.FromStream(objImgFileStr)
+                            objImg = New Bitmap(objSrcImg)
+                        End Using
 
                         ObjPicImage(InIntIndex).Image = objImg
 
@@ -600,6 +602,10 @@ Public Class ComFrmViewDtlShiireCar
                         strErrDsp = ""
 
                     Catch objThrow As System.Exception
+                    Finally
+                        If Not objImgFileStr Is Nothing Then
+                            objImgFileStr.Close()
+                        End If
                     End Try
                 Else
                     ObjPicImage(InIntIndex).Image = Nothing
