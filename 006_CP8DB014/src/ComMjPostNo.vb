@@ -83,8 +83,6 @@ Module ComMjPostNo
 
                 BlnReturn = P_GetTransPostNoOnlyPrefCityNm(InStrPostNo, OutStrPostNo, OutStrPrefName, OutStrCityName, OutStrChoikiName, OutIntCityCd)
 
-                BlnReturn = True
-
             End If
 
         End If
