@@ -750,7 +750,7 @@ Partial Public Class frm_Entry
                 End If
 
             End If
-            TabControl1.TabIndex = 0
+            TabControl1.SelectedIndex = 0
             ' This is reached only when every check passed and every negative-price question was
             ' answered yes.
             P_DataCheck = True          '正常
