@@ -392,7 +392,7 @@ Partial Public Class frm_Main
                 ' This one result decides both whether the user is asked to confirm and whether
                 ' the closing message box is shown.
                 ObjIntRtn = P_DataCheckHenkoUmu()
-                If ObjIntRtn = False Then
+                If ObjIntRtn = True Then
                     ObjStrMsgString = "入力を中止しますか？"
                     '中止問い合わせ
                     If Not P_MsgYorN(ObjStrMsgString, 1, 1) Then Exit Sub
