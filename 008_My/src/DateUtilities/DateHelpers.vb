@@ -157,8 +157,13 @@ Module DateHelpers
         ' 10-11 minute, 12-13 second. For example, 2010/05/29 13:04:05 gives "20100529130405".
         sNen = wDat.ToString("yyyyMMddHHmmss")
 
-        '昭和(1926/12/24): "19890107" < ≦ 平成(1989/01/08～)
-        If sNen.Substring(0, 8) > "19890107" Then
+        '平成(1989/01/08): "20190430" < ≦ 令和(2019/05/01～)
+        If sNen.Substring(0, 8) > "20190430" Then
+            sWareki = "R"
+            pTmp = "令和"
+            iNen = Fix(sNen.Substring(0, 4)) - 2018
+            '昭和(1926/12/24): "19890107" < ≦ 平成(1989/01/08～)
+        ElseIf sNen.Substring(0, 8) > "19890107" Then
             sWareki = "H"
             pTmp = "平成"
             ' The era year is the Western year minus the year before the era began, e.g. 2010 -
