@@ -210,6 +210,7 @@ Partial Public Class frm_Main
 		If ComMjOLE.PubBlnOpenModePostNo = False Then
 			If ComMjOLE.P_JetMdbOpenPostNoMDB() = False Then
                 ComMjMsgBox.S_MsgBox("データベースOPENエラー" & Chr(13) & Chr(10) & "処理を中止します。", "S", 1)
+				Me.Close()
 				Exit Sub
 			End If
 			ObjblnPostNoMdbMyOpen = True
