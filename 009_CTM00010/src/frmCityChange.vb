@@ -450,6 +450,12 @@ Public Class frmCityChange
             lblInfo.Text = "エラー終了しました。"
             lblInfo.ForeColor = Color.Red
             Exit Function
+        Finally
+            If objOleDbRd IsNot Nothing Then
+                objOleDbRd.Close()
+                objOleDbRd = Nothing
+            End If
+            If objOleDbCmd IsNot Nothing Then objOleDbCmd.Dispose()
         End Try
         TextBox1.Text = "読込処理終了" & vbCrLf & TextBox1.Text                           '<<メッセージ>>
         TextBox1.Text = "読込件数=" & LngCnt2 & " 変更対象件数=" & LngCntSql & vbCrLf & TextBox1.Text                                   '<<メッセージ>>
