@@ -231,6 +231,7 @@ Public Class frmSetInitial
         CmbAtenaEvent.SelectedIndex = 0
         CmbBillKubun.SelectedIndex = 0
         CmbBillShimeDay.SelectedIndex = 0
+        CmbNyukinKbn.SelectedIndex = 0
         CmbStaff.SelectedIndex = 0
 
         '２．ワークファイル（INI)にセットされているインデックス値をセットする
