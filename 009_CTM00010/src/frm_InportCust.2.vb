@@ -147,6 +147,7 @@ Partial Public Class frm_InportCust
         If PubBlnOpenModePostNo = False Then  '郵便番号マスタオープン状態
             If ComMjOLE.P_JetMdbOpenPostNoMDB() = False Then
                 ComMjMsgBox.S_MsgBox("データベースOPENエラー" & vbCrLf & "処理を中止します。", "S", 1)
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 ' On open failure Load stops here, so sizing, captions and the grid setup below
                 ' are skipped.
                 Exit Sub
