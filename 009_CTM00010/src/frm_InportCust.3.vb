@@ -704,10 +704,6 @@ Partial Public Class frm_InportCust
 
         Next
 
-        If blnClose = True Then
-            S_JetMdbCloseDataMdb()
-        End If
-
         'Access
         AccessCn = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
         ' intWk keeps the first-pass position so that the second pass continues from it instead of
@@ -732,6 +728,7 @@ Partial Public Class frm_InportCust
 
             Catch ex As Exception
 
+                If AccsessCmd IsNot Nothing Then AccsessCmd.Dispose()
                 S_MsgBox(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & AryQuery(i), "S", 1)
                 S_DebugPrintCommon(ex.Message.ToString & "P_Update Error" & vbCrLf & AryQuery(i))
                 strAccessWk = True
@@ -789,6 +786,10 @@ Partial Public Class frm_InportCust
 
             AccessCn.Rollback()
 
+        End If
+
+        If blnClose = True Then
+            S_JetMdbCloseDataMdb()
         End If
 
         ' The log is written whether the batch was committed or rolled back. Its per-row lines
