@@ -62,6 +62,8 @@ Partial Public Class frm_InportCust
                 strCheckData = "データベースOPENエラー" & vbCrLf & _
                                "処理を中止します。"
                 S_MsgBox(strCheckData, "S", 1)
+                SrImportFile.Close()
+                SrImportFile.Dispose()
                 Exit Function
             Else
                 BlnOpenFlg = True
@@ -113,7 +115,7 @@ Partial Public Class frm_InportCust
                     Else
                         ''旧データインポート用　追加　１列目が顧客コードx,取引区分、顧客区分、顧客名・・・・
 
-                        For IntColCount = 0 To UBound(ObjStrRec)
+                        For IntColCount = 0 To Math.Min(UBound(ObjStrRec), UBound(ObjIntTblID))
                             ObjBlnYukoCol(IntColCount) = True
                             ObjIntTblID(IntColCount) = IntColCount
                         Next
@@ -586,7 +588,7 @@ Partial Public Class frm_InportCust
                 Case 4
                     .Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
                 Case Else
-                    .Filter = "csv files (*.csv)|*.csv|txt files (*.txt)|*.txt||mdb files (*.mdb)|*.mdb|All files (*.*)|*.*"
+                    .Filter = "csv files (*.csv)|*.csv|txt files (*.txt)|*.txt|mdb files (*.mdb)|*.mdb|All files (*.*)|*.*"
 
             End Select
 
