@@ -266,11 +266,12 @@ Partial Public Class frm_Main
                         Exit Sub
                     End If
 
-                    ' P_Update runs with the mode already at 4. On failure the handler returns
-                    ' with the mode still 4, where F9 and F11 both return at once.
+                    ' P_Update runs with the mode already at 4. On failure the mode goes back
+                    ' to 3, so F9 can retry the delete and F11 can cancel.
                     ObjShtEntryMode = 4
 
                     If P_Update() = False Then
+                        ObjShtEntryMode = 3
                         lblInfo.Text = "エラーが発生しました。 再度削除要求するか中止終了して下さい。"       ''info
                         lblInfo.ForeColor = Color.Red                        ''info
                         Exit Sub
