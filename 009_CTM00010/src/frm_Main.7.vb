@@ -244,7 +244,7 @@ Dim LngMaxCnt As Long
             StrSql = StrSql & "CustomerGroupName='" & MjComStringProc.P_GetForDbSetString(Trim(txtCustomerGroupName.Text & Space(1))) & "', "
             StrSql = StrSql & "CustomerStaffName='" & MjComStringProc.P_GetForDbSetString(Trim(txtCustomerStaffName.Text & Space(1))) & "', "
             StrSql = StrSql & "CustomerBD='" & MjComStringProc.P_DateFormat2(txtCustomerBD.Text & "", 201) & "', "
-            StrSql = StrSql & "CityCd=" & CInt(txtCityCd.Text) & ", "
+            StrSql = StrSql & "CityCd='" & MjComStringProc.P_GetForDbSetString(Trim(txtCityCd.Text & Space(1))) & "', "
             StrSql = StrSql & "PostNo='" & MjComStringProc.P_GetForDbSetString(Trim(txtPostNo.Text & Space(1))) & "', "
             StrSql = StrSql & "PrefName='" & MjComStringProc.P_GetForDbSetString(Trim(txtPrefName.Text & Space(1))) & "', "
             StrSql = StrSql & "CityName='" & MjComStringProc.P_GetForDbSetString(Trim(txtCityName.Text & Space(1))) & "', "
