@@ -427,6 +427,7 @@ Public Class frm_Main
                 Cursor.Current = Cursors.WaitCursor
                 ' Disabling the form blocks keys and clicks while the read runs.
                 Me.Enabled = False  '使用不可                      
+                Try
                 ' Clear the loaded state before reading, so a failed read leaves nothing F10 can
                 ' act on.
                 ObjBlnGo = False        'データを読込んだかのフラグ
@@ -435,12 +436,17 @@ Public Class frm_Main
                     'データがない
                 Else
                     ObjBlnGo = True         'データを読込んだかのフラグ
-                    ' The number is captured as typed. F10 compares it with the box after
-                    ' reformatting, so editing the box after F1 blocks the cancel.
-                    ObjStrIndex = txtSelIndex.Text        'データを読込んだデータNo
+                    ' The number is stored in the same format F10 gives the box, so editing the
+                    ' box after F1 blocks the cancel.
+                    ObjStrIndex = MjComStringProc.P_NumFormatVB(Trim(txtSelIndex.Text + Space(1)), "#")        'データを読込んだデータNo
                 End If
+                Catch ex As Exception
+                ' A number outside the Integer range throws in P_ReadData's conversion.
+                ComMjMsgBox.S_MsgBox(ex.Message.ToString & vbCrLf & "P_ReadData Error", "S", 1)
+                Finally
                 Cursor.Current = Cursors.Default
                 Me.Enabled = True   '使用可能
+                End Try
             Case CmdFkey10.Name
                 S_CmdF10KeyRun()
                 Return
@@ -542,6 +548,8 @@ Public Class frm_Main
         ' The form is cleared whether the update succeeded or failed, so the number must be
         ' entered and shown with F1 again.
         S_FormClear()
+        ObjBlnGo = False        'データを読込んだかのフラグ
+        ObjStrIndex = ""        'データを読込んだデータNo
 
     End Sub
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, _
@@ -756,9 +764,9 @@ GoNo1:
         ' shows the message together with the SQL.
         CndbTrn = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
 
+        Dim Cndbcmd As OleDb.OleDbCommand = Nothing
         Try
             ' DB登録処理
-            Dim Cndbcmd As OleDb.OleDbCommand
             Cndbcmd = New OleDb.OleDbCommand(stpSql, PubCnDat)
             Cndbcmd.Transaction = CndbTrn
             Cndbcmd.Parameters.AddWithValue("@OrderNo", CInt(InStrIndex))
@@ -775,6 +783,9 @@ GoNo1:
             stpTmpStr1 = ex.Message.ToString & vbCrLf & "P_Update Error 1" & vbCrLf & stpSql
             stpTmpStr2 = "S" '（Sメッセージ）
             ComMjMsgBox.S_MsgBox(stpTmpStr1, stpTmpStr2, 1)
+        Finally
+            If Cndbcmd IsNot Nothing Then Cndbcmd.Dispose()
+            CndbTrn.Dispose()
         End Try
 
     End Function
