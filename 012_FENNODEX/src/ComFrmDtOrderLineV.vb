@@ -348,6 +348,7 @@ Public Class ComFrmDtOrderLineV
     Private Sub CmdFkey_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFkey1.Click, CmdFkey2.Click, CmdFkey3.Click, CmdFkey4.Click, CmdFkey5.Click, CmdFkey6.Click, CmdFkey7.Click, CmdFkey8.Click, CmdFkey9.Click, CmdFkey10.Click, CmdFkey11.Click, CmdFkey12.Click
         Select Case CType(sender, Button).Name
             Case Is = CmdFkey1.Name
+                If P_DataCheck() = False Then Exit Sub
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
                 Call S_SpdInit()
                 ' S_SpdInit runs first so the grid is rebuilt empty before the new query fills it.
