@@ -663,6 +663,7 @@ Public Class ComFrmDtOrderLineVmem
 
         'コマンドの実行
         objDataReader = objCmd.ExecuteReader()
+        Try
 
         ObjIntSqlCnt = 0
 
@@ -759,7 +760,9 @@ Public Class ComFrmDtOrderLineVmem
                 FpSpread1.ActiveSheet.Cells(ObjIntSqlCnt - 1, ObjSpd.TotalPRICE).Value = P_NumFormatVB(CType((objDataReader("TotalPRICE").ToString & ""), String), "#,##0")
                 FpSpread1.ActiveSheet.Cells(ObjIntSqlCnt - 1, ObjSpd.GENKA).Value = P_NumFormatVB(CType((objDataReader("GENKA").ToString & ""), String), "#,##0")
                 FpSpread1.ActiveSheet.Cells(ObjIntSqlCnt - 1, ObjSpd.TotalGENKA).Value = P_NumFormatVB(CType((objDataReader("TotalGENKA").ToString & ""), String), "#,##0")
+                If Trim(objDataReader("KazeiKbn").ToString & "") <> "" Then
                 FpSpread1.ActiveSheet.Cells(ObjIntSqlCnt - 1, ObjSpd.KazeiKbn).Value = P_TransComboConst_KazeiKbn(CType((objDataReader("KazeiKbn").ToString & ""), Integer))   '消費税課税区分
+                End If
                 ' YobiNum1 is stored as the raw Double, not formatted text, and S_Selected reads
                 ' it back for the remaining quantity.
                 FpSpread1.ActiveSheet.Cells(ObjIntSqlCnt - 1, ObjSpd.YobiNum1).Value = ObjDblYobiNum1   '予備
@@ -785,8 +788,10 @@ Public Class ComFrmDtOrderLineVmem
         ' order whose lines are all filtered out also triggers the zero-lines message in Load.
         P_FormSet = ObjIntSqlCnt
 
+        Finally
         objDataReader.Close()
         objCmd.Dispose()
+        End Try
 
     End Function
 
