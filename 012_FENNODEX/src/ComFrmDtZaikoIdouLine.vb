@@ -726,10 +726,9 @@ Public Class ComFrmDtZaikoIdouLine
                 '-------------------------------
             Case CmdFkey8.Name
                 If FpSpread1.ActiveSheet.RowCount > 0 Then
-                    ' When the kind is ALL (code 0), printing is allowed only if the last display
-                    ' used sort 2 (kind first). CInt requires P_GetCodeFrmComboBox9 to return
-                    ' numeric text for the current combo text.
-                    If CInt(ComMjComboBox.P_GetCodeFrmComboBox9(CmbKubun.Text)) = 0 AndAlso ObjIntRbtnSort <> 2 Then
+                    ' When the displayed kind is ALL (code 0), printing is allowed only if the last
+                    ' display used sort 2 (kind first).
+                    If ObjIntNyuShukoKbn = 0 AndAlso ObjIntRbtnSort <> 2 Then
                         Call S_MsgBox("印刷は並びを「" & RbtnSort2Kubun.Text & "」にして " & ControlChars.NewLine & "[" & CmdFkey1.Text & "]を押下し一覧表示してから行って下さい。", "S", 1)
                         Exit Sub
                     End If
@@ -1403,6 +1402,18 @@ Public Class ComFrmDtZaikoIdouLine
             End If
         End If
 
+        '-------------------------------
+        '   品CD
+        '-------------------------------
+        Dim lngIdKey As Long
+        If Trim(txtSelIndex.Text & Space(1)) <> "" Then
+            If Long.TryParse(Trim(txtSelIndex.Text & Space(1)), lngIdKey) = False Then
+                Call S_MsgBox("品CDは数値で入力して下さい。", "S", 1)
+                txtSelIndex.Focus()
+                Exit Function
+            End If
+        End If
+
         P_DataCheck = True
 
     End Function
@@ -1641,7 +1652,7 @@ Public Class ComFrmDtZaikoIdouLine
 
 
         ' "0" and blank both mean no code filter. Otherwise the text is converted by CLng, so it
-        ' must be numeric; text such as "12a" raises an error here.
+        ' must be numeric; P_DataCheck rejects other text before this point.
         If Trim(txtSelIndex.Text & Space(1)) <> "" And Trim(txtSelIndex.Text & Space(1)) <> "0" Then
             TblSqlString3 = TblSqlString3 & " and " & "(TblDtZaikoIdou.IdKey = " & CLng(Trim(txtSelIndex.Text & Space(1))) & ")"
         End If
