@@ -856,7 +856,7 @@ Public Class ComFrmDtZaikoLine
             End If
             ' The check runs on a Double before CInt, so oversized input such as 99999999999 gets
             ' a message instead of an overflow. 1000000000 fits in Integer.
-            If CDbl(tmpTextBox.Text) > 1000000000 Then              ' DBの制限 Long < DBの制限
+            If Math.Abs(CDbl(tmpTextBox.Text)) > 1000000000 Then              ' DBの制限 Long < DBの制限
                 strSType = "S"
                 strMessage = "入力値が大きすぎます。"
                 intDefButton = MsgBoxResult.Ok
@@ -883,7 +883,7 @@ Public Class ComFrmDtZaikoLine
 
                 Exit Function
             End If
-            If CDbl(tmpTextBox.Text) > 1000000000 Then              ' DBの制限 Long < DBの制限
+            If Math.Abs(CDbl(tmpTextBox.Text)) > 1000000000 Then              ' DBの制限 Long < DBの制限
                 strSType = "S"
                 strMessage = "入力値が大きすぎます。"
                 intDefButton = MsgBoxResult.Ok
@@ -909,7 +909,7 @@ Public Class ComFrmDtZaikoLine
 
                 Exit Function
             End If
-            If CDbl(tmpTextBox.Text) > 1000000000 Then              ' DBの制限 Long < DBの制限
+            If Math.Abs(CDbl(tmpTextBox.Text)) > 1000000000 Then              ' DBの制限 Long < DBの制限
                 strSType = "S"
                 strMessage = "入力値が大きすぎます。"
                 intDefButton = MsgBoxResult.Ok
@@ -919,7 +919,7 @@ Public Class ComFrmDtZaikoLine
                 Exit Function
             End If
 
-            tmpTextBox.Text = CInt(Fix(tmpTextBox.Text))
+            tmpTextBox.Text = CDbl(tmpTextBox.Text)
         End If
 
 
@@ -935,7 +935,7 @@ Public Class ComFrmDtZaikoLine
 
                 Exit Function
             End If
-            If CDbl(tmpTextBox.Text) > 1000000000 Then              ' DBの制限 Long < DBの制限
+            If Math.Abs(CDbl(tmpTextBox.Text)) > 1000000000 Then              ' DBの制限 Long < DBの制限
                 strSType = "S"
                 strMessage = "入力値が大きすぎます。"
                 intDefButton = MsgBoxResult.Ok
@@ -945,7 +945,7 @@ Public Class ComFrmDtZaikoLine
                 Exit Function
             End If
 
-            tmpTextBox.Text = CInt(Fix(tmpTextBox.Text))
+            tmpTextBox.Text = CDbl(tmpTextBox.Text)
         End If
 
         ' Any Exit Function above leaves the result False, which stops the search in
@@ -1081,7 +1081,7 @@ Public Class ComFrmDtZaikoLine
             StrWherePart = StrWherePart &
             "AND (" & ObjStrTargetMaster & ".IdKey = " & CInt(Me.txtSelIndex1.Text & Space(1)) & ") "
 
-        ElseIf Trim(Me.txtSelIndex2.Text & Space(1)) <> "" And
+        ElseIf Trim(Me.txtSelIndex2.Text & Space(1)) <> "0" And
                        IsNumeric(Trim(Me.txtSelIndex2.Text & Space(1))) = True Then      'IDキー 2が入力されている場合
             StrWherePart = StrWherePart &
             "AND (" & ObjStrTargetMaster & ".IdKey = " & CInt(Me.txtSelIndex2.Text & Space(1)) & ") "
@@ -1111,13 +1111,13 @@ Public Class ComFrmDtZaikoLine
         'レコード検索
         '-----------------------------------------------------
         cmd = New OleDb.OleDbCommand(ObjStrSql, PubCnDat)                               '用运行命令生成
-        objcmdRead = cmd.ExecuteReader                                                  '指定された、SQLステートメント」実行
 
-        ' ExecuteReader runs before this Try, so a SQL error there goes to the caller with no
-        ' message. An exception while reading shows the message and keeps the rows filled so far.
+        ' ExecuteReader runs inside this Try, so a SQL error there shows the message and returns
+        ' 0. An exception while reading shows the message and keeps the rows filled so far.
         ' The failing row may be partly empty, because RowCount was raised before its cells were
         ' set, and it is still counted in the returned total.
         Try
+            objcmdRead = cmd.ExecuteReader                                              '指定された、SQLステートメント」実行
             '-----------------------------------------------------
             'データ・リード
             '-----------------------------------------------------
@@ -1130,6 +1130,7 @@ Public Class ComFrmDtZaikoLine
                 'Line No
                 FpSpread1.Sheets(0).Cells(i - 1, ObjSpd.IdKey).Value = objcmdRead("IdKey").ToString & ""  'IdKey                               
                 '全番号
+                FpSpread1.Sheets(0).Cells(i - 1, ObjSpd.BarCode).Value = objcmdRead("BarCode").ToString & ""    'バーコード
                 FpSpread1.Sheets(0).Cells(i - 1, ObjSpd.Grp1).Value = objcmdRead("Grp1").ToString & ""      '分類１
                 FpSpread1.Sheets(0).Cells(i - 1, ObjSpd.Grp2).Value = objcmdRead("Grp2").ToString & ""      '分類２
                 FpSpread1.Sheets(0).Cells(i - 1, ObjSpd.HINMEI).Value = objcmdRead("HINMEI").ToString & ""  '品名
@@ -1181,7 +1182,7 @@ Public Class ComFrmDtZaikoLine
         P_FormSet = i
 
         ' The reader is closed after the Try, so it is released after a read error as well.
-        objcmdRead.Close()                                                          'DataReaderクローズ
+        If objcmdRead IsNot Nothing Then objcmdRead.Close() 'DataReaderクローズ
         cmd.Dispose()                                                               'コマンドオブジェクト開放
     End Function
 
