@@ -88,7 +88,7 @@ Partial Public Class ComFrmMfCustomerLine
         Call S_GetDefaultSelField()
 
         '条件フィールド
-        If CmbSelField1.Items.Count >= ObjIntDefaultIndexCmbSelField1 - 1 Then
+        If CmbSelField1.Items.Count > ObjIntDefaultIndexCmbSelField1 Then
             CmbSelField1.SelectedIndex = ObjIntDefaultIndexCmbSelField1
         End If
         If CmbSelField2.Items.Count >= ObjIntDefaultIndexCmbSelField2 - 1 Then
