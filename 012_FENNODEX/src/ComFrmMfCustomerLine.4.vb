@@ -156,7 +156,7 @@ Partial Public Class ComFrmMfCustomerLine
             Case 0 : '通常
 
             Case 10
-                strSqlWhr = strSqlWhr & " AND (TblMfCustomer.BillKubun<>'3')"
+                strSqlWhr = strSqlWhr & " AND ((TblMfCustomer.BillKubun<>'3') OR (IsNull(TblMfCustomer.BillKubun)))"
 
             Case 110
                 strSqlWhr = strSqlWhr & " AND (TblMfCustomer.BillKubun='2')"
@@ -643,8 +643,8 @@ Partial Public Class ComFrmMfCustomerLine
         ObjStrSqlNowWhr = strSqlWhr       '現在のSQL文のWhere部
         ObjStrSqlNowOdr = strSqlOdr       '現在のSQL文のOrder部
 
-        Dim objOleDbCmd As OleDbCommand
-        Dim objOleDbRd As OleDbDataReader
+        Dim objOleDbCmd As OleDbCommand = Nothing
+        Dim objOleDbRd As OleDbDataReader = Nothing
         Dim strWitch As String
 
         Try
@@ -911,7 +911,8 @@ Partial Public Class ComFrmMfCustomerLine
                 FpSpread1.ActiveSheet.Cells(intSqlCt - 1, 76).Value = CType(objOleDbRd("DateEnd08").ToString & "", String)
 
                 '請求締日
-                strWitch = Trim(CType(objOleDbRd("BillKubun").ToString, String) & "")
+                strWitch = ""
+                If PubStrCustomerEntryAreaKbn.Substring(2, 1) = "0" Then strWitch = Trim(CType(objOleDbRd("BillKubun").ToString, String) & "")
                 Select Case strWitch
                     Case "2"
                         FpSpread1.ActiveSheet.Cells(intSqlCt - 1, 18).Value = ""
@@ -964,7 +965,7 @@ Partial Public Class ComFrmMfCustomerLine
                 End Select
 
                 ' Value grows by one per row, up to the count from P_GetRecCount.
-                ProgressBar1.Value = intSqlCt
+                ProgressBar1.Value = Math.Min(intSqlCt, ProgressBar1.Maximum)
             End While
             objOleDbRd.Close()
             objOleDbRd = Nothing
@@ -980,6 +981,9 @@ Partial Public Class ComFrmMfCustomerLine
             ' The message carries the whole SQL text. Rows read before the error stay in the grid,
             ' and the function still returns True.
             Call ComMjMsgBox.S_MsgBox(ex.Message.ToString & vbCrLf & "P_FormSet strSql=" & strSqlView, "S", 1)
+        Finally
+            If objOleDbRd IsNot Nothing Then objOleDbRd.Close()
+            If objOleDbCmd IsNot Nothing Then objOleDbCmd.Dispose()
         End Try
         P_FormSet = True
     End Function
