@@ -354,6 +354,9 @@ Partial Public Class ComFrmMfCustomerLine
             ' This catches failures that happen before reading starts, such as opening the file or
             ' running the query. The function returns 0.
             Call ComMjMsgBox.S_MsgBox(ex.Message.ToString + vbCrLf + "P_PutCsvData 1 " + My.Application.Info.AssemblyName + " " + Me.Name, "S", 1)
+            If LwSW IsNot Nothing Then LwSW.Close()
+            If lwDR IsNot Nothing Then lwDR.Close()
+            If lwCmd IsNot Nothing Then lwCmd.Dispose()
             Exit Function
         End Try
 
