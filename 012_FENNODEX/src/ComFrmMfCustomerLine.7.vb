@@ -81,7 +81,7 @@ Partial Public Class ComFrmMfCustomerLine
         Try
             ' "unicode" is UTF-16 little-endian. The writer adds its byte-order mark at the start
             ' of the new file.
-            objStrmWriter = New System.IO.StreamWriter(InStrPutFileName, False, System.Text.Encoding.GetEncoding("unicode"))
+            objStrmWriter = New System.IO.StreamWriter(InStrPutFileName, (InIntMode = 1), System.Text.Encoding.GetEncoding("unicode"))
 
 
             Dim objCmd As OleDbCommand
@@ -221,6 +221,7 @@ Partial Public Class ComFrmMfCustomerLine
                 Loop
             Catch except As Exception
                 Call S_MsgBox(except.Message.ToString & vbCrLf & "P_PutCsvData 2 " & My.Application.Info.AssemblyName & " " & Me.Name, "S", 1)
+                intCntData = 0
             End Try
 
             objStrmWriter.Close()
@@ -230,6 +231,7 @@ Partial Public Class ComFrmMfCustomerLine
 
         Catch except As Exception
             Call S_MsgBox(except.Message.ToString & vbCrLf & "P_PutCsvDataSystemImport 1 " & My.Application.Info.AssemblyName & " " & Me.Name, "S", 1)
+            If objStrmWriter IsNot Nothing Then objStrmWriter.Close()
             Exit Function
         End Try
 
