@@ -73,6 +73,9 @@ Partial Public Class ComFrmMfCustomerLine
             strMsgPara = "S"
             intMsgKind = 1
             S_MsgBox(strMsgString, strMsgPara, intMsgKind)
+            If blnOpenFlag = True Then
+                S_JetMdbCloseTempMdb1()
+            End If
             Exit Function
         End If
 
@@ -432,11 +435,17 @@ Partial Public Class ComFrmMfCustomerLine
 
                 End Try
             End While
-            objDr.Close()
-            objCmd.Dispose()
 
         Catch ex As Exception
             S_DebugPrintCommon(ex.Message.ToString() & " P_MakeTmpMfCustomer Error2")
+            strMsgString = ex.Message.ToString() & vbCrLf & "P_MakeTmpMfCustomer Error2"
+            strMsgPara = "S"
+            intMsgKind = 1
+            S_MsgBox(strMsgString, strMsgPara, intMsgKind)
+            IntRowCnt = 0
+        Finally
+            objDr.Close()
+            objCmd.Dispose()
         End Try
         P_MakeTmpMfCustomer = IntRowCnt
 
