@@ -70,6 +70,7 @@ Partial Public Class ComFrmMfCustomerLine
                 StrMsgTitle = "S"
                 IntBtn = 1
                 Call S_MsgBox(StrMsg, StrMsgTitle, IntBtn)
+                Close()
                 Exit Sub
             End If
             ObjblnPostNoMdbMyOpen = True
