@@ -2333,7 +2333,7 @@ NextPoint:
         If sObj.Items.Count > ObjCnIntMaxDropDownItems Then
             sObj.MaxDropDownItems = ObjCnIntMaxDropDownItems
         Else
-            sObj.MaxDropDownItems = sObj.Items.Count
+            sObj.MaxDropDownItems = Math.Max(sObj.Items.Count, 1)
         End If
     End Sub
     ''' <summary>
@@ -2363,9 +2363,9 @@ NextPoint:
         B_CNOPEN = False
         B_OPENFLG_DAT = False
 
-        ' B_OPENFLG_DAT becomes True only when this call opens the read-only connection itself. In
-        ' every other case, including a read-only connection the caller already opened, rows are
-        ' read through PubCnDat.
+        ' B_OPENFLG_DAT becomes True whenever the update connection is not open, so rows are read
+        ' through the read-only connection, whether this call or the caller opened it. Otherwise
+        ' rows are read through PubCnDat.
         If PubBlnOpenModeData = True Then       '更新中
             B_OPENFLG_DAT = False
         Else
@@ -2375,9 +2375,9 @@ NextPoint:
                                   "処理を中止します。", "S", 1)
                     Exit Sub
                 End If
-                B_OPENFLG_DAT = True
                 B_CNOPEN = True
             End If
+            B_OPENFLG_DAT = True
         End If
 
         ' データを読み込み
@@ -2503,7 +2503,7 @@ NextPoint:
             If sObj.Items.Count > ObjCnIntMaxDropDownItems Then
                 sObj.MaxDropDownItems = ObjCnIntMaxDropDownItems
             Else
-                sObj.MaxDropDownItems = sObj.Items.Count
+                sObj.MaxDropDownItems = Math.Max(sObj.Items.Count, 1)
             End If
 
         Catch ex As Exception
@@ -2694,9 +2694,9 @@ NextPoint:
                                   "処理を中止します。", "S", 1)
                     Exit Sub
                 End If
-                B_OPENFLG_DAT = True
                 B_CNOPEN = True
             End If
+            B_OPENFLG_DAT = True
         End If
 
         ' データを読み込む	
@@ -2824,7 +2824,7 @@ NextPoint:
             If sObj.Items.Count > ObjCnIntMaxDropDownItems Then
                 sObj.MaxDropDownItems = ObjCnIntMaxDropDownItems
             Else
-                sObj.MaxDropDownItems = sObj.Items.Count
+                sObj.MaxDropDownItems = Math.Max(sObj.Items.Count, 1)
             End If
 
         Catch ex As Exception
