@@ -136,6 +136,10 @@ Partial Module ComMjTableCheck
         'トランザクションオブジェクトの破棄
         trDat.Dispose()
 
+        If BlnTrnFlg = True Then
+            S_JetMdbCloseDataMdb()
+        End If
+
 
 Return_PROC:
 
@@ -328,6 +332,10 @@ Return_PROC:
 
         'トランザクションオブジェクトの破棄
         trDat.Dispose()
+
+        If BlnTrnFlg = True Then
+            S_JetMdbCloseDataMdb()
+        End If
 
 Return_PROC:
 
