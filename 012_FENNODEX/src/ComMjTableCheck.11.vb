@@ -1052,6 +1052,7 @@ Private Function P_029DataAdd() As Boolean
             ' A failed insert does not stop the loop. The remaining statements still run inside
             ' the transaction, and the rollback below then discards all of them.
             intCntB = intCntB + 1
+            If Not cmdDB Is Nothing Then cmdDB.Dispose()
             ' Output appears only in builds with DEBUG defined. The caller sees only the False
             ' result, not which statement failed.
             Debug.Print(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & strSqlIns(intL))
