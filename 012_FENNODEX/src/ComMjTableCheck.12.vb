@@ -206,7 +206,7 @@ PP_Exit:
                 Adapter = New System.Data.OleDb.OleDbCommand(PpStrSQL, PubCnDatPrtData)
                 Adapter.ExecuteNonQuery()
                 Adapter.Dispose()
-                ' The first failed key or index statement jumps to PP_Exit with False, and the
+                ' The first failed key or index statement jumps to PP_Close with False, and the
                 ' statements after it do not run. The table created above remains.
                 Try
                     'PRIMARY KEY 設定
@@ -269,20 +269,20 @@ PP_Exit:
 
                 Catch ex3 As Exception
                     System.Diagnostics.Debug.Print("PRT_03AddTable 3 " & ex3.Message.ToString)
-                    GoTo PP_Exit
+                    GoTo PP_Close
                 End Try
             Catch Ex2 As Exception
                 System.Diagnostics.Debug.Print("PRT_03AddTable 4 " & Ex2.Message.ToString)
-                GoTo PP_Exit
+                GoTo PP_Close
             End Try
 
             PppRtn = True
-
-            ' データベースクローズ
-            If PpbOpen = True Then
-                '   ADODB.Connection Close メソッド
-                Call S_JetMdbCloseDataMdbPrtData()
-            End If
+        End If
+PP_Close:
+        ' データベースクローズ
+        If PpbOpen = True Then
+            '   ADODB.Connection Close メソッド
+            Call S_JetMdbCloseDataMdbPrtData()
         End If
 PP_Exit:
         P_PRT003AddTable = PppRtn
@@ -397,7 +397,7 @@ PP_Exit:
                 Adapter = New System.Data.OleDb.OleDbCommand(PpStrSQL, PubCnDatPrtData)
                 Adapter.ExecuteNonQuery()
                 Adapter.Dispose()
-                ' The first failed key or index statement jumps to PP_Exit with False, and the
+                ' The first failed key or index statement jumps to PP_Close with False, and the
                 ' statements after it do not run. The table created above remains.
                 Try
                     'PRIMARY KEY 設定
@@ -495,20 +495,20 @@ PP_Exit:
 
                 Catch ex3 As Exception
                     System.Diagnostics.Debug.Print("P_PRT004AddTable 3 " & ex3.Message.ToString)
-                    GoTo PP_Exit
+                    GoTo PP_Close
                 End Try
             Catch Ex2 As Exception
                 System.Diagnostics.Debug.Print("P_PRT004AddTable 4 " & Ex2.Message.ToString)
-                GoTo PP_Exit
+                GoTo PP_Close
             End Try
 
             PppRtn = True
-
-            ' データベースクローズ
-            If PpbOpen = True Then
-                '   ADODB.Connection Close メソッド
-                Call S_JetMdbCloseDataMdbPrtData()
-            End If
+        End If
+PP_Close:
+        ' データベースクローズ
+        If PpbOpen = True Then
+            '   ADODB.Connection Close メソッド
+            Call S_JetMdbCloseDataMdbPrtData()
         End If
 PP_Exit:
         P_PRT004AddTable = PppRtn
@@ -814,16 +814,20 @@ PP_Exit:
                 ' The first failed UPDATE ends the loop, and the rollback below undoes every
                 ' update made before it.
                 PpbUpdate = True
+                PubStrLogMemo = P_GetVersion(0) & " " & ex.Message.ToString & " P_UpdateDtUrikakeDataYobiDbl1And2 SQL=" & PpStrSQL
                 Exit For
             End Try
         Next
 
         If PpbUpdate = False Then
             PpTransaction.Commit()
-            PpRtn = PpIntIdx
+            PpRtn = PpIntCnt
         Else
             ' After a rollback PpRtn stays 0.
             PpTransaction.Rollback()
+            S_MsgBox(PubStrLogMemo & vbNewLine & "P_UpdateDtUrikakeDataYobiDbl1And2", "S", 1)
+            PubStrCtrl001 = "ER"
+            Call P_GlobalMenuControlStart("CP8DB_LOG", Nothing)
         End If
 
 
