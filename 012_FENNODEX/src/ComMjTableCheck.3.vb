@@ -374,6 +374,9 @@ STP_END:
                 ' The message carries the full statement that failed, so the offending name can be
                 ' seen.
                 Call S_MsgBox(ex.Message.ToString & vbCrLf & "P_Update_MdbVersion Error" & vbCrLf & ins_values, "S", 1)
+                If opFlg = True Then
+                    Call S_JetMdbCloseDataMdb()
+                End If
                 GoTo STP_END
             End Try
 
