@@ -311,6 +311,7 @@ Partial Module ComMjTableCheck
                         ' creation, 3 the first table's key and indexes, and 4 the first
                         ' table's creation.
                         Debug.Print("P_AddTable010 1 " & ex.Message.ToString)
+                        If POBlnOpened = True Then S_JetMdbCloseDataMdb()
                         ' Each Catch exits at once, so a failure returns False without
                         ' reaching the lines below.
                         Exit Function
@@ -318,16 +319,19 @@ Partial Module ComMjTableCheck
 
                 Catch ex As Exception
                     Debug.Print("P_AddTable010 2 " & ex.Message.ToString)
+                    If POBlnOpened = True Then S_JetMdbCloseDataMdb()
                     Exit Function
                 End Try
 
             Catch ex As Exception
                 Debug.Print("P_AddTable010 3 " & ex.Message.ToString)
+                If POBlnOpened = True Then S_JetMdbCloseDataMdb()
                 Exit Function
             End Try
 
         Catch ex As Exception
             Debug.Print("P_AddTable010 4 " & ex.Message.ToString)
+            If POBlnOpened = True Then S_JetMdbCloseDataMdb()
             Exit Function
         End Try
 
