@@ -212,10 +212,10 @@ Partial Module ComMjTableCheck
     ' becomes True, and failures jump to EndSub below, past it.
     EndProc:
         Ret = True
+    EndSub:
         If OpenMDB = True Then
             ComMjOLE.S_JetMdbCloseDataMdb()
         End If
-    EndSub:
         Return Ret
 
     End Function
