@@ -1007,7 +1007,6 @@ Partial Module ComMjTableCheck
                 ' the rollback below undo the statements that already ran.
                 KeiCom.Transaction = KeiTran
                 KeiCom.ExecuteNonQuery()
-                KeiCom.Dispose()
 
                 SuccessCount = SuccessCount + 1
 
@@ -1018,6 +1017,11 @@ Partial Module ComMjTableCheck
                 Debug.Print(ex.Message.ToString & vbNewLine & _
                             "P_Update Error" & vbNewLine & KeiDeta(KeiIdx))
 
+            Finally
+                If Not KeiCom Is Nothing Then
+                    KeiCom.Dispose()
+                    KeiCom = Nothing
+                End If
             End Try
         Next
 
