@@ -72,6 +72,8 @@ Partial Module ComMjTableCheck
         ' nonzero is checked here.
         If Errflg = 0 Then
             errResult = True
+        Else
+            errResult = False
         End If
 
         If blnOpen = True Then
@@ -298,6 +300,10 @@ P_019Exit:
 
         Call tran.Dispose()
 
+        If blnOpenData = True Then
+            Call S_JetMdbCloseDataMdb()
+        End If
+
 P_020Exit:
 
         ' The return value is whatever was last assigned to the function name. That is False on
@@ -428,6 +434,10 @@ P_020Exit:
         End If
 
         Call tran.Dispose()
+
+        If blnOpenData = True Then
+            Call S_JetMdbCloseDataMdb()
+        End If
 
 P_021Exit:
 
