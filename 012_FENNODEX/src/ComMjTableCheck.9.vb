@@ -1109,6 +1109,11 @@ Partial Module ComMjTableCheck
 		' The transaction is released after commit or rollback on both paths.
 		tmpTrans.Dispose()
 
+		' The writable connection is closed only when this call opened it.
+		If Flg_Open2 Then
+			Call S_JetMdbCloseDataMdb()
+		End If
+
 ' Open failures jump here with the default False still set.
 P_026DataAdd_Exit:
 
