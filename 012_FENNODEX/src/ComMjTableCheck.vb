@@ -89,6 +89,7 @@ Partial Module ComMjTableCheck
 
         ' At level 0 the version row is not rewritten either. Only a database that ran the steps
         ' gets a new stamp.
+        Try
         If intHantei <> 0 Then
             ' Level 1 has no work of its own. It only makes a database at that level run every
             ' block below.
@@ -294,9 +295,11 @@ Partial Module ComMjTableCheck
             End If
         End If
 
-        If blnCloseDataDBFlg Then
-            S_JetMdbCloseDataMdb()
-        End If
+        Finally
+            If blnCloseDataDBFlg Then
+                S_JetMdbCloseDataMdb()
+            End If
+        End Try
 
         AP_CheckMdbTableAndLayout = True
 
@@ -355,6 +358,7 @@ Partial Module ComMjTableCheck
             Case Else : intHantei = 0
         End Select
 
+        Try
         If intHantei <> 0 Then
             ' The blocks are cumulative, as in the main database check. The version is stamped
             ' only after all of them succeed.
@@ -385,9 +389,11 @@ Partial Module ComMjTableCheck
             End If
         End If
 
-        If blnCloseDataDBFlg Then
-            S_JetMdbCloseDataMdbPrtData()
-        End If
+        Finally
+            If blnCloseDataDBFlg Then
+                S_JetMdbCloseDataMdbPrtData()
+            End If
+        End Try
 
         AP_PRT_CheckMdbTableAndLayout = True
     End Function
@@ -510,11 +516,18 @@ Partial Module ComMjTableCheck
                 Exit Function
             End If
         End If
-        If P_CheckTableUmu("a_Version") = False Then
-            P_001MakeTable_a_Version()
+        If P_PRT_CheckTableUmu("a_Version") = False Then
+            Try
+                olecmd = New OleDb.OleDbCommand("CREATE TABLE a_Version(IdKey INT, UpdateDate CHAR(50))", PubCnDatPrtData)
+                olecmd.ExecuteNonQuery()
+                olecmd = New OleDb.OleDbCommand("CREATE UNIQUE INDEX INDEX01 ON a_Version(IdKey)", PubCnDatPrtData)
+                olecmd.ExecuteNonQuery()
+            Catch ex As Exception
+                Debug.Print(ex.Message.ToString & " P_PRT_Update_MdbVersion")
+            End Try
         End If
         strSQL = "WHERE IdKey= 1 "
-        If P_GetRecCount("a_Version", strSQL) <= 0 Then
+        If P_GetRecCountPrdData("a_Version", strSQL) <= 0 Then
             blnInsertData = True
         Else
             blnInsertData = False
@@ -907,31 +920,44 @@ Partial Module ComMjTableCheck
         End If
 
         Try
-            ' All the columns are added in one statement. If any of them already exists the
-            ' statement throws, the indexes are skipped and the result is False, which stops the
-            ' upgrade chain.
+            ' All the columns are added in one statement. The statement is skipped when the first
+            ' column already exists, and each index is created only when it is missing.
+            If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, "TblMfCustomer", "PrintDateKbnEst"}) Then
             olecmd = New OleDb.OleDbCommand("ALTER TABLE TblMfCustomer ADD COLUMN PrintDateKbnEst INT NULL, PrintDateKbnBill INT NULL, PrintDateKbnDel INT NULL, TextYobi1 CHAR(10) NULL, TextYobi2 CHAR(10) NULL, TextYobi3 CHAR(10) NULL, TextYobi4 CHAR(10) NULL, TextYobi5 CHAR(10) NULL, TextYobiBig CHAR(255) NULL, Date1 Date NULL", PubCnDat)
             olecmd.ExecuteNonQuery()
+            End If
             ' Index failures are caught here without any output. The result stays False while the
             ' added columns remain.
             Try
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_TextYobi1", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_TextYobi1 ON TblMfCustomer(TextYobi1)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_TextYobi2", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_TextYobi2 ON TblMfCustomer(TextYobi2)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_TextYobi3", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_TextYobi3 ON TblMfCustomer(TextYobi3)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_TextYobi4", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_TextYobi4 ON TblMfCustomer(TextYobi4)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_TextYobi5", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_TextYobi5 ON TblMfCustomer(TextYobi5)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
+                If Not P_001SchemaUmu(OleDb.OleDbSchemaGuid.Indexes, New Object() {Nothing, Nothing, "Index_Date1", Nothing, "TblMfCustomer"}) Then
                 olecmd = New OleDb.OleDbCommand("CREATE INDEX Index_Date1 ON TblMfCustomer(Date1)", PubCnDat)
                 olecmd.ExecuteNonQuery()
+                End If
                 ' True is set only after all six indexes exist.
                 blnRtn = True
             Catch ex
             End Try
-            olecmd.Dispose()
+            If olecmd IsNot Nothing Then olecmd.Dispose()
         Catch ex
             Debug.Print(ex.Message.ToString)
         End Try
@@ -941,6 +967,12 @@ Partial Module ComMjTableCheck
         End If
 
         P_001AddColumn_TblMfCustomer = blnRtn
+    End Function
+
+    Private Function P_001SchemaUmu(ByVal InGuid As Guid, ByVal InRestrictions() As Object) As Boolean
+        Dim OdrDtDt As DataTable = PubCnDat.GetOleDbSchemaTable(InGuid, InRestrictions)
+        P_001SchemaUmu = OdrDtDt.Rows.Count > 0
+        OdrDtDt.Dispose()
     End Function
 
 End Module
