@@ -231,6 +231,8 @@ Module ComMjZaiko
             End While
         Catch ex As Exception
             S_MsgBox(ex.Message.ToString & vbNewLine & "P_UpdateTblDtZaiko", "S", 1)
+            Rs.Close()
+            CtlCmd.Dispose()
             GoTo EXIT_P_UpdateTblDtZaiko
         End Try
         ' クローズ
@@ -1261,13 +1263,14 @@ EXIT_P_MakeZaikoKoshinLog:
         ' The reader is on Temp1 and the transaction is on DATA, so the updates can run while the
         ' reader is still open.
         Tran = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
+        Try
         While Rs.Read()
             If Rs.HasRows = True Then
                 If IsNumeric(Rs("OrderNo").ToString()) And IsNumeric(Rs("OrderBlcNo").ToString()) Then
                     ReDim StrRs(0)
                     ' The member row is read through the same transaction, so several movements
                     ' for one order line accumulate on the value written before.
-                    If P_GetAllFieldDtOrderMemberBlcNoOnTransaction(CInt(Rs("OrderNo").ToString()), CInt(Rs("OrderBlcNo").ToString()), Tran, StrRs) = False Then
+                    If P_GetAllFieldDtOrderMemberBlcNoOnTransaction(CInt(Rs("OrderNo").ToString()), CInt(Rs("OrderBlcNo").ToString()), Tran, StrRs) = False OrElse UBound(StrRs) < 27 Then
                         Continue While
                     End If
                     ' A blank or non-numeric count is taken as 0.
@@ -1297,6 +1300,10 @@ EXIT_P_MakeZaikoKoshinLog:
                 End If
             End If
         End While
+        Catch ex As Exception
+            S_MsgBox(ex.Message.ToString & vbNewLine & "P_UpdateOrderMemberZaiko", "S", 1)
+            IntErr = IntErr + 1
+        End Try
         Rs.Close()
         CtlCmd.Dispose()
 
@@ -1537,10 +1544,11 @@ EXIT_P_UpdateOrderMemberZaiko:
         End If
         BlnClosePubCnDat = False
         If PubBlnOpenModeData = True Then
-            ' When DATA is open read/write, the query uses PubCnDat. The read-only connection is
-            ' used only when this call opened it, and it is closed again at the end.
+            ' When DATA is open read/write, the query uses PubCnDat. Otherwise the read-only
+            ' connection is used, and it is closed at the end only when this call opened it.
             BlnClosePubCnDatRO = False
         Else
+            BlnClosePubCnDatRO = True
             If PubBlnOpenModeDataRo = False Then
                 If P_JetMdbOpenDataMDBRO(True) = False Then
                     S_MsgBox("データベースOPENエラー" & vbNewLine & "処理を中止します。", "S", 1)
