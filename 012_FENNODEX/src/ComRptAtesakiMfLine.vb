@@ -74,6 +74,13 @@ Public Class ComRptAtesakiMfLine
     ''' <summary>ReportEnd</summary>
     ''' <remarks></remarks>
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        Dim oleDRead As OleDb.OleDbDataReader = TryCast(Me.DataSource, OleDb.OleDbDataReader)
+        If oleDRead IsNot Nothing Then
+            oleDRead.Close()
+        End If
+        If Obj_m_cnn IsNot Nothing Then
+            Obj_m_cnn.Close()
+        End If
 
     End Sub
 
