@@ -10,6 +10,9 @@ Public Class ComRptCustomer12
 
     Private Sub ComRptCustomer12_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ComRptFrmCustomerA4.Viewer1.Toolbar.Enabled = True
+        Dim rdEnd As OleDb.OleDbDataReader = TryCast(Me.DataSource, OleDb.OleDbDataReader)
+        If rdEnd IsNot Nothing Then rdEnd.Close()
+        If Objm_cnn IsNot Nothing Then Objm_cnn.Close()
     End Sub
 
     Private Sub ComRptCustomer12_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
