@@ -16,7 +16,9 @@ Public Class ComRptDtZaikoIdouLine
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
-
+        Dim rdr As OleDb.OleDbDataReader = TryCast(MyBase.DataSource, OleDb.OleDbDataReader)
+        If rdr IsNot Nothing Then rdr.Close()
+        If Obj_m_cnn IsNot Nothing Then Obj_m_cnn.Close()
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
@@ -39,7 +41,12 @@ Public Class ComRptDtZaikoIdouLine
 
         Obj_m_cnn.Open()                                                    ' OleDbConnectionを開く
 
-        reader = cmd.ExecuteReader()                                        ' ExecuteReader を呼び出す
+        Try
+            reader = cmd.ExecuteReader()                                    ' ExecuteReader を呼び出す
+        Catch
+            Obj_m_cnn.Close()
+            Throw
+        End Try
 
         ' The reader is forward-only, so the report can read the rows only once.
         MyBase.DataSource = reader                                          ' Myreportにリーダーを設定
