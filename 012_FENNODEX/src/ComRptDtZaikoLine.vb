@@ -347,6 +347,15 @@ Imports DataDynamics.ActiveReports.Document
 
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
 
+        Dim L_Rs As System.Data.OleDb.OleDbDataReader = TryCast(Me.DataSource, System.Data.OleDb.OleDbDataReader)
+        If Not L_Rs Is Nothing Then
+            L_Rs.Close()
+        End If
+        If Not Obj_m_cnn Is Nothing Then
+            Obj_m_cnn.Dispose()
+            Obj_m_cnn = Nothing
+        End If
+
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
@@ -361,7 +370,13 @@ Imports DataDynamics.ActiveReports.Document
         ' The SQL comes from PubStrArg0, which must hold the query before the report starts.
         L_sqlComm = New System.Data.OleDb.OleDbCommand(ComMjVariable.PubStrArg0, Obj_m_cnn)
         Obj_m_cnn.Open()
-        L_Rs = L_sqlComm.ExecuteReader()
+        Try
+            L_Rs = L_sqlComm.ExecuteReader()
+        Catch
+            Obj_m_cnn.Dispose()
+            Obj_m_cnn = Nothing
+            Throw
+        End Try
 
         ' The report reads straight from this open reader, so the connection must stay open until
         ' every row has been printed.
