@@ -91,6 +91,7 @@ Public Class ComRptDtZaikoLineForm
 
         Catch ex As Exception
             Debug.Print(ex.Message & Me.Text)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
