@@ -8,6 +8,14 @@ Partial Public Class ComRptShohinBarCode30
     Private Sub ComRptShohinBarCode30_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ' This re-enables the toolbar that ReportStart disabled.
         ComRptShohinBarCodeForm.Viewer1.Toolbar.Enabled = True
+
+        'データオブジェクトの解放
+        If TypeOf DataSource Is OleDb.OleDbDataReader Then
+            CType(DataSource, OleDb.OleDbDataReader).Close()
+        End If
+        If Objm_cnn IsNot Nothing Then
+            Objm_cnn.Close()
+        End If
     End Sub
 
     Private Sub ComRptShohinBarCode30_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
