@@ -936,6 +936,7 @@ Partial Module ComMjTableCheck
                 ' Only the debug output records the failing statement and its message. The user
                 ' sees no message for insert errors.
                 Debug.Print(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & LwStrInsert(LwI))
+                If cmd IsNot Nothing Then cmd.Dispose()
             End Try
         Next
         ' Commit requires at least one successful insert and no failures. A single failed row
