@@ -67,6 +67,7 @@ Module MjComPrinter
         Dim MPG As System.Drawing.Graphics
         MPG = frm_Main.PictureBox1.CreateGraphics()
         MPG.DrawLine(Pens.AliceBlue, 0, 0, 1, 1)
+        MPG.Dispose()
 
 PRE_CHK_ANS:
 
@@ -128,6 +129,7 @@ PRE_CHK_ANS:
             ' the TextRenderer version.
             wFont = New System.Drawing.Font(InStrFontName, CSng(InStrFontSize))
             wSizeF = PEA.Graphics.MeasureString(InString, wFont)
+            wFont.Dispose()
             wSingleRet = wSizeF.Width
             P_GetNeedPrintWIdth = wSingleRet
         End If
@@ -585,8 +587,7 @@ PRE_CHK_ANS:
                         DefaultFile = 5
                 End Select
 
-                StrFWakuUmu = P_GetPrintMarginInfo(StartPosition)
-                StrStatcola = StrFWakuUmu.Split(CChar(vbTab))
+                StrStatcola = P_GetPrintMarginInfo(StartPosition).Split(CChar(vbTab))
                 StrYohakuUpper = StrStatcola(0)
                 StrYohakuLeft = StrStatcola(1)
                 StrDefaultPrinter = MjComTranslator.P_TransGetDefaultFile(DefaultFile)
