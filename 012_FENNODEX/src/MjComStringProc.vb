@@ -817,7 +817,9 @@ Exit_Function:
         ' InData is ByRef, so the caller's variable is overwritten here with the yyyy/MM/dd form,
         ' or with an empty string when the text is not a date. Normalising first means the Reiwa
         ' forms accepted by P_DateFormat2 reach CDate below as Western dates.
-        InData = P_DateFormat2(InData, 0)
+        If P_IsDate(InData) Then
+            InData = P_DateFormat2(InData, 0)
+        End If
         If P_IsDate(InData) = False Then
             InData = P_DateExtFormat(InData)
             If InData = "" Then
@@ -999,9 +1001,16 @@ Exit_Function:
                     WW_Nen = CStr(CInt(WW_Nen) + 2018)
                     WW_Ret = WW_Nen & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
                 Else
-                    ' Other era letters keep the letter and build text such as 'H310430' →
-                    ' 'H31/04/30'. The result stays empty unless P_IsDate accepts that text.
-                    WW_Str = WW_Str & P_GetStringMid(InString, 2, 2) & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
+                    ' Other era letters add their era offset and build text such as 'H310430' →
+                    ' '2019/04/30'. The result stays empty unless P_IsDate accepts that text.
+                    WW_Nen = P_GetStringMid(InString, 2, 2)
+                    Select Case StrConv(WW_Str, vbUpperCase)
+                        Case "H" : WW_Nen = CStr(CInt(WW_Nen) + 1988)
+                        Case "S" : WW_Nen = CStr(CInt(WW_Nen) + 1925)
+                        Case "T" : WW_Nen = CStr(CInt(WW_Nen) + 1911)
+                        Case "M" : WW_Nen = CStr(CInt(WW_Nen) + 1867)
+                    End Select
+                    WW_Str = WW_Nen & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
                     If P_IsDate(WW_Str) Then
                         WW_Ret = CDate(WW_Str).ToString("yyyy/MM/dd")
                     End If
@@ -1120,7 +1129,7 @@ Exit_Function:
         ' limit is left out and nothing after it is taken: 'AあB' with 2 → 'A'.
         For I = 1 To InString.Length
             WW_Str = P_GetStringMid(InString, I, 1)
-            If P_LenB(WW_Str + WW_RetTbl) > InGetSu Then
+            If P_LenB_SPC(WW_Str + WW_RetTbl) > InGetSu Then
                 Exit For
             End If
             '戻り文字の追加
