@@ -176,9 +176,10 @@ Partial Module MjComTranslator
         StrSQL = StrSELECT & StrFROM & StrWHERE
 
         objCmd = New OleDb.OleDbCommand(StrSQL, PubCnDatRo)
-        objRd = objCmd.ExecuteReader()
+        objRd = Nothing
 
         Try
+            objRd = objCmd.ExecuteReader()
             ' Only the first matching row is used. When no row matches, HasRows is False and the
             ' result stays "".
             objRd.Read()
@@ -348,7 +349,9 @@ Partial Module MjComTranslator
 
         ' The reader is closed and the command disposed before a locally opened connection is
         ' closed.
-        objRd.Close()
+        If objRd IsNot Nothing Then
+            objRd.Close()
+        End If
 
         objCmd.Dispose()
 
