@@ -153,9 +153,15 @@ Partial Module MjComTranslator
 
         StrSql = StrSqlFROM & StrSqlWHERE & StrBuff
         MySqlComOle = New System.Data.OleDb.OleDbCommand(StrSql, PubCnDatRo)
-        ' ExecuteReader runs outside the Try, so a failing query is not caught here and goes back
-        ' to the caller.
-        MySqlRdrOle = MySqlComOle.ExecuteReader
+        ' ExecuteReader runs outside the main Try, so a failing query goes back to the caller
+        ' after the command and any connection opened by this call are released.
+        Try
+            MySqlRdrOle = MySqlComOle.ExecuteReader
+        Catch
+            MySqlComOle.Dispose()
+            If BlnProductOpen = True Then S_JetMdbCloseDataMdbRO()
+            Throw
+        End Try
         Try
             ' Only the first matching row is read, and any further rows with the same IdKey are
             ' ignored.
