@@ -259,9 +259,10 @@ Partial Module MjComTranslator
             DtrPostNO.Close()
             CmdPostNO.Dispose()
 
-            If BlnClose = True Then
-                S_JetMdbClosePostNoMdb()
-            End If
+        End If
+
+        If BlnClose = True Then
+            S_JetMdbClosePostNoMdb()
         End If
 
     End Function
@@ -423,9 +424,10 @@ Partial Module MjComTranslator
             DtrPostNO.Close()
             CmdPostNO.Dispose()
 
-            If BlnClose = True Then
-                S_JetMdbClosePostNoMdb()
-            End If
+        End If
+
+        If BlnClose = True Then
+            S_JetMdbClosePostNoMdb()
         End If
     End Function
     Function P_GetTransPostNoVersion(ByVal InIntDataBaseType As Integer, _
