@@ -130,7 +130,7 @@ Partial Module MjComTranslator
             ' and space are copied out only when it returns True.
             If P_GetTransShameiFontFromCP8DB(InIntType) = True Then
                 OutIntAdressStyle = PubIntPutStyleAdrs
-                OutIntPostNoFolowing = CInt(PubBlnAdrsPnSpace)
+                OutIntPostNoFolowing = If(PubBlnAdrsPnSpace, 1, 0)
             End If
 
         Catch ex As Exception
@@ -273,13 +273,12 @@ Partial Module MjComTranslator
 
                 ' BlnTentativeOpenDB records that this call opened the read-only database, so only
                 ' a database opened here is closed at the end.
-                If PubBlnOpenModeDataRo = False Then
-                    If P_JetMdbOpenDataMDBRO(True) = False Then
+                BlnTentativeOpenDB = Not PubBlnOpenModeDataRo
+                    If BlnTentativeOpenDB AndAlso P_JetMdbOpenDataMDBRO(True) = False Then
                         ' When the database cannot be opened, a message is shown and processing
                         ' continues without the picture.
                         Call S_MsgBox("データベースOPENエラー" & vbNewLine & "処理を中止します。", "S", 1)
                     Else
-                        BlnTentativeOpenDB = True
 
                         Dim BlnTblMfCarEtc As Boolean
                         Dim StrTblMfCarEtcSql1 As String                     'SQL文字列用
@@ -326,7 +325,6 @@ Partial Module MjComTranslator
                             S_JetMdbCloseDataMdbRO()
                         End If
                     End If
-                End If
 
             End If
 
