@@ -363,8 +363,8 @@ EndProc:
                     '繰越額繰りあげ処理
                     '※前前回データで前回データの「 0.繰越額」を作るので
                     '　前前回データまで読まないと集計できない
-                    If CInt(InStrTargetYYYY) >= intZzenkaiTargetYYYY And _
-                       CInt(InStrTargetMM) >= intZzenkaiTargetMM Then
+                    If CInt(InStrTargetYYYY) * 12 + CInt(InStrTargetMM) >= _
+                       intZzenkaiTargetYYYY * 12 + intZzenkaiTargetMM Then
 
                         ' Uses flag "2" like the previous month. The Zzenkai columns fill the nine
                         ' numbers, because the previous month's carried balance is built from the
