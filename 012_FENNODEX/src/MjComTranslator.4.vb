@@ -190,7 +190,7 @@ Partial Module MjComTranslator
                     End If
 
                     ' The bill day is copied as trimmed text without numeric conversion.
-                    StrStartTargetDate = StrStartTargetDate & Trim(Dr("KonkaiBillDay").ToString + Space(1))
+                    StrStartTargetDate = StrStartTargetDate & Trim(Dr("KonkaiBillDay").ToString + Space(1)) & vbTab
                 ElseIf (StrZenkaiTargetDate <> "" And StrZenkaiTargetDate <> "000000") And StrTargetDate > StrZenkaiTargetDate Then
                     ' The previous period is used only when the latest period is unset or is
                     ' not before the target month.
@@ -247,7 +247,7 @@ Partial Module MjComTranslator
                         StrStartTargetDate = StrStartTargetDate & "0" & vbTab
                     End If
 
-                    StrStartTargetDate = StrStartTargetDate & Trim(Dr("ZenkaiBillDay").ToString + Space(1))
+                    StrStartTargetDate = StrStartTargetDate & Trim(Dr("ZenkaiBillDay").ToString + Space(1)) & vbTab
                 ElseIf (StrZzenkaiTargetDate <> "" And StrZzenkaiTargetDate <> "000000") And StrTargetDate > StrZzenkaiTargetDate Then
                     ' The period before the previous one is the last fallback. It is used only
                     ' when both later periods are unset or are not before the target month.
