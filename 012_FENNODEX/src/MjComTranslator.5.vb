@@ -573,9 +573,10 @@ P_GetTransDtUrikakeNyukinAllEND:
 
         W_FIELD_STR = W_FIELD_STR20 & W_FIELD_STR10 & W_WHERE_STR
         W_Cmd = New OleDbCommand(W_FIELD_STR, PubCnDatRo)
-        W_Dr = W_Cmd.ExecuteReader()
+        W_Dr = Nothing
 
         Try
+            W_Dr = W_Cmd.ExecuteReader()
             W_Dr.Read()
 
             If W_Dr.HasRows Then
@@ -738,7 +739,9 @@ P_GetTransDtUrikakeNyukinAllEND:
             Call ComMjMsgBox.S_MsgBox(ex.Message.ToString & vbCrLf & "P_GetTransCustomer", "S", 1)
             Exit Try
         End Try
-        W_Dr.Close()
+        If W_Dr IsNot Nothing Then
+            W_Dr.Close()
+        End If
         W_Cmd.Dispose()
         'データClose
         If W_blnCloseFlg = True Then
