@@ -70,10 +70,10 @@ Partial Module MjComTranslator
         WkSql = SelectString & FromString & WhereString
 
         SelectCommand = New OleDbCommand(WkSql, PubCnDatRo)
-        '取得レコードの読み込み
-        PllCnRs = SelectCommand.ExecuteReader
 
         Try
+            '取得レコードの読み込み
+            PllCnRs = SelectCommand.ExecuteReader
             '読み込みは無し、1件のみ
             PllCnRs.Read()
             ' Only the first row is read, so if several rows share the id the first one returned
@@ -282,7 +282,7 @@ Partial Module MjComTranslator
         ' The reader is closed and the command disposed after the Try whether or not an exception
         ' was caught, and before the connection is closed. If the connection was already open, it
         ' stays open for other commands, and an open reader would block them.
-        PllCnRs.Close()
+        If PllCnRs IsNot Nothing Then PllCnRs.Close()
         SelectCommand.Dispose()
 
         ' The connection is closed only if this call opened it, so a connection the caller already
