@@ -132,8 +132,17 @@ Partial Module MjComTranslator
 
         SetCom = New OleDb.OleDbCommand(StrSql, PubCnDatRo)    '' コマンド作成
 
-        ' ExecuteReader runs outside the Try, so a query error reaches the caller.
-        SetDr = SetCom.ExecuteReader
+        ' A query error reaches the caller after the command and a connection opened here are
+        ' released.
+        Try
+            SetDr = SetCom.ExecuteReader
+        Catch
+            SetCom.Dispose()
+            If bord Then
+                S_JetMdbCloseDataMdbRO()
+            End If
+            Throw
+        End Try
         Try
 
             While SetDr.Read()
@@ -244,7 +253,15 @@ P_JishaJohoReadNewest_EXIT:
 
         SetCom = New OleDb.OleDbCommand(StrSql, PubCnDatRo)    '' コマンド作成
 
-        SetDr = SetCom.ExecuteReader
+        Try
+            SetDr = SetCom.ExecuteReader
+        Catch
+            SetCom.Dispose()
+            If bord Then
+                S_JetMdbCloseDataMdbRO()
+            End If
+            Throw
+        End Try
         Try
 
             While SetDr.Read()
@@ -381,11 +398,12 @@ P_JishaJohoRead_EXIT:
         ' the file is absent, every value comes from the constant above.
         If Dir(PubStrCurrentPath & "CarPrn05.dat", FileAttribute.Normal) <> "" Then
 
+            Dim sr As System.IO.StreamReader = Nothing
             Try
 
                 ' "unicode" is UTF-16 little-endian; a byte order mark in the file still takes
                 ' precedence.
-                Dim sr As New System.IO.StreamReader(PubStrCurrentPath & "CarPrn05.dat", System.Text.Encoding.GetEncoding("unicode"))
+                sr = New System.IO.StreamReader(PubStrCurrentPath & "CarPrn05.dat", System.Text.Encoding.GetEncoding("unicode"))
 
                 IntGyouCnt = 0
                 blnChk = False
@@ -443,6 +461,7 @@ P_JishaJohoRead_EXIT:
                 sr.Close()
 
             Catch ex As Exception
+                If sr IsNot Nothing Then sr.Close()
                 Call S_MsgBox(ex.Message.ToString & vbCrLf & "P_GetPrintMarginInfo1", "S", 1)
             End Try
 
@@ -617,9 +636,17 @@ P_JishaJohoRead_EXIT:
 
         SetCom = New OleDb.OleDbCommand(StrSql, PubCnDatRo)    '' コマンド作成
 
-        ' ExecuteReader runs outside the Try, so a query error reaches the caller instead of the
-        ' message box.
-        SetDr = SetCom.ExecuteReader
+        ' A query error reaches the caller instead of the message box, after the command and a
+        ' connection opened here are released.
+        Try
+            SetDr = SetCom.ExecuteReader
+        Catch
+            SetCom.Dispose()
+            If blnFlg = True Then
+                S_JetMdbCloseDataMdbRO()
+            End If
+            Throw
+        End Try
 
         Try
             ' Only the first matching row is read; HasRows then tells whether any row exists.
