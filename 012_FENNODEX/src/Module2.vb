@@ -181,7 +181,7 @@ Module Module2
             ' matching sequence returns JUDGEFIX at once.
             If bytCode(i) = CShort(&H1B) Then '[ESC]
                 If UBound(bytCode) - CInt(2) >= i Then
-                    If (bytCode(i + 1) = &H28 And bytCode(i + 1) <= &H42) Then 'ESC (B
+                    If (bytCode(i + 1) = &H28 And bytCode(i + 2) = &H42) Then 'ESC (B
                         curMode = JISMODE.asci
 
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
@@ -190,38 +190,33 @@ Module Module2
                         i = i + 2
 
                         If fixFlag Then Return JUDGEFIX
-                    End If
-                    If (bytCode(i + 1) = &H28 And bytCode(i + 1) <= &H4A) Then 'ESC (J
+                    ElseIf (bytCode(i + 1) = &H28 And bytCode(i + 2) = &H4A) Then 'ESC (J
                         curMode = JISMODE.roma
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
                         ' move following bytes
                         i = i + 2
                         If fixFlag Then Return JUDGEFIX
-                    End If
 
-                    If (bytCode(i + 1) = &H28 And bytCode(i + 1) <= &H49) Then 'ESC (I
+                    ElseIf (bytCode(i + 1) = &H28 And bytCode(i + 2) = &H49) Then 'ESC (I
                         curMode = JISMODE.kana
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
                         ' move following bytes
                         i = i + 2
                         If fixFlag Then Return JUDGEFIX
-                    End If
-                    If (bytCode(i + 1) = &H24 And bytCode(i + 1) <= &H40) Then 'ESC $ @
+                    ElseIf (bytCode(i + 1) = &H24 And bytCode(i + 2) = &H40) Then 'ESC $ @
                         curMode = JISMODE.kanO
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
                         ' move following bytes
                         i = i + 2
                         If fixFlag Then Return JUDGEFIX
-                    End If
 
-                    If (bytCode(i + 1) = &H24 And bytCode(i + 1) <= &H42) Then 'ESC $ B
+                    ElseIf (bytCode(i + 1) = &H24 And bytCode(i + 2) = &H42) Then 'ESC $ B
                         curMode = JISMODE.kanN
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
                         ' move following bytes
                         i = i + 2
                         If fixFlag Then Return JUDGEFIX
-                    End If
-                    If (bytCode(i + 1) = &H24 And bytCode(i + 1) <= &H44) Then 'ESC $ D
+                    ElseIf (bytCode(i + 1) = &H24 And bytCode(i + 2) = &H44) Then 'ESC $ D
                         curMode = JISMODE.kanH
                         lngJudgeScore = lngJudgeScore + Multi_ByteWeight * 3
                         ' move following bytes
