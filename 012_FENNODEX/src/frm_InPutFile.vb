@@ -199,7 +199,10 @@ Public Class frm_InPutFile
                 ProgressBar1.Maximum = OtmRecordCnt * 3 + 10
                 ProgressBar1.Value = 0
 
-                If P_MsgYorN(ObjStrFileName & vbCrLf & "を読込みますか？", 0, 1) = False Then Exit Sub
+                If P_MsgYorN(ObjStrFileName & vbCrLf & "を読込みますか？", 0, 1) = False Then
+                    ObjIoStream.Close()
+                    Exit Sub
+                End If
                 lblInfo.Text = "読込中です。"
                 Application.DoEvents()
 
@@ -207,6 +210,9 @@ Public Class frm_InPutFile
 
                 FpSpread1.Visible = False
                 If P_ReadFile(ObjStrFileName, ObjIoStream) > 0 Then
+                    S_DataCheck()
+                Else
+                    FpSpread1.ActiveSheet.RowCount = 0
                     S_DataCheck()
                 End If
                 FpSpread1.Visible = True
@@ -526,7 +532,7 @@ Public Class frm_InPutFile
         End If
 
         '行単位に分割
-        CsvLineData = ReadAllText.Split(ControlChars.Cr)
+        CsvLineData = ReadAllText.Split(New Char() {ControlChars.Cr, ControlChars.Lf})
 
         ProgressBar1.Minimum = 0
         ProgressBar1.Maximum = UBound(CsvLineData)
@@ -843,7 +849,7 @@ Public Class frm_InPutFile
         IntChkProgress = ProgressBar1.Value
 
         For IntCnt = 1 To UBound(ObjStrShoriCD) - 1
-            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD) - 1
+            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD)
                 If ObjStrNyushukoDay(IntCnt) > ObjStrNyushukoDay(IntCntS) Then
 
                     'カラムデータ入れ替え
@@ -860,7 +866,7 @@ Public Class frm_InPutFile
         Next
         IntChkProgress = ProgressBar1.Value
         For IntCnt = 1 To UBound(ObjStrShoriCD1) - 1
-            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD1) - 1
+            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD1)
                 If ObjStrNyushukoDay1(IntCnt) > ObjStrNyushukoDay1(IntCntS) Then
 
                     'カラムデータ入れ替え
@@ -877,7 +883,7 @@ Public Class frm_InPutFile
         Next
         IntChkProgress = ProgressBar1.Value
         For IntCnt = 1 To UBound(ObjStrShoriCD2) - 1
-            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD2) - 1
+            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD2)
                 If ObjStrNyushukoDay2(IntCnt) > ObjStrNyushukoDay2(IntCntS) Then
 
                     'カラムデータ入れ替え
@@ -894,7 +900,7 @@ Public Class frm_InPutFile
         Next
         IntChkProgress = ProgressBar1.Value
         For IntCnt = 1 To UBound(ObjStrShoriCD4) - 1
-            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD4) - 1
+            For IntCntS = IntCnt + 1 To UBound(ObjStrShoriCD4)
                 If ObjStrNyushukoDay4(IntCnt) > ObjStrNyushukoDay4(IntCntS) Then
 
                     'カラムデータ入れ替え
