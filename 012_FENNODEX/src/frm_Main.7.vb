@@ -425,6 +425,7 @@ Partial Public Class frm_Main
         ' an error was caught.
         Dr.Close()              'リーダー(DB)クローズ
         cmd.Dispose()           'オブジェクト解放
+        P_FormSet = BlnErr Or (Count = 0)
         Exit Function   '関数終了
 
     End Function
