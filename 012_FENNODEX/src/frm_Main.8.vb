@@ -12,6 +12,7 @@ Partial Public Class frm_Main
         Dim intCurrentRow As Int32
         Dim intRet As Int32
         Dim intTblArgCntMax As Integer
+        Dim blnCurRowSet As Boolean
 
         '引数セット用配列を再宣言
         intTblArgCntMax = UBound(ComMjVariable.PubStrTblArg001)
@@ -52,7 +53,7 @@ Partial Public Class frm_Main
 
         Next
 
-        For intTblCnt = 0 To intTblArgCntMax
+        For intTblCnt = 1 To intTblArgCntMax
 
             '発注マスタのデーター数分繰り返し
             For intCurrentRow = 0 To FpSpread1.ActiveSheet.RowCount - 1
@@ -84,7 +85,7 @@ Partial Public Class frm_Main
                     FpSpread1.ActiveSheet.Cells(intCurrentRow, 32).Value = strHinCls(intTblCnt) - strHnbnCls(intTblCnt)
 
                     '2014/04/12 追加 ココカラ ---------------------------------------------------->>>>
-                    If InIntCurrentRow <> intCurrentRow Then
+                    If InIntCurrentRow <> intCurrentRow And Not blnCurRowSet Then
                         '現在行のクリア(行追加の為)
                         FpSpread1.ActiveSheet.Cells(InIntCurrentRow, 3).Value = "0"
                         FpSpread1.ActiveSheet.Cells(InIntCurrentRow, 3).Locked = False
@@ -98,6 +99,8 @@ Partial Public Class frm_Main
                         FpSpread1.ActiveSheet.Cells(InIntCurrentRow, 33).Value = "0"
                         FpSpread1.ActiveSheet.Cells(InIntCurrentRow, 32).Value = "0"
                         FpSpread1.ActiveSheet.Cells(InIntCurrentRow, 31).Value = "0"
+                    ElseIf InIntCurrentRow = intCurrentRow Then
+                        blnCurRowSet = True
                     End If
                     '2014/04/12 追加 ここまで <<----------------------------------------------------
                     'データをセットした場合
@@ -112,9 +115,11 @@ Partial Public Class frm_Main
 
         Next
 
-        ' Starts one row above the current row. The first unmatched entry reuses the current row
-        ' without adding a row, and each later one gets a new row below it.
+        ' Starts one row above the current row. Unless an order entry already filled the current
+        ' row, the first unmatched entry reuses it without adding a row, and each later one gets a
+        ' new row below it.
         intRet = InIntCurrentRow - 1
+        If blnCurRowSet Then intRet = InIntCurrentRow
         '新規に追加する場合
         For intTblCnt = 1 To intTblArgCntMax
             If FlgSetData(intTblCnt) = False Then
@@ -222,13 +227,13 @@ Partial Public Class frm_Main
         intWarnCnt = 0
         intDataCnt = 0
 
+        blnShinkiData = False
+        blnMeisai = False
+        blnSiireFlg = False
+        blnHenpinFlg = False
+        blnPrevData = False
         For intGyo = 0 To FpSpread1.ActiveSheet.RowCount - 1
             blnYuko = False
-            blnShinkiData = False
-            blnMeisai = False
-            blnSiireFlg = False
-            blnHenpinFlg = False
-            blnPrevData = False
             ' Column 28 is the per-row message column. It is reset to column 1's colour and
             ' emptied each pass so old messages do not pile up. Red marks an error and yellow a
             ' warning.
