@@ -209,6 +209,7 @@ Partial Public Class frm_Main
                                                     , 1 _
                                                     , 0 _
                                             ) = False Then
+                tran.Rollback()
                 str = "一時データ作成失敗" & vbCrLf & "処理を中止します。"
                 S_MsgBox(str, "S", 1)
                 Exit Function
