@@ -360,8 +360,8 @@ Public Class ComFrmMfShohinDtlView
         ' by now, but any later reader of PubStrCtrl002 gets the picture file name.
         PubStrCtrl001 = ObjStrPicDir(IntBTN) '写真
         PubStrCtrl002 = ObjStrPicFileName(IntBTN)
-        ' IntBTN is zero-based, so the third picture is captioned with 2.
-        PubStrCtrl003 = "(販売品画像(" & CStr(IntBTN) & ")設定)"
+        ' IntBTN is zero-based, so one is added and the third picture is captioned with 3.
+        PubStrCtrl003 = "(販売品画像(" & CStr(IntBTN + 1) & ")設定)"
         PubIntCtrl001 = 0
 
         ' The call is modal, so this form waits until the viewer closes.
@@ -607,8 +607,13 @@ Public Class ComFrmMfShohinDtlView
                         End If
                         Dim PicFs As System.IO.FileStream
                         PicFs = New System.IO.FileStream(InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        ObjPicImage(InIntIndex).Image = System.Drawing.Image.FromStream(PicFs)
-                        PicFs.Close()
+                        Try
+                            Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(PicFs)
+                                ObjPicImage(InIntIndex).Image = New System.Drawing.Bitmap(PicTmp)
+                            End Using
+                        Finally
+                            PicFs.Close()
+                        End Try
 
                         Dim StrPath As String
                         Dim StrFile As String
