@@ -470,6 +470,7 @@ Partial Public Class frm_InportGoods
         End If
 
         '画像ファイル設定
+        If Not BlnOpenModeData = True Then
         For IntRowCnt = 1 To UBound(StrFileNameOnly)
             ' An existing target file is deleted first. A failed delete is only logged, and the
             ' copy is still tried.
@@ -486,6 +487,7 @@ Partial Public Class frm_InportGoods
                 StrContents = StrContents & "画像ファイル= " & frm_Main.ObjStrTargetPicDir & StrFileNameOnly(IntRowCnt) & " を設定しました。" & vbCrLf
             End If
         Next IntRowCnt
+        End If
 
         ' StrContents always holds the header from 42, so the log file is written on every run
         ' that gets this far.
