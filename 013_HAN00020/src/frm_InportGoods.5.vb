@@ -155,6 +155,9 @@ Partial Public Class frm_InportGoods
                     '***** 後処理
                     objCom.Dispose()
                 Catch objException As Exception
+                    If Not objCom Is Nothing Then
+                        objCom.Dispose()
+                    End If
                     S_MsgBox(objException.Message.ToString & vbCrLf & _
                                 "P_UpdateGrp2 Error" & vbCrLf & strInsSQL, "S", 1)
                     S_DebugPrintCommon(objException.Message.ToString & "P_UpdateGrp2 Error" & vbCrLf & strInsSQL)
