@@ -86,11 +86,11 @@ Partial Public Class frm_InportGoods
             Case "UTF7"
                 wOrgStr = System.Text.Encoding.GetEncoding("UTF-7").GetString(bufArray)
             Case "UTF8"
-                ' Same rule with 239, the first byte of the UTF-8 mark EF BB BF, so the leading
+                ' Only the full UTF-8 mark EF BB BF counts, so the leading
                 ' mark character is not imported as part of the first field.
                 ObjUniFalg = False
                 For Row = 0 To UBound(bufArray)
-                    If (Row = 0 Or Row = 2) And bufArray(Row) >= 239 Then
+                    If Row = 2 AndAlso bufArray(0) = 239 AndAlso bufArray(1) = 187 AndAlso bufArray(2) = 191 Then
                         ObjUniFalg = True
                         Exit For
                     End If
@@ -198,22 +198,22 @@ Partial Public Class frm_InportGoods
                             TopLine = True
                         End If
 
-                        ' A -1 in any of map entries 2 to 5 stops the whole import. No grid row
+                        ' A grid column 2 to 5 that no field maps to stops the whole import. No grid row
                         ' has been added yet, so 0 is returned.
-                        If ObjIntTblID(2) = -1 Or ObjIntTblID(3) = -1 Or _
-                             ObjIntTblID(4) = -1 Or ObjIntTblID(5) = -1 Then
+                        If Array.IndexOf(ObjIntTblID, 2) = -1 Or Array.IndexOf(ObjIntTblID, 3) = -1 Or _
+                             Array.IndexOf(ObjIntTblID, 4) = -1 Or Array.IndexOf(ObjIntTblID, 5) = -1 Then
                             wOrgStr = "下記の必須項目がありません。" & Chr(13) & Chr(10) & _
                                       "処理を継続できません。" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
-                            If ObjIntTblID(2) = -1 Then
+                            If Array.IndexOf(ObjIntTblID, 2) = -1 Then
                                 wOrgStr = wOrgStr & "　販売品マスタのコード(H001)" & Chr(13) & Chr(10)
                             End If
-                            If ObjIntTblID(3) = -1 Then
+                            If Array.IndexOf(ObjIntTblID, 3) = -1 Then
                                 wOrgStr = wOrgStr & "　分類1(H002)" & Chr(13) & Chr(10)
                             End If
-                            If ObjIntTblID(4) = -1 Then
+                            If Array.IndexOf(ObjIntTblID, 4) = -1 Then
                                 wOrgStr = wOrgStr & "　分類2(H003)" & Chr(13) & Chr(10)
                             End If
-                            If ObjIntTblID(5) = -1 Then
+                            If Array.IndexOf(ObjIntTblID, 5) = -1 Then
                                 wOrgStr = wOrgStr & "　品名(H004)" & Chr(13) & Chr(10)
                             End If
                             Call ComMjMsgBox.S_MsgBox(wOrgStr, "S", 1)
@@ -557,7 +557,7 @@ Partial Public Class frm_InportGoods
                         End If
 
                         FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, 12).Value = MjComStringProc.P_NumFormatVB(Trim(FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, 12).Value & ""), "0" & MjComStringProc.P_GetNumFormatShosu(ZeiKubun))
-                        Select Case Trim(FpSpread1.ActiveSheet.Cells(CurRowIdx - 1, 12).Value & "")
+                        Select Case ZeiKubun
                             Case 1
                                 FigValue = "999999998.9"
                             Case 2
