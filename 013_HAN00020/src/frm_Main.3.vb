@@ -437,6 +437,7 @@ Partial Public Class frm_Main
                 If Not Me.P_Update Then
                     'エラー処理
                     Me.lblInfo.Text = "エラーが発生しました。 再度削除要求するか中止終了して下さい。"
+                    ObjShtEntryMode = PubConEntryHenko
                     Me.lblInfo.ForeColor = Color.Red
                     'クリアしない
                     Exit Sub
