@@ -210,6 +210,7 @@ Partial Public Class frm_Main
 			ObjTrans.Rollback()
 			Call S_MsgBox(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & StrSql, "S", 1)
 			Debug.Print(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & StrSql)
+			Exit Function
 		End Try
 		
 		'画像ファイル処理
@@ -251,7 +252,7 @@ Partial Public Class frm_Main
 		Dim intI As Integer
 		Dim StrSql As String				 'SQL文
 		Dim ObjCmd As OleDbCommand
-		Dim ObjDr As OleDbDataReader
+		Dim ObjDr As OleDbDataReader = Nothing
 		
 		OynDateStart = System.DateTime.Now
 		P_FormSet = False
@@ -330,6 +331,7 @@ Partial Public Class frm_Main
 			ObjDr.Close()
 			ObjCmd.Dispose()
 		Catch StrEx As Exception
+			If ObjDr IsNot Nothing AndAlso ObjDr.IsClosed = False Then ObjDr.Close()
 			Call S_MsgBox(StrEx.Message.ToString & vbCrLf & "strSql=" & StrSql, "S", 1)
 		End Try
 	End Function
