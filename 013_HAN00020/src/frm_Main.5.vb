@@ -424,12 +424,13 @@ Partial Public Class frm_Main
                         End If
 
                         'FileStreamオブジェクトを作成する
-                        Dim fs As New System.IO.FileStream( _
+                        Using fs As New System.IO.FileStream( _
                             InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                         'ファイルから画像を読み込む
                         ObjPicImage(InIntIndex).Image = System.Drawing.Image.FromStream(fs)
                         '閉じる
                         fs.Close()
+                        End Using
 
 
                         ' This is reset so the directory stored below comes only from this call.
