@@ -174,7 +174,7 @@ Partial Public Class frm_Main
                                     CmdFkey11, CmdFkey12}
 
         Dim I As Short
-        For I = LBound(ctlF_Key) To UBound(ctlF_Key) - 1
+        For I = LBound(ctlF_Key) - 1 To UBound(ctlF_Key) - 1
             ctlF_Key(I + 1).Text = ""
             ctlF_Key(I + 1).TabStop = False
         Next I
