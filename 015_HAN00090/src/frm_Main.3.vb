@@ -357,11 +357,15 @@ Partial Public Class frm_Main
 
 #End Region
 
+    ' True while a No answer below checks the previous method again; the handler then does nothing.
+    Private ObjBlnRadioBack As Boolean
+
     Private Sub RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged, RadioButton1.CheckedChanged
 
         ' CheckedChanged fires for the button being cleared as well as the one being set; only the
         ' newly checked button goes on.
         Dim rb As RadioButton = TryCast(sender, RadioButton)
+        If ObjBlnRadioBack Then Exit Sub
 
         If rb IsNot Nothing AndAlso rb.Checked Then
             'ラジオボタン１が選択されたら
@@ -383,9 +387,11 @@ Partial Public Class frm_Main
                        Trim(Me.txtKonkaiSeikyuTaxKin.Text & "") <> Trim(Me.lblKonkaiSeikyuTaxKinOLD.Text & "") Then
 
                         If ComMjMsgBox.P_MsgYorN("調整方法２の設定値を初期値にしますが宜しいですか？", 1, 1) = False Then
-                            ' On No, checking RadioButton2 raises this handler again and runs the
-                            ' breakdown branch, so the edited values are kept.
+                            ' On No, RadioButton2 is checked again without running this handler,
+                            ' so the edited values and the field states are kept.
+                            ObjBlnRadioBack = True
                             RadioButton2.Checked = True
+                            ObjBlnRadioBack = False
                             Exit Sub
                         End If
                     End If
@@ -424,7 +430,9 @@ Partial Public Class frm_Main
                     If Trim(Me.txtEntryGaku.Text & "") <> Trim(Me.lblSeikyuKin.Text & "") <> "0" Then
 
                         If ComMjMsgBox.P_MsgYorN("調整方法１の設定値を初期値にしますが宜しいですか？", 1, 1) = False Then
-                            RadioButton2.Checked = True
+                            ObjBlnRadioBack = True
+                            RadioButton1.Checked = True
+                            ObjBlnRadioBack = False
                             Exit Sub
                         End If
                     End If
