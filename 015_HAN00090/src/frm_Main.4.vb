@@ -202,7 +202,7 @@ Partial Public Class frm_Main
                     lblNukinKinOLD.Text = lblNukinKin.Text           '当月入金額(旧)
                     lblOkaiageKinOLD.Text = lblOkaiageKin.Text       '御買上額(旧)
                     lblKonkaiSeikyuTaxKinOLD.Text = lblKonkaiSeikyuTaxKin.Text '消費税額(旧)
-                    lblKonkaiSeikyuTaxKinOLD.Text = lblKonkaiSeikyuTaxKin.Text '消費税額(旧)
+                    lblKurikoshiKinOLD.Text = lblKurikoshiKin.Text     '繰越金額(旧)
                     lblSeikyuKinOLD.Text = lblSeikyuKin.Text         '請求金額(旧)
                     lblKonkaiTaxKbn.Text = ObjDr("KonkaiTaxKbn").ToString            '(今回)課税区分
                     lblKonkaiTaxRitsu.Text = ObjDr("KonkaiTaxRitsu").ToString        '(今回)消費税率
