@@ -292,6 +292,7 @@ Partial Public Class frm_Main
 
         '退避金額項目への充当
 
+        Try
         If RadioButton1.Checked = True Then
             '入金情報を集計している場合
             StrSqlFieldDataUpdate(8) = CStr(CDbl(Trim(Me.txtEntryGaku.Text & "")))
@@ -312,6 +313,11 @@ Partial Public Class frm_Main
             StrSqlFieldDataUpdate(11) = Trim(Me.lblKonkaiTaxHasuShori.Text & "") '請求書の消費税端数処理
 
         End If
+        Catch ex As Exception
+            Call ComMjMsgBox.S_MsgBox(ex.Message.ToString & vbCrLf & "P_Update Error", "S", 1)
+            Call MjComStringProc.S_DebugPrintCommon(ex.Message.ToString & "P_Update Error")
+            IntErrCnt = IntErrCnt + 1
+        End Try
 
 
         StrSqlFieldDataUpdate(50) = MjComStringProc.P_GetDayOfNow(1)                 'UpdateDay[更新日付]
