@@ -139,7 +139,7 @@ Partial Public Class frm_Main
             LngMaxNo = LngMaxNo + 1                                     '   新しいデータなので MAX + 1
 
             '   入金日付がことなる場合には入金ブロックも新しいブロックにしてやる
-            If (StrNyukinDaySRC <> StrNyukinDayUWK) Then
+            If (StrNyukinDaySRC <> StrNyukinDayUWK) And (UBound(AryUpdateData) >= 2) Then
                 ' When the date changed, the row moves into a new block on the new date.
                 AryUpdateData(2) = LngMaxNo.ToString
             End If
