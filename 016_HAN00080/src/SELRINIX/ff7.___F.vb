@@ -84,9 +84,10 @@ Partial Public Class frm_Main
 
             If P_Update() = False Then
 
-                ' A failed save only shows a message. The close is not cancelled, so the unsaved
-                ' entry is dropped.
+                ' A failed save shows a message and cancels the close, so the unsaved
+                ' entry is kept.
                 Call ComMjMsgBox.S_MsgBox("入金データ設定に失敗しました。", "S", 1)
+                e.Cancel = True
             End If
 
         End If
