@@ -112,6 +112,9 @@ Partial Public Class ComFrmDtOrderLine
                 StrMsg = "S"
                 IntBtn = 1
                 S_MsgBox(StrKey, StrMsg, IntBtn)
+				If BlnOpenFlg = True Then
+					S_JetMdbCloseTempMdb1()
+				End If
 				Exit Sub
 			End If
 		Next 
