@@ -133,9 +133,9 @@ Partial Public Class ComFrmDtOrderLine
 		'スプレッド関連の設定を行う
 		FpSpread1.ActiveSheet.ColumnHeader.AutoText = HeaderAutoText.Blank
 
-		' Only the header of the column this mode uses gets text. Modes 101 to 199 label the check
-		' box column, and all others label the button column.
-		If ObjIntMode >= 101 And ObjIntMode < 200 Then
+		' Only the header of the column this mode uses gets text. Modes 101 to 199, 401 and 411 label
+		' the check box column, and all others label the button column.
+		If (ObjIntMode >= 101 And ObjIntMode < 200) Or ObjIntMode = 401 Or ObjIntMode = 411 Then
 			FpSpread1.ActiveSheet.ColumnHeader.Cells(0, 1).Text = "印刷"
 		Else
 			FpSpread1.ActiveSheet.ColumnHeader.Cells(0, 0).Text = "選択"
@@ -462,8 +462,8 @@ Partial Public Class ComFrmDtOrderLine
 				End If
 
 				' 2147483647 is the largest Integer value. This check keeps the CInt conversion
-				' below from overflowing on large positive input.
-				If CDbl(.Text) > CDbl(2147483647) Then
+				' below from overflowing on large positive or negative input.
+				If CDbl(.Text) > CDbl(2147483647) Or CDbl(.Text) < CDbl(-2147483648) Then
 					strMsg = "入力値が大きすぎます。"
 					strBtn = "S"
 					intRes = 1
@@ -498,7 +498,7 @@ Partial Public Class ComFrmDtOrderLine
 					Exit Function
 				End If
 
-				If CDbl(.Text) > CDbl(2147483647) Then
+				If CDbl(.Text) > CDbl(2147483647) Or CDbl(.Text) < CDbl(-2147483648) Then
 					strMsg = "入力値が大きすぎます。"
 					strBtn = "S"
 					intRes = 1
