@@ -871,6 +871,9 @@ Partial Public Class ComFrmDtOrderLine
 
         Catch exc As Exception
             ' エラー ========================================================================
+            If stwW IsNot Nothing Then stwW.Close()
+            If stwWMeisai IsNot Nothing Then stwWMeisai.Close()
+            If stwWNyukin IsNot Nothing Then stwWNyukin.Close()
             ''-- メッセージ表示
             ComMjMsgBox.S_MsgBox(exc.Message.ToString & vbCrLf & "中止します。", "S", 1)
         End Try
