@@ -78,10 +78,9 @@ Partial Public Class Rpt_EstAO02
             lblUserAdress1.Visible = True
             With lblUserAdress1
                 FontName = ComMjVariable.PubStrFontNameAdrs
-                ' CShort rounds the configured size to a whole number, halves to even: 9.5 becomes
-                ' 10 and 10.5 becomes 10. The company-name fonts above keep fractional sizes
-                ' instead.
-                FontSize = CShort(ComMjVariable.PubDblFontSizeAdrs)
+                ' The configured size is kept with its fraction, as for the company-name fonts
+                ' above.
+                FontSize = CSng(ComMjVariable.PubDblFontSizeAdrs)
                 If ComMjVariable.PubBlnFontBoldAdrs = True Then
                     If ComMjVariable.PubBlnFontItalicAdrs = True Then
                         FontStyle = FontStyle.Bold Or FontStyle.Italic

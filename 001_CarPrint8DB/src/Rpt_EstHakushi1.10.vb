@@ -90,9 +90,8 @@ Partial Public Class Rpt_EstHakushi1
 				Me.lblUserAdress1.Visible = True
 				'自社住所の強調
 				StrFontName = PubStrFontNameAdrs
-				' CShort rounds the configured size to a whole point, with halves going to even:
-				' 9.5 gives 10 and 10.5 gives 10. The company-name fonts keep their fractions.
-				SngFontSize = CShort(PubDblFontSizeAdrs)
+				' The configured size is kept with its fraction, as for the company-name fonts.
+				SngFontSize = CSng(PubDblFontSizeAdrs)
 				If PubBlnFontBoldAdrs = True Then
 					If PubBlnFontItalicAdrs = True Then
 						FontStyleWork = FontStyle.Bold Or FontStyle.Italic
@@ -115,7 +114,7 @@ Partial Public Class Rpt_EstHakushi1
 				Me.lblUserAdress2.Visible = True
 				'自社住所の強調
 				StrFontName = PubStrFontNameAdrs
-				SngFontSize = CShort(PubDblFontSizeAdrs)
+				SngFontSize = CSng(PubDblFontSizeAdrs)
 				If PubBlnFontBoldAdrs = True Then
 					If PubBlnFontItalicAdrs = True Then
 						FontStyleWork = FontStyle.Bold Or FontStyle.Italic

@@ -145,8 +145,8 @@ Partial Public Class Rpt_OrdHakushi1
             Dim FontStyle As System.Drawing.FontStyle
 
             FontName = PubStrFontNameAdrs
-            ' CShort rounds the configured size to a whole number, so 9.4 becomes 9.
-            FontSize = CShort(PubDblFontSizeAdrs)
+            ' The configured size is kept with its fraction, as for the company-name fonts.
+            FontSize = CSng(PubDblFontSizeAdrs)
             If PubBlnFontBoldAdrs = True Then
                 If PubBlnFontItalicAdrs = True Then
                     FontStyle = System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic

@@ -134,9 +134,8 @@ Partial Public Class Rpt_OrdHakushi2
         If Trim(lblUserAdress1.Text & "") <> "" Then
             lblUserAdress1.Visible = True
             strFontName = PubStrFontNameAdrs
-            ' CShort rounds the configured size to a whole point using banker's rounding, so 9.5
-            ' becomes 10 and 10.5 becomes 10. The shop-name fonts above keep fractional sizes.
-            sngFontSize = CShort(PubDblFontSizeAdrs)
+            ' The configured size is kept with its fraction, as for the shop-name fonts above.
+            sngFontSize = CSng(PubDblFontSizeAdrs)
             If PubBlnFontBoldAdrs = True Then
                 If PubBlnFontItalicAdrs = True Then
                     fntStyle = FontStyle.Bold Or FontStyle.Italic
