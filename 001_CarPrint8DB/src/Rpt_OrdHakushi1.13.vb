@@ -868,13 +868,13 @@ ReKaikyouEnd:
             WTmpStr支払期間年月 = Strings.Space(6)
         End If
 
-        ' With a valid start, the formatted end follows the "～". Without one, "～" and the end
-        ' value are appended as stored, unformatted.
+        ' With a valid start, the formatted end follows the "～". Without one, "～" and the
+        ' formatted end are appended.
         If P_IsDate(Trim(PubStrW支払満了日付(1) & Strings.Space(1)) & "/01") = True Then
             If Trim(WTmpStr支払期間年月) <> "" Then
                 WTmpStr支払期間年月 = WTmpStr支払期間年月 & P_DateFormat2(PubStrW支払満了日付(1) & "/01", 212)
             Else
-                WTmpStr支払期間年月 = WTmpStr支払期間年月 & "～" & PubStrW支払満了日付(1)
+                WTmpStr支払期間年月 = WTmpStr支払期間年月 & "～" & P_DateFormat2(PubStrW支払満了日付(1) & "/01", 212)
             End If
         End If
         Me.lblKappuKikan.Text = WTmpStr支払期間年月 & ""

@@ -557,7 +557,7 @@ Partial Public Class Rpt_OrdHakushi2
 
         ' Payment start and end are held as year/month. "/01" is appended so P_IsDate and
         ' P_DateFormat2 get a full date. If the start is not a valid date, six spaces hold its
-        ' place. In that case the end value is printed raw after "～" instead of being formatted.
+        ' place. In that case "～" and the formatted end follow the spaces.
         If P_IsDate(Trim(PubStrW支払開始日付(1) & Space(1)) + "/01") = True Then        '割賦・期間　From
             strWork = P_DateFormat2(PubStrW支払開始日付(1) + "/01", 212) & "～"
         Else
@@ -568,7 +568,7 @@ Partial Public Class Rpt_OrdHakushi2
             If Trim(strWork) <> "" Then
                 strWork = strWork & P_DateFormat2(PubStrW支払満了日付(1) + "/01", 212)
             Else
-                strWork = strWork & "～" & PubStrW支払満了日付(1)
+                strWork = strWork & "～" & P_DateFormat2(PubStrW支払満了日付(1) + "/01", 212)
             End If
         End If
         lblKappuKikan.Text = strWork & ""
