@@ -300,7 +300,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
                         Else
                             lblSokoKyori.Text = P_GetStringRight(Space(10) & _
                                                 P_NumFormatVB(CDbl(Trim(txtAll_TotalKin.Value & "")).ToString(), "#,###"), 10)
-                            lblSokoKyori.Text = lblSokoKyori.Text & "(" & Space(10) & ")"
+                            lblSokoKyori.Text = lblSokoKyori.Text & "(" & Space(9) & ")"
                         End If
                     Else
                         lblSokoKyori.Text = ""
