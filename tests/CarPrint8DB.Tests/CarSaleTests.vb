@@ -303,4 +303,32 @@ Public Class CarSaleTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>Issue #35: faMain's 再計算 with the 値引 box cleared: S_ReCalc_fMain(False) stops at the box instead of failing.</summary>
+    <Fact>
+    Public Sub RecalcWithAClearedDiscountBoxDoesNotFail()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim f As faMainMenu = m.ShowMenu()
+            Dim err As String = "not run"
+            Try
+                dlg.Steps("faMain") = Steps(
+                    Sub(frm)
+                        Ctl(frm, "txtSharyoHontaiKakaku").Text = "1,000,000"
+                        Ctl(frm, "txtYobi1Money").Text = ""
+                        Try
+                            Dialogs.Click(Ctl(frm, "CmdRecalc"))
+                            err = ""
+                        Catch ex As Exception
+                            err = ex.GetBaseException().GetType().Name
+                        End Try
+                        Dialogs.Click(Ctl(frm, "CmdExit"))
+                    End Sub)
+                MenuFolder.Press(f.Btn1_01)
+                Assert.Equal("", err)
+            Finally
+                f.Close()
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
 End Class

@@ -107,6 +107,26 @@ Public Class MainMenuJobTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue #35: 旧データ削除 into a remembered output folder that can't be made again (as on a drive that is gone; here
+    ''' its parent is a file) fails, but closes AllData.mdb again.
+    ''' </summary>
+    <Fact>
+    Public Sub OldDataDeleteIntoAMissingFolderClosesTheDatabase()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            ComMjAPI.P_IniWrite(m.Exe("Environ.ini"), "AllData.mdb", "DELETE-OUT-DIR", Path.Combine(m.Exe("TempDat1.mdb"), "Out"))
+            m.WithMenu(Sub(f)
+                dlg.Steps("ComFrmFileSelect") = New Queue(Of Action(Of Form))({
+                    Sub(frm)
+                        Ctl(frm, "txtEntDate").Text = Format(Today.AddYears(-1), "yyyy/MM/dd")
+                        Dialogs.Click(Ctl(frm, "CmdKey10"))
+                    End Sub})
+                Assert.ThrowsAny(Of Exception)(Sub() MenuFolder.Press(f.Btn6_08S))
+                Assert.False(ComMjOLE.PubBlnOpenModeData)
+            End Sub)
+        End Using
+    End Sub
+
     ''' <summary>管理 SHIFT+F11 データベース指定: an AllData.mdb chosen in the file dialog (a / path here) names its folder.</summary>
     <Fact>
     Public Sub DatabaseLocationTakesTheChosenFolder()
