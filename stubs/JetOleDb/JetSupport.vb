@@ -518,6 +518,7 @@ Namespace Global.System.Data.OleDb
                 t.Columns.Add("ORDINAL_POSITION", GetType(Long))
                 t.Columns.Add("COLUMN_NAME", GetType(String))
                 Dim wantTable As String = Restriction(restrictions, If(schema = OleDbSchemaGuid.Indexes, 4, 2))
+                Dim wantIndex As String = If(schema = OleDbSchemaGuid.Indexes, Restriction(restrictions, 2), Nothing)
                 For Each o As Object() In objects
                     If CStr(o(0)) <> "table" Then Continue For
                     If wantTable IsNot Nothing AndAlso Not String.Equals(wantTable, CStr(o(1)), StringComparison.OrdinalIgnoreCase) Then Continue For
@@ -526,6 +527,7 @@ Namespace Global.System.Data.OleDb
                         Dim shortName As String = JetSql.IndexShortName(CStr(o(1)), ixName)
                         Dim isPk As Boolean = String.Equals(shortName, "PrimaryKey", StringComparison.OrdinalIgnoreCase) OrElse (ix.Length > 3 AndAlso CStr(ix(3)) = "pk")
                         If schema = OleDbSchemaGuid.Primary_Keys AndAlso Not isPk Then Continue For
+                        If wantIndex IsNot Nothing AndAlso Not String.Equals(wantIndex, shortName, StringComparison.OrdinalIgnoreCase) Then Continue For
                         For Each ic As Object() In Query(cn, "PRAGMA index_info(" & Quote(ixName) & ")")
                             t.Rows.Add(DBNull.Value, DBNull.Value, CStr(o(1)), shortName, isPk, CLng(ix(2)) <> 0, CLng(ic(0)) + 1, If(ic(2), DBNull.Value))
                         Next
