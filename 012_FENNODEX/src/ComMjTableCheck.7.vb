@@ -1046,6 +1046,10 @@ Partial Module ComMjTableCheck
 
         ' Reached after either commit or rollback, so the transaction is released on both paths.
         KeiTran.Dispose()
+
+        If DatOpenFlg = True Then
+            ComMjOLE.S_JetMdbCloseDataMdb()
+        End If
         '処理終了
 
     End Function

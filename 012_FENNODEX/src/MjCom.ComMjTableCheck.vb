@@ -950,6 +950,7 @@ Partial Module ComMjTableCheck
             LwTrn.Rollback()
         End If
         LwTrn.Dispose()
+        If LwBlnMjDbOpenFlg2 Then S_JetMdbCloseDataMdb()
 ' All early exits land here. The result is False for an open failure and True only for the empty
 ' selection or a committed transaction.
 P_027DataAddA_Exit:
