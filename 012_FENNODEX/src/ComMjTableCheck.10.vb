@@ -119,6 +119,7 @@ Partial Module ComMjTableCheck
                 WhenErrUpDateCommit = WhenErrUpDateCommit + 1
             Catch ExpError
                 WhenErrUpDateRollback = WhenErrUpDateRollback + 1
+                If Not cmDat Is Nothing Then cmDat.Dispose()
                 System.Diagnostics.Debug.Print(ExpError.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & UpDateSQL(intMaxIdx))
             End Try
         Next
@@ -317,6 +318,7 @@ Return_PROC:
                 WhenErrUpDateCommit = WhenErrUpDateCommit + 1
             Catch ExpError
                 WhenErrUpDateRollback = WhenErrUpDateRollback + 1
+                If Not cmDat Is Nothing Then cmDat.Dispose()
                 System.Diagnostics.Debug.Print(ExpError.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & UpDateSQL(IntMaxIdx))
             End Try
         Next

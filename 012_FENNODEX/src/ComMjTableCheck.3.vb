@@ -371,6 +371,7 @@ STP_END:
                 ' group 3100 rows at all. The count check then stays at zero, and the next run
                 ' seeds the whole list again. The function returns False on this path.
                 TrnObj.Rollback()
+                If Not myCmd Is Nothing Then myCmd.Dispose()
                 ' The message carries the full statement that failed, so the offending name can be
                 ' seen.
                 Call S_MsgBox(ex.Message.ToString & vbCrLf & "P_Update_MdbVersion Error" & vbCrLf & ins_values, "S", 1)

@@ -450,6 +450,7 @@ EndSub:
                 Cmd.Dispose()
             Catch ex As Exception
                 IntErr = IntErr + 1
+                If Not Cmd Is Nothing Then Cmd.Dispose()
                 MjComStringProc.S_DebugPrintCommon(ex.Message.ToString & "P_013DataChange Error" & vbNewLine & StrSsql)
             End Try
 

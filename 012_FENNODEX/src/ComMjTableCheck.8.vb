@@ -283,6 +283,7 @@ P_019Exit:
                 tranCnt = tranCnt + 1
             Catch ex As Exception
                 errCnt = errCnt + 1
+                If Not cmdDb Is Nothing Then Call cmdDb.Dispose()
                 System.Diagnostics.Debug.Print(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & vbStruct(index))
             End Try
         Next
@@ -420,6 +421,7 @@ P_020Exit:
                 tranCnt = tranCnt + 1
             Catch ex As Exception
                 errCnt = errCnt + 1
+                If Not cmdDb Is Nothing Then Call cmdDb.Dispose()
                 System.Diagnostics.Debug.Print(ex.Message.ToString & vbCrLf & "P_Update Error" & vbCrLf & vbStruct(index))
             End Try
         Next

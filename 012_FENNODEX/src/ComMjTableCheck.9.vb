@@ -1084,6 +1084,7 @@ Partial Module ComMjTableCheck
 			Catch tmpException
 
 				errorCnt = errorCnt + 1
+				If Not tmpcmd Is Nothing Then tmpcmd.Dispose()
 				' The loop goes on after a failure so that every failing statement is counted and
 				' listed. The result is still a rollback. System.Diagnostics.Debug output only
 				' appears in debug builds; in a release build the failure is counted but not
