@@ -200,4 +200,20 @@ Public Class MovementTests
         End Using
     End Sub
 
+    ''' <summary>After a kind-3 (返品) save the returned count goes onto each order line; a movement whose order line has
+    ''' no member row any more is skipped, and the other lines are still written.</summary>
+    <Fact>
+    Public Sub OrderLineCountSkipsAMovementWhoseOrderLineIsGone()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            df.Exec("INSERT INTO TblDtOrderMember (OrderNo, BlcNo, YobiNum1) VALUES (7, 1, 10)")
+            Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & FENNODEX.ComMjVariable.PubStrTmpFullName1.Replace("\", "/")), cmd = cn.CreateCommand()
+                cn.Open()
+                cmd.CommandText = "INSERT INTO TmpTblDtZaikoIdou (Kubun, OrderNo, OrderBlcNo, IdouSu, DataKubun) VALUES (3, 6, 1, 2, 0), (3, 7, 1, 4, 0)"
+                cmd.ExecuteNonQuery()
+            End Using
+            Assert.True(FENNODEX.ComMjZaiko.P_UpdateOrderMemberZaiko())
+            Assert.Equal(6.0, CDbl(df.Scalar("SELECT YobiNum1 FROM TblDtOrderMember WHERE OrderNo = 7")))
+        End Using
+    End Sub
+
 End Class
