@@ -132,4 +132,34 @@ Public Class JetDataTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FailedTableCheckLeavesNoDatabaseOpen()
+        Using tmp As New TempFolder(), dlg As New Dialogs()
+            S_MakeDataFolder(tmp)
+            Assert.True(ComMjTableCheck.AP_CheckMdbTableAndLayout())
+            ' a database whose version row is older than its layout: a step fails again, and the check gives up
+            Assert.True(ComMjOLE.P_JetMdbOpenDataMDB())
+            S_Exec("UPDATE a_Version SET UpdateDate = ? WHERE IdKey = 1", "2011/01/05")
+            ComMjOLE.S_JetMdbCloseDataMdb()
+            Assert.False(ComMjTableCheck.AP_CheckMdbTableAndLayout())
+            Assert.False(ComMjOLE.PubBlnOpenModeData)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintTableCheckStampsAPrintDatabaseWithoutVersionTable()
+        Using tmp As New TempFolder(), dlg As New Dialogs()
+            S_MakeDataFolder(tmp)
+            Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & tmp.File("PrtData.mdb")), cmd = cn.CreateCommand()
+                cn.Open()
+                cmd.CommandText = "DROP TABLE a_Version"
+                cmd.ExecuteNonQuery()
+            End Using
+            Assert.True(ComMjTableCheck.AP_CheckMdbTableAndLayout())
+            Assert.True(ComMjTableCheck.AP_PRT_CheckMdbTableAndLayout())
+            Assert.Equal("2014/04/25", MjComTranslator.P_GetTransDataBaseVersionPRT(True))
+            Assert.Empty(dlg.Messages)
+        End Using
+    End Sub
+
 End Class
