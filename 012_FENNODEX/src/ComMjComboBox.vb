@@ -2750,7 +2750,7 @@ NextPoint:
             If sObj.Items.Count > ObjCnIntMaxDropDownItems Then
                 sObj.MaxDropDownItems = ObjCnIntMaxDropDownItems
             Else
-                sObj.MaxDropDownItems = sObj.Items.Count
+                sObj.MaxDropDownItems = Math.Max(sObj.Items.Count, 1)
             End If
 
         Catch ex As Exception
