@@ -1176,7 +1176,7 @@ Exit_Function:
 
         For I = 1 To InString.Length
             WW_Str = P_GetStringMid(InString, I, 1)
-            If P_LenB(WW_Str + WW_RetTbl) > InGetSu Then
+            If P_LenB_SPC(WW_Str + WW_RetTbl) > InGetSu Then
                 Exit For
             End If
             '戻り文字の追加
