@@ -111,4 +111,52 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
+    ''' <summary>Issue #35: a compact yyyyMMdd date is turned into yyyy/MM/dd, in the caller's variable too.</summary>
+    <Fact>
+    Public Sub CompactDateIsFormattedNotCleared()
+        Dim d As String = "20240105"
+        Assert.Equal("2024/01/05", MjComStringProc.P_DateFormat(0, d))
+        Assert.Equal("2024/01/05", d)
+    End Sub
+
+    ''' <summary>Issue #35: an era letter (H, S) with yymmdd is turned into the Western yyyy/MM/dd.</summary>
+    <Fact>
+    Public Sub EraLetterDateIsConverted()
+        Assert.Equal("2019/04/30", MjComStringProc.P_DateExtFormat("H310430"))
+        Assert.Equal("1989/01/07", MjComStringProc.P_DateExtFormat("S640107"))
+    End Sub
+
+    ''' <summary>Issue #35: an invoice form (41) without margins in margine.ini still reads its fonts from CarPrn08.ini.</summary>
+    <Fact>
+    Public Sub InvoiceFormWithoutMarginsReadsItsFonts()
+        Using tmp As New TempFolder()
+            ComMjVariable.PubStrCurrentPath = tmp.Dir
+            Assert.True(ComMjAPI.P_IniWrite(tmp.Dir & "CarPrn08.ini", "JnStyle_2_1", "FontName", "IPAGothic"))
+            MjComPrinter.P_PrinterGetOfSetting("41", False)
+            Assert.Equal("IPAGothic", ComMjVariable.PubStrFontNameJisha1)
+        End Using
+    End Sub
+
+    ''' <summary>Issue #35: with only the read-only connection open, a combo is filled from TblMfCarEtc.</summary>
+    <Fact>
+    Public Sub ComboIsFilledThroughAnOpenReadOnlyConnection()
+        Using tmp As New TempFolder(), dlg As New Dialogs()
+            Dim schema As String = tmp.File("schema.sql")
+            IO.File.WriteAllText(schema, "CREATE TABLE TblMfCarEtc (GrpCd LONG, DtlKey LONG, Name1 TEXT(50), Name2 TEXT(50), SORT_ID LONG, DeleteFlg TEXT(1));" & vbLf &
+                                         "INSERT INTO TblMfCarEtc VALUES (2, 1, 'AT', '', 1, '0');" & vbLf)
+            System.Data.OleDb.JetData.MakeDatabase(schema, tmp.File("AllData.mdb"))
+            ComMjVariable.PubStrDataPath = tmp.Dir
+            Assert.True(ComMjOLE.P_JetMdbOpenDataMDBRO())
+            Try
+                Using cmb As New System.Windows.Forms.ComboBox()
+                    ComMjComboBox.S_SetComboBox_TblMfCarEtc(cmb, 2, 0, 0, 0, System.Windows.Forms.ComboBoxStyle.DropDown)
+                    Assert.Equal({"AT"}, cmb.Items.Cast(Of String)().ToArray())
+                End Using
+                Assert.Empty(dlg.Messages)
+            Finally
+                ComMjOLE.S_JetMdbCloseDataMdbRO()
+            End Try
+        End Using
+    End Sub
+
 End Class
