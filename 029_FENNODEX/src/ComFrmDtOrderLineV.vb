@@ -446,6 +446,7 @@ Public Class ComFrmDtOrderLineV
 
         Select Case StrButtonName
             Case CmdFkey1.Name
+                If P_DataCheck() = False Then Exit Sub
                 ' F1 rebuilds the grid first, so a search always starts from an empty sheet.
                 Cursor.Current = Cursors.WaitCursor
                 '----------------------------------------------------------------------------
