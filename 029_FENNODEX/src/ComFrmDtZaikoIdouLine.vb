@@ -537,9 +537,9 @@ Public Class ComFrmDtZaikoIdouLine
                 If FpSpread1.ActiveSheet.RowCount <= 0 Then
                     Exit Sub
                 End If
-                ' When all movement types are listed (code 0), printing is allowed only after an
-                ' F1 run with sort 2, which orders by Kubun first.
-                If CInt(P_GetCodeFrmComboBox9(CmbKubun.Text)) = 0 Then
+                ' When all movement types are listed (displayed code 0), printing is allowed only
+                ' after an F1 run with sort 2, which orders by Kubun first.
+                If ObjIntNyuShukoKbn = 0 Then
                     If ObjIntRbtnSort <> 2 Then
                         Call S_MsgBox("印刷は並びを「" + RbtnSort2Kubun.Text + "」にして " + vbCrLf + "[" + CmdFkey1.Text + "]を押下し一覧表示してから行って下さい。", "S", 1)
                         Exit Sub
@@ -1150,6 +1150,15 @@ Public Class ComFrmDtZaikoIdouLine
                 txtNyuShukoDaySta.Text = strWk
             End If
         End If
+        '品CD
+        Dim lngIdKey As Long
+        If Trim(txtSelIndex.Text + Space(1)) <> "" Then
+            If Long.TryParse(Trim(txtSelIndex.Text + Space(1)), lngIdKey) = False Then
+                Call S_MsgBox("品CDは数値で入力して下さい。", "S", 1)
+                txtSelIndex.Focus()
+                Exit Function
+            End If
+        End If
         P_DataCheck = True                  'チェックＯＫ
 
     End Function
@@ -1325,8 +1334,8 @@ Public Class ComFrmDtZaikoIdouLine
         If CmbGrp2.SelectedIndex > 0 Then
             strWhere = strWhere + "AND (" + ObjStrTargeMfShohin + ".Grp2 = '" + P_GetForDbSetString(Trim(CmbGrp2.Text + Space(1))) + "') "
         End If
-        ' Blank or "0" means no code filter. The value must convert with CLng, and P_DataCheck
-        ' does not look at this field.
+        ' Blank or "0" means no code filter. The value must convert with CLng; P_DataCheck
+        ' rejects other text before this point.
         If Trim(txtSelIndex.Text + Space(1)) <> "" And Trim(txtSelIndex.Text + Space(1)) <> "0" Then
             strWhere = strWhere + " and (TblDtZaikoIdou.IdKey = " + CStr(CLng(Trim(txtSelIndex.Text + Space(1)))) + ")"
         End If
