@@ -650,7 +650,12 @@ Public Class ComRptDtZaikoLine2
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
-
+        If TypeOf DataSource Is System.Data.OleDb.OleDbDataReader Then
+            CType(DataSource, System.Data.OleDb.OleDbDataReader).Close()
+        End If
+        If Not Obj_m_cnn Is Nothing Then
+            Obj_m_cnn.Close()
+        End If
 
     End Sub
 
