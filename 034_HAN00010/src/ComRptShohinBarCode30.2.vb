@@ -27,6 +27,14 @@ Partial Public Class ComRptShohinBarCode30
     Private Sub ComRptShohinBarCode30_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         'Viewerの[Print]押下時に複数回[Print]ダイアログが表示される不具合対策
         ComRptShohinBarCodeForm.Viewer1.Toolbar.Enabled = True
+
+        'データオブジェクトの解放
+        If TypeOf DataSource Is System.Data.OleDb.OleDbDataReader Then
+            CType(DataSource, System.Data.OleDb.OleDbDataReader).Close()
+        End If
+        If Objm_cnn IsNot Nothing Then
+            Objm_cnn.Close()
+        End If
     End Sub
 
     Private Sub ComRptShohinBarCode30_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
