@@ -91,46 +91,46 @@ Partial Public Class ComFrmMfCustomerLine
         If CmbSelField1.Items.Count > ObjIntDefaultIndexCmbSelField1 Then
             CmbSelField1.SelectedIndex = ObjIntDefaultIndexCmbSelField1
         End If
-        If CmbSelField2.Items.Count >= ObjIntDefaultIndexCmbSelField2 - 1 Then
+        If CmbSelField2.Items.Count > ObjIntDefaultIndexCmbSelField2 Then
             CmbSelField2.SelectedIndex = ObjIntDefaultIndexCmbSelField2
         End If
-        If CmbSelField3.Items.Count >= ObjIntDefaultIndexCmbSelField3 - 1 Then
+        If CmbSelField3.Items.Count > ObjIntDefaultIndexCmbSelField3 Then
             CmbSelField3.SelectedIndex = ObjIntDefaultIndexCmbSelField3
         End If
-        If CmbSelField4.Items.Count >= ObjIntDefaultIndexCmbSelField4 - 1 Then
+        If CmbSelField4.Items.Count > ObjIntDefaultIndexCmbSelField4 Then
             CmbSelField4.SelectedIndex = ObjIntDefaultIndexCmbSelField4
         End If
 
-        If CmbKbnTraide.Items.Count >= ObjIntDefaultIndexCmbKbnTraide - 1 Then
+        If CmbKbnTraide.Items.Count > ObjIntDefaultIndexCmbKbnTraide Then
             CmbKbnTraide.SelectedIndex = ObjIntDefaultIndexCmbKbnTraide
         End If
-        If CmbKbnCustomer.Items.Count >= ObjIntDefaultIndexCmbKbnCustomer - 1 Then
+        If CmbKbnCustomer.Items.Count > ObjIntDefaultIndexCmbKbnCustomer Then
             CmbKbnCustomer.SelectedIndex = ObjIntDefaultIndexCmbKbnCustomer
         End If
-        If CmbBillKubun.Items.Count >= ObjIntDefaultIndexCmbBillKubun - 1 Then
+        If CmbBillKubun.Items.Count > ObjIntDefaultIndexCmbBillKubun Then
             CmbBillKubun.SelectedIndex = ObjIntDefaultIndexCmbBillKubun
         End If
 
         '条件期間
-        If CmbSelFldDate1.Items.Count >= ObjIntDefaultIndexCmbSelFldDate1 - 1 Then
+        If CmbSelFldDate1.Items.Count > ObjIntDefaultIndexCmbSelFldDate1 Then
             CmbSelFldDate1.SelectedIndex = ObjIntDefaultIndexCmbSelFldDate1
         End If
-        If CmbSelFldDate2.Items.Count >= ObjIntDefaultIndexCmbSelFldDate2 - 1 Then
+        If CmbSelFldDate2.Items.Count > ObjIntDefaultIndexCmbSelFldDate2 Then
             CmbSelFldDate2.SelectedIndex = ObjIntDefaultIndexCmbSelFldDate2
         End If
 
         '条件期間(以降)
-        If CmbSelFldDateSE1.Items.Count >= ObjIntDefaultIndexCmbSelFldDateSE1 - 1 Then
+        If CmbSelFldDateSE1.Items.Count > ObjIntDefaultIndexCmbSelFldDateSE1 Then
             CmbSelFldDateSE1.SelectedIndex = ObjIntDefaultIndexCmbSelFldDateSE1
         End If
-        If CmbSelFldDateSE2.Items.Count >= ObjIntDefaultIndexCmbSelFldDateSE2 - 1 Then
+        If CmbSelFldDateSE2.Items.Count > ObjIntDefaultIndexCmbSelFldDateSE2 Then
             CmbSelFldDateSE2.SelectedIndex = ObjIntDefaultIndexCmbSelFldDateSE2
         End If
         '条件期間(以降)区分
-        If CmbSelFldDateSEType1.Items.Count >= ObjIntDefaultIndexCmbSelFldDateSEType1 - 1 Then
+        If CmbSelFldDateSEType1.Items.Count > ObjIntDefaultIndexCmbSelFldDateSEType1 Then
             CmbSelFldDateSEType1.SelectedIndex = ObjIntDefaultIndexCmbSelFldDateSEType1
         End If
-        If CmbSelFldDateSEType2.Items.Count >= ObjIntDefaultIndexCmbSelFldDateSEType2 - 1 Then
+        If CmbSelFldDateSEType2.Items.Count > ObjIntDefaultIndexCmbSelFldDateSEType2 Then
             CmbSelFldDateSEType2.SelectedIndex = ObjIntDefaultIndexCmbSelFldDateSEType2
         End If
 
