@@ -65,4 +65,46 @@ Public Class ImportTests
         End Using
     End Sub
 
+    ''' <summary>A file whose lines end with a line feed only is read line by line, as one with CR LF.</summary>
+    <Fact>
+    Public Sub LineFeedOnlyFileGivesOneRowPerLine()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            S_SeedMasters(df)
+            Dim StrFile As String = IO.Path.Combine(df.Path, "lf.txt")
+            IO.File.WriteAllText(StrFile, "4" & vbTab & "2026/12/14" & vbTab & "101" & vbTab & "2" & vbTab & "a" & vbLf &
+                                          "4" & vbTab & "2026/12/14" & vbTab & "102" & vbTab & "1" & vbTab & "b" & vbLf, New Text.UTF8Encoding(True))
+            Dim imp As New FENNODEX.frm_InPutFile()
+            Dim Rows As List(Of String) = P_Read(imp, StrFile)
+            imp.Dispose()
+            Assert.Equal(2, Rows.Count)
+            Assert.StartsWith("0|", Rows(1))
+        End Using
+    End Sub
+
+    ''' <summary>F10 numbers the lines of each day in date order, also when the file's last line has the earliest
+    ''' date: the two lines of 12/14 get line numbers 1 and 2.</summary>
+    <Fact>
+    Public Sub F10NumbersTheLinesOfADayOnceAlsoWhenTheLastLineIsEarlier()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            S_SeedMasters(df)
+            Dim StrFile As String = IO.Path.Combine(df.Path, "order.txt")
+            IO.File.WriteAllText(StrFile, "4" & vbTab & "2026/12/14" & vbTab & "101" & vbTab & "1" & vbTab & "a" & vbCrLf &
+                                          "4" & vbTab & "2026/12/15" & vbTab & "101" & vbTab & "1" & vbTab & "b" & vbCrLf &
+                                          "4" & vbTab & "2026/12/14" & vbTab & "102" & vbTab & "1" & vbTab & "c" & vbCrLf, New Text.UTF8Encoding(True))
+            dlg.OnForm = Sub(f As Form)
+                             Dim imp As FENNODEX.frm_InPutFile = TryCast(f, FENNODEX.frm_InPutFile)
+                             If imp Is Nothing Then Return
+                             P_Read(imp, StrFile)
+                             P_Call(imp, "S_DataCheck")
+                             imp.CmdFkey10.PerformClick()           'F10 開始（確認は「はい」）
+                         End Sub
+            FENNODEX.ComMjVariable.PubStrCtrl003 = "2"              '取込モード
+            Dim frm As New FENNODEX.frm_Main()
+            frm.Show()
+            Application.DoEvents()
+            Assert.Empty(dlg.Errors)
+            Assert.Equal(2L, CLng(df.Scalar("SELECT COUNT(DISTINCT BlcNo) FROM TblDtZaikoIdou WHERE NyuShukoDay = '20261214'")))
+        End Using
+    End Sub
+
 End Class
