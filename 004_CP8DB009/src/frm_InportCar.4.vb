@@ -307,7 +307,7 @@ Partial Public Class frm_InportCar
                     ObjStrSQL_Date = ObjStrSQL_Date & "'" & MjComStringProc.P_GetForDbSetString(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 39).Value & "")) & "',"
                     '21 RuibetsuNo
                     If IsNumeric(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 40).Value & "")) Then
-                        ObjStrSQL_Date = ObjStrSQL_Date & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 40).Value & "") & ","
+                        ObjStrSQL_Date = ObjStrSQL_Date & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 40).Value & "").Replace(",", "") & ","
                     Else
                         ObjStrSQL_Date = ObjStrSQL_Date & "0,"
                     End If
@@ -317,7 +317,7 @@ Partial Public Class frm_InportCar
                     ObjStrSQL_Date = ObjStrSQL_Date & "'" & MjComStringProc.P_GetForDbSetString(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 92).Value & "")) & "',"
                     '24 HaikiryoUnit1
                     If IsNumeric(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 84).Value & "")) Then
-                        ObjStrSQL_Date = ObjStrSQL_Date & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 84).Value & "") & ","
+                        ObjStrSQL_Date = ObjStrSQL_Date & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 84).Value & "").Replace(",", "") & ","
                     Else
                         ObjStrSQL_Date = ObjStrSQL_Date & "0,"
                     End If
