@@ -52,9 +52,14 @@ Module MjComStringProc
         ' The eight-digit yyyyMMdd strings compare as text in date order because every part is
         ' zero-padded. Each boundary is the last day of the previous era, so ">" puts an era's
         ' first day in the new era. The branches run newest first; reordering them would let an
-        ' older era claim later dates. No boundary after 19890107 is checked, so every later date
-        ' is labelled H.
-        If stBuff > "19890107" Then
+        ' older era claim later dates.
+        If stBuff > "20190430" Then
+
+            stTaiouFugo = "R"
+            stCalendar = "令和"
+            iGengou = Fix(steki.Substring(0, 4)) - 2018
+
+        ElseIf stBuff > "19890107" Then
 
             stTaiouFugo = "H"
             stCalendar = "平成"
@@ -91,7 +96,7 @@ Module MjComStringProc
         End If
 
         ' InMode picks the layout, and a value with no Case leaves the result "". Letter modes use
-        ' H, S, T or M, name modes use the full era name, and mode 213 gives only the era year
+        ' R, H, S, T or M, name modes use the full era name, and mode 213 gives only the era year
         ' digits.
         Select Case InMode
 
