@@ -690,9 +690,12 @@ Partial Public Class frm_Main
             OleDbCommand.Dispose()
             OleDbTransaction.Commit()
         Catch OleExcept As Exception
+            OleDbCommand.Dispose()
             OleDbTransaction.Rollback()
             Call S_MsgBox(OleExcept.Message.ToString() & vbCrLf & "P_Update Error" & vbCrLf & StrSql, "S", 1)
             Exit Function
+        Finally
+            OleDbTransaction.Dispose()
         End Try
 
         If MjMyPrj.PubIntEntryMode <> 4 Then
