@@ -135,6 +135,26 @@ Public Class CarTests
     End Sub
 
     <Fact>
+    Public Sub PurchaseCar_PictureWhoseNameHasApostrophe_IsCopied()
+        Using data As New TestData()
+            Dim frm As frm_Main = P_NewEntry(1)
+            frm.txtCarShamei.Text = "プリウス"
+            frm.txtShadaiBango.Text = "ZVW30-3"
+            Dim StrPicture As String = IO.Path.Combine(data.Path, "O'Neil.png")
+            Using bmp As New System.Drawing.Bitmap(4, 4)
+                bmp.Save(StrPicture, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
+            data.OnForm = Sub(f As System.Windows.Forms.Form)
+                              TestData.Run(f, "S_PicControlChange", 2, 0, StrPicture)
+                              CType(f, frm_DtlShiireCar).CmdFkey12.PerformClick()
+                          End Sub
+            frm.CmdFkey7.PerformClick()
+            TestData.Run(frm, "S_CmdF10KeyRun")
+            Assert.True(IO.File.Exists(ComMjVariable.PubStrDataPathPicOfSaleCar.Replace("\", "/") & frm.txtCarIdKey.Text & "_1.png"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CustomerCar_F7_PrintsSavedCar()
         Using data As New TestData()
             Dim frm As frm_Main = P_NewEntry(2)
@@ -194,6 +214,25 @@ Public Class CarTests
             Assert.Equal(2L, CLng(data.Scalar("SELECT COUNT(*) FROM TblMfCustomerCarNew")))
             Assert.Equal("カローラ", data.Scalar("SELECT CarName FROM TblMfCustomerCarNew WHERE ShadaiBango = 'IMP-001'").ToString())
             Assert.Equal("黒", data.Scalar("SELECT BodyColor FROM TblMfCustomerCarNew WHERE ShadaiBango = 'IMP-002'").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextImport_NumbersWithThousandsSeparators()
+        Using data As New TestData()
+            Dim StrFile As String = IO.Path.Combine(data.Path, "cars.txt")
+            '車総重量1 (M020) と総排気量 (M040) は桁区切り付き
+            IO.File.WriteAllText(StrFile, "M001" & vbTab & "M002" & vbTab & "M003" & vbTab & "M020" & vbTab & "M040" & vbCrLf & _
+                "IMP-003" & vbTab & "21" & vbTab & "カローラ" & vbTab & "1,650" & vbTab & "1,500" & vbCrLf, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            Dim frm As frm_Main = P_NewEntry(2)
+            data.OnForm = Sub(f As System.Windows.Forms.Form)
+                              f.GetType().GetField("ObjStrFileName", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, StrFile)
+                              TestData.Run(f, "S_MainProc")
+                              CType(f, frm_InportCar).CmdFkey10.PerformClick()
+                              f.Close()
+                          End Sub
+            TestData.Run(frm, "TSM__Click", frm.TSM_27_1InportCustCarText, EventArgs.Empty)
+            Assert.Equal("1650/1500", data.Scalar("SELECT sharyoSojuryo1 || '/' || CAST(SoHaikiryo1 AS INTEGER) FROM TblMfCustomerCarNew WHERE ShadaiBango = 'IMP-003'").ToString())
         End Using
     End Sub
 
