@@ -181,6 +181,19 @@ Public Class ContractTests
         End Using
     End Sub
 
+    ''' <summary>〒辞書参照を選ばずに閉じると、入力済の住所はそのまま</summary>
+    <Fact>
+    Public Sub PostDictionary_ClosedWithoutChoice_KeepsTypedAddress()
+        Using data As New TestData()
+            Dim frm As frm_Main = P_NewContract()
+            frm.txtOwnerAddress.Text = "東町1-2-3"
+            data.OnForm = Sub(f As Form) f.Close()
+            frm.BtnPostOwner.PerformClick()
+            Assert.Null(data.OnForm)
+            Assert.Equal("東町1-2-3", frm.txtOwnerAddress.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub F10_RefusesContractDateThatIsNoDate()
         Using data As New TestData()
