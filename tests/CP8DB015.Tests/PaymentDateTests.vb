@@ -104,6 +104,20 @@ Public Class PaymentDateTests
         End Using
     End Sub
 
+    ''' <summary>F11 after a date was changed asks before the change is dropped.</summary>
+    <Fact>
+    Public Sub F11_AsksBeforeDroppingChangedDate()
+        Using data As New TestData("1", "2099/12/31")
+            Dim frm As frm_Main = P_Open(data, C_ORDER7)
+            frm.CmdFkey2.PerformClick()
+            frm.txtDateGenkinNyukin.Text = Format(Now, "yyyy/MM/dd")
+            frm.CmdFkey11.PerformClick()
+            frm.Close()
+            List.Close()
+            Assert.Contains("入力を中止しますか？", data.Messages)
+        End Using
+    End Sub
+
     ''' <summary>Without the licence date on the command line (argument 11) the order list stops at once.</summary>
     <Fact>
     Public Sub NoLicenceDate_ListStops()
