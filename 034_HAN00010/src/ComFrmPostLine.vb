@@ -34,7 +34,7 @@ Public Class ComFrmPostLine
         Dim StrKey As String
 
         ' Mode 2 saves on every close, whether by F12 or by the window's close box.
-        If ObjIntJobMode = 2 Then
+        If ObjIntJobMode = 2 AndAlso ListBoxPref.Items.Count > 0 Then
 
             '初期都道府県ｺｰﾄﾞをKeyにINIファイルに保存する
             If ListBoxPref.SelectedIndex >= 0 Then
