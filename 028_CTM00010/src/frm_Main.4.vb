@@ -253,7 +253,7 @@ Partial Public Class frm_Main
                 StrSqlBuf = StrSqlBuf + "CustomerGroupName='" & P_GetForDbSetString(Trim(txtCustomerGroupName.Text & Space(1))) & "', "
                 StrSqlBuf = StrSqlBuf + "CustomerStaffName='" & P_GetForDbSetString(Trim(txtCustomerStaffName.Text & Space(1))) & "', "
                 StrSqlBuf = StrSqlBuf + "CustomerBD='" & P_DateFormat2(txtCustomerBD.Text & "", 201) & "', "
-                StrSqlBuf = StrSqlBuf + "CityCd=" & CInt(txtCityCd.Text) & ", "
+                StrSqlBuf = StrSqlBuf + "CityCd='" & P_GetForDbSetString(Trim(txtCityCd.Text & Space(1))) & "', "
                 StrSqlBuf = StrSqlBuf + "PostNo='" & P_GetForDbSetString(Trim(txtPostNo.Text & Space(1))) & "', "
                 StrSqlBuf = StrSqlBuf + "PrefName='" & P_GetForDbSetString(Trim(txtPrefName.Text & Space(1))) & "', "
                 StrSqlBuf = StrSqlBuf + "CityName='" & P_GetForDbSetString(Trim(txtCityName.Text & Space(1))) & "', "
