@@ -209,11 +209,13 @@ Public Class frmCityChange
 
         StrSQL = StrColumn & StrFrom & StrWhere
 
+        Dim cmdRead As OleDb.OleDbCommand = Nothing
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Try
-            Dim command As OleDb.OleDbCommand = New OleDb.OleDbCommand(StrSQL, ComMjOLE.PubCnDat)
+            cmdRead = New OleDb.OleDbCommand(StrSQL, ComMjOLE.PubCnDat)
             ' Updates are only collected while the reader is open; they run after it is closed, on
             ' the same connection.
-            Dim reader As OleDb.OleDbDataReader = command.ExecuteReader
+            reader = cmdRead.ExecuteReader
             Do While reader.Read()
 
                 IntRecordNum = IntRecordNum + 1
@@ -280,6 +282,12 @@ Public Class frmCityChange
             Me.lblInfo.Text = "エラー終了しました。"
             Me.lblInfo.ForeColor = Color.Red
             Exit Function
+        Finally
+            If reader IsNot Nothing Then
+                reader.Close()
+                reader = Nothing
+            End If
+            If cmdRead IsNot Nothing Then cmdRead.Dispose()
         End Try
 
         Me.TextBox1.Text = "読込処理終了" & vbCrLf & Me.TextBox1.Text
