@@ -149,6 +149,34 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub TextImportReadsAnOldLayoutLineWiderThanTheHeaderList()
+        Using c As New Customer()
+            '見出し行の無い旧形式（1 列目から顧客コード, 取引区分, 顧客区分, 顧客名 … 10 列目が郵便番号）、見出し 84 列より多い 90 列
+            Dim StrField(89) As String
+            StrField(0) = "11" : StrField(1) = "0" : StrField(2) = "0" : StrField(3) = "取込一郎" : StrField(9) = "1000001"
+            Dim StrFile As String = IO.Path.Combine(c.Path, "wide.txt")
+            IO.File.WriteAllText(StrFile, String.Join(vbTab, StrField) & vbCrLf, Text.Encoding.GetEncoding("Shift-JIS"))
+            Dim frm As New CTM00010.frm_InportCust
+            frm.Show()
+            Assert.Equal(1, CInt(Customer.Call0(frm, "P_ReadFile", StrFile)))
+            Assert.Equal("取込一郎", CStr(frm.FpSpread1.ActiveSheet.Cells(0, 3).Value))
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PostcodePrefixWithOneMatchKeepsTheTypedCode()
+        Using c As New Customer()
+            'F3 新規で郵便番号に "100" を入れて離れる（辞書では 1000001 の 1 件だけが前方一致）: 入力はそのまま残る
+            Dim frm = c.NewScreen()
+            Customer.S_Set(frm, "ObjShtEntryMode", CShort(2))
+            frm.txtPostNo.Text = "100"
+            Customer.Call0(frm, "txtPOSTNO_Leave", frm.txtPostNo, EventArgs.Empty)
+            Assert.Equal("100", frm.txtPostNo.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KanaIsFilledFromTheTypedName()
         Using c As New Customer()
             Dim frm = c.NewScreen()
