@@ -577,6 +577,7 @@ Partial Friend Class fSalecar
 
         '陸運局等登録事務所の名称
         W_Ctl = CmbRikuunKyoku
+        W_Ctl.BackColor = System.Drawing.Color.White
         W_Ctl.Text = Trim(W_Ctl.Text & Space(1))
         If Not P_CheckLengthOutMsgKetasu(W_Ctl.Text, 4, W_strErr) Then
             W_Ctl.Focus()
@@ -584,18 +585,15 @@ Partial Friend Class fSalecar
             W_ErrMsg2 = W_ErrMsg2 + "陸運局等登録事務所の名称 に誤りがあります。" & vbNewLine & W_strErr & vbNewLine
         End If
 
-        '陸運局等登録事務所の名称
-        CmbRikuunKyoku.BackColor = System.Drawing.Color.White
-
         '20　番号１
         txtNumber1.BackColor = System.Drawing.Color.White
         '21　番号記号
         txtNumberKigo.BackColor = System.Drawing.Color.White
         '22　番号２
         txtNumber2.BackColor = System.Drawing.Color.White
-        ' The four plate fields are set to white just above. That clears any red left on them by
-        ' the used-car checks or by the office-name length check, though that check's message
-        ' stays. From here only this result decides their colour.
+        ' The plate fields are set to white above, the office name before its length check. That
+        ' clears any red left on them by the used-car checks. From here this result decides their
+        ' colour, and a red mark from the length check stays.
         W_strErr = P_ChecckCarTorokuNumberPlate(1, 1, CmbRikuunKyoku.Text, txtNumber1.Text, txtNumberKigo.Text, txtNumber2.Text)
 
         ' The returned string is read as flags by position. Characters 0 to 3 mark the office
