@@ -187,7 +187,7 @@ Partial Class fSalecar
             txtHaikiryo2.Text = ""
         End If
 
-        CmbHaikiryoUnit2.SelectedIndex = P_SearchComboTextDelCode9(CmbHaikiryoUnit, PubStrHaikiryoUnit2(1))
+        CmbHaikiryoUnit2.SelectedIndex = P_SearchComboTextDelCode9(CmbHaikiryoUnit2, PubStrHaikiryoUnit2(1))
 
         txtDoor.Text = PubIntドア(1)                    'ドア              2008/09/01
         CmbHensokuki.Text = PubStr変速器(1) & ""
