@@ -331,4 +331,89 @@ Public Class CarSaleTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>Btn1_01 → faMain → the sub-form its button opens, with one step run on that form.</summary>
+    Private Shared Sub OnSubForm(ByVal m As MenuFolder, ByVal dlg As Dialogs, ByVal button As String, ByVal form As String, ByVal act As Action(Of Form))
+        Dim f As faMainMenu = m.ShowMenu()
+        Try
+            dlg.Steps(form) = Steps(act)
+            dlg.Steps("faMain") = Steps(Sub(frm)
+                                            Dialogs.Click(Ctl(frm, button))
+                                            Dialogs.Click(Ctl(frm, "CmdExit"))
+                                        End Sub)
+            MenuFolder.Press(f.Btn1_01)
+        Finally
+            f.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Calls a form's private method as its event does; an exception it lets out gives its type name.</summary>
+    Private Shared Function Outcome(ByVal frm As Form, ByVal name As String, ParamArray args As Object()) As String
+        Try
+            Return CStr(frm.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, args))
+        Catch ex As Reflection.TargetInvocationException
+            Return ex.InnerException.GetType().Name
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Issue #35: fKappu lists only the fee-table rows that have a rate. With table B's row 1 unset and row 2 at 24
+    ''' payments and 5.5 %, the listed "24" takes row 2's rate: fee Int(1,000,000 × 5.5 / 100) = 55,000.
+    ''' </summary>
+    <Fact>
+    Public Sub InstalmentCountListedAfterAnUnsetRowTakesItsOwnRate()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Exec(IO.Path.Combine(m.DataDir, "AllData.mdb"), "UPDATE TblMfCarEtc SET Name1 = '24', Kingaku = 4, Suryo = 5.5 WHERE GrpCd = 102 AND DtlKey = 2")
+            Dim shown As String = ""
+            OnSubForm(m, dlg, "CmdKappu", "fKappu",
+                      Sub(frm)
+                          Ctl(frm, "txtPayKappuKin").Text = "1,000,000"
+                          CType(Ctl(frm, "CmbPayRound"), ComboBox).SelectedIndex = 1
+                          shown = Ctl(frm, "CmbPayRound").Text & "|" & Ctl(frm, "txtKappuTesuryoKin").Text
+                          CType(frm, fKappu).S_NoLoanSetting()
+                          Dialogs.Click(Ctl(frm, "CmdExit"))
+                      End Sub)
+            Assert.Equal("24|55,000", shown)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Issue #35: fKappu in manual fee mode closed by F12 while the second amount is blank (no Leave has made it 0):
+    ''' the close's check (P_DataCheck) takes the blank as 0 and passes.
+    ''' </summary>
+    <Fact>
+    Public Sub ManualInstalmentCheckTakesABlankSecondAmountAsZero()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim checked As String = ""
+            OnSubForm(m, dlg, "CmdKappu", "fKappu",
+                      Sub(frm)
+                          CType(Ctl(frm, "RbtnKappuCalckKbn2"), RadioButton).Checked = True
+                          Ctl(frm, "txtPayKappuKin").Text = "1,000,000"
+                          Ctl(frm, "txtPayRoundManual").Text = "10"
+                          Ctl(frm, "txtPayKin1").Text = "1,000,000"
+                          Ctl(frm, "txtPayKin2").Text = ""
+                          checked = Outcome(frm, "P_DataCheck") & "|" & Ctl(frm, "txtPayKin2").Text
+                          Ctl(frm, "txtPayKin2").Text = "0"
+                          Dialogs.Click(Ctl(frm, "CmdExit"))
+                      End Sub)
+            Assert.Equal("True|0", checked)
+        End Using
+    End Sub
+
+    ''' <summary>Issue #35: fTradein: the assessed amount cleared and left is recalculated as 0 (price after recycle 0).</summary>
+    <Fact>
+    Public Sub TradeInAssessedAmountClearedIsRecalculatedAsZero()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim shown As String = ""
+            OnSubForm(m, dlg, "CmdTradein", "fTradein",
+                      Sub(frm)
+                          Ctl(frm, "txtShitadoriCarSateigaku").Text = ""
+                          shown = Outcome(frm, "Control_Leave", Ctl(frm, "txtShitadoriCarSateigaku"), EventArgs.Empty) & "|" & Ctl(frm, "lblShitadoriCarKakaku2").Text
+                          Ctl(frm, "txtShitadoriCarSateigaku").Text = "0"
+                          Dialogs.Click(Ctl(frm, "CmdExit"))
+                      End Sub)
+            Assert.Equal("|0", shown)
+        End Using
+    End Sub
 End Class
