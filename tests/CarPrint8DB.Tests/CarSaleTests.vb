@@ -416,4 +416,28 @@ Public Class CarSaleTests
             Assert.Equal("|0", shown)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Issue #35: fShokeihi: a trade-in fee box left blank and a default button (軽自動車) pressed: the defaults
+    ''' (S_KiteiSet, as the button runs it after its question) end with their failure message, no exception escapes.
+    ''' </summary>
+    <Fact>
+    Public Sub FeeDefaultsWithABlankTradeInFeeEndWithTheirMessage()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim escaped As String = ""
+            OnSubForm(m, dlg, "CmdShokeihi", "fShokeihi",
+                      Sub(frm)
+                          Ctl(frm, "txtShitadoriCarSateiRyo").Text = ""
+                          Try
+                              CType(frm, fShokeihi).S_KiteiSet(12)
+                          Catch ex As Exception
+                              escaped = ex.GetType().Name
+                          End Try
+                          Ctl(frm, "txtShitadoriCarSateiRyo").Text = "0"
+                          Dialogs.Click(Ctl(frm, "CmdExit"))
+                      End Sub)
+            Assert.Equal("", escaped)
+            Assert.Contains(dlg.Messages, Function(s) s.StartsWith("既定値セットに失敗しました。"))
+        End Using
+    End Sub
 End Class
