@@ -104,6 +104,20 @@ Public Class AdjustTests
     End Sub
 
     <Fact>
+    Public Sub Method2AnsweredNo_KeepsMethod1AndTheEnteredAmount()
+        Using data As New DataFolder()
+            Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 7)
+            frm.RadioButton1.Checked = True
+            frm.txtEntryGaku.Text = "45000"
+            '調整方法２へ: 調整方法１を初期値にする確認に「いいえ」なら、調整方法１と入れた金額のまま
+            data.AnswerNo = True
+            frm.RadioButton2.Checked = True
+            Assert.True(frm.RadioButton1.Checked)
+            Assert.Equal("45,000", frm.txtEntryGaku.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub F11_CancelsTheChangeAndShowsTheCustomerAgain()
         Using data As New DataFolder()
             Dim frm As HAN00090.frm_Main = P_ChangeMode(data, 3)
