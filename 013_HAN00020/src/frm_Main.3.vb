@@ -556,7 +556,7 @@ Partial Public Class frm_Main
 
         PubStrCtrl001 = ObjStrPicDir(intPictNo)
         PubStrCtrl002 = ObjStrPicFileName(intPictNo)
-        PubStrCtrl003 = "(販売品画像(" & intPictNo & ")設定)"
+        PubStrCtrl003 = "(販売品画像(" & intPictNo + 1 & ")設定)"
 
         '画像選択 モーダル 
         PubIntCtrl001 = 0

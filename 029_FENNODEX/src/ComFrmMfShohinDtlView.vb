@@ -423,8 +423,8 @@ Public Class ComFrmMfShohinDtlView
         ' code that Load used; after this line it holds the picture file name.
         ComMjVariable.PubStrCtrl001 = ObjStrPicDir(IntIndex)                '元フォルダ設定
         ComMjVariable.PubStrCtrl002 = ObjStrPicFileName(IntIndex)           '対象フォルダを設定
-        ' The number shown is the 0-based index, so picture 1 appears as "(販売品画像(0)設定)".
-        ComMjVariable.PubStrCtrl003 = "(販売品画像(" & CStr(IntIndex) & ")設定)" '見出し文字設定
+        ' IntIndex is 0-based, so one is added and picture 1 appears as "(販売品画像(1)設定)".
+        ComMjVariable.PubStrCtrl003 = "(販売品画像(" & CStr(IntIndex + 1) & ")設定)" '見出し文字設定
 
         ComMjVariable.PubIntCtrl001 = 0                                     'リサイズ用にサイズ保存不要
         My.Forms.ComFrmPicSelect.ShowDialog()                               'モーダルで画像表示アップロードフォーム表示
