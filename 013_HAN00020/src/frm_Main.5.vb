@@ -427,7 +427,9 @@ Partial Public Class frm_Main
                         Using fs As New System.IO.FileStream( _
                             InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                         'ファイルから画像を読み込む
-                        ObjPicImage(InIntIndex).Image = System.Drawing.Image.FromStream(fs)
+                        Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                            ObjPicImage(InIntIndex).Image = New System.Drawing.Bitmap(PicTmp)
+                        End Using
                         '閉じる
                         fs.Close()
                         End Using

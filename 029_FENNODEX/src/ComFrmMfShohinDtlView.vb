@@ -699,8 +699,13 @@ Public Class ComFrmMfShohinDtlView
                         End If
                         Dim InitStream As System.IO.FileStream                  '画像再表示用
                         InitStream = New System.IO.FileStream(InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        ObjPicImage(InIntIndex).Image = System.Drawing.Image.FromStream(InitStream) '画像再表示
-                        InitStream.Close()
+                        Try
+                            Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(InitStream)
+                                ObjPicImage(InIntIndex).Image = New System.Drawing.Bitmap(PicTmp) '画像再表示
+                            End Using
+                        Finally
+                            InitStream.Close()
+                        End Try
                         Dim StrFilePath As String = ""
                         ' Splits the full path into the file name, which is returned, and the
                         ' folder, which comes back through the ByRef argument. BtnPic_Click passes
