@@ -64,4 +64,26 @@ Public Class CancelTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub F10_CancelsANoTypedWithLeadingZeros()
+        Using data As New DataFolder()
+            Dim frm As HAN00070.frm_Main = P_NewForm(data)
+            frm.txtSelIndex.Text = "010"
+            frm.CmdFkey1.PerformClick()
+            frm.CmdFkey10.PerformClick()
+            Assert.Equal("", data.Scalar("SELECT DatePrintSeikyusho FROM TblDtOrderHanMain WHERE OrderNo = 10").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub F1_WithANoBeyondTheIntegerRange_ShowsAMessageAndLeavesTheFormUsable()
+        Using data As New DataFolder()
+            Dim frm As HAN00070.frm_Main = P_NewForm(data)
+            frm.txtSelIndex.Text = "99999999999"
+            frm.CmdFkey1.PerformClick()
+            Assert.Contains(data.Messages, Function(m) m.Contains("P_ReadData Error"))
+            Assert.True(frm.Enabled)
+        End Using
+    End Sub
+
 End Class
