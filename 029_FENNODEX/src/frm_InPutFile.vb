@@ -513,7 +513,7 @@ Public Class frm_InPutFile
                 Dim i As Integer
                 bolUnicode = False
                 For i = 0 To UBound(strReadBinary)
-                    If (i = 0 Or i = 2) And (strReadBinary(i)) >= &HEF Then
+                    If i = 2 AndAlso strReadBinary(0) = &HEF AndAlso strReadBinary(1) = &HBB AndAlso strReadBinary(2) = &HBF Then
                         bolUnicode = True 'コードチェック済み
                         Exit For
                     Else
