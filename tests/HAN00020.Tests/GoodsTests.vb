@@ -116,6 +116,23 @@ Public Class GoodsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImportOfAFileWithOnlyTheFourRequiredColumnsReadsItsRow()
+        Using d As New GoodsFolder()
+            Dim StrFile As String = IO.Path.Combine(d.Path, "goods3.txt")
+            IO.File.WriteAllText(StrFile, String.Join(vbTab, {"H001", "H002", "H003", "H004"}) & vbCrLf &
+                                          "401" & vbTab & "" & vbTab & "オイル" & vbTab & "ワイパー" & vbCrLf, New Text.UTF8Encoding(True))
+            Dim IntRows As Integer = -1
+            d.OnForm = Sub(frm)
+                           IntRows = CInt(GoodsFolder.[Call](frm, "P_ReadFile", StrFile, New IO.FileStream(StrFile, IO.FileMode.Open, IO.FileAccess.Read)))
+                           frm.Close()
+                       End Sub
+            GoodsFolder.[Call](d.Main, "TSM_21TankaChange_Click", d.Main.TSM_23_1GetGoodsTextData, EventArgs.Empty)
+            Assert.Equal(1, IntRows)
+            Assert.DoesNotContain(d.Messages, Function(m) m.StartsWith("下記の必須項目がありません。"))
+        End Using
+    End Sub
+
     Private Shared Sub S_AddGoods(ByVal d As GoodsFolder, ByVal key As Integer, ByVal name As String, ByVal zaiko As Integer, Optional ByVal del As String = "0")
         d.Scalar("INSERT INTO TblMfShohinHan (IdKey, Grp1, Grp2, HINMEI, HINMEI_KANA, PRICE, SP_PRICE1, SP_PRICE2, GENKA, UNIT_NM, MIN_UNIT, MAX_SHOSU, KazeiKbn, TaxHoho, TaxRitsu, ZikoKanriKbn, SortId, DeleteFlg) " &
                  "VALUES (" & key & ", '', '', '" & name & "', '', 1000, 0, 0, 500, '', 1, 0, 1, 0, 8, " & zaiko & ", 1, '" & del & "')")
