@@ -165,6 +165,28 @@ Public Class GoodsTests
     End Sub
 
     <Fact>
+    Public Sub FailedUpdateKeepsThePictureFileOfTheUnchangedRecord()
+        Using d As New GoodsFolder()
+            Dim StrPic As String = IO.Path.Combine(d.Path, "PicGoodsHHK", "7_1.png")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(StrPic))
+            Using bmp As New Drawing.Bitmap(8, 8)
+                bmp.Save(StrPic, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            S_AddGoods(d, 7, "タイヤ", 0)
+            d.Scalar("UPDATE TblMfShohinHan SET PictureName1 = '7_1.png' WHERE IdKey = 7")
+            Dim f = d.Main
+            Assert.True(CBool(GoodsFolder.[Call](f, "P_FormSet", "7")))
+            f.GetType().GetField("ObjShtEntryMode", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, CShort(1))
+            d.Key(f.CmdFkey2)                                         ' F2 変更, picture 1 taken off, the update fails
+            GoodsFolder.[Call](f, "S_PicControlChange", 1, 0, "")
+            d.Scalar("CREATE TRIGGER t_fail BEFORE UPDATE ON TblMfShohinHan BEGIN SELECT RAISE(ABORT, 'locked'); END")
+            d.Key(f.CmdFkey10)
+            Assert.Contains(d.Messages, Function(m) m.Contains("P_Update Error"))
+            Assert.True(IO.File.Exists(StrPic))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StockFlagBulkChangeSetsOnlyRowsNotYetSet()
         Using d As New GoodsFolder()
             S_AddGoods(d, 1, "在庫品A", 0)
