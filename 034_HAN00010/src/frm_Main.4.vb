@@ -334,11 +334,12 @@ Partial Public Class frm_Main
                 If ComMjMsgBox.P_MsgYorN("削除してよろしいですか？", 1, 1) = False Then Exit Sub
 
                 ' The mode is set to delete before the update. If the update fails, the mode
-                ' stays at delete and the form stays open so the user can retry as the message
+                ' goes back to view and the form stays open so the user can retry as the message
                 ' asks.
                 PubIntJobMode = ModeNO_SAKUJO
 
                 If P_Update() = False Then
+                    PubIntJobMode = ModeNO_TEIGI
 
                     ComMjMsgBox.S_MsgBox("エラーが発生しました。 " & vbCrLf & "再度削除要求するか中止終了して下さい。", "S", 1)
                     S_SetInfoLabel("エラーが発生しました 再度削除要求するか中止終了して下さい。", Color.Red, True)

@@ -304,6 +304,7 @@ Partial Public Class frm_Main
                 '実行処理
                 If P_Update() = False Then
                     ' 実行処理エラーであればモードを戻す
+                    ObjIntJobMode = 3
                     Call ComMjMsgBox.S_MsgBox("エラーが発生しました。 再度削除要求するか中止終了して下さい。", "S", 1)
                     Exit Sub
                 End If
