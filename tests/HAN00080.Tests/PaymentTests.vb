@@ -109,6 +109,19 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub F9_DeletesAPaymentWhoseDateWasChangedOnScreen()
+        Using data As New DataFolder()
+            Dim frm As HAN00080.frm_Main = P_FormWithPayment(data, 11, "5000")
+            S_SelectRow(frm, 0)
+            frm.CmdFkey2.PerformClick()
+            frm.txtNyukinDay.Text = "2026/01/05"
+            frm.CmdFkey9.PerformClick()
+            Assert.Contains("削除しました。", data.Messages)
+            Assert.Equal("1", P_Nyukin(data, 11, "DeleteFlg"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub F8_AddsThePaymentToTheReceivable_F2RefusesIt_AndF7TakesItBack()
         Using data As New DataFolder()
             '前回の売掛締: 2026年11月
