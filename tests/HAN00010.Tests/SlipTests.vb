@@ -217,6 +217,23 @@ Public Class SlipTests
     End Sub
 
     <Fact>
+    Public Sub List_F1RefusesADataNoBelowTheIntegerRange()
+        Using data As New DataFolder(1, 1), dlg As New Dialogs()
+            ComMjVariable.PubStrCtrl001 = "2"
+            Dim lst As ComFrmDtOrderLine = Global.HAN00010.My.MyProject.Forms.ComFrmDtOrderLine
+            lst.Show()
+            Application.DoEvents()
+            lst.txtSelIndex.Text = "-99999999999"
+            Try
+                lst.CmdFkey1.PerformClick()
+            Finally
+                lst.Close()
+            End Try
+            Assert.Contains("入力値が大きすぎます。", dlg.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListReportI_ShowsEachUnpaidAmountAndTheTotalInFull()
         Using data As New DataFolder(1, 1), dlg As New Dialogs()
             Dim frm As frm_Main = P_RegisterEstimate(dlg, "一覧 五郎")
