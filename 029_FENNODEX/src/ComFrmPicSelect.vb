@@ -412,8 +412,13 @@ Public Class ComFrmPicSelect
                                                     System.IO.FileMode.Open, _
                                                     System.IO.FileAccess.Read)
             ' The previous preview image is replaced here by the newly loaded picture.
-            Me.PictureBox1.Image = System.Drawing.Image.FromStream(objStreamPic)
-            objStreamPic.Close()
+            Try
+                Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(objStreamPic)
+                    Me.PictureBox1.Image = New System.Drawing.Bitmap(PicTmp)
+                End Using
+            Finally
+                objStreamPic.Close()
+            End Try
             P_FormSet = True
         Catch ex As Exception
             '例外が発生した時の処理
