@@ -502,7 +502,7 @@ Public Class frm_InPutFile
             Case "UTF8"
                 Dim FirstLetter As Boolean = False
                 For IntI = 0 To UBound(BytReadValue)
-                    If (IntI = 0 Or IntI = 2) And BytReadValue(IntI) >= &HEF Then
+                    If IntI = 2 AndAlso BytReadValue(0) = &HEF AndAlso BytReadValue(1) = &HBB AndAlso BytReadValue(2) = &HBF Then
                         FirstLetter = True
                         Exit For
                     End If
