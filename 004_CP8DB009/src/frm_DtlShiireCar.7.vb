@@ -148,8 +148,13 @@ Partial Public Class frm_DtlShiireCar
 
                         '画像の設定
                         WkFs = New System.IO.FileStream(InStrFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                        ObjPicImage(InIntIndex).Image = System.Drawing.Image.FromStream(WkFs)
-                        WkFs.Close()
+                        Try
+                            Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(WkFs)
+                                ObjPicImage(InIntIndex).Image = New System.Drawing.Bitmap(PicTmp)
+                            End Using
+                        Finally
+                            WkFs.Close()
+                        End Try
 
                         'パスとファイル名の表示（2010/05/14）
                         wkStrRet = ""

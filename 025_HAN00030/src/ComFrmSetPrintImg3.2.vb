@@ -712,8 +712,13 @@ Partial Friend Class ComFrmSetPrintImg3
                             PicJishaNm.Image = Nothing
                         End If
                         Dim fs As New System.IO.FileStream(InStrFileName, IO.FileMode.Open, IO.FileAccess.Read)
-                        PicJishaNm.Image = Image.FromStream(fs)
-                        fs.Close()
+                        Try
+                            Using PicTmp As Image = Image.FromStream(fs)
+                                PicJishaNm.Image = New Bitmap(PicTmp)
+                            End Using
+                        Finally
+                            fs.Close()
+                        End Try
                         ' Reached only when the load succeeded, so a failed load keeps the earlier
                         ' file name.
                         ObjStrFileName = InStrFileName
