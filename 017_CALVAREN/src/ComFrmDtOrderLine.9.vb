@@ -129,6 +129,7 @@ Partial Public Class ComFrmDtOrderLine
         ''''''' データ抽出
         ''''''' SELECT ＳＱＬ作成
         com1 = New System.Data.OleDb.OleDbCommand(StrWHERE, PubCnDat)
+        Try
 
         '１．リードオンリーでDATAREADERを作成
         ''''''' DataReader作成
@@ -266,23 +267,23 @@ Partial Public Class ComFrmDtOrderLine
 
             dblTaxGakuTotal = dblTaxGakuTotal + dblTaxGaku
 
-            StrSQL1 = StrSQL1 & dtr1("TotalGijutsu").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalBuhin").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalSonota").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalZeiHoken").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalNebiki").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalGenka").ToString & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalGijutsu").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalBuhin").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalSonota").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalZeiHoken").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalNebiki").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalGenka").ToString) & ", "
 
-            ' Only numeric TotalGenka values go into the cost total. The raw value above is
-            ' written to the row unchanged.
+            ' Only numeric TotalGenka values go into the cost total. The value above is
+            ' written to the row, or 0 when it is not numeric.
             If IsNumeric(Trim(dtr1("TotalGenka").ToString & "")) = True Then
                 dblGenkaTotal = dblGenkaTotal + Trim(dtr1("TotalGenka").ToString & "")
             End If
 
-            StrSQL1 = StrSQL1 & dtr1("TotalGijutsuGenka").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalBuhinGenka").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalSonotaGenka").ToString & ", "
-            StrSQL1 = StrSQL1 & dtr1("TotalZeiHokenGenka").ToString & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalGijutsuGenka").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalBuhinGenka").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalSonotaGenka").ToString) & ", "
+            StrSQL1 = StrSQL1 & P_NumOrZero(dtr1("TotalZeiHokenGenka").ToString) & ", "
 
             '顧客情報
 
@@ -592,13 +593,23 @@ Partial Public Class ComFrmDtOrderLine
         ''' パラメタ返却
         P_MakeTmpDtOrderLine = intCount
 
-        ' The reader is closed only after all inserts, since the loop reads from it up to the
-        ' end.
-        dtr1.Close()
+        Finally
+        ' The reader is closed after all inserts, or when an insert fails.
+        If dtr1 IsNot Nothing Then dtr1.Close()
+        If com2 IsNot Nothing Then com2.Dispose()
+        If com3 IsNot Nothing Then com3.Dispose()
 
         ''' 開放
         com1.Dispose()
+        End Try
 
+    End Function
+
+    Private Function P_NumOrZero(ByVal InStrValue As String) As String
+        If IsNumeric(Trim(InStrValue & "")) = True Then
+            Return Trim(InStrValue & "")
+        End If
+        Return "0"
     End Function
 
 End Class
