@@ -16,6 +16,7 @@ Public Class ComFrmGetStringWIdth
 
             Dim g As Graphics = Me.PictureBox1.CreateGraphics
             g.DrawLine(Pens.AliceBlue, 0, 0, 1, 1)
+            g.Dispose()
 
 
         Else
