@@ -47,7 +47,7 @@ Partial Public Class frm_Main
         Dim IntTableMaxRows As Integer
 
         Dim IntUpdTableIndex() As Integer           'Index値(Tab区切り)
-        Dim IntUpdKasan() As Integer                'Index値(Tab区切り)
+        Dim IntUpdKasan() As String                 'Index値(Tab区切り)
         Dim IntUpdKasan1() As Integer               'Index値(Tab区切り)
         Dim StrUpdKaisyuDay() As String             'Index値(Tab区切り)
         Dim StrUpdKaisyuDay2() As String            'Index値(Tab区切り)
@@ -86,8 +86,9 @@ Partial Public Class frm_Main
         If UBound(InStrNyukinAddTableIndex) > 0 Then
             For IntCounter = 1 To UBound(InStrNyukinAddTableIndex)
                 ' Each entry holds three tab-separated fields: customer code, payment day and
-                ' block number, matched in that order in the UPDATE's WHERE clause. All three are
-                ' converted to numbers on the way in, so each must be numeric text.
+                ' block number, matched in that order in the UPDATE's WHERE clause. The customer
+                ' code and block number are converted to numbers on the way in, so they must be
+                ' numeric text. The payment day is kept as text.
                 StrArray = InStrNyukinAddTableIndex(IntCounter).Split(ControlChars.Tab)
 
                 IntTableMaxRows = IntTableMaxRows + 1
@@ -507,6 +508,10 @@ Partial Public Class frm_Main
                 'データベースのオープン失敗時
                 'エラーメッセージ表示後退館
                 S_MsgBox("データベースオープンエラー TEMP1" & vbCrLf & PubStrTmpFullName1, "S", 1)
+                TrnDatCopy.Rollback()
+                If BlnDbOpen1 = True Then
+                    S_JetMdbCloseTempMdb1()
+                End If
                 GoTo Exit_Sub
             End If
         End If
@@ -531,22 +536,33 @@ Partial Public Class frm_Main
 
             StrRecsTwo(0) = StrRecsTwo(0) & "WHERE (BillYYYY='" & P_NumFormatVB(InStrTargetYYYY, "0000") & "') AND (BillMM='" & P_NumFormatVB(InStrTargetMM, "00") & "');"
 
-            CmdTbl11 = New OleDb.OleDbCommand(StrRecsTwo(0), PubCnDatPrtData)
-            CmdTbl11.Transaction = TrnPrtDataCopy
-            CmdTbl11.ExecuteNonQuery()
-            CmdTbl11.Dispose()
+            Try
+                CmdTbl11 = New OleDb.OleDbCommand(StrRecsTwo(0), PubCnDatPrtData)
+                CmdTbl11.Transaction = TrnPrtDataCopy
+                CmdTbl11.ExecuteNonQuery()
+                CmdTbl11.Dispose()
 
-            StrRecsTwo(0) = "DELETE * "
+                StrRecsTwo(0) = "DELETE * "
 
-            StrRecsTwo(0) = StrRecsTwo(0) & "FROM DtPrintedUrikakeHanSub "
+                StrRecsTwo(0) = StrRecsTwo(0) & "FROM DtPrintedUrikakeHanSub "
 
-            StrRecsTwo(0) = StrRecsTwo(0) & "WHERE (BillYYYY='" & P_NumFormatVB(InStrTargetYYYY, "0000") & "') AND (BillMM='" & P_NumFormatVB(InStrTargetMM, "00") & "');"
+                StrRecsTwo(0) = StrRecsTwo(0) & "WHERE (BillYYYY='" & P_NumFormatVB(InStrTargetYYYY, "0000") & "') AND (BillMM='" & P_NumFormatVB(InStrTargetMM, "00") & "');"
 
-            CmdTbl12 = New OleDb.OleDbCommand(StrRecsTwo(0), PubCnDatPrtData)
-            CmdTbl12.Transaction = TrnPrtDataCopy
+                CmdTbl12 = New OleDb.OleDbCommand(StrRecsTwo(0), PubCnDatPrtData)
+                CmdTbl12.Transaction = TrnPrtDataCopy
 
-            CmdTbl12.ExecuteNonQuery()
-            CmdTbl12.Dispose()
+                CmdTbl12.ExecuteNonQuery()
+                CmdTbl12.Dispose()
+
+            Catch ex As Exception
+                PubStrCtrl001 = "ER"
+                PubStrLogMemo = P_GetVersion(0) & " " & Me.Name.ToString & " " & ex.Message.ToString & " " & _
+                "P_PrintedAfterUpdate Error5 " & "SQL=" & StrRecsTwo(0)
+                P_GlobalMenuControlStart("CP8DB_LOG", Me)
+
+                IntResultUpdate = IntResultUpdate + 1
+
+            End Try
 
 
             'データ取得
@@ -928,8 +944,8 @@ Partial Public Class frm_Main
         End If
 
 
-' Reached directly when a database cannot be opened, in which case the close steps above are
-' skipped.
+' Reached directly when a database cannot be opened, in which case any needed rollback and
+' close are done before the jump.
 Exit_Sub:
 
         ' True only after both commits and the sequence update.
