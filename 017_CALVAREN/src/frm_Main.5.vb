@@ -487,6 +487,10 @@ Partial Public Class frm_Main
             BlnCreateMdbPrtData = True
             If ComMjOLE.P_JetMdbOpenDataMDBPrtData(False) = False Then
                 ComMjMsgBox.S_MsgBox("データベースオープンエラー TEMP1" & vbCrLf & PubStrTmpFullName1, "S", 1)
+                ObjTrnDat.Rollback()
+                If BlnCreateTmpMdb1 = True Then
+                    ComMjOLE.S_JetMdbCloseTempMdb1()
+                End If
                 GoTo OutPosition
             End If
         End If
@@ -514,6 +518,7 @@ Partial Public Class frm_Main
                                                 "(BillShimeDay=" & Int(StrBillDD) & ");" 'こっちに変更
 
             ' Neither DELETE is counted in IntCreateSqlStringCount.
+            Try
             ObjCmdDat = New OleDb.OleDbCommand(strSqlString(0), ComMjOLE.PubCnDatPrtData)
             ObjCmdDat.Transaction = ObjTrnDatPrtData
             ObjCmdDat.ExecuteNonQuery()
@@ -530,6 +535,12 @@ Partial Public Class frm_Main
             ObjCmdDatPrtData.Transaction = ObjTrnDatPrtData
             ObjCmdDatPrtData.ExecuteNonQuery()
             ObjCmdDatPrtData.Dispose()
+            Catch ex As Exception
+                PubStrCtrl001 = "ER"
+                PubStrLogMemo = MjComFileCtrl.P_GetVersion(0) & " " & Me.Name.ToString & " " & ex.Message.ToString & " P_PrintedAfterUpdate Error7 SQL=" & strSqlString(0)
+                ComMjMenuCtrl.P_GlobalMenuControlStart("CP8DB_LOG", Me)
+                lngCntRows += 1
+            End Try
             '***************************************************************
             'Start INSERT
             '***************************************************************
@@ -884,6 +895,9 @@ Partial Public Class frm_Main
 
                 End If
                 P_PrintedAfterUpdateNew = True
+            Else
+                ObjTrnDat.Rollback()
+                ObjTrnDatPrtData.Rollback()
             End If
 
         End If
