@@ -489,6 +489,7 @@ Public Class frm_Pre
             ' Slot 10 holds the chosen date and slots 12–14 hold its YYYY, MM and DD parts. If no
             ' valid date comes back, the current target is kept.
             If IsDate(Trim(PubStrTblArg001(10) & "")) Then
+                ReDim ComMjVariable.PubStrArgTable1(0)
                 lblDateNext.Text = PubStrTblArg001(10)
                 ObjStrTargetYYYY = PubStrTblArg001(12)
                 ObjStrTargetMM = PubStrTblArg001(13)
@@ -579,6 +580,8 @@ Public Class frm_Pre
                     ' date instead. Once the counter passes the last date, the label keeps
                     ' S_SetDateText's value.
                     lblDateNext.Text = P_DateFormatFrmYYYYMMDD(PubObjStrTargetYYYYMMDD)
+                Else
+                    ReDim ComMjVariable.PubStrArgTable1(0)
                 End If
             End If
 
