@@ -462,9 +462,9 @@ Public Class frm_RePrint
 		StrSQL = StrSQL1 & StrSQL2 & StrSQL3 & StrSQL
 
 		cmd = New OleDbCommand(StrSQL, PubCnDatPrtData)
-		cmd.Parameters.AddWithValue("@BillYYYY", StrYYYY)
-		dR = cmd.ExecuteReader
 		Try
+			cmd.Parameters.AddWithValue("@BillYYYY", StrYYYY)
+			dR = cmd.ExecuteReader
 			IntRecCnt = 0
 			Me.FpSpread1.Sheets(0).RowCount = IntRecCnt
 
@@ -539,7 +539,7 @@ Public Class frm_RePrint
 		End Try
 
 		' データリーダーを閉じる
-		dR.Close()
+		If dR IsNot Nothing Then dR.Close()
 
 		' コマンドオブジェクトを解放
 		cmd.Dispose()
