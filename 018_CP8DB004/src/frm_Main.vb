@@ -383,7 +383,6 @@ Friend Class frm_Main
                 CmdDat.Parameters.AddWithValue("@Name1", StrTblMfCarEtc(IntLoop))
                 CmdDat.Transaction = ObjTran
                 CmdDat.ExecuteNonQuery()
-                CmdDat.Dispose()
                 intErrOther = intErrOther + 1
             Catch eX As Exception
                 intErrKengen = intErrKengen + 1
@@ -392,6 +391,8 @@ Friend Class frm_Main
                                 "P_Update Error" & Chr(13) & Chr(10) & StrSql & Chr(13) & Chr(10)
                 '権限処理以外でSQL文作成をした場合
 
+            Finally
+                If CmdDat IsNot Nothing Then CmdDat.Dispose()
             End Try
 
         Next IntLoop
