@@ -31,6 +31,10 @@ Public Class RptCustomerPostCardTate
         PubBlnNormalPrintOut = True
 
         frm_Main.Viewer1.Toolbar.Enabled = True
+
+        If Objm_cnn IsNot Nothing Then
+            Objm_cnn.Close()
+        End If
     End Sub
 
 
@@ -329,9 +333,9 @@ Public Class RptCustomerPostCardTate
                         ControlArray(IntControlCnt).Left = ControlArray(IntControlCnt - 1).Left - ControlArray(IntControlCnt).Width
                     Else
                         If IntCnt2 <= 11 Then
-                            ControlArray(IntControlCnt).Width = 0.2
+                            ControlArray(IntControlCnt + 1).Width = 0.2
                         Else
-                            ControlArray(IntControlCnt).Width = 0.25
+                            ControlArray(IntControlCnt + 1).Width = 0.25
                         End If
                         IntFontSize = IntCnt2
                         IntControlCnt = IntControlCnt + 1
@@ -374,9 +378,9 @@ Public Class RptCustomerPostCardTate
                 ControlArray(IntControlCnt).Left = ControlArray(IntControlCnt - 1).Left - ControlArray(IntControlCnt).Width
             Else
                 If IntCnt2 <= 11 Then
-                    ControlArray(IntControlCnt).Width = 0.2
+                    ControlArray(IntControlCnt + 1).Width = 0.2
                 Else
-                    ControlArray(IntControlCnt).Width = 0.25
+                    ControlArray(IntControlCnt + 1).Width = 0.25
                 End If
                 IntFontSize = IntCnt2
                 IntControlCnt = IntControlCnt + 1
