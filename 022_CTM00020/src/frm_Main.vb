@@ -199,6 +199,7 @@ Public Class frm_Main
         If PubBlnOpenModeData = False Then
             If P_JetMdbOpenDataMDB() = False Then
                 S_MsgBox("データベース OPENエラー" & vbCrLf & "処理を継続できません。", "S", 1)
+                Me.Close()
                 Exit Sub
             End If
 
@@ -310,6 +311,11 @@ Public Class frm_Main
 
                 If intRecCount <= 0 Then
                     Me.Enabled = True
+                    Me.Viewer1.Visible = True
+                    Me.Button1.Visible = True
+                    Me.lblStart.Visible = True
+                    Me.CmbStartSheet.Visible = True
+                    Me.lblInfo.Text = ""
                     System.Windows.Forms.Cursor.Current = Cursors.Default
                     Exit Sub
                 End If
@@ -527,6 +533,9 @@ Public Class frm_Main
         ' The target table is emptied first so it holds only the sheets built in this call.
         If P_JetTempMdb1TableDelete(StrTableName) = False Then
             S_MsgBox("TEMP TABLE DELETE エラー" & vbCrLf & "処理を継続できません。", "S", 1)
+            If BlnMyOpenTemp1 = True Then
+                S_JetMdbCloseTempMdb1()
+            End If
             Exit Function
         End If
 
