@@ -640,8 +640,8 @@ Module MjComStringProc
         If IsNumeric(Trim(InStrNumeric & Space(1))) = False Then Exit Function
 
         If InIntFigure = 0 Then
-            ' Zero only drops the fraction with Int, which floors: 2.7 gives 2 and -2.7 gives -3.
-            dblRet = Int(CDbl(InStrNumeric))
+            ' Zero adds 0.5 before Int floors, which rounds half up: 2.7 gives 3 and -2.7 gives -3.
+            dblRet = Int(CDbl(InStrNumeric) + 0.5)
         ElseIf InIntFigure > 0 Then
             '小数点設定
             dblRet = CDbl(InStrNumeric) * 10 ^ (InIntFigure)
@@ -1032,9 +1032,21 @@ Module MjComStringProc
                             strGengou = CInt(strGengou) + 2018
                             P_DateExtFormat = strGengou & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
                         Else
-                            ' Other era letters stay in the text, as in "H02/03/15", and "" is
-                            ' returned unless P_IsDate accepts it.
-                            strData = strData & P_GetStringMid(InString, 2, 2) & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
+                            ' Other era letters are converted with their own offsets, as in
+                            ' "H020315" to "1990/03/15", and "" is returned unless P_IsDate
+                            ' accepts it.
+                            strGengou = P_GetStringMid(InString, 2, 2)
+                            Select Case StrConv(strData, VbStrConv.Uppercase)
+                                Case "H"
+                                    strGengou = CInt(strGengou) + 1988
+                                Case "S"
+                                    strGengou = CInt(strGengou) + 1925
+                                Case "T"
+                                    strGengou = CInt(strGengou) + 1911
+                                Case Else
+                                    strGengou = CInt(strGengou) + 1867
+                            End Select
+                            strData = strGengou & "/" & P_GetStringMid(InString, 4, 2) & "/" & P_GetStringRight(InString, 2)
                             If P_IsDate(strData) = True Then
                                 P_DateExtFormat = CDate(strData).ToString("yyyy/MM/dd")
                             End If
@@ -1127,7 +1139,7 @@ Module MjComStringProc
             strTO = P_GetStringMid(InString, i, 1)
             ' strTO & strGT changes only the text order, not the byte count. The loop stops at the
             ' first character that would exceed InGetSu.
-            If P_LenB(strTO & strGT) > InGetSu Then Exit For
+            If P_LenB_SPC(strTO & strGT) > InGetSu Then Exit For
             strGT = strGT & strTO
         Next i
         P_GetStringLeftB = strGT
@@ -1158,7 +1170,7 @@ Module MjComStringProc
             strTO = P_GetStringMid(InString, i, 1)
             ' Stops at the first character that would pass the limit: "aあb" with 2 bytes gives
             ' "a", since adding "あ" makes 3.
-            If P_LenB(strTO & strGT) > InGetSu Then Exit For
+            If P_LenB_SPC(strTO & strGT) > InGetSu Then Exit For
             strGT = strGT & strTO
         Next i
         If strGT.Length >= InString.Length Then
@@ -1224,7 +1236,7 @@ Module MjComStringProc
             strTO = P_GetStringMid(InString, i, 1)
             ' Builds from the end and stops at the first character that would pass the limit:
             ' "aあb" with 2 bytes gives "b".
-            If P_LenB(strTO & strGT) > InGetSu Then Exit For
+            If P_LenB_SPC(strTO & strGT) > InGetSu Then Exit For
             strGT = strTO & strGT
         Next i
         P_GetStringRightB = strGT
@@ -2596,8 +2608,8 @@ Module MjComStringProc
             If InAlarmMode = 1 Then
                 strErrMsg = InStrKomokuNm + " に認められない文字列が存在します。 " + Chr(13) + Chr(10) + "入力値：" + InCheckData
                 S_MsgBox(strErrMsg, "S", 1)
-                Exit Function
             End If
+            Exit Function
         End If
 
         P_CheckTelephoneString = True
