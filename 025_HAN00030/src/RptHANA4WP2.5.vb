@@ -19,6 +19,7 @@ Partial Public Class RptHANA4WP2
         Dim StrFontName As String
         Dim DblFontSize As Single
         Dim IntFontStyle As System.Drawing.FontStyle
+        Static FntToAdrsDefault As Font = lblToAdrs.Font
 
         ' The line count starts at zero for every page header.
         ObjIntLineCnt = 0
@@ -128,6 +129,7 @@ Partial Public Class RptHANA4WP2
         '------------------------------------------------------------
 
         If LngToAdrsCnt < 11 Then
+            lblToAdrs.Font = FntToAdrsDefault
             ' Each pass appends one empty line, so the block before the code line holds exactly 11
             ' lines.
             For IntArshashIndex = LngToAdrsCnt + 1 To 11
