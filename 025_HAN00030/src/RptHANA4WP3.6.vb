@@ -178,7 +178,10 @@ Partial Public Class RptHANA4WP3
         '顧客住所行数分行を追加
 
         '行数設定
+        Static FntToAdrsDefault As Font
+        If FntToAdrsDefault Is Nothing Then FntToAdrsDefault = Me.lblToAdrs.Font
         If IntCntRows < 11 Then
+            Me.lblToAdrs.Font = FntToAdrsDefault
             ' This runs 11 - IntCntRows times. That can be zero times only when the count is
             ' already 11, which the Else branch handles.
             For IntCnt999 = IntCntRows + 1 To 11
