@@ -365,6 +365,9 @@ Partial Public Class frm_Main
             PubStrLogMemo = exc.Message.ToString & " " & My.Application.Info.Title & " P_Update Error " & StrSqlBuf
             Call P_GlobalMenuControlStart("CP8DB_LOG", Me)
 
+        Finally
+            If MyCommand IsNot Nothing Then MyCommand.Dispose()
+            MyTransaction.Dispose()
         End Try
 
     End Function
