@@ -209,20 +209,23 @@ Public Class ComRptFrmCustomerA4
         Application.DoEvents()
 
         ' データレポートの生成
-        On Error Resume Next
+        Try
 
-        rpt = New ComRptCustomer12
+            rpt = New ComRptCustomer12
 
-        ' プレビューのセット
-        Viewer1.Document = rpt.Document
+            ' プレビューのセット
+            Viewer1.Document = rpt.Document
 
-        ' 印刷終了イベント
-        AddHandler rpt.Document.Printer.EndPrint, AddressOf onEndPrint
+            ' 印刷終了イベント
+            AddHandler rpt.Document.Printer.EndPrint, AddressOf onEndPrint
 
-        ' データレポートの表示
-        rpt.Run(True)
+            ' データレポートの表示
+            rpt.Run(True)
 
-        Viewer1.ReportViewer.Zoom = -2
+            Viewer1.ReportViewer.Zoom = -2
+        Catch ex As Exception
+            Call ComMjMsgBox.S_MsgBox(ex.Message.ToString() & vbNewLine & "CmbStartSheet_SelectedIndexChanged " & Me.Name, "S", 1)
+        End Try
 
     End Sub
 
@@ -331,6 +334,9 @@ Public Class ComRptFrmCustomerA4
             strMsgTitle = "S"           ' 警告メッセージ
             intDefButton = 1            ' デフォルト戻り値1
             Call S_MsgBox(strMsgText, strMsgTitle, intDefButton)
+            If intTempDaoCloseFlg Then
+                Call S_JetMdbCloseTempMdb1()
+            End If
             GoTo P_MakeTmpMfCustomerA4_Exit
         End If
 
@@ -435,13 +441,14 @@ Public Class ComRptFrmCustomerA4
             strMsgTitle = "S"           ' 警告メッセージ
             intDefButton = 1            ' デフォルト戻り値1
             Call S_MsgBox(strMsgText, strMsgTitle, intDefButton)
+            intRollBackFlg = 1
         End Try
 
         ' クエリーを閉じて後始末
         ComdtrSkip.Close()
         ComcmdSkip.Dispose()
 
-        intErrCnt = 0
+        intErrCnt = intRollBackFlg
 
         If UBound(Cst001CommandArr) > 0 Then                        ' Ver.0.1 追加
 
