@@ -1006,10 +1006,10 @@ Public Class ComFrmDtOrderLineV
             End If
         End If
 
-        ' With PubIntProductOfKind 2, the first two text fields search phone and notes; otherwise
+        ' Unless PubIntProductOfKind is 4, the first two text fields search phone and notes; with 4
         ' they search chassis number and car name. The Load labels are set from
         ' PubIntProductOfKind too, so the two places must stay matched.
-        If PubIntProductOfKind = 2 Then
+        If PubIntProductOfKind <> 4 Then
             If Trim(Me.txtSelString1.Text & Space(1)) <> "" Then
                 StrSqlWhere = StrSqlWhere & "AND (" & ObjStrTargetDataMain & ".CutomerTelNo Like '%" & P_GetForDbSetString(Trim(Me.txtSelString1.Text & Space(1))) & "%') "
             End If
