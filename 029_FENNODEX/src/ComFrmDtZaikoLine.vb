@@ -358,8 +358,8 @@ Public Class ComFrmDtZaikoLine
         End Select
 
         ' Setting RadioButton2 inside S_FormClear raises CheckedChanged while ObjBlnFirst is still
-        ' True, so an F1 listing runs from here. S_SpdInit on the next line then sets the row
-        ' count back to 0.
+        ' True, so no listing runs from here. S_SpdInit on the next line sets the row
+        ' count to 0.
         Call S_FormClear()
         Call S_SpdInit()
 
@@ -1036,7 +1036,7 @@ BtnExit:
         ElseIf Trim(Me.txtSelIndex1.Text & Space(1)) <> "0" And IsNumeric(Trim(Me.txtSelIndex1.Text & Space(1))) Then
             '
             sSQL1 = sSQL1 & "AND (" & ObjStrTargetMaster & ".IdKey = " & CInt(Me.txtSelIndex1.Text & Space(1)) & ") "
-        ElseIf Trim(Me.txtSelIndex2.Text & Space(1)) <> "" And IsNumeric(Trim(Me.txtSelIndex2.Text & Space(1))) Then
+        ElseIf Trim(Me.txtSelIndex2.Text & Space(1)) <> "0" And IsNumeric(Trim(Me.txtSelIndex2.Text & Space(1))) Then
             '
             sSQL1 = sSQL1 & "AND (" & ObjStrTargetMaster & ".IdKey = " & CInt(Me.txtSelIndex2.Text & Space(1)) & ") "
         End If
@@ -1200,9 +1200,9 @@ BtnExit:
     End Sub
 
     Private Sub RadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged, RadioButton1.CheckedChanged
-        ' This handler acts only while ObjBlnFirst is True, which is only during Load. After Load,
-        ' switching between include and exclude does not refresh the list; the user must press F1.
-        If Me.ObjBlnFirst = False Then
+        ' This handler does nothing while ObjBlnFirst is True, which is during Load. After Load,
+        ' switching between include and exclude refreshes the list as F1 does.
+        If Me.ObjBlnFirst = True Then
             Return
         End If
 
