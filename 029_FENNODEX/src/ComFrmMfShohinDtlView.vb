@@ -583,6 +583,12 @@ Public Class ComFrmMfShohinDtlView
             OleCmdSql.Dispose()                                                 'コマンドオブジェクト破棄
 
         Catch ex As Exception
+            If OleDbDR IsNot Nothing AndAlso OleDbDR.IsClosed = False Then
+                OleDbDR.Close()                                                 'データリーダーCLOSE
+            End If
+            If OleCmdSql IsNot Nothing Then
+                OleCmdSql.Dispose()                                             'コマンドオブジェクト破棄
+            End If
             ' The message includes the SQL text with its ? placeholder, not the key value.
             StrMstMei = ex.Message.ToString & vbCrLf & "strSql=" & strSql
             StrMsgParam1 = "S"
