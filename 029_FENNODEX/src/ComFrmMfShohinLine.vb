@@ -1308,7 +1308,7 @@ Public Class ComFrmMfShohinLine
                 ReDim Preserve StrBarCode(IntCount)
                 ReDim Preserve StrNotes(IntCount)
                 StrBarCode(IntCount) = "" & Trim(FpSpread1.ActiveSheet.Cells(IntRow, ObjSpd.BarCode).Value & "") & ""
-                StrNotes(IntCount) = "<" & Trim(FpSpread1.ActiveSheet.Cells(IntRow, ObjSpd.IdKey).Value & "") & ">" & Trim(FpSpread1.ActiveSheet.Cells(IntRow, ObjSpd.HINMEI_HIDE).Value & "") & ")"
+                StrNotes(IntCount) = "<" & Trim(FpSpread1.ActiveSheet.Cells(IntRow, ObjSpd.IdKey).Value & "") & ">" & Trim(FpSpread1.ActiveSheet.Cells(IntRow, ObjSpd.HINMEI_HIDE).Value & "")
             End If
         Next IntRow
         '
@@ -1353,6 +1353,9 @@ Public Class ComFrmMfShohinLine
             ' barcodes.
             If Not P_JetTempMdb1TableDelete("TmpShohinBarCode45") Then        'MdbTempの指定テーブル削除
                 S_MsgBox("TEMP TABLE DELETE エラー" & vbCrLf & "処理を継続できません。", "S", 1)
+                If WrkError Then
+                    S_JetMdbCloseTempMdb1()
+                End If
             Else
                 '
                 IntTableCount = 0
@@ -1489,8 +1492,9 @@ Public Class ComFrmMfShohinLine
         ProgressBar1.Value = 0
         '
         IntRow = 0
+        Dim OpenCsvData As IO.StreamWriter = Nothing
         Try
-            Dim OpenCsvData As New IO.StreamWriter(InStrPutFileName, False, System.Text.Encoding.GetEncoding("unicode"))
+            OpenCsvData = New IO.StreamWriter(InStrPutFileName, False, System.Text.Encoding.GetEncoding("unicode"))
             TblX = New System.Data.OleDb.OleDbCommand(StrSql & ObjStrSqlNowFrm & ObjStrSqlNowWhr & ObjStrSqlNowOdr, PubCnDat)
             dr = TblX.ExecuteReader()
             IntGyo = 0
@@ -1561,6 +1565,9 @@ Public Class ComFrmMfShohinLine
             TblX.Dispose()
             '
         Catch ex As Exception
+            If OpenCsvData IsNot Nothing Then OpenCsvData.Close()
+            If dr IsNot Nothing Then dr.Close()
+            If TblX IsNot Nothing Then TblX.Dispose()
             S_MsgBox(ex.Message.ToString & vbCrLf & "P_PutCsvData 1 " & My.Application.Info.AssemblyName & " " & Me.Name, "S", 1)
             Exit Function
         End Try
