@@ -11,7 +11,15 @@ Public Class ComRptDtZaikoLine
 #End Region
 
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
-
+        Dim dr As System.Data.OleDb.OleDbDataReader = TryCast(Me.DataSource, System.Data.OleDb.OleDbDataReader)
+        If dr IsNot Nothing Then
+            dr.Close()
+        End If
+        If Obj_m_cnn IsNot Nothing Then
+            Obj_m_cnn.Close()
+            Obj_m_cnn.Dispose()
+            Obj_m_cnn = Nothing
+        End If
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
