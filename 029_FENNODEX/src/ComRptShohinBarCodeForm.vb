@@ -178,17 +178,19 @@ Public Class ComRptShohinBarCodeForm
         Cursor.Current = Cursors.Default
         Application.DoEvents()
 
-        ' From here, any error in building or running the report is skipped and the next statement
-        ' runs.
-        On Error Resume Next
-        Dim rpt As ComRptShohinBarCode30
-        rpt = New ComRptShohinBarCode30
-        Viewer1.Document = rpt.Document
-        ' After printing, onEndPrint sets the flag, so the next Activated closes the screen and
-        ' the caller sees PubBlnPrintFlg.
-        AddHandler DirectCast(rpt.Document.Printer, System.Drawing.Printing.PrintDocument).EndPrint, AddressOf Me.onEndPrint
-        rpt.Run()
-        Viewer1.ReportViewer.Zoom = -2.0
+        ' From here, any error in building or running the report is shown in a message.
+        Try
+            Dim rpt As ComRptShohinBarCode30
+            rpt = New ComRptShohinBarCode30
+            Viewer1.Document = rpt.Document
+            ' After printing, onEndPrint sets the flag, so the next Activated closes the screen and
+            ' the caller sees PubBlnPrintFlg.
+            AddHandler DirectCast(rpt.Document.Printer, System.Drawing.Printing.PrintDocument).EndPrint, AddressOf Me.onEndPrint
+            rpt.Run()
+            Viewer1.ReportViewer.Zoom = -2.0
+        Catch ex As Exception
+            Call ComMjMsgBox.S_MsgBox(ex.Message.ToString() & vbCrLf & "CmbStartSheet_SelectedIndexChanged", "S", 1)
+        End Try
 
     End Sub
 
@@ -286,10 +288,7 @@ Public Class ComRptShohinBarCodeForm
         DtrTmpd.Close()
         cmmTmpd.Dispose()
 
-        'テーブル削除
-        If ComMjOLE.P_JetTempMdb1TableDelete("TmpShohinBarCode45") = False Then
-            Exit Sub
-        End If
+        'テーブル削除 (INSERT と同じトランザクションで実行)
 
 
         'INSERT文の定義
@@ -310,6 +309,7 @@ Public Class ComRptShohinBarCodeForm
 
         'INSERT文の作成
         ReDim Preserve strSQL(0)
+        strSQL(0) = "DELETE FROM TmpShohinBarCode45"
         iCntSheet += 1
         ReDim Preserve strSQL(iCntSheet)
         strSQL(iCntSheet) = strINSERT
@@ -400,11 +400,11 @@ Public Class ComRptShohinBarCodeForm
         Dim TrnTmpd As System.Data.OleDb.OleDbTransaction
         Dim cmmInst As System.Data.OleDb.OleDbCommand
         Dim strErrMsgID As String
-        ' All inserts share one transaction, and any failed statement rolls back every insert. The
-        ' table delete ran before this transaction began.
+        ' The table delete and all inserts share one transaction, and any failed statement rolls
+        ' back every one of them.
         TrnTmpd = PubCnectTemp1.BeginTransaction(IsolationLevel.ReadCommitted)
 
-        For ii001 = 1 To UBound(strSQL)
+        For ii001 = 0 To UBound(strSQL)
             Try
                 cmmInst = New OleDb.OleDbCommand(strSQL(ii001), PubCnectTemp1)
                 cmmInst.Transaction = TrnTmpd
