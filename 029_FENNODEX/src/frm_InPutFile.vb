@@ -209,6 +209,7 @@ Public Class frm_InPutFile
                 Me.ProgressBar1.Value = 0
 
                 If Not ComMjMsgBox.P_MsgYorN(ObjStrFileName & vbNewLine & "を読込みますか？", 0, 1) Then
+                    ObjIoStream.Close()
                     Exit Sub
                 End If
                 'ファイルの読み込み
@@ -221,6 +222,10 @@ Public Class frm_InPutFile
 
                 If IntRecordCount > 0 Then
                     Call S_DataCheck()
+                Else
+                    Me.FpSpread1.ActiveSheet.RowCount = 0
+                    ObjIntYukoCnt = 0
+                    ObjIntErrCnt = 0
                 End If
                 Me.FpSpread1.Visible = True
                 Me.lblInfo.Text = "取込可能件数=" & StrConv(CStr(ObjIntYukoCnt), VbStrConv.Wide) & "件" & _
