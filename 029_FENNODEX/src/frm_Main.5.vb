@@ -208,7 +208,7 @@ Partial Public Class frm_Main
                                 FpSpread1.ActiveSheet.SetActiveCell(InIntRow, 27)
                                 FpSpread1.ActiveSheet.Cells(InIntRow, 28).Value = ""
                                 FpSpread1.ActiveSheet.Cells(InIntRow, 28).BackColor = FpSpread1.ActiveSheet.Cells(InIntRow, 1).BackColor
-                                FpSpread1.ActiveSheet.Cells(InIntRow, 16).BackColor = FpSpread1.ActiveSheet.Cells(InIntRow, 1).BackColor
+                                FpSpread1.ActiveSheet.Cells(InIntRow, 21).BackColor = FpSpread1.ActiveSheet.Cells(InIntRow, 1).BackColor
                                 FpSpread1.ActiveSheet.Cells(InIntRow, 22).Value = Trim(FpSpread1.ActiveSheet.Cells(InIntRow, 21).Value & Space(1))
                                 P_LeaveCellProc = True
                             End If
