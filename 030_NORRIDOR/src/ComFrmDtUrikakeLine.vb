@@ -362,12 +362,12 @@ Public Class ComFrmDtUrikakeLine
         Dim I As Integer
         Dim IntBtnWidth As Integer
 
-        If Me.Width < ObjIntMinWidth Then
-            Me.Width = ObjIntMinWidth
+        If Me.Width < IntMinWidth Then
+            Me.Width = IntMinWidth
         End If
 
-        If Me.Height < ObjIntMinHeigt Then
-            Me.Height = ObjIntMinHeigt
+        If Me.Height < IntMinHeigt Then
+            Me.Height = IntMinHeigt
 
         End If
 
@@ -1074,7 +1074,7 @@ Public Class ComFrmDtUrikakeLine
 
                 ' The outstanding balance is the billed amount less the looked-up paid amount. For
                 ' example, 12,000 billed and 5,000 paid gives 7,000.
-                InCurGenzaiZanGaku = Db_Reader.Item("KonkaiSeikyuKin").ToString - InCurKonkaiMaeSeikyuKin
+                InCurGenzaiZanGaku = If(IsNumeric(Trim(Db_Reader.Item("KonkaiSeikyuKin").ToString & "")), CDbl(Trim(Db_Reader.Item("KonkaiSeikyuKin").ToString & "")), 0) - InCurKonkaiMaeSeikyuKin
 
                 ' The two balance-based options are applied here, not in SQL, because the balance
                 ' depends on the lookup above. Only a balance of exactly zero is skipped; negative
@@ -1148,12 +1148,13 @@ Public Class ComFrmDtUrikakeLine
             Db_Reader.Close()
             Db_Reader = Nothing
         Catch Ex As Exception
-            ' Only a failed database open returns False. After a caught query or read error, the
-            ' rows added so far remain and the function still goes on to the summary and returns
-            ' True.
+            ' A failed database open or a caught query or read error returns False. After an
+            ' error, the rows added so far remain on the spread.
             Call S_MsgBox(Ex.Message.ToString & vbCrLf & "P_FormSet strSql=" & StrSqlAll, "S", 1)
             lblInfo.Text = "表示エラー発生 " & Ex.Message.ToString
             lblInfo.ForeColor = Color.Red
+            If ObjDbMyOpen = True Then Call S_JetMdbCloseDataMdbRO()
+            Exit Function
         End Try
 
         If ObjDbMyOpen = True Then Call S_JetMdbCloseDataMdbRO()
@@ -1306,6 +1307,9 @@ Public Class ComFrmDtUrikakeLine
         ' The table is emptied first so the report holds only the current list.
         If P_JetTempMdb1TableDelete("TmpMfCustomer") = False Then
             Call S_MsgBox("TmpMfCustomer DELETE 失敗 処理を中止します。", "S", 1)
+            If InBlnDBMyOpen = True Then
+                Call S_JetMdbCloseTempMdb1()
+            End If
             Exit Function
         End If
 
