@@ -1755,6 +1755,7 @@ EndSub:
 
         JibaTblEx = ComMjTableCheck.P_CheckTableUmu("TblMfJibasekiHokenryoB")
 
+        Try
         If P_OpneJibaUpdateFileMdb(ObjSelectObjectName) = True Then
             'ファイルのバージョンと　DBのバージョンチェック
 
@@ -1871,24 +1872,6 @@ EndSub:
             End If
 
 
-            ObjTrans = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
-
-            Try
-                strSql = "UPDATE TblMfJibasekiHokenryo SET TblMfJibasekiHokenryo.Hokenryo = 0;"
-                objCommand = New OleDbCommand(strSql, ComMjOLE.PubCnDat)
-                objCommand.Transaction = ObjTrans
-
-                objCommand.ExecuteNonQuery()
-                objCommand.Dispose()
-                Call ObjTrans.Commit()
-                Call ObjTrans.Dispose()
-            Catch ex As Exception
-                Call ObjTrans.Rollback()
-                Call ObjTrans.Dispose()
-                Call System.Diagnostics.Debug.Print(ex.Message.ToString() & "  P_UpdateJibaiData  4")
-                Exit Function
-            End Try
-
             ObjIntMaxStep = 0
             ReDim ObjStrSqlAry(ObjIntMaxStep)
 
@@ -1973,8 +1956,24 @@ EndSub:
             End Try
 
             'Ver 8.5.0 自賠責保険料マスタの追加・統合
+            ObjTrans = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
+
+            Try
+                strSql = "UPDATE TblMfJibasekiHokenryo SET TblMfJibasekiHokenryo.Hokenryo = 0;"
+                objCommand = New OleDbCommand(strSql, ComMjOLE.PubCnDat)
+                objCommand.Transaction = ObjTrans
+
+                objCommand.ExecuteNonQuery()
+                objCommand.Dispose()
+            Catch ex As Exception
+                Call ObjTrans.Rollback()
+                Call ObjTrans.Dispose()
+                Call System.Diagnostics.Debug.Print(ex.Message.ToString() & "  P_UpdateJibaiData  4")
+                Exit Function
+            End Try
+
             If ObjIntMaxStep > 0 Then
-                ObjTrans4 = PubCnDat.BeginTransaction(IsolationLevel.ReadCommitted)
+                ObjTrans4 = ObjTrans
 
                 Try
                     For intLoopCnt = 1 To ObjIntMaxStep
@@ -1999,6 +1998,9 @@ EndSub:
                 End Try
                 ObjTrans4.Dispose()
 
+            Else
+                Call ObjTrans.Commit()
+                Call ObjTrans.Dispose()
             End If
 
             If PubBlnDataOpen = True Then
@@ -2017,6 +2019,16 @@ EndSub:
             ObjIntStyle = 1
             ComMjMsgBox.S_MsgBox(ObjStrTmp, ObjStrCaption, ObjIntStyle)
         End If
+        Finally
+            If objDataReader2 IsNot Nothing AndAlso Not objDataReader2.IsClosed Then objDataReader2.Close()
+            If objDataReader1 IsNot Nothing AndAlso Not objDataReader1.IsClosed Then objDataReader1.Close()
+            If P_UpdateJibaiData = False Then
+                If PubBlnDataOpen = True Then
+                    ComMjOLE.S_JetMdbCloseDataMdb()
+                End If
+                S_JetMdbCloseJibaUpdateFileMdb()
+            End If
+        End Try
 
     End Function
 
