@@ -557,9 +557,16 @@ Friend Class ComFrmSetTax
             'ExecuteNonQueryの戻り値は変換処理を行っていない時は影響のあった行の数を返し、
             'それ以外の場合は-1を返します。ロールバックを行う時は必ずExecuteNonQueryの実
             '行後戻り値で更新エラーを判定してください。
-            myOleDbCom.ExecuteNonQuery() 'SQL文実行
-            myOleDbCom.Dispose()
-            myOleDbTrn.Commit()
+            Try
+                myOleDbCom.ExecuteNonQuery() 'SQL文実行
+                myOleDbTrn.Commit()
+            Catch
+                myOleDbTrn.Rollback()
+                myOleDbTrn.Dispose()
+                Throw
+            Finally
+                myOleDbCom.Dispose()
+            End Try
             P_Update = True
         End If
 
