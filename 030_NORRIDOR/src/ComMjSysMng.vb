@@ -20,8 +20,8 @@ Module ComMjSysMng
 		Dim objManage As ManagementObject
 		Dim objErr As Exception
 		
-		' Any failure is swallowed and the empty text is returned. An exception before the Dispose
-		' calls skips them.
+		' Any failure is swallowed and the empty text is returned. The Dispose calls run in the
+		' Finally block either way.
 		Try
 			objClass = New ManagementClass("Win32_OperatingSystem")
 			objManageCol = objClass.GetInstances()
@@ -38,9 +38,10 @@ Module ComMjSysMng
 				StrWinVer = CStr(StrWinVer & ":" & objManage.Item("Version"))
 				retStrWinVer = StrWinVer
 			Next objManage
-			objManageCol.Dispose()
-			objClass.Dispose()
 		Catch objErr
+		Finally
+			If Not objManageCol Is Nothing Then objManageCol.Dispose()
+			If Not objClass Is Nothing Then objClass.Dispose()
 		End Try
 		
 		Return retStrWinVer
