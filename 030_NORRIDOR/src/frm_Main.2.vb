@@ -733,6 +733,9 @@ Partial Public Class frm_Main
             '起動用データベース接続と閉じる
             If P_JetMdbOpenDataMDB() = False Then
                 Call S_MsgBox("データベースOPENエラー" & vbNewLine & "処理を中止します。", "S", 1)
+                f_Opening.Close()
+                ObjBlnNoCheckEnd = True
+                Me.Close()
                 Exit Sub
 
             End If
