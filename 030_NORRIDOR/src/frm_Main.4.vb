@@ -33,6 +33,7 @@ Partial Public Class frm_Main
         ' DirectCast throws if sender is not a Button. Only the CmdFkey buttons are wired here, so
         ' sender is always one of them.
         btnName = DirectCast(sender, Button).Name
+        If Not TypeOf e Is KeyEventArgs AndAlso (Control.ModifierKeys And Keys.Shift) = Keys.Shift Then Exit Sub
         ' Each key picks the button of the same number on the current tab. The prefixes do not
         ' follow the tab numbers: TabPage1 uses Btn1_, TabPage2 uses BtnN2_, TabPage3 uses Btn2_,
         ' TabPage4 uses Btn3_ and TabPage5 uses Btn6_.
@@ -295,6 +296,7 @@ Partial Public Class frm_Main
         Dim btnName As String
         Dim Tabname As String
         btnName = DirectCast(sender, Button).Name
+        If Not TypeOf e Is KeyEventArgs AndAlso (Control.ModifierKeys And Keys.Shift) <> Keys.Shift Then Exit Sub
         ' Uses the same tab-to-prefix mapping as CmdFkey_Click. A new tab must be added to both
         ' handlers and to S_CmdF10KeyRun.
         If btnName = CmdFkey1.Name Then
