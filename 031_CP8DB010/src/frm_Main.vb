@@ -170,6 +170,7 @@ Public Class frm_Main
                 ObjStrJobTitle = "分類４設定"
             Case Else
                 Call S_MsgBox("引数エラー 4", "S", 1)
+                Me.Close()
                 Exit Sub
         End Select
 
@@ -265,6 +266,8 @@ Public Class frm_Main
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DataGridViewEx1.EditingControlShowing
         '入力可能な文字を制限
         TextEditCtrl = e.Control
+        colNo = DataGridViewEx1.CurrentCell.ColumnIndex
+        RemoveHandler TextEditCtrl.KeyPress, AddressOf TextEditCtrl_KeyPress
         AddHandler TextEditCtrl.KeyPress, AddressOf TextEditCtrl_KeyPress
     End Sub
     Private Sub TextEditCtrl_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
@@ -325,7 +328,9 @@ Public Class frm_Main
                 If P_DataCheck() = False Then
                     Exit Sub
                 End If
-                Call P_Update()
+                If P_Update() = False Then
+                    Exit Sub
+                End If
                 ' The grid is rebuilt from the database so that the hidden old columns match what
                 ' was just saved.
                 Call S_GridInit1()
@@ -578,6 +583,7 @@ Public Class frm_Main
                         ' statement that failed before the rollback.
                         ObjIntErrCount = ObjIntErrCount + 1
                         ObjStrMsg = ObjStrMsg & ex.Message.ToString & vbNewLine & "P_Update Error" & vbNewLine & ObjSQLString & vbNewLine
+                        If objCm IsNot Nothing Then objCm.Dispose()
                     End Try
                     '以上データ書き込み  1
                 End If
@@ -598,7 +604,7 @@ Public Class frm_Main
 
         objTransaction.Dispose()
 
-        Return True
+        Return (ObjIntErrCount = 0)
 
     End Function
 
