@@ -217,7 +217,7 @@ Public Class ComFrmMsgBox
         ' ボタンをフォームの配置順番にセット
         ReDim ObjButtonWk(12)
         ' The index order is shared with PubIntMsgBoxDefBtn, PubStrArgTable1 and the tab order.
-        ' PubIntMsgBoxDefBtn must be 0 to 12, or the Focus call throws. For types 5 and 6, the
+        ' PubIntMsgBoxDefBtn must be 0 to 12, or the Select call throws. For types 5 and 6, the
         ' return code is the index plus 1.
         ObjButtonWk(0) = Button1
         ObjButtonWk(1) = Button2
@@ -232,11 +232,6 @@ Public Class ComFrmMsgBox
         ObjButtonWk(10) = Button11
         ObjButtonWk(11) = Button12
         ObjButtonWk(12) = Button13
-
-        '----------------------------------------------------
-        ' フォーカスの設定
-        '----------------------------------------------------
-        ObjButtonWk(ComMjMsgBox.PubIntMsgBoxDefBtn).Focus()
 
         '----------------------------------------------------
         ' ボタンの初期化（表示名、タブオーダー順）
@@ -403,6 +398,11 @@ Public Class ComFrmMsgBox
                 ObjButtonWk(ObjCnIntCntLp).TabStop = False
             End If
         Next ObjCnIntCntLp
+
+        '----------------------------------------------------
+        ' フォーカスの設定（非表示のボタンならタブ順の最初のボタン）
+        '----------------------------------------------------
+        If ObjButtonWk(ComMjMsgBox.PubIntMsgBoxDefBtn).TabStop Then ObjButtonWk(ComMjMsgBox.PubIntMsgBoxDefBtn).Select()
 
         '----------------------------------------------------
         ' フォームの再設定
