@@ -165,10 +165,11 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
-		' If the dialog failed, the exception was swallowed above and this reads whatever
-		' PubIntMsgBoxReturn last held. Index 0 yields True, and every other value, including the
+		' If the dialog failed, the exception goes back to the caller and this is not reached.
+		' Index 0 yields True, and every other value, including the
 		' second button, yields False.
 		Select Case PubIntMsgBoxReturn
 			Case 0
@@ -242,6 +243,7 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
 		' Values other than 0 and 1 collapse to 2, so a caller only ever sees 0, 1 or 2.
@@ -305,6 +307,7 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
 		' The dialog index is remapped here: the first button returns 1, the second returns 3, and
@@ -379,6 +382,7 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
 		' The raw dialog index is returned, counting from 0, while InDef counts from 1.
@@ -496,6 +500,7 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
 		P_MsgYorN_ARG12 = PubIntMsgBoxReturn
@@ -610,6 +615,7 @@ Module ComMjMsgBox
 		Try
 			ComFrmMsgBox.ShowDialog()
 		Catch ex As Exception
+			Throw
 		End Try
 		
 		P_MsgYorN_ARG13 = PubIntMsgBoxReturn
