@@ -389,10 +389,9 @@ Module ComMjOLE
         StrSQL = StrSQL & "FROM " & InStrTbl & " "
         StrSQL = StrSQL & InStrWhr
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDat)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDat)
+            RecSet = Cmd.ExecuteReader()
             ' COUNT(*) always yields exactly one row, so HasRows is true whenever the query runs.
             ' Errors raised while reading are reported and the result becomes 0.
             RecSet.Read()
@@ -405,7 +404,7 @@ Module ComMjOLE
             MessageBox.Show(Ex.Message.ToString & vbCrLf & "レコード数取得 Error" & vbCrLf & StrSQL, "通知")
             P_GetRecCount = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
 
         Cmd.Dispose()
@@ -583,10 +582,9 @@ Module ComMjOLE
 
         StrSQL = StrSelectSQL & StrFromSQL & StrWhereSQL
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDat)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDat)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 ' MAX over zero matching rows returns Null, whose ToString is empty, so IsNumeric
@@ -604,7 +602,7 @@ Module ComMjOLE
             S_MsgBox(Ex.Message.ToString & vbCrLf & "P_GetMaxValue Error" & vbCrLf & StrSQL, "S", 1)
             P_GetMaxValue = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -919,6 +917,7 @@ Module ComMjOLE
             System.IO.File.Copy(strTargetDB, strSourceDB, True)
 
             P_MdbCompress = True
+            System.IO.File.Delete(strTargetDB)
         Catch ex As Exception
             If System.IO.File.Exists(strTargetDB) Then
                 'エラーが発生するとtempファイルが削除されずに残ってしまう
