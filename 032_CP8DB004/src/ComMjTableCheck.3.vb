@@ -428,6 +428,10 @@ Proc_End:
 
             Call S_MsgBox(ex.Message.ToString() & vbCrLf & "P_Update_MdbVersion Error" & vbCrLf & Sql, "S", 1)
 
+            If pErr_AccdbClose_SW = True Then
+                Call S_JetMdbCloseDataMdb()
+            End If
+
             GoTo Proc_End
 
         End Try
