@@ -170,10 +170,10 @@ Partial Module ComMjTableCheck
         '正常終了
         blnRtn = True
 
+P_010AddTableB_Exit:
         If blnOpen = True Then
             Call S_JetMdbCloseDataMdb()
         End If
-P_010AddTableB_Exit:
         Return blnRtn
     End Function
 
