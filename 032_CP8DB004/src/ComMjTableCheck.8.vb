@@ -357,11 +357,17 @@ P_PRT002AddColumn_DtPrintedUrikakeHanMain_Exit:
                 OleDbCmdTmp.Dispose()
 
             Catch ex As Exception
-                ' Both failure paths jump past the close below, so BlnRet stays False.
+                ' Both failure paths close a connection opened here and jump to the exit, so BlnRet stays False.
+                If BlnOpenFlg = True Then
+                    S_JetMdbCloseDataMdbPrtData()
+                End If
                 GoTo P_PRT003AddTable_Exit
             End Try
 
         Catch ex As Exception
+            If BlnOpenFlg = True Then
+                S_JetMdbCloseDataMdbPrtData()
+            End If
             GoTo P_PRT003AddTable_Exit
         End Try
 
