@@ -157,16 +157,16 @@ Partial Module ComMjTableCheck
             End If
         End If
 
-        ' Closes only a connection this function opened itself, so a connection the caller opened
-        ' stays open.
-        If BlnOpen Then
-            S_JetMdbCloseDataMdb()
-        End If
         RtnBlnOK = True
 
 ' Reached directly only on failure, with RtnBlnOK still False.
 AP_CheckMdbTableAndLayout_Exit:
 
+        ' Closes only a connection this function opened itself, so a connection the caller opened
+        ' stays open.
+        If BlnOpen Then
+            S_JetMdbCloseDataMdb()
+        End If
         Return RtnBlnOK
     End Function
 
@@ -190,12 +190,12 @@ AP_CheckMdbTableAndLayout_Exit:
 
         '//HACK: Mfデータベースの OPEN　をかける(VB6ではかけてなかった)
         If PubBlnOpenModeDataPrtData = False Then
-            BlnOpen = True
             If Not P_JetMdbOpenDataMDBPrtData() Then
                 S_MsgBox("データベースオープンエラー AP_PRT_CheckMdbTableAndLayout" + vbCrLf + _
                   PubStrTmpFullName1, "S", 1)
                 GoTo AP_PRT_CheckMdbTableAndLayout_Exit
             End If
+            BlnOpen = True
         End If
 
         DataBaseVersion = P_GetTransDataBaseVersionPRT()
@@ -232,13 +232,13 @@ AP_CheckMdbTableAndLayout_Exit:
             End If
         End If
 
-        If BlnOpen Then
-            S_JetMdbCloseDataMdbPrtData()
-        End If
         RtnBlnOK = True
 
 AP_PRT_CheckMdbTableAndLayout_Exit:
 
+        If BlnOpen Then
+            S_JetMdbCloseDataMdbPrtData()
+        End If
         Return RtnBlnOK
     End Function
 
@@ -357,12 +357,12 @@ P_Update_MdbVersion_Exit:
             End If
         End If
 
-        If P_CheckTableUmu("a_Version") = False Then
-            Call P_001MakeTable_a_Version()
+        If P_PRT_CheckTableUmu("a_Version") = False Then
+            Call P_PRT_CreateVersionTable()
         End If
 
         WhereClause = "WHERE IdKey= 1 "
-        If P_GetRecCount("a_Version", WhereClause) <= 0 Then
+        If P_PRT_CountVersionRow(WhereClause) <= 0 Then
             RecFound = True
         Else
             RecFound = False
@@ -407,6 +407,53 @@ P_Update_MdbVersion_Exit:
 
 P_PRT_Update_MdbVersion_Exit:
         Return RtnBlnOK
+    End Function
+
+    Private Function P_PRT_CreateVersionTable() As Boolean
+        Dim MyCm As OleDbCommand
+        P_PRT_CreateVersionTable = False
+        Try
+            MyCm = New OleDbCommand _
+            ("CREATE TABLE a_Version" + _
+              "(IdKey INT, " + _
+             "UpdateDate CHAR(50)" + _
+             ")", PubCnDatPrtData)
+            MyCm.ExecuteNonQuery()
+            MyCm = New OleDbCommand _
+            ("CREATE UNIQUE INDEX INDEX01 ON a_Version(IdKey)", _
+               PubCnDatPrtData)
+            MyCm.ExecuteNonQuery()
+            MyCm.Dispose()
+            P_PRT_CreateVersionTable = True
+        Catch ex As System.Exception
+        End Try
+    End Function
+
+    Private Function P_PRT_CountVersionRow(ByVal InStrWhere As String) As Integer
+        Dim MyCm As OleDbCommand
+        P_PRT_CountVersionRow = 0
+        Try
+            MyCm = New OleDbCommand("SELECT COUNT(*) FROM a_Version " + InStrWhere, PubCnDatPrtData)
+            P_PRT_CountVersionRow = CInt(MyCm.ExecuteScalar())
+            MyCm.Dispose()
+        Catch ex As System.Exception
+        End Try
+    End Function
+
+    Private Function P_001ColumnExists(ByVal InStrTableName As String, ByVal InStrColumnName As String) As Boolean
+        Dim MySchemaTable As DataTable
+        MySchemaTable = PubCnDat.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, _
+             New Object() {Nothing, Nothing, InStrTableName, InStrColumnName})
+        P_001ColumnExists = (MySchemaTable.Rows.Count > 0)
+        MySchemaTable.Dispose()
+    End Function
+
+    Private Function P_001IndexExists(ByVal InStrTableName As String, ByVal InStrIndexName As String) As Boolean
+        Dim MySchemaTable As DataTable
+        MySchemaTable = PubCnDat.GetOleDbSchemaTable(OleDbSchemaGuid.Indexes, _
+             New Object() {Nothing, Nothing, InStrIndexName, Nothing, InStrTableName})
+        P_001IndexExists = (MySchemaTable.Rows.Count > 0)
+        MySchemaTable.Dispose()
     End Function
 
     '   機能      : テーブル１の存在をチェックする
@@ -743,6 +790,7 @@ P_001MakeTable_a_Version_NoCreate:
             ' The columns must exist before the indexes below are built on them. Any exception is
             ' swallowed and leaves the result False, which stops AP_CheckMdbTableAndLayout before
             ' the version is written.
+            If Not P_001ColumnExists("TblMfCustomer", "PrintDateKbnEst") Then
             MyCm = New OleDbCommand _
             ("ALTER TABLE TblMfCustomer" + _
               " ADD COLUMN" + _
@@ -758,44 +806,57 @@ P_001MakeTable_a_Version_NoCreate:
              " Date1 Date NULL" _
             , PubCnDat)
             MyCm.ExecuteNonQuery()
+            End If
 
             Try
+                If Not P_001IndexExists("TblMfCustomer", "Index_TextYobi1") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_TextYobi1 ON TblMfCustomer(TextYobi1)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
+                If Not P_001IndexExists("TblMfCustomer", "Index_TextYobi2") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_TextYobi2 ON TblMfCustomer(TextYobi2)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
+                If Not P_001IndexExists("TblMfCustomer", "Index_TextYobi3") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_TextYobi3 ON TblMfCustomer(TextYobi3)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
+                If Not P_001IndexExists("TblMfCustomer", "Index_TextYobi4") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_TextYobi4 ON TblMfCustomer(TextYobi4)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
+                If Not P_001IndexExists("TblMfCustomer", "Index_TextYobi5") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_TextYobi5 ON TblMfCustomer(TextYobi5)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
+                If Not P_001IndexExists("TblMfCustomer", "Index_Date1") Then
                 MyCm = New OleDbCommand _
                 ("CREATE INDEX Index_Date1 ON TblMfCustomer(Date1)", _
                    PubCnDat)
                 MyCm.ExecuteNonQuery()
+                End If
 
 
-                ' True only when the columns and all six indexes were created.
+                ' True only when the columns and all six indexes exist.
                 P_001AddColumn_TblMfCustomer = True
             Catch ex As System.Exception
             End Try
-            MyCm.Dispose()
+            If MyCm IsNot Nothing Then MyCm.Dispose()
 
         Catch ex As System.Exception
         End Try
