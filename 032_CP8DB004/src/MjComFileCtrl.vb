@@ -555,6 +555,7 @@ L_EndFunc:
 			WstrWkMsg = Exp.Message.ToString & vbCrLf & "P_FileCopy 1" & vbCrLf & "S=" & InSourceFile & vbCrLf & "D=" & InDestinationFIle
 			Call S_MsgBox(WstrWkMsg, "S", 1)
 			WblnRetCd = False	'失敗
+			GoTo L_EndFunc
 		End Try
 
 L_Copy_proc:
