@@ -1222,7 +1222,7 @@ S_OtherExeShellExecute_Exit:
                         If IsNumeric(Trim(AryData(FieldCnt) & Space(1))) = False Then
                             ExData = ExData & "0, "
                         Else
-                            ExData = ExData & "" & Trim(AryData(FieldCnt) & Space(1)) & ", "
+                            ExData = ExData & "" & P_ConverNumricTypeDelComma(Trim(AryData(FieldCnt) & Space(1))) & ", "
                         End If
                     ' CreateDay and UpdateDay take P_GetDayOfNow(1), and CreateUser and UpdateUser
                     ' take PubStrUserId. InData values at 45 to 48 are ignored.
@@ -1952,7 +1952,7 @@ S_UpdateHanbaiPrintDate_Exit:
             ExData = ExData & "'" & P_GetDayOfNow(1) & "', "
             ExData = ExData & "'" & P_GetForDbSetString(PubStrUserId) & "', "
             If InIntPutField = 7 Then
-                ExData = ExData & "'" & InIntPutField & "') "
+                ExData = ExData & "'" & P_GetForDbSetString(InStrPutData) & "') "
             Else
                 ExData = ExData & "'" & "0" & "') "
             End If
@@ -2336,7 +2336,7 @@ P_UpdateMfCommon_Exit:
                             ' InStrPutData element to "0".
                             InStrPutData(I) = 0
                         End If
-                        StrHeader = StrHeader & ArrMtKahi(I) & "=" & InStrPutData(I) & ", "
+                        StrHeader = StrHeader & ArrMtKahi(I) & "=" & P_ConverNumricTypeDelComma(InStrPutData(I)) & ", "
                     Case Else
                         StrHeader = StrHeader & ArrMtKahi(I) & "=" & "'" & P_GetForDbSetString(InStrPutData(I)) & "', "
                 End Select
@@ -2358,7 +2358,7 @@ P_UpdateMfCommon_Exit:
                         If Not IsNumeric(Trim(InStrPutData(I) & Space(1))) Then
                             InStrPutData(I) = 0
                         End If
-                        StrHeader = StrHeader & InStrPutData(I) & ", "
+                        StrHeader = StrHeader & P_ConverNumricTypeDelComma(InStrPutData(I)) & ", "
                     Case Else
                         StrHeader = StrHeader & "'" & P_GetForDbSetString(InStrPutData(I)) & "', "
                 End Select
