@@ -272,7 +272,8 @@ P_GetTransTblMfCarEtc_Exit:
             End If
 
         Catch ex As Exception
-
+            Call S_MsgBox(ex.Message.ToString & vbCrLf & _
+                          "P_GetTransCity", "S", 1)
 
         End Try
 
@@ -434,9 +435,12 @@ P_GetTransPostNoPrefCity_Exit:
         '日興郵便番号の先頭５桁に統一（ただし下２桁は００）
         Dim strPostNo = P_GetPostNoString(InStrPostNo)
 
-        ' The normalized postal code must be exactly 7 characters, and the city code at least 4,
-        ' or "" is returned.
-        If Len(strPostNo) <> 7 OrElse Len(InStrCityCd) < 4 Then
+        ' The normalized postal code must be exactly 7 characters, and the city code numeric and
+        ' at least 4 long, or "" is returned.
+        If Len(strPostNo) <> 7 OrElse Len(InStrCityCd) < 4 OrElse Not IsNumeric(InStrCityCd) Then
+            If blnOpenMode = True Then
+                S_JetMdbClosePostNoMdb()
+            End If
             GoTo P_GetTransPostNoPrefCityNm_Exit
         End If
 
@@ -568,6 +572,9 @@ P_GetTransPostNoPrefCityNm_Exit:
 
         ' Only a normalized 7-character postal code is looked up. Anything else returns 0.
         If Len(strPostNo) <> 7 Then
+            If blnOpenMode = True Then
+                S_JetMdbClosePostNoMdb()
+            End If
             GoTo P_GetTransPostNoPrefCityCd_Exit
         End If
 
