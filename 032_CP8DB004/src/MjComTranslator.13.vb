@@ -289,7 +289,7 @@ Partial Module MjComTranslator
           Else
 
             '（顧客名が空の場合）
-            If Trim(PmDr("CustomerGroupName").ToString & "") <> "" Then
+            If Trim(PmDr("CustomerGroupName").ToString & PmDr("CustomerStaffName").ToString & "") <> "" Then
 
               If Trim(PmDr("CustomerGroupName").ToString & "") <> "" Then
 
