@@ -76,8 +76,9 @@ Partial Module MjComTranslator
         Else
             strFROM = "FROM TblDtUrikakeDataCP8 "
         End If
+        Try
         ' CInt rounds a fractional code, so "12.5" queries customer 12. A value outside the
-        ' Integer range throws here, before the Try.
+        ' Integer range throws here, inside the Try.
         strWHERE = "WHERE (CustomerCd = " & CInt(InStrCustomerCd) & ") "
         ' There is no ORDER BY and only the first row is read. If several rows share a CustomerCd,
         ' which one is used depends on Jet.
@@ -85,10 +86,8 @@ Partial Module MjComTranslator
         strSQL = strSELECT & strFROM & strWHERE & strORDERBY
 
         cmdDtTrans = New OleDbCommand(strSQL, PubCnDatRo)
-        ' Errors from ExecuteReader go to the caller. Only the reading below is covered by the
-        ' Catch.
+        ' Errors from ExecuteReader are also covered by the Catch, as is the reading below.
         adoDtTrans = cmdDtTrans.ExecuteReader
-        Try
             adoDtTrans.Read()
             ' HasRows reports whether the result has any row, whatever the Read above returned.
             If adoDtTrans.HasRows Then '1件でもあった場合
@@ -289,13 +288,13 @@ Partial Module MjComTranslator
                     P_GetTransDtUrikakeData = P_GetTransDtUrikakeData & Trim(adoDtTrans.Item("ZenkaiBillDay").ToString & Space(1))
 
                 Else
-                    ' Year and month are compared separately, not as one date. With Zzenkai at
-                    ' 2023/11 a target of 2024/03 fails, because 3 < 11. Output is then the
+                    ' Year and month are compared together as one period. When the target is
+                    ' earlier than the Zzenkai period the test fails. Output is then the
                     ' nine-zero default plus the opening balance: 10 fields. When the test passes,
                     ' marker "2", nine numeric fields, the closing day plus a tab, and the opening
                     ' balance give 12 fields. The marker alone does not tell this case from the
                     ' previous-period case; only the extra trailing field does.
-                    If CInt(InStrTargetYYYY) >= PIntZzenkaiTargetYYYY And CInt(InStrTargetMM) >= PBytZzenkaiTargetMM Then
+                    If CInt(InStrTargetYYYY) * 100 + CInt(InStrTargetMM) >= PIntZzenkaiTargetYYYY * 100 + PBytZzenkaiTargetMM Then
                         '今回分と前回分が連続していなかった場合
 
                         P_GetTransDtUrikakeData = "2" & vbTab
@@ -390,10 +389,10 @@ Partial Module MjComTranslator
             S_MsgBox(strFieldMsg, strFieldDivision, intBtnDiv)
         End Try
 
-        ' This runs after the Catch has handled any error from reading, so the reader and command
-        ' are always released once ExecuteReader has succeeded.
-        adoDtTrans.Close()
-        cmdDtTrans.Dispose()
+        ' This runs after the Catch has handled any error, so the reader and command are always
+        ' released when they were created.
+        If adoDtTrans IsNot Nothing Then adoDtTrans.Close()
+        If cmdDtTrans IsNot Nothing Then cmdDtTrans.Dispose()
 
         ' Only a database opened at the start of this call is closed here.
         If MODEFlag = True Then S_JetMdbCloseDataMdbRO()
