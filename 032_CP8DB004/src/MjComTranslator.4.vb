@@ -83,6 +83,7 @@ Partial Module MjComTranslator
             StrSQL2 = "FROM TblDtUrikakeDataCP8 "    '********** テーブル（売掛データ）
         End If
         '2014-07-08 UPD <<<<<----------
+        Try
         '000 20130212 顧客毎に保有管理単位が異なるよう改修 >>>>>>>>>>
         StrSQL3 = "WHERE (CustomerCd = " & CInt(InStrCustomerCd) & ") "
         '000 20130212 顧客毎に保有管理単位が異なるよう改修 <<<<<<<<<<
@@ -95,6 +96,11 @@ Partial Module MjComTranslator
 
         '// データリーダー設定
         DtrOleDb = CmdOleDb.ExecuteReader
+        Catch
+            If CmdOleDb IsNot Nothing Then CmdOleDb.Dispose()
+            If bOpEnFlg = True Then S_JetMdbCloseDataMdbRO()
+            Throw
+        End Try
 
         ' CInt and ExecuteReader run before this Try, so their errors are not caught here. For
         ' example, numeric text too large for an Integer throws without the message box.
@@ -215,7 +221,7 @@ Partial Module MjComTranslator
                     End If
 
                     '// StrRtnに設定
-                    StrRtnTmp = StrRtnTmp & Trim(DtrOleDb.Item("KonkaiBillDay").ToString & Space(1))
+                    StrRtnTmp = StrRtnTmp & Trim(DtrOleDb.Item("KonkaiBillDay").ToString & Space(1)) & vbTab
 
                 ElseIf (StrZenkaiTargetYMD <> "") And (StrZenkaiTargetYMD <> "000000") And (StrTargetYMD > StrZenkaiTargetYMD) Then
 
@@ -286,7 +292,7 @@ Partial Module MjComTranslator
                     End If
 
                     '// StrRtnに設定
-                    StrRtnTmp = StrRtnTmp & Trim(DtrOleDb.Item("ZenkaiBillDay").ToString & Space(1))
+                    StrRtnTmp = StrRtnTmp & Trim(DtrOleDb.Item("ZenkaiBillDay").ToString & Space(1)) & vbTab
 
                 ElseIf (StrZzenkaiTargetYMD <> "") And (StrZzenkaiTargetYMD <> "000000") And (StrTargetYMD > StrZzenkaiTargetYMD) Then
                     '// ３つの実売開始日の内　先に一致した開始日を選択
