@@ -58,10 +58,19 @@ Partial Module MjComTranslator
         CmdSQL = New OleDb.OleDbCommand(SQLstr, PubCnDatRo)
         ' テーブル対コード対名前リーダーの作成
 
-        DrTableName = CmdSQL.ExecuteReader
+        Try
+            DrTableName = CmdSQL.ExecuteReader
+        Catch
+            CmdSQL.Dispose()
+            If BlnOpenDB Then
+                Call S_JetMdbCloseDataMdbRO()
+            End If
+            Throw
+        End Try
 
         ' Only errors raised while reading and formatting the row are caught here. An error from
-        ' ExecuteReader above is not caught and goes to the caller.
+        ' ExecuteReader above still goes to the caller, after the command and the connection this
+        ' call opened are closed.
         Try
             ' Only the first row is used, and any further rows with the same key are ignored.
             ' HasRows is tested instead of the result of Read, and both give the same answer for a
