@@ -433,10 +433,15 @@ Partial Module MjComTranslator
             End If
             BlnOpenFlg = True
             BlnDataOpen = True
+        Else
+            BlnOpenFlg = True
         End If
 
         ' A database without the a_Version table is answered with the fixed stamp.
-        If P_CheckTableUmu("a_Version") = False Then Exit Function
+        If P_CheckTableUmu("a_Version") = False Then
+            If BlnDataOpen = True Then Call S_JetMdbCloseDataMdbRO()
+            Exit Function
+        End If
 
         '--- SQL発行 ------------------------
         StrSQLSelect = "SELECT a_Version.* "
@@ -448,8 +453,7 @@ Partial Module MjComTranslator
 
         ' Errors are swallowed with no message, so callers only ever see a stamp string.
         Try
-            ' BlnOpenFlg picks the connection. It is True only when this call opened the read-only
-            ' one.
+            ' BlnOpenFlg picks the connection. It is True when the read-only one is used.
             If BlnOpenFlg = True Then
                 objCom = New OleDbCommand(StrSQL, PubCnDatRo)
                 objDR = objCom.ExecuteReader
@@ -591,7 +595,10 @@ Partial Module MjComTranslator
         End If
 
         ' A missing a_Version table returns the fixed stamp without querying.
-        If P_PRT_CheckTableUmu("a_Version") = False Then Exit Function
+        If P_PRT_CheckTableUmu("a_Version") = False Then
+            If BlnDataOpen = True Then Call S_JetMdbCloseDataMdbPrtData()
+            Exit Function
+        End If
 
         '--- SQL発行 ------------------------
         StrSQLSelect = "SELECT a_Version.* "
