@@ -165,7 +165,15 @@ Partial Module MjComTranslator
         myOleDbCommand = New OleDbCommand(StrsqlAll, PubCnDatRo)
 
         'リーダを生成して
-        myOleDbDataReader = myOleDbCommand.ExecuteReader()
+        Try
+            myOleDbDataReader = myOleDbCommand.ExecuteReader()
+        Catch
+            myOleDbCommand.Dispose()
+            If blnClosedFlg = True Then
+                S_JetMdbCloseDataMdbRO()
+            End If
+            Throw
+        End Try
 
         ' Errors from creating the command or from ExecuteReader are outside this Try, so they
         ' reach the caller instead of the message box below.
