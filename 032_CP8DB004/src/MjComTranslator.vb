@@ -292,8 +292,8 @@ L_EXT:
         StrRtn = StrRtn & vbTab & P_GetTransTblMfCarEtc(10, 14, 0)
         StrRtn = StrRtn & vbTab & P_GetTransTblMfCarEtc(10, 15, 0)
 
-        StrSoeji = P_GetTransTblMfCarEtc(10, 9, 0)
-        ' Here the account type is derived from key 9, and key 9 is also output as the next field.
+        StrSoeji = P_GetTransTblMfCarEtc(10, 12, 0)
+        ' Here the account type is derived from key 12, and key 9 is output as the next field.
         If Trim(StrSoeji & Space(1)) = "1" Then
             StrRtn = StrRtn & vbTab & "当座"
         Else
