@@ -213,7 +213,7 @@ Public Class frm_Main
             Call ComMjMsgBox.S_MsgBox(strMsg, strMode, IntBtn)
         Else
             ' CInt runs only after IsNumeric. On errors 2, 3 and 3b a message is shown and loading
-            ' continues.
+            ' continues; a missing or unlisted mode then closes the form at the per-mode layout.
             If IsNumeric(ComMjVariable.PubStrCtrl002) = True Then
                 ObjIntJobMode = CInt(ComMjVariable.PubStrCtrl002)
             Else
@@ -257,8 +257,8 @@ Public Class frm_Main
         ' TblMfCarEtc.
         ObjIntGrpCd = ObjIntJobMode
         ' Per-mode layout. A width of exactly 2 makes S_GridInit1 and S_GridInit2 hide that
-        ' column, and ObjIntMaxLength limits the typed name. A mode not listed here keeps widths
-        ' and minimum size at 0.
+        ' column, and ObjIntMaxLength limits the typed name. A mode not listed here closes the
+        ' form.
         Select Case ObjIntJobMode
             Case 1
                 ObjIntMinWidth = 360
@@ -432,6 +432,15 @@ Public Class frm_Main
                 ObjGridWidthSel6 = 2
                 ObjIntMaxLength = 10
                 ObjStrJobTitle = "販売管理用分類２"
+            Case Else
+                If IsNumeric(ComMjVariable.PubStrCtrl002) = True Then
+                    strMsg = "引数エラー 3b"
+                    strMode = "S"
+                    IntBtn = 1
+                    Call ComMjMsgBox.S_MsgBox(strMsg, strMode, IntBtn)
+                End If
+                Me.Close()
+                Exit Sub
         End Select
         'Grid 書式の設定
         Me.Width = ObjIntMinWidth
@@ -572,6 +581,8 @@ Public Class frm_Main
     ''' </summary>
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridViewEx1.EditingControlShowing
         TextEditCtrl = CType(e.Control, DataGridViewTextBoxEditingControl)
+        colNo = DataGridViewEx1.CurrentCell.ColumnIndex
+        RemoveHandler TextEditCtrl.KeyPress, AddressOf TextEditCtrl_KeyPress
         AddHandler TextEditCtrl.KeyPress, AddressOf TextEditCtrl_KeyPress
     End Sub
     ''' <summary>
@@ -587,7 +598,7 @@ Public Class frm_Main
                 Case ObjDataGridViewEx2.NUM_SORT
                     Select Case KeyChar
                         Case ChrW(Keys.Back)
-                        Case ChrW(Keys.D0) To ChrW(Keys.D9), ChrW(Keys.NumPad0) To ChrW(Keys.NumPad9)
+                        Case ChrW(Keys.D0) To ChrW(Keys.D9)
                         Case Else
                             e.Handled = True
                     End Select
@@ -597,7 +608,7 @@ Public Class frm_Main
                 Case ObjDataGridViewEx1.NUM_SORT
                     Select Case KeyChar
                         Case ChrW(Keys.Back)
-                        Case ChrW(Keys.D0) To ChrW(Keys.D9), ChrW(Keys.NumPad0) To ChrW(Keys.NumPad9)
+                        Case ChrW(Keys.D0) To ChrW(Keys.D9)
                         Case Else
                             e.Handled = True
                     End Select
