@@ -830,6 +830,10 @@ Partial Public Class ComFrmDtOrderLine
 
             Catch ex As Exception
                 Call S_DebugPrintCommon(ex.Message.ToString & " P_PutTextData ERR")
+                If pRdrDatD IsNot Nothing Then pRdrDatD.Close()
+                If pCmdDatD IsNot Nothing Then pCmdDatD.Dispose()
+                If pRdrDatP IsNot Nothing Then pRdrDatP.Close()
+                If pCmdDatP IsNot Nothing Then pCmdDatP.Dispose()
 
             End Try
 
@@ -848,6 +852,11 @@ Partial Public Class ComFrmDtOrderLine
             fP.Dispose() 'オブジェクト破棄（メモリーリーク対策）
 
         Catch ex As Exception
+            If fD IsNot Nothing Then fD.Close()
+            If fM IsNot Nothing Then fM.Close()
+            If fP IsNot Nothing Then fP.Close()
+            If pRdrDat IsNot Nothing Then pRdrDat.Close()
+            If pCmdDat IsNot Nothing Then pCmdDat.Dispose()
             Call S_MsgBox(ex.Message.ToString & vbNewLine & "中止します。", "S", 1)
 
         End Try
