@@ -131,6 +131,7 @@ Partial Public Class ComFrmDtOrderLine
         ' Orders are read over PubCnDat while rows are written over PubCnectTemp1. The reader
         ' stays open during the inserts without sharing their connection.
         DrDataReader = CmCom.ExecuteReader()
+        Try
 
         '一覧表用のデータ作成
         IntRecordCount = 0                          'レコード件数
@@ -664,9 +665,11 @@ Partial Public Class ComFrmDtOrderLine
         ' The count excludes the total row.
         P_MakeTmpDtOrderLine = IntRecordCount
 
-        ' The reader and its command are released only after the total row is inserted.
-        DrDataReader.Close()
-        CmCom.Dispose()
+        ' The reader and its command are released after the total row is inserted, or when an insert fails.
+        Finally
+            DrDataReader.Close()
+            CmCom.Dispose()
+        End Try
 
     End Function
 
