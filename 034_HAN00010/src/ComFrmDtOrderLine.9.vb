@@ -127,6 +127,7 @@ Partial Public Class ComFrmDtOrderLine
 
         '抽出開始
         Dr = ObjOleCmd.ExecuteReader
+        Try
 
         '集計ワーク初期化
         RecordCount = 0
@@ -213,7 +214,7 @@ Partial Public Class ComFrmDtOrderLine
                     StrWork4 = StrWork4 & "'', "
                     StrWork4 = StrWork4 & "'', "
                     StrWork4 = StrWork4 & "0, "
-                    StrWork4 = StrWork4 & "0, "
+                    StrWork4 = StrWork4 & DblSumNyukinGaku2 & ", "
                     'TotalGokeiGaku, TotalZeinukiGaku, TotalKazeiTaishoGaku, TotalHikazeiTaishoGaku, TotalKazeiTaishoGakuGenka, TotalHikazeiTaishoGakuGenka
                     StrWork4 = StrWork4 & DblWorkCustomerGokeiGaku & ", "
                     StrWork4 = StrWork4 & DblWorkCustomerZeinukiGaku & ", "
@@ -611,6 +612,7 @@ Partial Public Class ComFrmDtOrderLine
 
             StrWork4 = StrWork4 & DblWork & ", "
             DblSumGrossRieki1 = DblSumGrossRieki1 + DblWork
+            DblHokenkinRate1 = DblHokenkinRate1 + DblWork
 
             'ArariNonTax
             If IsNumeric(Dr.Item("TotalHikazeiTaishoGaku").ToString) = True And _
@@ -625,6 +627,7 @@ Partial Public Class ComFrmDtOrderLine
 
             StrWork4 = StrWork4 & DblWork & ", "
             DblSumGrossRieki2 = DblSumGrossRieki2 + DblWork
+            DblHokenkinRate2 = DblHokenkinRate2 + DblWork
 
             'ArariTotal
             If IsNumeric(Trim(Dr.Item("TotalKazeiTaishoGaku").ToString & "")) = True And _
@@ -717,6 +720,7 @@ Partial Public Class ComFrmDtOrderLine
                         ' Only balances that are printed are added, so the grand total sums just
                         ' the balances shown on detail rows.
                         DblSeikyuAmari2 = DblSeikyuAmari2 + DblWork
+                        DblWorkDtOrderCustomerGokeiGaku = DblWorkDtOrderCustomerGokeiGaku + DblWork
                     Case "3"
                         Select Case Trim(Dr.Item("BillKubun2").ToString & "")
                             Case "2"
@@ -724,6 +728,7 @@ Partial Public Class ComFrmDtOrderLine
                             Case Else
                                 StrWork4 = StrWork4 & "'" & MjComStringProc.P_NumFormatVB(DblWork.ToString, "#,###") & "', "
                                 DblSeikyuAmari2 = DblSeikyuAmari2 + DblWork
+                                DblWorkDtOrderCustomerGokeiGaku = DblWorkDtOrderCustomerGokeiGaku + DblWork
                         End Select
                     Case Else
                         StrWork4 = StrWork4 & "'', "
@@ -782,7 +787,7 @@ Partial Public Class ComFrmDtOrderLine
             StrWork4 = StrWork4 & "'', "
             StrWork4 = StrWork4 & "'', "
             StrWork4 = StrWork4 & "0, "
-            StrWork4 = StrWork4 & "0, "
+            StrWork4 = StrWork4 & DblSumNyukinGaku2 & ", "
             'TotalGokeiGaku, TotalZeinukiGaku, TotalKazeiTaishoGaku, TotalHikazeiTaishoGaku, TotalKazeiTaishoGakuGenka, TotalHikazeiTaishoGakuGenka
             StrWork4 = StrWork4 & DblWorkCustomerGokeiGaku & ", "
             StrWork4 = StrWork4 & DblWorkCustomerZeinukiGaku & ", "
@@ -945,10 +950,12 @@ Partial Public Class ComFrmDtOrderLine
         '抽出件数をセット
         RtnCnt = RecordCount
 
-        ' The early exits above happen before the reader and command exist, so only this path
-        ' closes them.
+        ' The early exits above happen before the reader and command exist. The Finally block
+        ' closes them whether or not an insert fails.
+        Finally
         Dr.Close()
         ObjOleCmd.Dispose()
+        End Try
 
 ExitSub:
         ' Returns 0 when the temp database could not be opened or cleared. Otherwise returns
