@@ -47,6 +47,7 @@ Partial Public Class ComFrmDtShahanLine
         Select Case ObjIntMode
             Case 5, 11, 31
                 FpSpread1.ActiveSheet.SetColumnWidth(11, 75)             ' 入金完
+                FpSpread1.ActiveSheet.Columns(11).Visible = True
 
                 FpSpread1.ActiveSheet.SetColumnWidth(12, 75)             ' 現金完
                 FpSpread1.ActiveSheet.SetColumnWidth(13, 75)             ' 下取完
@@ -420,7 +421,7 @@ Partial Public Class ComFrmDtShahanLine
 
                 ' Values up to 1,000,000,000 stay below Integer.MaxValue (2,147,483,647), so CInt
                 ' below cannot overflow for them.
-                If (CDbl(WW_Txt.Text) > 1000000000) Then
+                If (CDbl(WW_Txt.Text) > 1000000000) OrElse (Fix(CDbl(WW_Txt.Text)) < Integer.MinValue) Then
                     w_Key = "入力値が大きすぎます。"
                     ComMjMsgBox.S_MsgBox(w_Key, "S", 1)
                     WW_Txt.Focus()
