@@ -120,8 +120,9 @@ Partial Public Class ComFrmDtShahanLine
             whereName += "AND (TblDtShahanMain.CutomerName Like '%" & P_GetForDbSetString(Trim(txtSelString3.Text & Space(1))) & "%') "
         End If
         If Trim(txtSelIndex.Text & Space(1)) <> "" Then
-            If CInt(txtSelIndex.Text & Space(1)) > 0 Then
-                whereName += "AND (TblDtShahanMain.OrderNo = " & CInt(txtSelIndex.Text & Space(1)) & ")"
+            Dim intSelIndex As Integer
+            If Integer.TryParse(Trim(txtSelIndex.Text & Space(1)), intSelIndex) AndAlso intSelIndex > 0 Then
+                whereName += "AND (TblDtShahanMain.OrderNo = " & intSelIndex & ")"
             End If
         End If
 
@@ -292,14 +293,15 @@ Partial Public Class ComFrmDtShahanLine
             whereName += "AND (TblDtShahanMain.CutomerName Like '%" & P_GetForDbSetString(Trim(txtSelString3.Text & Space(1))) & "%') "
         End If
         If Trim(txtSelIndex.Text & Space(1)) <> "" Then
-            If CInt(txtSelIndex.Text & Space(1)) > 0 Then
-                whereName += "AND (TblDtShahanMain.OrderNo = " & CInt(txtSelIndex.Text & Space(1)) & ")"
+            Dim intSelIndex As Integer
+            If Integer.TryParse(Trim(txtSelIndex.Text & Space(1)), intSelIndex) AndAlso intSelIndex > 0 Then
+                whereName += "AND (TblDtShahanMain.OrderNo = " & intSelIndex & ")"
             End If
         End If
 
         Select Case ObjIntMode
             Case 2, 3   '発注書作成
-                whereName += " AND (TblDtShahanMain.DateOrder = '') "
+                whereName += " AND ((TblDtShahanMain.DateOrder = '') OR ( TblDtShahanMain.DateOrder is Null)) "
             Case 4
                 whereName += " AND (TblDtShahanMain.DateOrder <> '') "
             Case 5
