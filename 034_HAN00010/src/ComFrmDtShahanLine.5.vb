@@ -227,13 +227,13 @@ Partial Public Class ComFrmDtShahanLine
 		'---------------------------
 		DR = CMD.ExecuteReader
 
-		' The False argument truncates any existing file. The "unicode" encoding is UTF-16
-		' little-endian.
-		SW = New StreamWriter(WkFileName, False, System.Text.Encoding.GetEncoding("unicode"))
-
-		WkPutDataCount = 0
-
 		Try
+			' The False argument truncates any existing file. The "unicode" encoding is UTF-16
+			' little-endian.
+			SW = New StreamWriter(WkFileName, False, System.Text.Encoding.GetEncoding("unicode"))
+
+			WkPutDataCount = 0
+
 			Do While DR.Read()
 				' The count covers data rows only, not the header, and is what the closing message
 				' reports.
@@ -533,25 +533,31 @@ Partial Public Class ComFrmDtShahanLine
 						WkText = WkText & vbTab
 					End If
 				End If
-				' Each row is written as soon as it is built, so a failure partway leaves the
-				' earlier rows in the file.
+				' Each row is written as soon as it is built; a failure partway removes the file.
 				SW.WriteLine(WkText)
 			Loop
 			'以上で出力完了
 			SW.Close()
 			SW.Dispose()
+			SW = Nothing
 			'OLEDataReaderを閉じます。
 			DR.Close()
 			CMD.Dispose()
 			Call ComMjMsgBox.S_MsgBox(CStr(WkPutDataCount) & " 件" & vbCrLf & WkFileName & " に出力しました。", "I", 1)
 			' True is set only after the reader loop ends and the writer is closed. Any exception
-			' goes only to S_DebugPrintCommon, with no message box, and the function returns
-			' False.
+			' is shown in a message box, and the function returns False.
 			P_PutTextDataNew = True
 		Catch ex As Exception
 			' エラーが発生した時の処理
+			If SW IsNot Nothing Then
+				SW.Close()
+				File.Delete(WkFileName)
+			End If
+			DR.Close()
+			CMD.Dispose()
 			'デバック
 			Call MjComStringProc.S_DebugPrintCommon(ex.Message.ToString & " " & "P_PutTextData" & " ERR")
+			Call ComMjMsgBox.S_MsgBox("出力中にエラーが発生しました。" & vbCrLf & ex.Message, "I", 1)
 		End Try
 	End Function
 
