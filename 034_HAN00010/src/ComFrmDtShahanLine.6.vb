@@ -271,6 +271,12 @@ Partial Public Class ComFrmDtShahanLine
             xP_PutTextData = True
         Catch Exc As Exception
             S_DebugPrintCommon(Exc.Message.ToString & " xP_PutTextData ERR")
+            ObjSqlWriter.Close()
+            ObjSqlCommand.Dispose()
+            Try
+                ObjStreamWriter.Close()
+            Catch
+            End Try
         End Try
 
     End Function
