@@ -125,9 +125,9 @@ Public Class ComFrmEntryDate
                 lblDate2.Visible = False
                 txtDate2.Visible = False
                 txtDate1.Text = PubStrTblArg001(1)
-                lblDate1.Text = PubStrTblArg001(2)
-                ObjStrMaxDate1 = PubStrTblArg001(3)
-                ObjStrMinDate1 = PubStrTblArg001(4)
+                If Me.ObjIntJobMode >= 2 Then lblDate1.Text = PubStrTblArg001(2)
+                If Me.ObjIntJobMode >= 3 Then ObjStrMaxDate1 = PubStrTblArg001(3)
+                If Me.ObjIntJobMode >= 4 Then ObjStrMinDate1 = PubStrTblArg001(4)
                 ' With F12 hidden and its text blank, CmdFkey_Click ignores it. These modes have
                 ' no cancel, so only a valid date closes the dialog.
                 CmdFkey12.Visible = False
@@ -146,9 +146,9 @@ Public Class ComFrmEntryDate
                 ObjStrMaxDate1 = PubStrTblArg001(3)
                 ObjStrMinDate1 = PubStrTblArg001(4)
                 txtDate2.Text = PubStrTblArg001(7)
-                lblDate2.Text = PubStrTblArg001(8)
-                ObjStrMaxDate2 = PubStrTblArg001(9)
-                ObjStrMinDate2 = PubStrTblArg001(10)
+                If Me.ObjIntJobMode >= 8 Then lblDate2.Text = PubStrTblArg001(8)
+                If Me.ObjIntJobMode >= 9 Then ObjStrMaxDate2 = PubStrTblArg001(9)
+                If Me.ObjIntJobMode >= 10 Then ObjStrMinDate2 = PubStrTblArg001(10)
                 CmdFkey12.Visible = False
                 CmdFkey12.Text = ""
                 CmdFkey10.Text = "F10:OK"
