@@ -1187,6 +1187,8 @@ Public Class ComFrmJibasekiHokenryo
 
             Call S_MsgBox(ex.Message.ToString & vbCrLf & _
                 "P_ReadAndWorkSet 2", "S", 1)
+            LiDbRd2.Close()
+            LiDbCom2.Dispose()
             Exit Function
 
         End Try
