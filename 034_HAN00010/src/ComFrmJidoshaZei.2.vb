@@ -21,6 +21,7 @@ Partial Public Class ComFrmJidoshaZei
     Dim ObjBlnUpdate As Boolean
     Dim ObjBlnMenteMode As Boolean
     Dim ObjBlnNowViewNew As Boolean
+    Dim ObjIntSelectIndex As Integer
     Dim ObjStrSelectedCarType As String
     Dim ObjStrTypeNameOld() As String
     Dim ObjStrTypeNameNew() As String
@@ -177,6 +178,9 @@ Partial Public Class ComFrmJidoshaZei
             ' In maintenance mode, after the first load, a grid with a non-numeric or negative
             ' amount stops the switch here; the bad cells are left marked red.
             If P_DataCheck() = False Then
+                RemoveHandler CmbSelect.SelectedIndexChanged, AddressOf CmbCarName_SelectedIndexChanged
+                CmbSelect.SelectedIndex = ObjIntSelectIndex
+                AddHandler CmbSelect.SelectedIndexChanged, AddressOf CmbCarName_SelectedIndexChanged
                 Exit Sub
             End If
             'スプレッドのデータを未使用テーブルにコピー
@@ -209,6 +213,7 @@ Partial Public Class ComFrmJidoshaZei
             CmbSelCarType.Visible = True
             lblCarType.Visible = True
         End If
+        ObjIntSelectIndex = CmbSelect.SelectedIndex
 
     End Sub
 
@@ -336,7 +341,7 @@ Partial Public Class ComFrmJidoshaZei
         ' Only selection mode reacts to clicks. Empty, non-numeric and zero amounts cannot be
         ' chosen.
         If ObjBlnMenteMode = False Then '相手選択モードだったら
-            If IntRow >= 0 And IntCol > 1 Then
+            If IntRow >= 0 And IntCol >= 6 And IntCol <= 18 Then
                 ' Appending a space and trimming turns a Nothing value into "", which IsNumeric
                 ' rejects, so the CDbl below never sees an empty cell.
                 If IsNumeric(Trim(FpSpread1.ActiveSheet.Cells(IntRow, IntCol).Value & Space(1))) Then
