@@ -1071,7 +1071,7 @@ Partial Public Class ComFrmJidoshaZei
 		ObjStrNewJidoshaZeiWork(483) = ObjCnStrJidoshaZeiNew0483
 		ObjStrNewJidoshaZeiWork(484) = ObjCnStrJidoshaZeiNew0484
 		ObjStrNewJidoshaZeiWork(485) = ObjCnStrJidoshaZeiNew0485
-		ObjStrNewJidoshaZeiWork(ObjIntCntOLD) = ObjCnStrJidoshaZeiNew0486
+		ObjStrNewJidoshaZeiWork(486) = ObjCnStrJidoshaZeiNew0486
 		ObjStrNewJidoshaZeiWork(487) = ObjCnStrJidoshaZeiNew0487
 		ObjStrNewJidoshaZeiWork(488) = ObjCnStrJidoshaZeiNew0488
 		ObjStrNewJidoshaZeiWork(489) = ObjCnStrJidoshaZeiNew0489
