@@ -552,17 +552,17 @@ Public Class ComFrmJuryoZei
 
         Call S_SetComboBox_MfCarEtcJuryoZeiGenmen(CmbGenmenType, 0, CmbSelect.SelectedIndex)
 
-        ' Picks the default reduction type for each period by position. The list filled for that
-        ' period must hold more items than the index chosen here, or setting SelectedIndex throws.
+        ' Picks the default reduction type for each period by position. A shorter list gets its
+        ' last item, and an empty list is left with no selection.
         Select Case CmbSelect.SelectedIndex
             Case 1
-                CmbGenmenType.SelectedIndex = 2
+                CmbGenmenType.SelectedIndex = Math.Min(2, CmbGenmenType.Items.Count - 1)
             Case 2
-                CmbGenmenType.SelectedIndex = 4
+                CmbGenmenType.SelectedIndex = Math.Min(4, CmbGenmenType.Items.Count - 1)
             Case 3
-                CmbGenmenType.SelectedIndex = 2
+                CmbGenmenType.SelectedIndex = Math.Min(2, CmbGenmenType.Items.Count - 1)
             Case Else
-                CmbGenmenType.SelectedIndex = 0
+                CmbGenmenType.SelectedIndex = Math.Min(0, CmbGenmenType.Items.Count - 1)
         End Select
 
     End Sub
