@@ -269,7 +269,13 @@ Partial Public Class ComFrmMfCustomerCarLine
         ' The "unicode" encoding writes UTF-16 with a byte order mark, and False replaces any
         ' existing content. The query and the file open run before the Try, so their errors reach
         ' the caller instead of being logged.
-        ObjStreamWriter = New IO.StreamWriter(StrOutPutFileName, False, System.Text.Encoding.GetEncoding("unicode"))
+        Try
+            ObjStreamWriter = New IO.StreamWriter(StrOutPutFileName, False, System.Text.Encoding.GetEncoding("unicode"))
+        Catch
+            PicReader.Close()
+            PicCmd.Dispose()
+            Throw
+        End Try
         IntRecCount = 0
 
         Try
@@ -819,6 +825,12 @@ Partial Public Class ComFrmMfCustomerCarLine
             P_PutTextData = True
         Catch Exce As Exception
             S_DebugPrintCommon(Exce.Message.ToString & " P_PutTextData ERR")
+            PicReader.Close()
+            PicCmd.Dispose()
+            Try
+                ObjStreamWriter.Close()
+            Catch
+            End Try
         End Try
 
     End Function
