@@ -51,7 +51,7 @@ Partial Public Class ComFrmMfCustomerCarLine
             Select Case DirectCast(sender, TextBox).Name
                 Case txtDateSta.Name, txtDateEnd.Name, txtDateNoshaSta.Name, txtDateNoshaEnd.Name, _
                     txtNumPlate4N.Name, txtCustCarIdKey.Name, txtCustomerCd.Name, txtNiniHokenEndSta.Name, _
-                    txtNiniHokenEndSta.Name
+                    txtNiniHokenEndEnd.Name
                     Obj_Text = DirectCast(sender, TextBox)
                     ' Disable stops the user from switching the IME on, so only direct input
                     ' reaches date and code fields.
