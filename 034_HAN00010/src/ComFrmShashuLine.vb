@@ -85,6 +85,11 @@ Public Class ComFrmShashuLine
             ComMjMsgBox.S_MsgBox(TmpStrMsg, TmpStrMsgId, TmpIntIcon)
         End If
 
+        If ComMjVariable.PubIntCtrl001 <> 1 Then
+            ' Edit mode always keeps one blank row at the bottom for new entries.
+            Call S_SpdAddRow(FpSpread1.ActiveSheet.RowCount)
+        End If
+
         ' Stored only after the reload; the combo is restored to this value when validation fails.
         ObjStrSelCarNameOld = CmbCarName.Text
 
