@@ -535,6 +535,7 @@ Partial Module ComMjMakeTemp
         IntKeyAdrsJohoDel = 0
         ReDim OutStrNyukinDelTableIndex(IntKeyAdrsJohoDel)
 
+        Try
         Do Until objDr.Read = False
 
             If objDr.HasRows Then
@@ -1146,8 +1147,10 @@ Partial Module ComMjMakeTemp
             End If
 
         Loop
+        Finally
         objDr.Close()
         objCmd.Dispose()
+        End Try
 
         '作表処理実行
         If IntRecCount <> 0 Then
@@ -1534,6 +1537,7 @@ Partial Module ComMjMakeTemp
             objTransaction = PubCnectTemp1.BeginTransaction(IsolationLevel.ReadCommitted)
             IntErrorCount = 0
             IntRecCountCommitCheck = 0
+            Try
 
             For IntC = 1 To UBound(strKName)
                 ' Header values and detail values are only sent when they hold text; slot 0 of
@@ -1558,6 +1562,9 @@ Partial Module ComMjMakeTemp
                     End If
                 Next
             End If
+            Catch ex As Exception
+                IntErrorCount = IntErrorCount + 1
+            End Try
 
             If IntErrorCount > 0 Then
                 objTransaction.Rollback()
