@@ -397,6 +397,7 @@ Partial Module ComMjMakeTemp
         Dim StrAryMeisaiHedInsatu1LineCnt As Integer = 0
         ReDim AryStrMainLine(StrAryMeisaiHedInsatu1LineCnt)
 
+        Try
         Do Until DrTmp.Read = False
 
             If DrTmp.HasRows Then
@@ -708,6 +709,7 @@ Partial Module ComMjMakeTemp
 
         End If
 
+        Finally
         ' The reader is closed before the print-data connection it reads from may be closed.
         DrTmp.Close()
         CmTmp.Dispose()
@@ -715,6 +717,7 @@ Partial Module ComMjMakeTemp
         If BlnDatPrtDataOpenFlg = True Then
             Call ComMjOLE.S_JetMdbCloseDataMdbPrtData()
         End If
+        End Try
 
 
         ' This is nonzero only if at least one header was built, that is, the query returned rows.
@@ -741,6 +744,11 @@ Partial Module ComMjMakeTemp
 
                 If IntTokuiEdaban <> CDbl(AryStrOrderNo(R)) _
                                                     Or R >= UBound(AryStrOrderNo) Then
+
+                    ' Row R starts the next order, so it is not counted for this one.
+                    If IntTokuiEdaban <> CDbl(AryStrOrderNo(R)) Then
+                        IntCntMeisaiPerTokusu = IntCntMeisaiPerTokusu - 1
+                    End If
 
                     StrAryMeisaiHedInsatu1LineCnt = StrAryMeisaiHedInsatu1LineCnt + 1
                     ReDim Preserve AryIntCntMeisaiPerSeikyu(StrAryMeisaiHedInsatu1LineCnt)
@@ -978,9 +986,15 @@ Partial Module ComMjMakeTemp
                             CmTrans = New OleDbCommand(AryStrMainLine(Idx), ComMjOLE.PubCnectTemp1)
                             CmTrans.Transaction = CmTransTemp1
 
-                            CmTrans.ExecuteNonQuery()
-                            CmTrans.Dispose()
-                            IntOkCnt = IntOkCnt + 1
+                            Try
+                                CmTrans.ExecuteNonQuery()
+                                IntOkCnt = IntOkCnt + 1
+                            Catch ex As Exception
+                                IntErr = IntErr + 1
+                                Exit For
+                            Finally
+                                CmTrans.Dispose()
+                            End Try
 
                         End If
                     Next Idx
@@ -996,9 +1010,15 @@ Partial Module ComMjMakeTemp
                                 CmTrans = New OleDbCommand(StrInsertMeisai + AryStrLine(Idx), ComMjOLE.PubCnectTemp1)
                                 CmTrans.Transaction = CmTransTemp1
 
-                                CmTrans.ExecuteNonQuery()
-                                CmTrans.Dispose()
-                                IntOkCnt = IntOkCnt + 1
+                                Try
+                                    CmTrans.ExecuteNonQuery()
+                                    IntOkCnt = IntOkCnt + 1
+                                Catch ex As Exception
+                                    IntErr = IntErr + 1
+                                    Exit For
+                                Finally
+                                    CmTrans.Dispose()
+                                End Try
 
                             End If
                         Next Idx
