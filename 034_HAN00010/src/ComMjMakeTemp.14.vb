@@ -1331,7 +1331,7 @@ Partial Module ComMjMakeTemp
                     ' P_GetNumRoundUp. The result is written as MaxPages on every row of the
                     ' group. IntMainLine counts groups from 1 in the order they appear.
                     IntArrayIkkatsuMeisaiCnt(IntMainLine) = MjComStringProc.P_GetNumRoundUp _
-                        (IntCutLine.ToString, _
+                        (If(IntCount <> CDbl(StrArrayIkkatsuBillCdSub(IntCnt)), IntCutLine - 1, IntCutLine).ToString, _
                          CStr(IntLineMaxAll))
                     IntCount = CInt(StrArrayIkkatsuBillCdSub(IntCnt))
                     IntCutLine = 1
@@ -1726,11 +1726,11 @@ Partial Module ComMjMakeTemp
 
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuPrice(IntCntMain) & "', "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuSuuryou(IntCntMain) & "', "
-                StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuTANI(IntCntMain) & "', "
+                StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & MjComStringProc.P_GetForDbSetString(StrArrayIkkatsuTANI(IntCntMain)) & "', "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuBuhinMny(IntCntMain) & "', "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuGijutsuMny(IntCntMain) & "', "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuShohiMny(IntCntMain) & "', "
-                StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & StrArrayIkkatsuTax(IntCntMain) & "', "
+                StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "'" & MjComStringProc.P_GetForDbSetString(StrArrayIkkatsuTax(IntCntMain)) & "', "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & CStr(IntPageNo) & ", "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & CStr(IntArrayIkkatsuMeisaiCnt(IntMainLine)) & ", "
                 StrSqlValuesSub(IntCnt) = StrSqlValuesSub(IntCnt) & "" & CStr(DblArrayIkkatsuKazeiMny(IntCntMain)) & ", "
@@ -1784,13 +1784,14 @@ Partial Module ComMjMakeTemp
 
 
             ' Header rows are inserted before detail rows, all in the same transaction.
+            Try
             For IntCnt = 1 To UBound(StrSqlValuesMain)
                 If Trim(StrSqlValuesMain(IntCnt) & Space(1)) <> vbNullString Then
                     '            ■一括用
                     sCmdMain = New OleDbCommand(StrSqlInsertMain & StrSqlValuesMain(IntCnt), ComMjOLE.PubCnectTemp1)
                     sCmdMain.Transaction = sWork2
-                    ' Nothing here catches an exception from ExecuteNonQuery; it leaves the
-                    ' function before Commit.
+                    ' An exception from ExecuteNonQuery rolls the transaction back, closes a temp
+                    ' database opened here, and leaves the function before Commit.
                     sCmdMain.ExecuteNonQuery()
                     sCmdMain.Dispose()
                     IntRegNum = IntRegNum + 1
@@ -1808,6 +1809,13 @@ Partial Module ComMjMakeTemp
                     End If
                 Next
             End If
+            Catch
+                sWork2.Rollback()
+                If BlnOpenFlg = True Then
+                    Call ComMjOLE.S_JetMdbCloseTempMdb1()
+                End If
+                Throw
+            End Try
 
             If IntRtnErr > 0 Then
                 sWork2.Rollback()
