@@ -328,10 +328,14 @@ Partial Module ComMjMakeTemp
             ' Both print tables are emptied before the read, so a run that finds no customers
             ' leaves them empty. A failed clear stops before anything is read.
             Call ComMjMsgBox.S_MsgBox("TmpRptHANA4WPMain DELETE 失敗 処理を中止します。", "S", 1)
+            adoRcdReadTemp.Close()
+            adoCmdReadTemp.Dispose()
             Exit Function
         End If
         If ComMjOLE.P_JetTempMdb1TableDelete("TmpRptHANA4WPSub") = False Then
             Call ComMjMsgBox.S_MsgBox("TmpRptHANA4WPSub DELETE 失敗 処理を中止します。", "S", 1)
+            adoRcdReadTemp.Close()
+            adoCmdReadTemp.Dispose()
             Exit Function
         End If
 
