@@ -144,10 +144,16 @@ Partial Module ComMjMakeTemp
         If InBlnTempDelete Then
             If P_JetTempMdb1TableDelete("TmpRptHANA4WPMain") = False Then
                 S_MsgBox("TmpRptHANA4WPMain DELETE 失敗 処理を中止します。", "S", 1)
+                If R_BlnTmpMdb1Kokai Then
+                    S_JetMdbCloseTempMdb1()
+                End If
                 GoTo Inta
             End If
             If P_JetTempMdb1TableDelete("TmpRptHANA4WPSub") = False Then
                 S_MsgBox("TmpRptHANA4WPSub DELETE 失敗 処理を中止します。", "S", 1)
+                If R_BlnTmpMdb1Kokai Then
+                    S_JetMdbCloseTempMdb1()
+                End If
                 GoTo Inta
             End If
 
@@ -514,6 +520,7 @@ Partial Module ComMjMakeTemp
         R_Si2Cnt = 0
         ReDim ObjstrDat2(ObjintDat2Cnt)
 
+        Try
         Do While R_CmbDataReader.Read
             If R_CmbDataReader.HasRows Then
 
@@ -649,7 +656,7 @@ Partial Module ComMjMakeTemp
                             R_StrWork = R_StrWork & "-" & Trim(R_CmbDataReader.Item("RuibetsuNo").ToString & Space(1))
                         End If
                     End If
-                    R_StrSqlValues &= "'" & R_StrWork & "', "
+                    R_StrSqlValues &= "'" & P_GetForDbSetString(R_StrWork) & "', "
 
                     ' The era comes from P_TransComboConst_Gengo, or is a single space when empty.
                     ' Year and month each get two leading spaces before P_GetStringRight with
@@ -892,7 +899,11 @@ Partial Module ComMjMakeTemp
                             R_StrWork = R_StrWork & "-車CD=" & P_NumFormatVB(Trim(R_CmbDataReader.Item("CustomerCarId").ToString & Space(1)), "000000")
                         End If
                     End If
-                    R_StrSqlValues &= R_CmbDataReader.Item("CustomerCarId").ToString & ", "
+                    If IsNumeric(Trim(R_CmbDataReader.Item("CustomerCarId").ToString & Space(1))) Then
+                        R_StrSqlValues &= Trim(R_CmbDataReader.Item("CustomerCarId").ToString & Space(1)) & ", "
+                    Else
+                        R_StrSqlValues &= "0, "
+                    End If
 
                     R_StrSqlValues &= "'" & P_GetForDbSetString(R_CmbDataReader.Item("Notes").ToString) & "', "
 
@@ -1169,6 +1180,14 @@ Partial Module ComMjMakeTemp
             End If  'カーソルのレコードが有ればここまで Loop
 
         Loop
+        Catch
+            R_CmbDataReader.Close()
+            R_CmdOLE.Dispose()
+            If R_BlnTmpMdb1Kokai Then
+                S_JetMdbCloseTempMdb1()
+            End If
+            Throw
+        End Try
 
         '全データ取得//////////////////////
         R_CmbDataReader.Close()
@@ -1179,6 +1198,9 @@ Partial Module ComMjMakeTemp
         ' Tables cleared above stay empty.
         If R_Cnt = 0 Then
             S_MsgBox("このデータには有効な明細データがありません。 処理を中止します。", "S", 1)
+            If R_BlnTmpMdb1Kokai Then
+                S_JetMdbCloseTempMdb1()
+            End If
             GoTo Inta
         Else
             '最大行数で割り切れなければ補正
@@ -1220,7 +1242,8 @@ Partial Module ComMjMakeTemp
             Next
 
             ' All inserts share one ReadCommitted transaction on the temp connection. The header
-            ' insert alone makes R_IntRecordCnt at least 1, so a run that gets this far commits.
+            ' insert alone makes R_IntRecordCnt at least 1, so a run that gets this far without a
+            ' failed insert commits.
             R_tranDat4 = PubCnectTemp1.BeginTransaction(IsolationLevel.ReadCommitted)
             R_IntErr = 0
             R_IntRecordCnt = 0
@@ -1228,7 +1251,11 @@ Partial Module ComMjMakeTemp
                             R_StrSqlColumns & R_StrSqlValues, PubCnectTemp1)
             R_CmdOLEWrite.Transaction = R_tranDat4
 
-            R_CmdOLEWrite.ExecuteNonQuery()
+            Try
+                R_CmdOLEWrite.ExecuteNonQuery()
+            Catch
+                R_IntErr += 1
+            End Try
             R_CmdOLEWrite.Dispose()
             R_IntRecordCnt += 1
             If R_IntErr = 0 Then
@@ -1239,7 +1266,11 @@ Partial Module ComMjMakeTemp
                         R_StrSqlColumns2 & ObjstrDat2(R_Si2), PubCnectTemp1)
                         R_CmdOLEWrite.Transaction = R_tranDat4
 
-                        R_CmdOLEWrite.ExecuteNonQuery()
+                        Try
+                            R_CmdOLEWrite.ExecuteNonQuery()
+                        Catch
+                            R_IntErr += 1
+                        End Try
                         R_CmdOLEWrite.Dispose()
                         R_IntRecordCnt += 1
                     End If
