@@ -213,6 +213,9 @@ Partial Module ComMjMakeTemp
                 s_msgbox_kbn = "S"
                 s_msgbox_rtn = 1
                 S_MsgBox(s_msgbox_msg, s_msgbox_kbn, s_msgbox_rtn)
+                If blnConnectionOpen = True Then
+                    S_JetMdbCloseTempMdb1()
+                End If
                 GoTo PROC_EXIT
             End If
 
@@ -221,6 +224,9 @@ Partial Module ComMjMakeTemp
                 s_msgbox_kbn = "S"
                 s_msgbox_rtn = 1
                 S_MsgBox(s_msgbox_msg, s_msgbox_kbn, s_msgbox_rtn)
+                If blnConnectionOpen = True Then
+                    S_JetMdbCloseTempMdb1()
+                End If
                 GoTo PROC_EXIT
             End If
 
@@ -354,6 +360,7 @@ Partial Module ComMjMakeTemp
 
 
         '該当データを取得
+        Try
         cmdOLEDB2 = New System.Data.OleDb.OleDbCommand(strNewSQL, PubCnDat)
         '該当データを取得
         rdOLEDB = cmdOLEDB2.ExecuteReader
@@ -1184,6 +1191,9 @@ NO_BILLING_DRAW:
             s_msgbox_kbn = "S"
             s_msgbox_rtn = 1
             S_MsgBox(s_msgbox_msg, s_msgbox_kbn, s_msgbox_rtn)
+            If blnConnectionOpen = True Then
+                S_JetMdbCloseTempMdb1()
+            End If
 
         Else
             '2009/01/07
@@ -1284,6 +1294,25 @@ NO_BILLING_DRAW:
                 S_JetMdbCloseTempMdb1()
             End If
         End If
+        Catch
+            If cnTrans IsNot Nothing AndAlso cnTrans.Connection IsNot Nothing Then
+                cnTrans.Rollback()
+            End If
+            If blnConnectionOpen = True Then
+                S_JetMdbCloseTempMdb1()
+            End If
+            Throw
+        Finally
+            If cmd IsNot Nothing Then
+                cmd.Dispose()
+            End If
+            If rdOLEDB IsNot Nothing AndAlso Not rdOLEDB.IsClosed Then
+                rdOLEDB.Close()
+            End If
+            If cmdOLEDB2 IsNot Nothing Then
+                cmdOLEDB2.Dispose()
+            End If
+        End Try
 
 PROC_EXIT:
 
