@@ -1324,13 +1324,18 @@ Partial Module ComMjMakeTemp
                     WW_Hantei1 = CInt(WW_ArrayMemberMem(WW_Cnt))
                 End If
 
-                If Not (WW_Hantei1 = CDbl(WW_ArrayMemberMem(WW_Cnt))) Or WW_Cnt >= UBound(WW_ArrayMemberMem) Then
-                    WW_ArrayProcMemCnt(WW_ReccntMax) = P_GetNumRoundUp(WW_PrintCnt.ToString, CStr(WW_IntMaxLine))
+                If Not (WW_Hantei1 = CDbl(WW_ArrayMemberMem(WW_Cnt))) Then
+                    WW_ArrayProcMemCnt(WW_ReccntMax) = GetIkkatsuPageCount(WW_PrintCnt - 1, WW_IntMaxLine, WW_IntMaxLine2)
 
                     WW_Hantei1 = CInt(WW_ArrayMemberMem(WW_Cnt))
                     WW_PrintCnt = 1
                     WW_ReccntMax = WW_ReccntMax + 1
 
+                End If
+
+                If WW_Cnt >= UBound(WW_ArrayMemberMem) Then
+                    WW_ArrayProcMemCnt(WW_ReccntMax) = GetIkkatsuPageCount(WW_PrintCnt, WW_IntMaxLine, WW_IntMaxLine2)
+                    WW_ReccntMax = WW_ReccntMax + 1
                 End If
             Next
 
@@ -1788,6 +1793,14 @@ Partial Module ComMjMakeTemp
         End If
 SKIP:
 
+    End Function
+
+    '''<summary>明細行数から頁数を求める（1頁目と2頁目以降の行数）</summary>
+    Private Function GetIkkatsuPageCount(ByVal InIntRows As Integer, ByVal InIntFirst As Integer, ByVal InIntNext As Integer) As Integer
+        If InIntRows <= InIntFirst Then
+            Return 1
+        End If
+        Return 1 + CInt(P_GetNumRoundUp((InIntRows - InIntFirst).ToString, CStr(InIntNext)))
     End Function
 
 End Module
