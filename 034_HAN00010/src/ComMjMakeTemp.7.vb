@@ -1079,6 +1079,7 @@ PalaTorihikis:
             '   一時ファイル書込み
             StertTransErr = 0
             IntRecCount = 0
+            Try
             '請求書メイン
             For IntI = 1 To UBound(StrInSQLs)
                 ' Empty tails, such as slot 0, are skipped. IntRecCount counts only the rows
@@ -1104,6 +1105,9 @@ PalaTorihikis:
                     End If
                 Next
             End If
+            Catch ex As Exception
+                StertTransErr = 1
+            End Try
             If StertTransErr > 0 Then
                 CmPubCnectTemp.Rollback()
             ElseIf IntRecCount > 0 Then
