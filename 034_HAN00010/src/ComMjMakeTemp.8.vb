@@ -357,7 +357,7 @@ Partial Module ComMjMakeTemp
         Do While CnRs.Read()
             If CnRs.HasRows Then
                 '   ブレイクしたらメインのレコードをセットする（最初のＲＥＣは除く)
-                If intOldOrderNo <> CType(CnRs.Item("OrderNo").ToString(), Integer) Then
+                If intOldOrderNo <> CType(CnRs.Item("OrderNoM").ToString(), Integer) Then
                     ' An empty slot 0 means no header has been loaded yet (the first row), so
                     ' nothing is emitted.
                     If Trim(ArrSplitHead(0) & Space(1)) <> "" Then
@@ -408,7 +408,7 @@ Partial Module ComMjMakeTemp
                     End If
 
                     '次のOrderNoをセットする
-                    intOldOrderNo = CType(CnRs.Item("OrderNo").ToString(), Integer)
+                    intOldOrderNo = CType(CnRs.Item("OrderNoM").ToString(), Integer)
 
                     ' Cleared for each order so that one order's totals cannot carry over into the
                     ' next header.
@@ -694,6 +694,9 @@ Partial Module ComMjMakeTemp
                 If intOldOrderNo <> arrDbSortJun(intListPage2) Or intListPage2 >= UBound(arrDbSortJun) Then
                     intSQLRecMax = intSQLRecMax + 1
                     ReDim Preserve arrIntListPages(intSQLRecMax)
+                    If intOldOrderNo <> arrDbSortJun(intListPage2) Then
+                        intListSu = intListSu - 1
+                    End If
                     arrIntListPages(intSQLRecMax) = P_GetNumRoundUp(intListSu.ToString, intInputRecordMaxYoko2)
                     intOldOrderNo = CInt(arrDbSortJun(intListPage2))
                     intListSu = 1
@@ -892,9 +895,15 @@ Partial Module ComMjMakeTemp
                         '   Insert SQL実行
                         obc = New System.Data.OleDb.OleDbCommand(arrUpdateSQLMain(intIndex), PubCnectTemp1)
                         obc.Transaction = myTrans
-                        obc.ExecuteNonQuery()
-                        obc.Dispose()
-                        intInsCnt = intInsCnt + 1
+                        Try
+                            obc.ExecuteNonQuery()
+                            intInsCnt = intInsCnt + 1
+                        Catch ex As Exception
+                            intErrCnt = intErrCnt + 1
+                            Exit For
+                        Finally
+                            obc.Dispose()
+                        End Try
                     End If
                 Next
 
@@ -905,9 +914,15 @@ Partial Module ComMjMakeTemp
                             '   Insert SQL実行
                             obcMain = New System.Data.OleDb.OleDbCommand(StrInto1 & arrUpdateSQL(intIndex), PubCnectTemp1)
                             obcMain.Transaction = myTrans
-                            obcMain.ExecuteNonQuery()
-                            obcMain.Dispose()
-                            intInsCnt = intInsCnt + 1
+                            Try
+                                obcMain.ExecuteNonQuery()
+                                intInsCnt = intInsCnt + 1
+                            Catch ex As Exception
+                                intErrCnt = intErrCnt + 1
+                                Exit For
+                            Finally
+                                obcMain.Dispose()
+                            End Try
                         End If
                     Next
                 End If
@@ -928,10 +943,10 @@ Partial Module ComMjMakeTemp
                     End If
                 End If
 
-                If IntTmpMdb1Open = True Then
-                    S_JetMdbCloseTempMdb1()
-                End If
+            End If
 
+            If IntTmpMdb1Open = True Then
+                S_JetMdbCloseTempMdb1()
             End If
 
         End If
