@@ -276,10 +276,15 @@ Partial Module ComMjMakeTemp
 
 
         Cm = New OleDbCommand(LstrSql, PubCnDat)
-        ' A non-numeric order number throws here. This line is outside the Try, so the message box
-        ' is not shown and the exception reaches the caller.
-        Cm.Parameters.AddWithValue("?", CDbl(InStrOrderNo))
-        Rd = Cm.ExecuteReader()
+        ' A non-numeric order number throws here. This line is outside the reading Try, so the message box
+        ' is not shown and the exception reaches the caller once the command is disposed.
+        Try
+            Cm.Parameters.AddWithValue("?", CDbl(InStrOrderNo))
+            Rd = Cm.ExecuteReader()
+        Catch
+            Cm.Dispose()
+            Throw
+        End Try
         LDblCalcTotal = 0
 
         Try
@@ -363,9 +368,17 @@ Partial Module ComMjMakeTemp
             Loop
         Catch ex As Exception
             strFormat = ex.Message.ToString & vbCrLf & "P_GetFullMemberForIkkatsu ERR"
-            ' On a read error the rows gathered so far are kept and returned. The count reflects
-            ' only those rows.
+            ' On a read error no rows are returned and the count is 0.
             Call S_MsgBox(strFormat, "S", 1)
+            Rd.Close()      'クローズ
+            Cm.Dispose()    'リソース解放
+            ReDim OutStrMem(0)
+            ReDim OutStrPrice(0)
+            ReDim OutStrSuryo(0)
+            ReDim OutStrUnit(0)
+            ReDim OutStrTotalPrice(0)
+            ReDim OutStrTax(0)
+            Exit Function
         End Try
         Rd.Close()      'クローズ
         Cm.Dispose()    'リソース解放
