@@ -27,6 +27,15 @@ Public Class ComRptDtOrderLine
         ' Turns the viewer toolbar back on; ReportStart turned it off while the report is
         ' generated.
         ComRptDtOrderLineForm.Viewer1.Toolbar.Enabled = True
+        Dim objReader As OleDbDataReader = TryCast(DataSource, OleDbDataReader)
+        If objReader IsNot Nothing Then
+            objReader.Close()
+        End If
+        If Objm_cnn IsNot Nothing Then
+            Objm_cnn.Close()
+            Objm_cnn.Dispose()
+            Objm_cnn = Nothing
+        End If
     End Sub
 
     '------------------------------------------------------------------------------------------------------------------
