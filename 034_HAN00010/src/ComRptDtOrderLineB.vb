@@ -12,6 +12,14 @@ Public Class ComRptDtOrderLineB
         'プレビュー画面にツールバーを表示する
         ComRptDtOrderLineCForm.Viewer1.Toolbar.Enabled = True
 
+        'データリーダーとコネクションを閉じる
+        If TypeOf Me.DataSource Is System.Data.OleDb.OleDbDataReader Then
+            CType(Me.DataSource, System.Data.OleDb.OleDbDataReader).Close()
+        End If
+        If Not Objm_cnn Is Nothing Then
+            Objm_cnn.Close()
+        End If
+
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
