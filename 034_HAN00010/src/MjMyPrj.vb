@@ -209,7 +209,7 @@ Module MjMyPrj
         If PubBlnOpenModePostNo = False Then
             If Not P_JetMdbOpenPostNoMDB() Then
                 Call ComMjMsgBox.S_MsgBox("データベースOPENエラー" & vbCrLf & "処理を中止します。", "S", 1)
-                Exit Sub
+                GoTo SUB_EXIT
             End If
             ObjblnPostNoMdbMyOpen = True
         End If
@@ -452,7 +452,11 @@ SUB_END:
                 strAssemblyVersion = AssemblyVersion.Major & "." & AssemblyVersion.Minor & "." & AssemblyVersion.Build & "." & AssemblyVersion.Revision
 
                 Dispstr = "(製品名)"
-                Dispstr = Dispstr & Space(5) & PubStrMyAppTitle(PubIntJobModeHAN00010) & Space(4) & strProductName1 & vbCrLf & vbCrLf
+                If PubIntJobModeHAN00010 <= UBound(PubStrMyAppTitle) Then
+                    Dispstr = Dispstr & Space(5) & PubStrMyAppTitle(PubIntJobModeHAN00010) & Space(4) & strProductName1 & vbCrLf & vbCrLf
+                Else
+                    Dispstr = Dispstr & Space(5) & PubStrSeihinNmJ1 & PubStrSeihinNmJ2 & Space(4) & strProductName1 & vbCrLf & vbCrLf
+                End If
                 Dispstr = Dispstr & "(開発・販売・著作)"
                 Dispstr = Dispstr & Space(5) & "　ワイズソフト有限会社" & Space(4) & strProductName2 & vbCrLf & vbCrLf
                 Dispstr = Dispstr & "(File Version)"
@@ -812,10 +816,11 @@ SUB_END:
         End If
 
         If UBound(arysplit) >= 22 Then
-            ' Field 22 goes through CInt without an IsNumeric check, so blank or non-numeric text
-            ' throws here.
-            frm_Main.CmbNyukinKbn.SelectedIndex = P_SearchComboCode(CInt(Trim(arysplit(22) & "")), _
-                                                                    frm_Main.CmbNyukinKbn)
+            ' A blank or non-numeric field 22 leaves the payment combo as it was.
+            If IsNumeric(Trim(arysplit(22) & "")) Then
+                frm_Main.CmbNyukinKbn.SelectedIndex = P_SearchComboCode(CInt(Trim(arysplit(22) & "")), _
+                                                                        frm_Main.CmbNyukinKbn)
+            End If
         Else
             frm_Main.txtBillShimeDay.Text = "0"
         End If
