@@ -205,9 +205,9 @@ Public Class frmSelectRptHHK
 
         ' The default button is 1-based. For example, a value of 3 focuses Btn03, and values above
         ' 12 focus nothing.
-        If UBound(ObjButton) >= (MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1) Then
-            If ObjButton(MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1).Visible = True Then
-                ObjButton(MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1).Focus()
+        If MjMyPrj.PubIntFrmSelectRptHHKDefButtton >= 1 AndAlso UBound(ObjButton) >= (MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1) Then
+            If Trim(ObjButton(MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1).Text & "") <> "" Then
+                Me.ActiveControl = ObjButton(MjMyPrj.PubIntFrmSelectRptHHKDefButtton - 1)
             End If
         End If
 
