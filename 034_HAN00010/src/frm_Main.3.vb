@@ -185,7 +185,7 @@ Partial Public Class frm_Main
                 lblTotalGijutsu.Visible = False
                 lblTotalGijutsuGenka.Visible = False
                 lblTotalGijutsuLabel.Visible = False
-                lblTotalGijutsuGenka.Visible = False
+                lblTotalGijutsuGenkaLabel.Visible = False
                 lblTotalBuhin.Visible = False
                 lblTotalBuhinGenka.Visible = False
                 lblTotalBuhinLabel.Visible = False
