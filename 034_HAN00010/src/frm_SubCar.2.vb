@@ -97,12 +97,12 @@ Partial Friend Class frm_SubCar
 
         If PubIntControl1 = 0 Then   '' デフォルトコール
             If P_DataCheck() = False Then
-                ' Cancelling keeps the dialog open so the input can be corrected. Only a failed
-                ' check prevents closing.
+                ' Cancelling keeps the dialog open so the input can be corrected. A failed
+                ' check or a failed save prevents closing.
                 e.Cancel = True
             Else
                 If P_Update() = False Then
-
+                    e.Cancel = True
                 End If
             End If
         Else                                            ''その他
