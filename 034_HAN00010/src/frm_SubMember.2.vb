@@ -157,9 +157,10 @@ Partial Public Class frm_SubMember
                 Exit Sub
             End If
 
-            ' A failed save shows a message but does not set e.Cancel, so the window still closes.
+            ' A failed save shows a message and cancels the close.
             If Not P_Update() Then
                 Call ComMjMsgBox.S_MsgBox("設定値の保存に失敗しました。", "S", 1)
+                e.Cancel = True
                 Exit Sub
             End If
 
