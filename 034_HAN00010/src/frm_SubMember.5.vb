@@ -218,6 +218,7 @@ Partial Public Class frm_SubMember
         'データDB接続
         ObjCmdDat = New OleDb.OleDbCommand(strSql1 & strSql2 & StrSql4 & strSql3, PubCnDat)
         ObjAdoDtr = ObjCmdDat.ExecuteReader
+        Try
         If InIntStartRow = 0 Then
             IntRow = 0
             '行数の追加()
@@ -344,6 +345,7 @@ Partial Public Class frm_SubMember
 
         Loop
 
+        Finally
         ' The reader is closed before the connection, because a Jet connection with an open reader
         ' cannot be closed cleanly.
         ObjAdoDtr.Close()
@@ -354,6 +356,7 @@ Partial Public Class frm_SubMember
         If BlnOpenMode Then
             S_JetMdbCloseDataMdb()    '----- データベース CLOSE -----
         End If
+        End Try
 
         ' S_ReCalc runs once, after every template row is in place, not once per row.
         S_ReCalc()
