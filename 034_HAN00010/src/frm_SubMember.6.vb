@@ -51,7 +51,7 @@ Partial Public Class frm_SubMember
     Private Function P_DataCheck() As Boolean
 
         Dim intSpdRowPos As Integer = Nothing               ' スプレッド行ポジション
-        Dim strErrMsg(8) As String                          ' 表示用エラーメッセージ
+        Dim strErrMsg(9) As String                          ' 表示用エラーメッセージ
         Dim intRtn As Integer = Nothing                     ' スプレッド行ポジション
         ' The result stays False unless every check passes and the end is reached.
         P_DataCheck = False                                 ' 関数名はエラー
@@ -90,7 +90,7 @@ Partial Public Class frm_SubMember
             FpSpread1.ActiveSheet.Cells(intSpdRowPos, 8).BackColor = System.Drawing.Color.White
             If IsNumeric(FpSpread1.ActiveSheet.Cells(intSpdRowPos, 8).Value) = False Then
                 FpSpread1.ActiveSheet.Cells(intSpdRowPos, 8).BackColor = System.Drawing.Color.Red
-                If strErrMsg(2) = "" Then strErrMsg(2) = "原価は数値を設定して下さい。"
+                If strErrMsg(9) = "" Then strErrMsg(9) = "原価は数値を設定して下さい。"
                 FpSpread1.ActiveSheet.ActiveRowIndex = intSpdRowPos
                 FpSpread1.ActiveSheet.ActiveColumnIndex = 8
             End If
@@ -107,6 +107,7 @@ Partial Public Class frm_SubMember
             '値引の場合に品目ID以外は０
             If IsNumeric(Trim(FpSpread1.ActiveSheet.Cells(intSpdRowPos, 2).Value & Space(1))) And _
                IsNumeric(FpSpread1.ActiveSheet.Cells(intSpdRowPos, 7).Value) And _
+               IsNumeric(FpSpread1.ActiveSheet.Cells(intSpdRowPos, 8).Value) And _
                IsNumeric(FpSpread1.ActiveSheet.Cells(intSpdRowPos, 9).Value) Then
                 ' Item ID 2000000000 marks a discount row. Such a row needs a negative price, a
                 ' quantity of exactly 1 and a cost of 0. For example, price -500, quantity 1 and
