@@ -386,7 +386,7 @@ Public Class frm_SubNyukin
                 ' A new row is added only when a non-zero amount is left in the last row, so at
                 ' most one blank row exists at the end.
                 If Trim(Me.FpSpread1.ActiveSheet.Cells(e.Row, ObjSpd.NyukinGaku).Value & Space(1)) <> "0" Then
-                    If Me.FpSpread1.ActiveSheet.RowCount - 1 = e.Row Then
+                    If Me.FpSpread1.ActiveSheet.RowCount - 1 = e.Row And ObjBlnDataCheckNeed = True Then
                         '
                         '--入金額プロパティが 0 or Null以外で 次行が存在しない場合、追加(→この場合、最終行のみ可とする)
                         '
@@ -600,7 +600,7 @@ Public Class frm_SubNyukin
         Me.FpSpread1.ActiveSheet.Columns(ObjSpd.NyukinKbnOld).TabStop = False
         Me.FpSpread1.ActiveSheet.Columns(ObjSpd.BlcNo).TabStop = False
         Me.FpSpread1.ActiveSheet.Columns(ObjSpd.CreateDay).TabStop = False
-        Me.FpSpread1.ActiveSheet.Columns(ObjSpd.CreateUser).CellType = textReadOnlyObj
+        Me.FpSpread1.ActiveSheet.Columns(ObjSpd.CreateUser).TabStop = False
 
         '----ヘッダ及びシートコーナーの色と、グラディエーションの設定
         gc1 = New FarPoint.Win.Spread.CellType.GradientHeaderRenderer(SystemColors.ControlDark, SystemColors.ControlLightLight, Color.FromArgb(255, 80, 0), Color.FromArgb(255, 200, 0), System.Drawing.Drawing2D.LinearGradientMode.Vertical)
