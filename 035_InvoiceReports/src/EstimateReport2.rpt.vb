@@ -21,6 +21,8 @@ Imports MjComModule.MjComJrSvr
 Partial Public Class EstimateReport2
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
+    Private ObjFontDescription As Font
+
 #Region "PageHeader_Format "
     Private Sub PageHeader_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageHeader.Format
 
@@ -336,7 +338,10 @@ Partial Public Class EstimateReport2
         End If
         ObjIntLineCnt = ObjIntLineCnt + 1
 
-        DescriptionBox.Font = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        If ObjFontDescription Is Nothing Then
+            ObjFontDescription = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        End If
+        DescriptionBox.Font = ObjFontDescription
 
         ' The demo banner is repeated as a thin strip on every detail row.
         If PubBlnDemo Then
