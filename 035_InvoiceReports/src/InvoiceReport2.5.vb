@@ -48,7 +48,7 @@ Partial Public Class InvoiceReport2
                 Me.lblReportTypeInfo.Text = "DU-01"
             Case Else '請求書
                 Me.lblTitle.Text = "御請求書"
-                Me.lblTitle.Text = ""
+                Me.lblReportTypeInfo.Text = ""
         End Select
 
         ' Geometry is set before visibility is chosen, so demo and expired-licence banners share
