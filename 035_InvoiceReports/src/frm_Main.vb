@@ -322,10 +322,11 @@ Public Class frm_Main
         WindowState = FormWindowState.Maximized
         'ボタンのツールヒントが表示されない不具合に対して
         On Error Resume Next
-        ' On Error Resume Next stays in force for the rest of Load. An error raised in any later
-        ' statement, including inside S_MakeReortView, is skipped and execution continues.
+        ' On Error Resume Next covers only the tooltip line below. Errors raised in later
+        ' statements, including inside S_MakeReortView, are not skipped.
         Viewer1.Toolbar.Tools(2).ToolTip = "F5:印刷"
         '対応完了
+        On Error GoTo 0
         ComMjVariable.PubStrDefaultPrinter = MjComPrinter.P_PrinterGetUsing
         ObjBlnWakutsuki = False
         ' Only these twelve report types are accepted. 121/122/124 and 221/222/224 never use the
