@@ -9,6 +9,15 @@ Public Class ComRptUrikakeDataLine
 
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ComRptUrikakeDataLineForm.Viewer1.Toolbar.Enabled = True
+        Dim objReader As OleDb.OleDbDataReader = TryCast(Me.DataSource, OleDb.OleDbDataReader)
+        If objReader IsNot Nothing AndAlso Not objReader.IsClosed Then
+            objReader.Close()
+        End If
+        If Obj_m_cnn IsNot Nothing Then
+            Obj_m_cnn.Close()
+            Obj_m_cnn.Dispose()
+            Obj_m_cnn = Nothing
+        End If
     End Sub
 
     Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
@@ -121,7 +130,7 @@ Public Class ComRptUrikakeDataLine
         If intCount = 0 Then
             lblSelectString.Text = vbNewLine & "　　抽出条件無"
         Else
-            lblSelectString.Text = "<抽出条件無>"
+            lblSelectString.Text = "<抽出条件>"
 
             For i = 0 To UBound(strArr)
                 If Trim(strArr(i) & "") <> "" Then
