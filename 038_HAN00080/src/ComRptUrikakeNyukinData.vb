@@ -17,6 +17,8 @@ Public Class ComRptUrikakeNyukinData
     Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         '　プレビュー画面で印刷ボタン押下でダイアログを表示
         ComRptUrikakeNyukinDataForm.Viewer1.Toolbar.Enabled = True
+        If TypeOf Me.DataSource Is OleDbDataReader Then DirectCast(Me.DataSource, OleDbDataReader).Close()
+        If Obj_m_cnn IsNot Nothing Then Obj_m_cnn.Close()
     End Sub
 
     ''' <summary>
