@@ -102,7 +102,7 @@ Partial Public Class frm_Main
         CmdDtUrikakeSub.Parameters.AddWithValue("@CustomerCd", InStrIndex)
         RsDtUrikakeSub = CmdDtUrikakeSub.ExecuteReader
         '
-        Errflg = False
+        Errflg = True
         '
         Try
             ' Only the first row is read. The query has no ORDER BY, so if a customer has several
