@@ -458,7 +458,7 @@ Public Class frmMain
                 ObjStrFileNameNew(ii) = ""
             End If
 
-            If IsNumeric(Trim$(ObjStrVerMajor(ii) & Space(1))) = False Then
+            If IsNumeric(Trim$(ObjStrVerMajorNew(ii) & Space(1))) = False Then
                 ObjStrVerMajorNew(ii) = "000"
             Else
                 ObjStrVerMajorNew(ii) = P_NumFormatVB(ObjStrVerMajorNew(ii), "000")
