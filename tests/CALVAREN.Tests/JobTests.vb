@@ -65,6 +65,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub F5_AfterAClose_ClosesTheNextDateNotTheOneClosedBefore()
+        Using b As New Billing("4")
+            Dim d As Date = Date.Today.AddMonths(-2)
+            b.AddCustomerAndSale(1, 1, New Date(d.Year, d.Month, 10).ToString("yyyy/MM/dd"), 11000)
+            b.AddCustomerAndSale(2, 2, P_LastMonth(10), 22000)
+            Dim f As frm_Pre = P_PreForm()
+            '先々月末を締める (F3 で選んだ日付)、次に表示される先月末をもう一度 F5 → F10 で締める
+            f.lblDateNext.Text = New Date(d.Year, d.Month, 1).AddMonths(1).AddDays(-1).ToString("yyyy/MM/dd")
+            S_Close(b, f)
+            Assert.Equal(Date.Today.AddDays(-Date.Today.Day).ToString("yyyy/MM/dd"), f.lblDateNext.Text)
+            S_Close(b, f)
+            Assert.True(b.Errors.Count = 0, String.Join(vbLf, b.Errors))
+            Assert.Equal(Date.Today.AddDays(-Date.Today.Day).ToString("yyyyMMdd"), b.Scalar("SELECT BillYYYYMMDD FROM TblDtOrderMain WHERE OrderNo=2").ToString())
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub F5_PrintOnly_BuildsBillButLeavesOrderUnbilled()
         Using b As New Billing("4")
             b.AddCustomerAndSale(1, 1, P_LastMonth(10), 11000)
