@@ -284,32 +284,32 @@ Partial Public Class ComFrmDtOrderLine
 
 
             '**** 合計額(技術料) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalGijutsu").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalGijutsu").ToString())) & ", "
             '**** 合計額(部品代) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalBuhin").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalBuhin").ToString())) & ", "
             '**** 合計額(その他) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalSonota").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalSonota").ToString())) & ", "
             '**** 合計額(税金・保険) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalZeiHoken").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalZeiHoken").ToString())) & ", "
             '**** 合計額(値引) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalNebiki").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalNebiki").ToString())) & ", "
 
             '**** 合計額(原価計) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalGenka").ToString() & ", "
-            ' TotalGenka goes into the row as read, but enters the cost total only when its
-            ' trimmed text is numeric. Other values add nothing.
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalGenka").ToString())) & ", "
+            ' TotalGenka goes into the row as a number (0 when empty), but enters the cost total only
+            ' when its trimmed text is numeric. Other values add nothing.
             If IsNumeric(Trim(DrDataReader.Item("TotalGenka").ToString() & "")) = True Then
                 DblWorkTotalGenka = DblWorkTotalGenka + CDbl(Trim(DrDataReader.Item("TotalGenka").ToString() & ""))
             End If
 
             '**** 原価(技術料) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalGijutsuGenka").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalGijutsuGenka").ToString())) & ", "
             '**** 原価(部品代) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalBuhinGenka").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalBuhinGenka").ToString())) & ", "
             '**** 原価(その他) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalSonotaGenka").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalSonotaGenka").ToString())) & ", "
             '**** 原価(税金・保険) ****
-            StrWorkDisp = StrWorkDisp & DrDataReader.Item("TotalZeiHokenGenka").ToString() & ", "
+            StrWorkDisp = StrWorkDisp & CStr(Val(DrDataReader.Item("TotalZeiHokenGenka").ToString())) & ", "
 
             '**** 顧客コード ****
             StrWorkDisp = StrWorkDisp & DrDataReader.Item("CustomerCd").ToString() & ", "

@@ -498,23 +498,23 @@ Partial Public Class ComFrmDtOrderLine
             DblSumTaxGaku1 = DblSumTaxGaku1 + DblWork
             DblWorkCustomerTaxGaku = DblWorkCustomerTaxGaku + DblWork
 
-            StrWork4 = StrWork4 & Dr.Item("TotalGijutsu").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalBuhin").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalSonota").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalZeiHoken").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalNebiki").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalGenka").ToString & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalGijutsu").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalBuhin").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalSonota").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalZeiHoken").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalNebiki").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalGenka").ToString)) & ", "
 
-            ' TotalGenka is written raw above but added to the totals only when numeric. The
+            ' TotalGenka is written above as a number (0 when empty) but added to the totals only when numeric. The
             ' string is converted implicitly because Option Strict is Off.
             If IsNumeric(Trim(Dr.Item("TotalGenka").ToString & "")) = True Then
                 DblSumGenka1 = DblSumGenka1 + Trim(Dr.Item("TotalGenka").ToString & "")
                 DblWorkCustomerGenka = DblWorkCustomerGenka + Trim(Dr.Item("TotalGenka").ToString & "")
             End If
-            StrWork4 = StrWork4 & Dr.Item("TotalGijutsuGenka").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalBuhinGenka").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalSonotaGenka").ToString & ", "
-            StrWork4 = StrWork4 & Dr.Item("TotalZeiHokenGenka").ToString & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalGijutsuGenka").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalBuhinGenka").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalSonotaGenka").ToString)) & ", "
+            StrWork4 = StrWork4 & CStr(Val(Dr.Item("TotalZeiHokenGenka").ToString)) & ", "
             ' CustomerCd is inserted without quotes, so it must be numeric. The same holds for
             ' WkCustomerCd in the subtotal rows.
             StrWork4 = StrWork4 & Dr.Item("CustomerCd").ToString & ", "
