@@ -713,9 +713,7 @@ Exit_Function:
 
         ' Returns 0 for Nothing, empty and all-blank text, even though blanks take up bytes;
         ' P_LenB_SPC counts them. Anything else is measured at its Shift-JIS size: ASCII and
-        ' half-width katakana count 1 byte and full-width characters 2, so 'ABあ' → 4. A prefix
-        ' made only of leading blanks therefore measures 0 in the byte-cutting helpers below until
-        ' a non-blank character joins it.
+        ' half-width katakana count 1 byte and full-width characters 2, so 'ABあ' → 4.
         P_LenB = 0
         If Trim(InString + Space(1)) = "" Then
             GoTo Exit_Function
@@ -1273,7 +1271,7 @@ Exit_Function:
         ' with 5 → 'いう' (4 bytes).
         For I = InString.Length To 1 Step -1
             WW_Str = P_GetStringMid(InString, I, 1)
-            If P_LenB(WW_Str + WW_RetTbl) > InGetSu Then
+            If P_LenB_SPC(WW_Str + WW_RetTbl) > InGetSu Then
                 Exit For
             End If
             '戻り文字の追加
