@@ -355,6 +355,9 @@ Dim LngMaxCnt As Long
 
         Exit Function
 
+    Finally
+        If CmND IsNot Nothing Then CmND.Dispose()
+        stTran.Dispose()
     End Try
 
     '----------------------------------------------------------------------
