@@ -673,9 +673,10 @@ Partial Friend Class ComFrmSetPrintImg3
                         ' The saved name is PubIntControl1 as text placed in front of the chosen
                         ' file's name. The copy goes into PubStrDataPath under that name.
                         LStrWkFileName = PubIntControl1.ToString & P_GetFileName(ObjStrFileName)
-                        Call MjComFunc.S_UpdateTblMfCarEtc("6000", ObjStrReportKey.ToString, 1, LStrWkFileName)
                         If Not P_FileCopy(ObjStrFileName, PubStrDataPath & LStrWkFileName, True) Then
                             S_MsgBox("自社名 画像ファイルの設定に失敗しました。", "S", 1)
+                        Else
+                            Call MjComFunc.S_UpdateTblMfCarEtc("6000", ObjStrReportKey.ToString, 1, LStrWkFileName)
                         End If
                     End If
                 End If
