@@ -279,8 +279,6 @@ Public Class frm_Main
                         '処理なし
                     Case "0"C To "9"C
                         '処理なし
-                    Case "`"C To "i"C
-                        '処理なし
                     Case Else
                         e.Handled = True
                 End Select
