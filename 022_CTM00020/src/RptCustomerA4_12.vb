@@ -24,6 +24,14 @@ Partial Public Class RptCustomerA4_12
 
         '印刷プレビュー用ツールバーを使用可能にする
         frm_Main.Viewer1.Toolbar.Enabled = True
+
+        'DataReaderとConnectionを閉じる
+        If TypeOf Me.DataSource Is OleDbDataReader Then
+            CType(Me.DataSource, OleDbDataReader).Close()
+        End If
+        If Not Objm_cnn Is Nothing Then
+            Objm_cnn.Close()
+        End If
     End Sub
 
     Private Sub RptCustomerA4_12_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
