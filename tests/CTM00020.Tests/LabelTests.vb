@@ -116,4 +116,27 @@ Public Class LabelTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' 呼出側のデータが無いまま A4 12面（引数 1）を開くと、シートは作られないが、プレビュー・余白変更ボタンは戻り
+    ''' 「処理中です。」は消える（画面が「処理中」のまま止まらない）。
+    ''' </summary>
+    <Fact>
+    Public Sub LabelScreenWithNoCustomersShowsItsPreviewAndMarginButton()
+        Using df As New DataFolder(0)
+            CTM00020.ComMjVariable.PubStrCtrl001 = "1"
+            CTM00020.ComMjVariable.PubStrCtrl002 = "2099/12/31"
+            CTM00020.ComMjVariable.PubStrCtrl003 = "4"
+            CTM00020.ComMjVariable.S_InitializeGlobalGetOtherPath()
+            Dim StrTemp As String = CTM00020.ComMjVariable.PubStrTmpFullName1.Replace("\", "/")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(StrTemp))
+            IO.File.Copy(IO.Path.Combine(df.Path, "TEMP", "TempDat1.mdb"), StrTemp, True)
+            Dim frm As New CTM00020.frm_Main
+            frm.Show()
+            Assert.True(frm.Viewer1.Visible)
+            Assert.True(frm.Button1.Visible)
+            Assert.Equal("", frm.lblInfo.Text)
+            frm.Hide()
+        End Using
+    End Sub
+
 End Class
