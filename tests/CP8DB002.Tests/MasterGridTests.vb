@@ -135,4 +135,14 @@ Public Class MasterGridTests
         End Using
     End Sub
 
+    ''' <summary>A mode that is not one of the listed ones: the start says so once (引数エラー 3b) and closes.</summary>
+    <Fact>
+    Public Sub UnlistedMode_ShowsItsArgumentErrorAndCloses()
+        Using data As New TestData("1", "99")
+            Dim frm As frm_Main = TestData.ShowMain()
+            Assert.Equal(New String() {"引数エラー 3b"}, data.Messages.ToArray())
+            Assert.False(frm.Visible)
+        End Using
+    End Sub
+
 End Class
