@@ -1712,12 +1712,15 @@ Public Class ComFrmDtZaikoIdouLine
             strErrBody = ExceptionErr.Message.ToString & vbCrLf & "P_PutCsvData 2 " & My.Application.Info.AssemblyName & " " & Me.Name
             strErrTitle = "S"
             Call S_MsgBox(strErrBody, strErrTitle, 1)
+            intI = -1
+            P_PutCsvData = -1
         End Try
 
         '----------------------
         'クローズ
         '----------------------
         ObjWriteFile.Close()
+        If intI < 0 Then System.IO.File.Delete(InStrPutFileName)
         ObjAdoReader.Close()
         ObjAdoCommand.Dispose()
         ProgressBar1.Value = ProgressBar1.Maximum
