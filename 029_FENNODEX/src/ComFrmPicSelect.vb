@@ -411,10 +411,13 @@ Public Class ComFrmPicSelect
             objStreamPic = New System.IO.FileStream(InStrTargetPictureName, _
                                                     System.IO.FileMode.Open, _
                                                     System.IO.FileAccess.Read)
-            ' The previous preview image is replaced here by the newly loaded picture.
+            ' The previous preview image is replaced here by the newly loaded picture, and then
+            ' disposed.
             Try
                 Using PicTmp As System.Drawing.Image = System.Drawing.Image.FromStream(objStreamPic)
+                    Dim objImgOld As System.Drawing.Image = Me.PictureBox1.Image
                     Me.PictureBox1.Image = New System.Drawing.Bitmap(PicTmp)
+                    If objImgOld IsNot Nothing Then objImgOld.Dispose()
                 End Using
             Finally
                 objStreamPic.Close()
