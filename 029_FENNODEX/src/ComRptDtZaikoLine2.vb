@@ -672,7 +672,12 @@ Public Class ComRptDtZaikoLine2
         sqlComm = New OleDb.OleDbCommand(PubStrArg0, Obj_m_cnn)                         '帳票データ取得SQL文
 
         Obj_m_cnn.Open()                                                           'ＤＢオープン
-        objDr = sqlComm.ExecuteReader()                                            '帳票データ取得
+        Try
+            objDr = sqlComm.ExecuteReader()                                        '帳票データ取得
+        Catch
+            Obj_m_cnn.Close()
+            Throw
+        End Try
         'DataSourceの設定
         Me.DataSource = objDr
         'レポートサイズ指定
