@@ -509,6 +509,8 @@ Public Class ComFrmMfShohinDtlView
             MyOleDbCommand.Dispose()
 
         Catch caught As Exception
+            If MyOleDbDataReader IsNot Nothing Then MyOleDbDataReader.Close()
+            If MyOleDbCommand IsNot Nothing Then MyOleDbCommand.Dispose()
             ' The message includes the SQL text. Any failure leaves blnOK False, so Load reports a
             ' display failure as well.
             Buff2 = caught.Message.ToString() & vbCrLf & "strSql=" & strSql
