@@ -129,4 +129,34 @@ Public Class PickTests
         End Using
     End Sub
 
+    ''' <summary>Each label's note is the product code in angle brackets and the internal name, as the product
+    ''' search's single-layout labels write it.</summary>
+    <Fact>
+    Public Sub ProductSearchF8LabelNoteIsTheCodeAndTheInternalName()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            S_SeedMasters(df)
+            dlg.OnForm = Sub(f As Form)
+                             If f.Name = "ComFrmEtcSelect" Then
+                                 CType(f.Controls.Find("Rbtn1", True)(0), RadioButton).Checked = True   'バーコード(A4 30枚)
+                                 CType(f.Controls.Find("CmdFkey10", True)(0), Button).PerformClick()
+                             ElseIf TypeOf f Is FENNODEX.ComRptShohinBarCodeForm Then
+                                 f.Close()
+                             End If
+                         End Sub
+            FENNODEX.ComMjVariable.PubStrCtrl010 = "TblMfShohin"
+            FENNODEX.ComMjVariable.PubBlnCtrl001 = True
+            Dim shn As New FENNODEX.ComFrmMfShohinLine()
+            shn.Show()
+            Application.DoEvents()
+            shn.CmdFkey1.PerformClick()
+            shn.CmdFkey8.PerformClick()
+            Application.DoEvents()
+            shn.Close()
+            Dim StrTemp As String = FENNODEX.ComMjVariable.PubStrTmpFullName1.Replace("\", "/")
+            Dim StrNotes As String = CStr(df.Scalar("SELECT Note01 || '|' || Note02 FROM TmpShohinBarCode45 WHERE SortID = 1", StrTemp))
+            Assert.Contains("<101>エンジンオイル|", StrNotes & "|")
+            Assert.Contains("<102>不凍液|", StrNotes & "|")
+        End Using
+    End Sub
+
 End Class
