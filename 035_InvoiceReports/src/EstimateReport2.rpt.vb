@@ -50,7 +50,7 @@ Partial Public Class EstimateReport2
                 lblReportTypeInfo.Text = "DH01"
             Case Else
                 lblTitle.Text = ""
-                lblTitle.Text = ""
+                lblReportTypeInfo.Text = ""
         End Select
 
         'コメント
