@@ -26,9 +26,10 @@ Module ComMjSysMng
                 buf1 = CStr(buf1 & ":" & objMo.Item("Version"))
                 P_GetWindowsVersionWMI = buf1
             Next
-            objMoc.Dispose()
-            objMos.Dispose()
         Catch ex As Exception
+        Finally
+            If Not objMoc Is Nothing Then objMoc.Dispose()
+            If Not objMos Is Nothing Then objMos.Dispose()
         End Try
 
     End Function

@@ -38,9 +38,10 @@ Public Module ComMjSysMng
                 strCaption = CStr(strCaption & ":" & mo("Version"))
                 strResult = strCaption
             Next
-            moc.Dispose()
-            mc.Dispose()
         Catch ex As Exception
+        Finally
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not mc Is Nothing Then mc.Dispose()
         End Try
 
         ' A failed lookup returns empty text unless an instance was already processed.

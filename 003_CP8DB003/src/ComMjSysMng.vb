@@ -14,10 +14,10 @@ Module ComMjSysMng
     Public Function P_GetWindowsVersionWMI() As String
         Dim strOS As String = ""               '┬Â╚(OS)
 
+        Dim objWMIService As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim objColl As System.Management.ManagementObjectCollection
         Try
-            Dim objWMIService As New System.Management.ManagementClass("Win32_OperatingSystem")
 
-            Dim objColl As System.Management.ManagementObjectCollection
             objColl = objWMIService.GetInstances()
 
             For Each obj As System.Management.ManagementObject In objColl
@@ -33,14 +33,14 @@ Module ComMjSysMng
                 strOS = strWork
             Next obj
 
-            objColl.Dispose()
-            objWMIService.Dispose()
-
         Catch ex As System.Exception
 
+        Finally
+            If Not objColl Is Nothing Then objColl.Dispose()
+            If Not objWMIService Is Nothing Then objWMIService.Dispose()
         End Try
 
-        ' Any failure, even in Dispose, is swallowed. The result stays "" when no instance was
+        ' Any failure is swallowed. The result stays "" when no instance was
         ' read.
         Return strOS
     End Function

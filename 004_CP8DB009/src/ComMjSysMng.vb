@@ -14,9 +14,10 @@ Module ComMjSysMng
         ' Stays empty if the query throws, so callers get "" instead of an exception.
         Dim ret As String = ""
         Dim wmiobjname As String
+        Dim mcWmi As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim mocItemList As System.Management.ManagementObjectCollection
         Try
-            Dim mcWmi As New System.Management.ManagementClass("Win32_OperatingSystem")
-            Dim mocItemList As System.Management.ManagementObjectCollection = mcWmi.GetInstances()
+            mocItemList = mcWmi.GetInstances()
             For Each item As System.Management.ManagementObject In mocItemList
                 wmiobjname = CType(item("Caption"), String)
                 wmiobjname = Replace(wmiobjname, "Microsoft Windows", "MsWin")
@@ -29,10 +30,11 @@ Module ComMjSysMng
                 ret = wmiobjname
 
             Next
-            mocItemList.Dispose()
-            mcWmi.Dispose()
 
         Catch ex As Exception
+        Finally
+            If Not mocItemList Is Nothing Then mocItemList.Dispose()
+            If Not mcWmi Is Nothing Then mcWmi.Dispose()
         End Try
         Return ret
 

@@ -28,11 +28,11 @@ Module ComMjSysMng
                 strVersion = strTmpVersion
             Next
 
-            objMgmts.Dispose()
-            objMgmtClass.Dispose()
-
         Catch ex As Exception
 
+        Finally
+            If Not objMgmts Is Nothing Then objMgmts.Dispose()
+            If Not objMgmtClass Is Nothing Then objMgmtClass.Dispose()
         End Try
 
         ' Empty if no instance exists or WMI throws before the first assignment.

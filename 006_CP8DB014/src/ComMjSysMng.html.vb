@@ -32,9 +32,10 @@ Module ComMjSysMng
                 P_GetWindowsVersionWMI = strVer
 
             Next
-            ManageObjs.Dispose()
-            wmi.Dispose()
         Catch ex
+        Finally
+            If Not ManageObjs Is Nothing Then ManageObjs.Dispose()
+            If Not wmi Is Nothing Then wmi.Dispose()
         End Try
 
     End Function

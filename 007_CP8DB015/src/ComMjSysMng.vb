@@ -34,9 +34,10 @@ Module ComMjSysMng
                 P_GetWindowsVersionWMI = wcaption
 
             Next
-            objCol.Dispose()
-            wmiObj.Dispose()
         Catch ex
+        Finally
+            If Not objCol Is Nothing Then objCol.Dispose()
+            If Not wmiObj Is Nothing Then wmiObj.Dispose()
         End Try
 
     End Function

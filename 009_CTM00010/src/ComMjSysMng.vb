@@ -24,10 +24,11 @@ Module ComMjSysMng
         ' an error.
         Dim wstrRet As String = ""
 
+        Dim wMn As New ManagementClass("Win32_OperatingSystem")
+        Dim wMnObj As ManagementObjectCollection
         Try
             Dim wstrTmp As String
-            Dim wMn As New ManagementClass("Win32_OperatingSystem")
-            Dim wMnObj As ManagementObjectCollection = wMn.GetInstances()
+            wMnObj = wMn.GetInstances()
 
             For Each rObj As ManagementObject In wMnObj
                 wstrTmp = CStr(rObj.Item("Caption"))
@@ -41,11 +42,11 @@ Module ComMjSysMng
                 wstrRet = wstrTmp
             Next
 
-            wMnObj.Dispose()
-            wMn.Dispose()
-
         Catch ex As Exception
 
+        Finally
+            If Not wMnObj Is Nothing Then wMnObj.Dispose()
+            If Not wMn Is Nothing Then wMn.Dispose()
         End Try
 
         Return wstrRet

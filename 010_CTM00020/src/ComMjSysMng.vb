@@ -25,10 +25,10 @@ Module ComMjSysMng
         ' Any failure inside the Try block leaves this empty text as the result.
         P_GetWindowsVersionWMI = ""
 
+        Dim wCls As Management.ManagementClass
+        Dim wCol As Management.ManagementObjectCollection
         Try
 
-            Dim wCls As Management.ManagementClass
-            Dim wCol As Management.ManagementObjectCollection
             Dim wObj As Management.ManagementObject
 
             wCls = New Management.ManagementClass("Win32_OperatingSystem")
@@ -46,11 +46,11 @@ Module ComMjSysMng
                 P_GetWindowsVersionWMI = strCaption
             Next wObj
 
-            wCol.Dispose()
-            wCls.Dispose()
-
         Catch ex As Exception
 
+        Finally
+            If Not wCol Is Nothing Then wCol.Dispose()
+            If Not wCls Is Nothing Then wCls.Dispose()
         End Try
 
     End Function

@@ -11,10 +11,11 @@ Module ComMjSysMng
         Dim _ReturnVersion As String = ""
         Dim _Hensu As String
 
+        Dim searcher As New ManagementClass("Win32_OperatingSystem")
+        Dim crf As ManagementObjectCollection
         Try
 
-            Dim searcher As New ManagementClass("Win32_OperatingSystem")
-            Dim crf As ManagementObjectCollection = searcher.GetInstances
+            crf = searcher.GetInstances
 
             For Each kanri As ManagementObject In crf
 
@@ -34,11 +35,11 @@ Module ComMjSysMng
 
             Next kanri
 
-            crf.Dispose()
-            searcher.Dispose()
-
         Catch ex As Exception
 
+        Finally
+            If Not crf Is Nothing Then crf.Dispose()
+            If Not searcher Is Nothing Then searcher.Dispose()
         End Try
 
         ' Stays empty when the query throws or yields no instances, because the exception is

@@ -35,11 +35,12 @@ Module ComMjSysMng
                 ' collection leaves it empty.
                 sVersion = wMOSCaption
             Next wMOSObject
-            wMOSCollection.Dispose()
-            wMOSWin32.Dispose()
 
         Catch ex As Exception
 
+        Finally
+            If Not wMOSCollection Is Nothing Then wMOSCollection.Dispose()
+            If Not wMOSWin32 Is Nothing Then wMOSWin32.Dispose()
         End Try
 
         'Windows OSバージョン

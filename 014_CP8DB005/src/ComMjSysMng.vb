@@ -42,11 +42,12 @@ Module ComMjSysMng
                 ' Each instance overwrites Product, so the last one returned wins.
                 Product = strOSName
             Next
-            objItems.Dispose()
 
-            objWMIService.Dispose()
         Catch exError
             '名前取得に失敗した場合
+        Finally
+            If Not objItems Is Nothing Then objItems.Dispose()
+            If Not objWMIService Is Nothing Then objWMIService.Dispose()
         End Try
 
         ' Empty if the lookup failed before any instance was read. A value read before a later

@@ -21,10 +21,10 @@ Module ComMjSysMng
 
         ' Any WMI error is swallowed, so callers get whatever was set before the error, usually
         ' "".
+        Dim oManagementClass As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim oManagementObjectCollection As System.Management.ManagementObjectCollection
         Try
             '   WindowsOS‚ÌŽæ“¾
-            Dim oManagementClass As New System.Management.ManagementClass("Win32_OperatingSystem")
-            Dim oManagementObjectCollection As System.Management.ManagementObjectCollection
             oManagementObjectCollection = oManagementClass.GetInstances
 
             For Each oMbj As System.Management.ManagementObject In oManagementObjectCollection
@@ -42,11 +42,11 @@ Module ComMjSysMng
 
             Next
 
-            oManagementObjectCollection.Dispose()
-            oManagementClass.Dispose()
-
         Catch ex As Exception
 
+        Finally
+            If Not oManagementObjectCollection Is Nothing Then oManagementObjectCollection.Dispose()
+            If Not oManagementClass Is Nothing Then oManagementClass.Dispose()
         End Try
 
         Return sRtnBf

@@ -6,11 +6,12 @@ Module ComMjSysMng
     Public Function P_GetWindowsVersionWMI() As String
         Dim s_ret As String = ""
         Dim str1 As String
+        'Win32_OperatingSystemを参照するインスタンスを生成する
+        Dim oClass As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim moc As System.Management.ManagementObjectCollection
         Try
-            'Win32_OperatingSystemを参照するインスタンスを生成する
-            Dim oClass As New System.Management.ManagementClass("Win32_OperatingSystem")
             'Win32_OperatingSystemに含まれるインスタンス（オブジェクト）を取得する
-            Dim moc As System.Management.ManagementObjectCollection = oClass.GetInstances()
+            moc = oClass.GetInstances()
             Dim mo As System.Management.ManagementObject
             For Each mo In moc
                 str1 = CType(mo("Caption"), String)
@@ -23,11 +24,12 @@ Module ComMjSysMng
                 ' one is kept.
                 s_ret = str1
             Next
-            'リソースを解放する
-            moc.Dispose()
-            oClass.Dispose()
         Catch ex As Exception
 
+        Finally
+            'リソースを解放する
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not oClass Is Nothing Then oClass.Dispose()
         End Try
         ' Stays empty when the query fails or returns no instances.
         Return s_ret

@@ -55,11 +55,11 @@ Module ComMjSysMng
 
             Next
 
-            ' Disposal runs only when no exception occurs.
-            wmiClass.Dispose()
-            wmiService.Dispose()
         Catch ex As Exception
 
+        Finally
+            If Not wmiClass Is Nothing Then wmiClass.Dispose()
+            If Not wmiService Is Nothing Then wmiService.Dispose()
         End Try
 
     End Function

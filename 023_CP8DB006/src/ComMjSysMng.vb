@@ -32,10 +32,11 @@ Module ComMjSysMng
                 S_Version = strOsVersion
             Next
 
-            objInstances.Dispose()
-            objClass.Dispose()
         Catch ex As Exception
 
+        Finally
+            If Not objInstances Is Nothing Then objInstances.Dispose()
+            If Not objClass Is Nothing Then objClass.Dispose()
         End Try
 
         Return S_Version

@@ -13,9 +13,10 @@ Module ComMjSysMng
         ' Stays empty if the query throws or returns no instance.
         P_GetWindowsVersionWMI = ""
         Dim strwork As String = ""
+        Dim c As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim moc As System.Management.ManagementObjectCollection
         Try
-            Dim c As New System.Management.ManagementClass("Win32_OperatingSystem")
-            Dim moc As System.Management.ManagementObjectCollection = c.GetInstances()
+            moc = c.GetInstances()
             Dim m As System.Management.ManagementObject
             ' Each instance overwrites the result, so the last one wins.
             For Each m In moc
@@ -27,10 +28,11 @@ Module ComMjSysMng
                 strwork = CStr(strwork & ":" & m("Version"))
                 P_GetWindowsVersionWMI = strwork
             Next
-            moc.Dispose()
-            c.Dispose()
         Catch ex As Exception
 
+        Finally
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not c Is Nothing Then c.Dispose()
         End Try
         Return P_GetWindowsVersionWMI
     End Function

@@ -37,11 +37,12 @@ Module ComMjSysMng
             Next
 
             '後始末
-            moc.Dispose()
-            mc.Dispose()
 
         Catch ex As System.Exception
 
+        Finally
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not mc Is Nothing Then mc.Dispose()
         End Try
 
         ' Any exception is swallowed, so this stays empty unless a label was already set

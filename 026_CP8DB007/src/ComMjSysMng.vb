@@ -20,12 +20,13 @@ Module ComMjSysMng
         Dim ver As String = ""
         Dim verstr As String
 
+        '名前空間（Win32_OperatingSystem）クラスのオブジェクトを取得
+        Dim objClass As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim objInstances As System.Management.ManagementObjectCollection
         Try
 
-            '名前空間（Win32_OperatingSystem）クラスのオブジェクトを取得
-            Dim objClass As New System.Management.ManagementClass("Win32_OperatingSystem")
             'オブジェクトのコレクションを取得
-            Dim objInstances As System.Management.ManagementObjectCollection = _
+            objInstances = _
                 objClass.GetInstances
             'コレクション内のオブジェクトを順に取得
             Dim objInstance As System.Management.ManagementObject
@@ -42,11 +43,12 @@ Module ComMjSysMng
                 ver = verstr
 
             Next
-            'オブジェクトのコレクションを破棄
-            objInstances.Dispose()
-            'オブジェクトを破棄
-            objClass.Dispose()
         Catch e As Exception
+        Finally
+            'オブジェクトのコレクションを破棄
+            If Not objInstances Is Nothing Then objInstances.Dispose()
+            'オブジェクトを破棄
+            If Not objClass Is Nothing Then objClass.Dispose()
         End Try
 
         Return ver

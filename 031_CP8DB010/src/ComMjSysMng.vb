@@ -10,10 +10,12 @@ Module ComMjSysMng
         '------------------------------------------------------------------------------------------------
         Dim W_Version As String = ""
         Dim W_Caption As String
+        Dim W_Mc As ManagementClass
+        Dim W_Moc As ManagementObjectCollection
         Try
-            Dim W_Mc As ManagementClass =
+            W_Mc =
                 new ManagementClass("Win32_OperatingSystem")
-            Dim W_Moc As ManagementObjectCollection = W_Mc.GetInstances()
+            W_Moc = W_Mc.GetInstances()
             Dim W_Mo As ManagementObject
             ' Each instance overwrites the result, so only the last one enumerated is returned.
             For Each W_Mo In W_Moc
@@ -25,10 +27,11 @@ Module ComMjSysMng
                 W_Caption = W_Caption & ":" & W_Mo.Item("Version")
                 W_Version = W_Caption
             Next
-            W_Moc.Dispose()
-            W_Mc.Dispose()
         Catch ex As Exception
 
+        Finally
+            If Not W_Moc Is Nothing Then W_Moc.Dispose()
+            If Not W_Mc Is Nothing Then W_Mc.Dispose()
         End Try
         ' Any failure in the query returns the empty text.
         Return W_Version

@@ -20,10 +20,11 @@ Module ComMjSysMng
                 ' Each instance overwrites the result; only the last one is kept.
                 ls_Ret = ls_UName
             Next
-            moc.Dispose()
-            mc.Dispose()
         Catch ex As Exception
 
+        Finally
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not mc Is Nothing Then mc.Dispose()
         End Try
 
         ' Stays empty if the query fails or finds no instance.

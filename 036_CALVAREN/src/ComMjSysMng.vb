@@ -34,10 +34,11 @@ Module ComMjSysMng
                 ' Each instance overwrites Ret, so only the last one is returned.
                 Ret = W_STR
             Next
-            moc.Dispose()
-            mc.Dispose()
         Catch e
             '何もしない
+        Finally
+            If Not moc Is Nothing Then moc.Dispose()
+            If Not mc Is Nothing Then mc.Dispose()
         End Try
         Return Ret
     End Function

@@ -54,13 +54,13 @@ Module ComMjSysMng
 
             Next WmiObj
 
-            WmiObjColl.Dispose()
-            WmiClass.Dispose()
-
         Catch ex As Exception
 
             'do nothing
 
+        Finally
+            If Not WmiObjColl Is Nothing Then WmiObjColl.Dispose()
+            If Not WmiClass Is Nothing Then WmiClass.Dispose()
         End Try
         '
         '戻り値

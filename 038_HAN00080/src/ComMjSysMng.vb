@@ -11,10 +11,11 @@ Module ComMjSysMng
 
         ' Any failure returns the empty text set above, and the Dispose calls below are then
         ' skipped.
+        Dim objCls As New System.Management.ManagementClass("Win32_OperatingSystem")
+        Dim objCol As System.Management.ManagementObjectCollection
         Try
             ' WMI を利用して OS 情報を取得する
-            Dim objCls As New System.Management.ManagementClass("Win32_OperatingSystem")
-            Dim objCol As System.Management.ManagementObjectCollection = objCls.GetInstances()
+            objCol = objCls.GetInstances()
             Dim objMng As System.Management.ManagementObject
             For Each objMng In objCol
 
@@ -31,11 +32,12 @@ Module ComMjSysMng
             Next
 
             'UPGRADE_NOTE: オブジェクト objCol を解放します。 詳細は 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"' をクリックしてください。
-            objCol.Dispose()
             'UPGRADE_NOTE: オブジェクト objCls を解放します。 詳細は 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"' をクリックしてください。
-            objCls.Dispose()
 
         Catch ex As Exception
+        Finally
+            If Not objCol Is Nothing Then objCol.Dispose()
+            If Not objCls Is Nothing Then objCls.Dispose()
         End Try
 
     End Function
