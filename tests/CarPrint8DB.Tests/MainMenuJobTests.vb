@@ -127,6 +127,33 @@ Public Class MainMenuJobTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Issue #37: 各種設定1 SHIFT+F11 自賠責データ更新 of a file whose premiums can't all be written (one month left
+    ''' blank) fails and leaves the premiums in use as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub FailedPremiumImportKeepsThePremiumsInUse()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            Dim mdb As String = Path.Combine(m.DataDir, "AllData.mdb")
+            Scalar(mdb, "INSERT INTO TblMfJibasekiHokenryo (JibasekiShashuKey, MonthKey, Hokenryo, DeleteFlg) VALUES (1, 12, 17540, '0')")
+            Dim jiba As String = m.Exe("JIBA2026.mdb")
+            Dim months = Enumerable.Range(1, 37).Concat({48, 60}).Select(Function(i) "月" & i).ToList()
+            Scalar(jiba, "CREATE TABLE 自賠責保険CP8DB作成用 (ID TEXT, CP8DB_KEY INTEGER, 自家_事業区分 TEXT, " & String.Join(", ", months.Select(Function(c) c & " TEXT")) & ")")
+            Scalar(jiba, "INSERT INTO 自賠責保険CP8DB作成用 VALUES ('1', 1, '', " & String.Join(", ", months.Select(Function(c) If(c = "月13", "''", "'18000'"))) & ")")
+            m.WithMenu(Sub(f)
+                dlg.Steps("ComFrmFileSelect") = Steps(
+                    Sub(frm)
+                        frm.GetType().GetField("ObjSelectObjectName", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(frm, jiba)
+                        Dialogs.Click(Ctl(frm, "CmdKey10"))
+                    End Sub,
+                    Sub(frm) frm.Close())
+                MenuFolder.Press(f.Btn2_11S)
+                Assert.Contains("自賠責保険料データ更新に失敗しました。", dlg.Messages)
+                Assert.Equal(17540L, CLng(Scalar(mdb, "SELECT Hokenryo FROM TblMfJibasekiHokenryo WHERE JibasekiShashuKey = 1 AND MonthKey = 12")))
+            End Sub)
+        End Using
+    End Sub
+
     ''' <summary>管理 SHIFT+F11 データベース指定: an AllData.mdb chosen in the file dialog (a / path here) names its folder.</summary>
     <Fact>
     Public Sub DatabaseLocationTakesTheChosenFolder()
