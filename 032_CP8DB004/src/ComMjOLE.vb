@@ -435,10 +435,9 @@ Module ComMjOLE
         StrSQL = StrSQL & "FROM " & InStrTbl & " "
         StrSQL = StrSQL & InStrWhr
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDatPrtData)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDatPrtData)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 P_GetRecCountPrdData = CLng(RecSet.Item("Result1"))
@@ -449,7 +448,7 @@ Module ComMjOLE
             MessageBox.Show(Ex.Message.ToString & vbCrLf & "レコード数取得 Error" & vbCrLf & StrSQL, "通知")
             P_GetRecCountPrdData = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -479,10 +478,9 @@ Module ComMjOLE
         StrSQL = StrSQL & "FROM " & InStrTbl & " "
         StrSQL = StrSQL & InStrWhr
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDatRo)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDatRo)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 ' The count is narrowed to Integer. Counts above 2147483647 overflow in CInt, the
@@ -495,7 +493,7 @@ Module ComMjOLE
             MessageBox.Show(Ex.Message.ToString & vbCrLf & "レコード数取得 Error" & vbCrLf & StrSQL, "通知")
             P_GetRecCountRO = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -528,10 +526,9 @@ Module ComMjOLE
         StrSQL = StrSQL & "FROM " & InStrTbl & " "
         StrSQL = StrSQL & InStrWhr
 
-        Cmd = New OleDbCommand(StrSQL, PubCnectTemp1)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnectTemp1)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 P_GetRecCountTemp1 = CInt(RecSet.Item("Result1"))
@@ -542,7 +539,7 @@ Module ComMjOLE
             MessageBox.Show(Ex.Message.ToString & vbCrLf & "レコード数取得 Error" & vbCrLf & StrSQL, "通知")
             P_GetRecCountTemp1 = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -637,10 +634,9 @@ Module ComMjOLE
 
         StrSQL = StrSelectSQL & StrFromSQL & StrWhereSQL
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDatPrtData)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDatPrtData)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 If IsNumeric(Trim(RecSet.Item("Result1").ToString & Space(1))) Then
@@ -655,7 +651,7 @@ Module ComMjOLE
             S_MsgBox(Ex.Message.ToString & vbCrLf & "P_GetMaxValue Error" & vbCrLf & StrSQL, "S", 1)
             P_GetMaxValuePrtData = 0
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -696,10 +692,9 @@ Module ComMjOLE
 
         StrSQL = StrSelectSQL & StrFromSQL & StrWhereSQL
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDat)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDat)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 P_GetMaxString = RecSet.Item("Result1").ToString
@@ -707,7 +702,7 @@ Module ComMjOLE
         Catch Ex As Exception
             S_MsgBox(Ex.Message.ToString & vbCrLf & "P_GetMaxValue Error" & vbCrLf & StrSQL, "S", 1)
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
@@ -748,10 +743,9 @@ Module ComMjOLE
 
         StrSQL = StrSelectSQL & StrFromSQL & StrWhereSQL
 
-        Cmd = New OleDbCommand(StrSQL, PubCnDat)
-        RecSet = Cmd.ExecuteReader()
-
         Try
+            Cmd = New OleDbCommand(StrSQL, PubCnDat)
+            RecSet = Cmd.ExecuteReader()
             RecSet.Read()
             If RecSet.HasRows Then
                 ' A Null sum, from no rows or only Null values, becomes "0". The numeric result is
@@ -769,7 +763,7 @@ Module ComMjOLE
             S_MsgBox(Ex.Message.ToString & vbCrLf & "P_GetSumValue Error" & vbCrLf & StrSQL, "S", 1)
             P_GetSumValue = CStr(0)
         End Try
-        RecSet.Close()
+        If RecSet IsNot Nothing Then RecSet.Close()
 
         Cmd.Dispose()
 
