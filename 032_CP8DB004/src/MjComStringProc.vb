@@ -1019,7 +1019,7 @@ Module MjComStringProc
             End If
 
             If bFukusu = True Then
-                ' Only these four names map to a letter. Any other era name the calendar returns
+                ' Only these five names map to a letter. Any other era name the calendar returns
                 ' leaves sGengo2 as Nothing, and the letter modes then show only digits.
                 Select Case sGengo
                     Case "明治"
@@ -1030,6 +1030,8 @@ Module MjComStringProc
                         sGengo2 = "S"
                     Case "平成"
                         sGengo2 = "H"
+                    Case "令和"
+                        sGengo2 = "R"
                 End Select
             End If
 
