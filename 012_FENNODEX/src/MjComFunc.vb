@@ -1329,6 +1329,8 @@ Jump:
                 Case 9, 10, 11, 12, 13, 14, 15, 17, 18, 19, 20, 23, 28, 29, 30, 31, 32, 33, 35, 44
                     If Not IsNumeric(Trim(tmpOutData(i) & Space(1))) Then
                         tmpOutData(i) = ""
+                    Else
+                        tmpOutData(i) = MjComStringProc.P_ConverNumricTypeDelComma(tmpOutData(i))
                     End If
             End Select
         Next
