@@ -75,6 +75,22 @@ Public Class CarTests
     End Sub
 
     <Fact>
+    Public Sub CustomerCar_F10_StoresTheCarModelWithAGroupedWeight()
+        Using data As New TestData()
+            Dim frm As frm_Main = P_NewEntry(2)
+            frm.lblCustomerCd.Text = "12"
+            frm.txtCarShamei.Text = "フィット"
+            frm.txtShadaiBango.Text = "GK3-300"
+            frm.txtKatashikiNo.Text = "012345"
+            frm.txtRuibetsuNo.Text = "000001"
+            '車両重量の欄は離れると桁区切り付きになる
+            frm.txtSharyoJuryo.Text = "1,500"
+            TestData.Run(frm, "S_CmdF10KeyRun")
+            Assert.Equal(1500L, CLng(data.Scalar("SELECT SharyoJuryo FROM TblMfCarKind WHERE KatashikiNo = '012345' AND RuibetsuNo = '000001'")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub F10_RefusesCarWithoutChassisNumber()
         Using data As New TestData()
             Dim frm As frm_Main = P_NewEntry(1)
