@@ -722,7 +722,7 @@ Partial Module MjComTranslator
         Com1 = New OleDb.OleDbCommand(StrSQL1, ComMjOLE.PubCnectPostNo)
         datrs = Com1.ExecuteReader()
 
-        ' Errors here are dropped without a message, so a failed read returns "".
+        ' A failed read shows its message and returns "".
         Try
             datrs.Read()
 
@@ -746,6 +746,7 @@ Partial Module MjComTranslator
                 End Select
             End If
         Catch ex As Exception
+            Call ComMjMsgBox.S_MsgBox(ex.Message.ToString & vbCrLf & "P_GetTransCity", "S", 1)
         End Try
 
         datrs.Close()
