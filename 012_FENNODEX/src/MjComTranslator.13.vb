@@ -202,9 +202,9 @@ Partial Module MjComTranslator
         End If
 
         StrWork = P_GetPostNoString(InStrPostNo)
-        ' Only a seven-character normalized code with a city code of at least four characters is
-        ' looked up; otherwise the result stays "".
-        If Len(StrWork) = 7 AndAlso Len(InStrCityCd) >= 4 Then
+        ' Only a seven-character normalized code with a numeric city code of at least four
+        ' characters is looked up; otherwise the result stays "".
+        If Len(StrWork) = 7 AndAlso Len(InStrCityCd) >= 4 AndAlso IsNumeric(InStrCityCd) Then
             StrSelect = "SELECT POST_NO.* "
             StrFROM = "FROM POST_NO "
             StrWhere = "WHERE "
@@ -217,8 +217,6 @@ Partial Module MjComTranslator
             ' the order POST_NO and CITY_CD appear in the WHERE clause.
             CmdPostNO = New OleDbCommand(StrSQL, PubCnectPostNo)
             CmdPostNO.Parameters.AddWithValue("@POST_NO", StrWork)
-            ' A non-numeric city code makes CDbl throw here, outside the Try, so the exception
-            ' goes to the caller.
             CmdPostNO.Parameters.AddWithValue("@CITY_CD", CDbl(InStrCityCd))
             DtrPostNO = CmdPostNO.ExecuteReader
 
