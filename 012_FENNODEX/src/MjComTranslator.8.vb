@@ -244,8 +244,9 @@ Partial Module MjComTranslator
         P_GetTransDataBaseVersion = "2011/01/05"
         Dim BlnOpenMode As Boolean
         Dim BlnOpenMdbFlg As Boolean = False
-        ' An open writable data connection takes precedence. The read-only connection is opened
-        ' here only when neither connection is open, and only then is it closed at the end.
+        ' An open writable data connection takes precedence, else the read-only one is used. The
+        ' read-only connection is opened here only when neither connection is open, and only then
+        ' is it closed at the end.
         If PubBlnOpenModeData = True Then
             BlnOpenMode = False
         ElseIf PubBlnOpenModeDataRo = False Then
@@ -259,7 +260,7 @@ Partial Module MjComTranslator
                 BlnOpenMdbFlg = True
             End If
         Else
-            BlnOpenMode = False
+            BlnOpenMode = True
         End If
 
         If P_CheckTableUmu("a_Version") = False Then
