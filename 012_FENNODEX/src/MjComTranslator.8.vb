@@ -423,7 +423,10 @@ Partial Module MjComTranslator
             End If
         End If
 
-        If P_PRT_CheckTableUmu("a_Version") = False Then Exit Function
+        If P_PRT_CheckTableUmu("a_Version") = False Then
+            If BlnOpenMdbFlg = True Then Call S_JetMdbCloseDataMdbPrtData()
+            Exit Function
+        End If
 
         Dim stF As String
         Dim Selstr As String
@@ -463,7 +466,10 @@ Partial Module MjComTranslator
             End If
         End If
 
-        If P_PRT_CheckTableUmu("a_Version") = False Then Exit Function
+        If P_PRT_CheckTableUmu("a_Version") = False Then
+            If BlnOpenMdbFlg = True Then Call S_JetMdbCloseZdata()
+            Exit Function
+        End If
 
         Dim stF As String
         Dim Selstr As String
