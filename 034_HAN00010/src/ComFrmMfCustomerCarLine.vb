@@ -477,8 +477,9 @@ Partial Public Class ComFrmMfCustomerCarLine
                 End If
 
                 ' Values above 1,000,000,000 are rejected, and exactly 1,000,000,000 passes.
-                ' Negative or decimal input that IsNumeric accepts is not rejected here.
-                If CDbl(ObjSelectStringBox(i).Text) > 1000000000 Then
+                ' Negative input below the Integer range is rejected too, since P_FormSet converts
+                ' the code with CInt. Other negative or decimal input is not rejected here.
+                If CDbl(ObjSelectStringBox(i).Text) > 1000000000 OrElse CDbl(ObjSelectStringBox(i).Text) < Integer.MinValue Then
                     Call ComMjMsgBox.S_MsgBox("入力値が大きすぎます。", _
                                            "S", _
                                            1)
