@@ -81,4 +81,25 @@ Public Class CarSetupTests
         End Using
     End Sub
 
+    ''' <summary>F2: after switching to a car name that has no models yet, the screen keeps its spare row, and a model typed
+    ''' there is added under that name on F12.</summary>
+    <Fact>
+    Public Sub F2_AddsAModelAfterSwitchingToACarNameWithoutModels()
+        Using data As New TestData("2", "0")
+            Dim frm As frm_Main = P_Menu(data)
+            data.Exec("INSERT INTO TblMfCarName (CarName, CarNameOld, SortId, DeleteFlg) VALUES ('ホンダ', 'ホンダ', 2, '0')")
+            data.Exec("INSERT INTO TblMfCarKind (CarName, KindOfCar, KatashikiNo, RuibetsuNo, SortId, DeleteFlg) VALUES ('トヨタ', 'カローラ', '000000', '999999', 1, '0')")
+            data.OnForm = Sub(dlg As Form)
+                              Dim d As ComFrmShashuLine = CType(dlg, ComFrmShashuLine)
+                              d.CmbCarName.SelectedIndex = d.CmbCarName.FindStringExact("ホンダ")
+                              Dim sh = d.FpSpread1.ActiveSheet
+                              If sh.RowCount > 0 Then sh.Cells(sh.RowCount - 1, COL_KIND).Value = "フィット"     ' with no spare row nothing can be typed
+                              d.CmdExit.PerformClick()
+                          End Sub
+            frm.CmdBtn2.PerformClick()
+            Assert.Equal("ホンダ/0", Convert.ToString(data.Scalar("SELECT CarName || '/' || DeleteFlg FROM TblMfCarKind WHERE KindOfCar='フィット'")))
+            frm.Close()
+        End Using
+    End Sub
+
 End Class
