@@ -234,6 +234,24 @@ Public Class SlipTests
     End Sub
 
     <Fact>
+    Public Sub TradeInList_F1RefusesADataNoBelowTheIntegerRange()
+        Using data As New DataFolder(1, 1), dlg As New Dialogs()
+            '車販データ一覧の下取車選択(モード 21)：既定の日付のままデータNoに整数の範囲より小さい値
+            ComMjVariable.PubIntCtrl002 = 21
+            Dim lst As ComFrmDtShahanLine = Global.HAN00010.My.MyProject.Forms.ComFrmDtShahanLine
+            lst.Show()
+            Application.DoEvents()
+            lst.txtSelIndex.Text = "-99999999999"
+            Try
+                lst.CmdFkey1.PerformClick()
+            Finally
+                lst.Close()
+            End Try
+            Assert.Contains("入力値が大きすぎます。", dlg.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListReportI_ShowsEachUnpaidAmountAndTheTotalInFull()
         Using data As New DataFolder(1, 1), dlg As New Dialogs()
             Dim frm As frm_Main = P_RegisterEstimate(dlg, "一覧 五郎")
