@@ -915,8 +915,10 @@ SUB_END:
                     End If
 
                     If UBound(arysplit) >= 22 Then
-                        frm_Main.CmbNyukinKbn.SelectedIndex = P_SearchComboCode(CInt(Trim(arysplit(22) & "")), _
-                                                                                frm_Main.CmbNyukinKbn)
+                        If IsNumeric(Trim(arysplit(22) & "")) Then
+                            frm_Main.CmbNyukinKbn.SelectedIndex = P_SearchComboCode(CInt(Trim(arysplit(22) & "")), _
+                                                                                    frm_Main.CmbNyukinKbn)
+                        End If
                     Else
                         frm_Main.txtBillShimeDay.Text = "0"
                     End If
