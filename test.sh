@@ -20,7 +20,7 @@ for name in "$@"; do
   rm -rf "$scratch/runner"; cp -r "$(dirname "$runner")" "$scratch/runner"
   sqlite3 "$scratch/runner/TempDat1.mdb" < data-schema/TempDat1.sql
   # -noreset: Xvfb resets when its last client leaves, and GDI+'s short DPI connection can be that client just before
-  # WinForms connects ("Could not open display", issue #32)
+  # WinForms connects ("Could not open display")
   out=$(cd "$scratch/runner" && timeout 600 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono ./xunit.console.exe "$dll" -noappdomain -parallel none 2>&1 || true)
   echo "$out"
   line=$(echo "$out" | grep -E "^\s+$name\s+Total:" || true)

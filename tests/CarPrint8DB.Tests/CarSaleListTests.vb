@@ -4,7 +4,7 @@ Imports CarPrint8DB
 Imports CarPrint8DB.Tests.CarSaleTests
 
 ''' <summary>
-''' Issue #22: the car-sale list ComFrmDtShahanLine as the main menu opens it (change, copy, order from an estimate),
+''' The car-sale list ComFrmDtShahanLine as the main menu opens it (change, copy, order from an estimate),
 ''' the print settings the estimate reads, and the captions of faMain and fTradein.
 ''' </summary>
 Public Class CarSaleListTests

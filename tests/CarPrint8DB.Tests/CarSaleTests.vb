@@ -3,7 +3,7 @@ Imports Xunit
 Imports CarPrint8DB
 Imports CarPrint8DB.MjVariable
 
-''' <summary>Issue #16: the car-sale data form faMain and what it opens, reached from the main menu as the user does.</summary>
+''' <summary>The car-sale data form faMain and what it opens, reached from the main menu as the user does.</summary>
 Public Class CarSaleTests
 
     Friend Shared Function Ctl(ByVal frm As Form, ByVal name As String) As Control
@@ -304,7 +304,7 @@ Public Class CarSaleTests
         End Using
     End Sub
 
-    ''' <summary>Issue #35: faMain's 再計算 with the 値引 box cleared: S_ReCalc_fMain(False) stops at the box instead of failing.</summary>
+    ''' <summary>faMain's 再計算 with the 値引 box cleared: S_ReCalc_fMain(False) stops at the box instead of failing.</summary>
     <Fact>
     Public Sub RecalcWithAClearedDiscountBoxDoesNotFail()
         Using m As New MenuFolder(), dlg As New Dialogs()
@@ -358,7 +358,7 @@ Public Class CarSaleTests
     End Function
 
     ''' <summary>
-    ''' Issue #35: fKappu lists only the fee-table rows that have a rate. With table B's row 1 unset and row 2 at 24
+    ''' fKappu lists only the fee-table rows that have a rate. With table B's row 1 unset and row 2 at 24
     ''' payments and 5.5 %, the listed "24" takes row 2's rate: fee Int(1,000,000 × 5.5 / 100) = 55,000.
     ''' </summary>
     <Fact>
@@ -379,7 +379,7 @@ Public Class CarSaleTests
     End Sub
 
     ''' <summary>
-    ''' Issue #35: fKappu in manual fee mode closed by F12 while the second amount is blank (no Leave has made it 0):
+    ''' fKappu in manual fee mode closed by F12 while the second amount is blank (no Leave has made it 0):
     ''' the close's check (P_DataCheck) takes the blank as 0 and passes.
     ''' </summary>
     <Fact>
@@ -401,7 +401,7 @@ Public Class CarSaleTests
         End Using
     End Sub
 
-    ''' <summary>Issue #35: fTradein: the assessed amount cleared and left is recalculated as 0 (price after recycle 0).</summary>
+    ''' <summary>fTradein: the assessed amount cleared and left is recalculated as 0 (price after recycle 0).</summary>
     <Fact>
     Public Sub TradeInAssessedAmountClearedIsRecalculatedAsZero()
         Using m As New MenuFolder(), dlg As New Dialogs()
@@ -418,7 +418,7 @@ Public Class CarSaleTests
     End Sub
 
     ''' <summary>
-    ''' Issue #35: fShokeihi: a trade-in fee box left blank and a default button (軽自動車) pressed: the defaults
+    ''' fShokeihi: a trade-in fee box left blank and a default button (軽自動車) pressed: the defaults
     ''' (S_KiteiSet, as the button runs it after its question) end with their failure message, no exception escapes.
     ''' </summary>
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports Xunit
 Imports CarPrint8DB
 
-''' <summary>Issue #4: the .mdb databases on SQLite (stubs/JetOleDb) as the shared modules open, check and read them.</summary>
+''' <summary>The .mdb databases on SQLite (stubs/JetOleDb) as the shared modules open, check and read them.</summary>
 Public Class JetDataTests
 
     ''' <summary>data-schema/NAME: found by walking up from the test dll to the repository root.</summary>

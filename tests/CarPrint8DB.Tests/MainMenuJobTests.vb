@@ -4,7 +4,7 @@ Imports Xunit
 Imports CarPrint8DB
 Imports CarPrint8DB.Tests.CarSaleTests
 
-''' <summary>Issue #21: the main menu's start check, weight-tax lookup, version list, old-data deletion, database location and links.</summary>
+''' <summary>The main menu's start check, weight-tax lookup, version list, old-data deletion, database location and links.</summary>
 Public Class MainMenuJobTests
 
     ''' <summary>With the built HAN00010.exe, CTM00010.exe and CP8GETE2 beside it, the start shows no pair-version message.</summary>
@@ -108,7 +108,7 @@ Public Class MainMenuJobTests
     End Sub
 
     ''' <summary>
-    ''' Issue #35: 旧データ削除 into a remembered output folder that can't be made again (as on a drive that is gone; here
+    ''' 旧データ削除 into a remembered output folder that can't be made again (as on a drive that is gone; here
     ''' its parent is a file) fails, but closes AllData.mdb again.
     ''' </summary>
     <Fact>
@@ -128,7 +128,7 @@ Public Class MainMenuJobTests
     End Sub
 
     ''' <summary>
-    ''' Issue #37: 各種設定1 SHIFT+F11 自賠責データ更新 of a file whose premiums can't all be written (one month left
+    ''' 各種設定1 SHIFT+F11 自賠責データ更新 of a file whose premiums can't all be written (one month left
     ''' blank) fails and leaves the premiums in use as they were.
     ''' </summary>
     <Fact>
@@ -199,7 +199,7 @@ Public Class MainMenuJobTests
     End Sub
 
     ''' <summary>
-    ''' #31: データ入力 SHIFT+F10 (お問合せ), through the menu's KeyDown with the menu the active window, hands its URL to
+    ''' データ入力 SHIFT+F10 (お問合せ), through the menu's KeyDown with the menu the active window, hands its URL to
     ''' xdg-open and puts no key into the menu's message loop. (Mono's SendKeys can only make the ESC a key with key code 0,
     ''' which libX11's input method takes for a composed string of its own and may crash the menu on.)
     ''' </summary>

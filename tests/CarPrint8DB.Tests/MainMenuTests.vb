@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CarPrint8DB
 
-''' <summary>Issue #15: the main menu's start and its buttons, through faMainMenu's own Load and Button_Click.</summary>
+''' <summary>The main menu's start and its buttons, through faMainMenu's own Load and Button_Click.</summary>
 Public Class MainMenuTests
 
     <Fact>
@@ -63,7 +63,7 @@ Public Class MainMenuTests
     End Sub
 
     ''' <summary>
-    ''' Issue #31: 各種設定1 SHIFT+F5 starts CP8DB002 for 付属品設定 (…1, 6). Shift is let go while that program is up, so the
+    ''' 各種設定1 SHIFT+F5 starts CP8DB002 for 付属品設定 (…1, 6). Shift is let go while that program is up, so the
     ''' hidden menu never gets its key-up; the next plain F6 still starts 装備品種類設定 (…1, 7), not SHIFT+F6's (…1, 1).
     ''' </summary>
     <Fact>

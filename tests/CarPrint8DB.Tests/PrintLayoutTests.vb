@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports CarPrint8DB
 
-''' <summary>Issue #27: 社名出力体裁設定 (ComFrmSetPrintImg3) as the main menu opens it, on a machine with a printer (a CUPS queue).</summary>
+''' <summary>社名出力体裁設定 (ComFrmSetPrintImg3) as the main menu opens it, on a machine with a printer (a CUPS queue).</summary>
 Public Class PrintLayoutTests
 
     ''' <summary>

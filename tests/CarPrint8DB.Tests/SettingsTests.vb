@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports CarPrint8DB
 
-''' <summary>Issue #16: the settings forms (f_SetDefault, f_SelectFile, frmNTP), the invoice-number print setting and the stock-car list report.</summary>
+''' <summary>The settings forms (f_SetDefault, f_SelectFile, frmNTP), the invoice-number print setting and the stock-car list report.</summary>
 Public Class SettingsTests
 
     Private Shared Sub Sql(ByVal mdb As String, ByVal sql As String, ByVal ParamArray values() As Object)

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports CarPrint8DB
 
-''' <summary>Issue #3: the shared modules as the programs call them.</summary>
+''' <summary>The shared modules as the programs call them.</summary>
 Public Class SharedModulesTests
 
     <Fact>
@@ -111,7 +111,7 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
-    ''' <summary>Issue #35: a compact yyyyMMdd date is turned into yyyy/MM/dd, in the caller's variable too.</summary>
+    ''' <summary>A compact yyyyMMdd date is turned into yyyy/MM/dd, in the caller's variable too.</summary>
     <Fact>
     Public Sub CompactDateIsFormattedNotCleared()
         Dim d As String = "20240105"
@@ -119,14 +119,14 @@ Public Class SharedModulesTests
         Assert.Equal("2024/01/05", d)
     End Sub
 
-    ''' <summary>Issue #35: an era letter (H, S) with yymmdd is turned into the Western yyyy/MM/dd.</summary>
+    ''' <summary>An era letter (H, S) with yymmdd is turned into the Western yyyy/MM/dd.</summary>
     <Fact>
     Public Sub EraLetterDateIsConverted()
         Assert.Equal("2019/04/30", MjComStringProc.P_DateExtFormat("H310430"))
         Assert.Equal("1989/01/07", MjComStringProc.P_DateExtFormat("S640107"))
     End Sub
 
-    ''' <summary>Issue #35: an invoice form (41) without margins in margine.ini still reads its fonts from CarPrn08.ini.</summary>
+    ''' <summary>An invoice form (41) without margins in margine.ini still reads its fonts from CarPrn08.ini.</summary>
     <Fact>
     Public Sub InvoiceFormWithoutMarginsReadsItsFonts()
         Using tmp As New TempFolder()
@@ -137,7 +137,7 @@ Public Class SharedModulesTests
         End Using
     End Sub
 
-    ''' <summary>Issue #35: with only the read-only connection open, a combo is filled from TblMfCarEtc.</summary>
+    ''' <summary>With only the read-only connection open, a combo is filled from TblMfCarEtc.</summary>
     <Fact>
     Public Sub ComboIsFilledThroughAnOpenReadOnlyConnection()
         Using tmp As New TempFolder(), dlg As New Dialogs()
