@@ -1,6 +1,6 @@
 ''' <summary>
 ''' ComRptUrikakeDataLineForm: the print preview of ComRptUrikakeDataLine (売掛データ一覧), opened by F8 of the list form (ComFrmDtUrikake*Line) after it has
-''' filled TempDat1 TmpMfCustomer. It stood nowhere; written for the CarPrint8DB menu (issue #15) in the same plain
+''' filled TempDat1 TmpMfCustomer. It stood nowhere; written for the CarPrint8DB menu in the same plain
 ''' form as the other report viewers (012 ComRptDtZaikoIdouLineFrm): F12 closes, the report fills the window.
 ''' </summary>
 Public Class ComRptUrikakeDataLineForm
