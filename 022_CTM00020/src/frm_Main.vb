@@ -21,7 +21,7 @@ Public Class frm_Main
     Dim ObjIntMinHeigt As Integer
 
     '****************************************************************************************
-    '*  Module Name : RptFrmCustomerA4_Activated
+    '*  Module Name : frm_Main_Activated
     '*
     '*  Parameters  :
     '*
@@ -31,7 +31,7 @@ Public Class frm_Main
     '*  Comment     : 
     '*          :
     '****************************************************************************************
-    Private Sub RptFrmCustomerA4_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frm_Main_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Set by onEndPrint; the window closes the next time it becomes active after a print job.
         If blnCloseFlg Then
             Me.Close()
@@ -40,7 +40,7 @@ Public Class frm_Main
     End Sub
 
     '****************************************************************************************
-    '*  Module Name : RptFrmCustomerA4_FormClosed
+    '*  Module Name : frm_Main_FormClosed
     '*
     '*  Parameters  :
     '*
@@ -50,7 +50,7 @@ Public Class frm_Main
     '*  Comment     : 
     '*          :
     '****************************************************************************************
-    Private Sub RptFrmCustomerA4_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frm_Main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
 
         ' When a working printer differs from the default, the default is restored. A failure only
@@ -74,7 +74,7 @@ Public Class frm_Main
     End Sub
 
     '****************************************************************************************
-    '*  Module Name : RptFrmCustomerA4_KeyDown
+    '*  Module Name : frm_Main_KeyDown
     '*
     '*  Parameters  :
     '*
@@ -84,7 +84,7 @@ Public Class frm_Main
     '*  Comment     : 
     '*          :
     '****************************************************************************************
-    Private Sub RptFrmCustomerA4_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_Main_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Dim CtrlFlg As Short
         Dim KeyCode As Short = e.KeyCode
         ' KeyData keeps the modifier flags from bit 16 up, so this is nonzero when Shift, Ctrl or
@@ -124,7 +124,7 @@ Public Class frm_Main
     End Sub
 
     '****************************************************************************************
-    '*  Module Name : RptFrmCustomerA4_Load
+    '*  Module Name : frm_Main_Load
     '*
     '*  Parameters  :
     '*
@@ -134,7 +134,7 @@ Public Class frm_Main
     '*  Comment     : 
     '*          :
     '****************************************************************************************
-    Private Sub RptFrmCustomerA4_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm_Main_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim StrArgList() As Object
         Dim LngArgCount As Integer
 
@@ -268,7 +268,7 @@ Public Class frm_Main
         PubBlnPrintFlg = True  '   印刷が指定された
     End Sub
 
-    Private Sub RptFrmCustomerA4_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub frm_Main_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         On Error Resume Next
 
         ' Before Load sets the minimums they are 0, so no clamping happens until then. Errors in
