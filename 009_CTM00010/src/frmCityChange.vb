@@ -16,7 +16,7 @@ Public Class frmCityChange
     '機能説明    : 画面クローズに伴う後始末を行う
     '備考        : 
     '***************************************************************
-    Private Sub f_SetRikuun_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmCityChange_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '-------------------------------------------------------------------------------------------------------
         'この画面を閉じた時、フォームの破棄をすることで例外エラーを解消する。
         Me.Dispose()
@@ -31,7 +31,7 @@ Public Class frmCityChange
     '機能説明    : 画面のキー押下を取得し関連する特殊キーならキーを回避
     '備考        : 
     '***************************************************************
-    Private Sub f_SetHensokuki_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmCityChange_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         '-------------------------------------------------------------------------------------------------------
         'キーの入力取得
         Dim PsIntKeyCd As Short = CShort(e.KeyCode)   '第一キーの取得
@@ -196,7 +196,7 @@ Public Class frmCityChange
     '機能説明    : 画面が最初に開かれる際の初期処理（キー扱い方）をセット
     '備考        : 
     '***************************************************************
-    Private Sub f_SetRikuun_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCityChange_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         '-------------------------------------------------------------------------------------------------------
         'キープレビュー
         Me.KeyPreview = True
@@ -232,7 +232,7 @@ Public Class frmCityChange
     '機能説明    : フォームリサイズ処理
     '備考        : 
     '***************************************************************
-    Private Sub f_SetHensokuki_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmCityChange_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         '-------------------------------------------------------------------------------------------------------
         On Error Resume Next          'エラー発生時処理続行
         '-------------------------------------------------------------------------------------------------------

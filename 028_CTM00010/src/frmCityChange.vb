@@ -11,11 +11,11 @@ Public Class frmCityChange
     ''' </summary>
     Private ObjStrCanNotGetCityCdPostNo() As String
 
-    Private Sub f_SetRikuun_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmCityChange_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
 
-    Private Sub f_SetHensokuki_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmCityChange_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyDownイベントストアドプロシージャ
         ' 機能      : 特殊キー押下をチェックする
         ' 返り値    : なし
@@ -90,7 +90,7 @@ Public Class frmCityChange
 
     End Sub
 
-    Private Sub f_SetRikuun_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCityChange_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         KeyPreview = True
         ' The minimum size scales with the display factor; for example, a factor of 1.5 gives 1095
         ' x 750.
@@ -108,7 +108,7 @@ Public Class frmCityChange
 
     End Sub
 
-    Private Sub f_SetHensokuki_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmCityChange_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' 最小サイズ設定
         On Error Resume Next
         If Me.Width < ObjIntMinWidth Then
