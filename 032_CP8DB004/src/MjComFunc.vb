@@ -945,7 +945,7 @@ P_CurrencyCheck_Exit:
                 w00RtnSyohizei = w00RtnSyohizei * -1
             End If
             w00RtnSzStr = CInt(w00RtnSyohizei)
-            w00RtnSzStr = P_NumFormatVB(CStr(w00RtnSzStr), "0")
+            w00RtnSzStr = P_NumFormatVB(w00RtnSzStr, "0")
         End If
 
         Return w00RtnSzStr
@@ -1859,7 +1859,7 @@ S_UpdateHanbaiPrintDate_Exit:
             If InStrDtlCd = "0" Then
                 RecFilterStr = "WHERE "
                 RecFilterStr = RecFilterStr & "(" & "GrpCd " & "=" & InStrGrpCd & ") "
-                MaxDtlCd = P_GetMaxValue("TblMfCarEtc", "DtlKey", CStr(RecFilterStr))
+                MaxDtlCd = P_GetMaxValue("TblMfCarEtc", "DtlKey", RecFilterStr)
                 MaxDtlCd += 1
                 InStrDtlCd = MaxDtlCd.ToString
             End If
@@ -2166,7 +2166,7 @@ S_UpdateTblMfCarEtc_Exit:
         RecFilterStr = "WHERE (GRP_CD=" & InStrGrpCd & " And DTL_CD=" & InStrDtlCd & ") "
         ' If no row exists for the GrpCd and DtlCd pair, a new one is inserted with the given
         ' DtlCd. Otherwise the prepared UPDATE is finished with the audit columns and the filter.
-        If P_GetRecCount("TblMfCommon", CStr(RecFilterStr)) = 0 Then
+        If P_GetRecCount("TblMfCommon", RecFilterStr) = 0 Then
             'データが無し
             ExHead = "INSERT INTO TblMfCommon"
 
