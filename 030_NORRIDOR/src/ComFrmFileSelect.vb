@@ -82,48 +82,48 @@ Public Class ComFrmFileSelect
         If e.Modifiers = Keys.Control Then ctrlkey = 1
         If ctrlkey Then
             Select Case intKeyCode_F
-                Case 122                 'F11
-                Case 123                 'F12
-                Case 112                 'F1()
-                Case 113                 'F2()
-                Case 114                 'F3()
-                Case 115                 'F4()
-                Case 116                 'F5()
-                Case 117                 'F6()
-                Case 118                 'F7()
-                Case 119                 'F8()
-                Case 120                 'F9()
-                Case 121                 'F10()
+                Case Keys.F11            'F11
+                Case Keys.F12            'F12
+                Case Keys.F1             'F1()
+                Case Keys.F2             'F2()
+                Case Keys.F3             'F3()
+                Case Keys.F4             'F4()
+                Case Keys.F5             'F5()
+                Case Keys.F6             'F6()
+                Case Keys.F7             'F7()
+                Case Keys.F8             'F8()
+                Case Keys.F9             'F9()
+                Case Keys.F10            'F10()
             End Select
         Else
             If intKeyCode_E = 0 Then
                 'End Key
                 Select Case intKeyCode_F
-                    Case 112                 'F1()
-                    Case 113                 'F2()
-                    Case 114                 'F3()
-                    Case 115                 'F4()
-                    Case 116                 'F5()
+                    Case Keys.F1             'F1()
+                    Case Keys.F2             'F2()
+                    Case Keys.F3             'F3()
+                    Case Keys.F4             'F4()
+                    Case Keys.F5             'F5()
                         CmdBtn_Click(CmdKey5, e)
-                    Case 117                 'F6()
-                    Case 118                 'F7()
-                    Case 119                 'F8()
-                    Case 120                 'F9()
-                    Case 121                 'F10()
+                    Case Keys.F6             'F6()
+                    Case Keys.F7             'F7()
+                    Case Keys.F8             'F8()
+                    Case Keys.F9             'F9()
+                    Case Keys.F10            'F10()
                         S_CmdF10KeyRun()
-                    Case 122                 'F11()
-                    Case 123                 'F12()
+                    Case Keys.F11            'F11()
+                    Case Keys.F12            'F12()
                         CmdBtn_Click(CmdKey12, e)
                 End Select
             Else
                 '  End Key
                 Select Case intKeyCode_F
-                    Case 112                 'F1()
-                    Case 113                 'F2()
-                    Case 114                 'F3()
-                    Case 115                 'F4()
-                    Case 116                 'F5()
-                    Case 117                 'F6()
+                    Case Keys.F1             'F1()
+                    Case Keys.F2             'F2()
+                    Case Keys.F3             'F3()
+                    Case Keys.F4             'F4()
+                    Case Keys.F5             'F5()
+                    Case Keys.F6             'F6()
                 End Select
             End If
         End If
