@@ -1,6 +1,6 @@
 '------------------------------------------------------------------------------
 ' ComFrmSetPrintImg3: the designer fields that InitializeComponent (ComFrmSetPrintImg3.Designer.vb) creates and that
-' no other piece declares, and its constructor joining the handlers that had no Handles clause (issue #3).
+' no other piece declares, and its constructor joining the handlers that had no Handles clause.
 '------------------------------------------------------------------------------
 Partial Class ComFrmSetPrintImg3
     Private components As System.ComponentModel.IContainer
