@@ -6,7 +6,7 @@ Partial Public Class EstimateReport
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
 
-    Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub EstimateReport_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         '帳票情報コネクションクローズ
         Obj_m_cnn.Close()
         Obj_m_cnn.Dispose()
@@ -24,7 +24,7 @@ Partial Public Class EstimateReport
     ' * 備      考— 
     ' *
     '========================================================================================
-    Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub EstimateReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         ' Runs once before any data is read. It builds the query, opens the temporary Access file,
         ' picks the printer, fixes the page layout, binds the fields and resets per-run state.
