@@ -14,14 +14,14 @@ Partial Public Class EstimateReport2
 #End Region
 
     '**********************************************************************
-    '*  Name        : RptHANA4WP2_ReportEnd
+    '*  Name        : EstimateReport2_ReportEnd
     '*  Content     : レポート終了時の処理(ActiveReportsのイベント)
     '*  Arguments   : 
     '*              : sender  オブジェクト
     '*              : e       イベント引数
     '*  Returns     : なし
     '**********************************************************************
-    Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub EstimateReport2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         'データベース切断
         Obj_m_cnn.Close()
         ' Dispose follows Close, so this connection cannot be reopened; running this report

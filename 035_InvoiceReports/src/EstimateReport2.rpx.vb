@@ -7,7 +7,7 @@ Partial Public Class EstimateReport2
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
     'レポートスタート時
-    Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub EstimateReport2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         ' Builds the report's data source from the two temporary tables, selects a printer for the
         ' paper type, then fixes page size, margins and field bindings before any record is
