@@ -17,7 +17,7 @@ Partial Public Class InvoiceReport
     ''' Runs after all rows have been read. It releases the connection the data reader used and
     ''' turns the viewer toolbar back on, which ReportStart turned off.
     ''' </summary>
-    Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub InvoiceReport_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
 
         'PJ001 Add Start *****
         ''DBの開放
@@ -36,7 +36,7 @@ Partial Public Class InvoiceReport
     ''' then fields are bound, and last the shop-info boxes are laid out for use in
     ''' PageHeader_BeforePrint.
     ''' </summary>
-    Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub InvoiceReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         '******************************************************
         '@Description
         'レポートスタート
