@@ -15,7 +15,7 @@ Partial Public Class InvoiceReport2
 	''' nothing. Precondition: Obj_m_cnn must be assigned before the report ends, or Close throws
 	''' and the later steps never run.
 	''' </summary>
-	Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+	Private Sub InvoiceReport2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
 		'クローズし、保持オブジェクト削除
 
 		Obj_m_cnn.Close()

@@ -9,11 +9,11 @@ Partial Public Class InvoiceReport2
     '↓↓↓2014/03/23 ADD BEGIN 見積書対応
     '******************************************************************************
     '処  理  名：レポート開始時の処理
-    'モジュール名：RptHANA4WP2_ReportStart
+    'モジュール名：InvoiceReport2_ReportStart
     '機能      ：レポートがスタートした時に発生
     '返  り  値：ない
     '******************************************************************************
-    Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub InvoiceReport2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         Dim ObjIntSheetH, ObjIntSheetW As Double '幅と高さ
         Dim ObjCom As OleDb.OleDbCommand 'コマンドオブジェクト
