@@ -8,7 +8,7 @@ Partial Public Class InvoiceReport3
     ''' This releases the connection opened in ReportStart and re-enables the toolbar that
     ''' ReportStart disabled.
     ''' </summary>
-    Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub InvoiceReport3_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         '閉じる
         Obj_m_cnn.Close()
         'オブジェクト解放
@@ -17,7 +17,7 @@ Partial Public Class InvoiceReport3
         frm_Main.Viewer1.Toolbar.Enabled = True
     End Sub
 
-    Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub InvoiceReport3_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim Sql As String
         Dim ObjOleDbCommand As OleDb.OleDbCommand
         Dim ObjStrCnt As String
