@@ -8,10 +8,10 @@ Partial Public Class InvoiceReport4
 
   '**********************************************************************************
   '処　理　名：レポートEnd部
-  '関　数　名：RptHANA4WP2_ReportEnd
+  '関　数　名：InvoiceReport4_ReportEnd
   '戻　り　値：なし
   '**********************************************************************************
-  Private Sub RptHANA4WP2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+  Private Sub InvoiceReport4_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
 
     ' The data reader opened in ReportStart is the report's DataSource. The connection can only be
     ' closed here, after every row has been read.
@@ -25,10 +25,10 @@ Partial Public Class InvoiceReport4
 
   '**********************************************************************************
   '処　理　名：レポートスタート部
-  '関　数　名：RptHANA4WP2_ReportStart
+  '関　数　名：InvoiceReport4_ReportStart
   '戻　り　値：なし
   '**********************************************************************************
-  Private Sub RptHANA4WP2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+  Private Sub InvoiceReport4_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
     Dim Sql As String
 
