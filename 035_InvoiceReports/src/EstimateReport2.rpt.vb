@@ -319,7 +319,7 @@ Partial Public Class EstimateReport2
 
         ' Estimates (121) and delivery slips (124) replace the transfer text with txtPF_Notes. The
         ' registration-number moves made above still take effect.
-        Select Case CType(ObjIntPaperType, Integer)
+        Select Case ObjIntPaperType
             Case 121
                 lblFurikomiInfo.Text = txtPF_Notes.Value & ""
             Case 124

@@ -182,7 +182,7 @@ Partial Public Class InvoiceReport4
       ' continues on the default printer whatever button is pressed.
       If Not P_PrinterSetUsing(PubStrUsingPrinter) Then
         '失敗したときはアラームＭＳＧを出して通常プリンタを使う　
-        Call S_MsgBox(CStr("プリンタ設定失敗" & vbCrLf & "設定したプリンタの電源が切断されているか無くなっている等が原因と考えられます。" & vbCrLf & "通常使うプリンタで処理を継続します。"), "S", MsgBoxStyle.OkCancel)
+        Call S_MsgBox("プリンタ設定失敗" & vbCrLf & "設定したプリンタの電源が切断されているか無くなっている等が原因と考えられます。" & vbCrLf & "通常使うプリンタで処理を継続します。", "S", MsgBoxStyle.OkCancel)
         PubStrUsingPrinter = ""        '使用するプリンタをクリア
       End If
     End If
