@@ -285,7 +285,7 @@ Partial Public Class RptHANA4WP
 
         '自社情報
         '会社名１
-        RtbUserName1.Text = CStr(PubStr_UserName1 & "")
+        RtbUserName1.Text = PubStr_UserName1 & ""
         If Trim(RtbUserName1.Text & "") <> "" Then
             'Visible = Trueを実施するまで書式設定はしない
             RtbUserName1.Visible = True
@@ -319,7 +319,7 @@ Partial Public Class RptHANA4WP
             RtbUserName1.Visible = False
         End If
         '会社名２
-        RtbUserName2.Text = CStr(PubStr_UserName2 & "")
+        RtbUserName2.Text = PubStr_UserName2 & ""
         If Trim(RtbUserName2.Text & "") <> "" Then
             'Visible = Trueを実施するまで書式設定はしない
             RtbUserName2.Visible = True
