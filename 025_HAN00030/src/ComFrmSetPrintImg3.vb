@@ -57,7 +57,7 @@ Partial Class ComFrmSetPrintImg3
     ''' the form still closes, so the entered values are lost.
     ''' </summary>
     Private Sub ComFrmSetPrintImg3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
-        Dim PSWebNet As String
+        Dim StrMsg As String
 
         If Not P_DataCheck() Then
             e.Cancel = True
@@ -66,8 +66,8 @@ Partial Class ComFrmSetPrintImg3
 
         ' Runs only after P_DataCheck has passed, so values that fail the check are never written.
         If Not P_Update(ObjStrReportKey) Then
-            PSWebNet = "設定値の書き込みに失敗しました。"
-            ComMjMsgBox.S_MsgBox(PSWebNet, "S", 1)
+            StrMsg = "設定値の書き込みに失敗しました。"
+            ComMjMsgBox.S_MsgBox(StrMsg, "S", 1)
         End If
 
     End Sub
