@@ -45,36 +45,36 @@ Partial Friend Class ComFrmSetPrintImg3
         ' Tab order runs txtLeft 0, txtTop 1, the three checkboxes 2 to 4, the start position
         ' group and its controls 5 to 8, and GrpAdress 9. RbtnKbn1 to RbtnKbn17 get 10 to 26, and
         ' ListBoxPrinter gets 27.
-        Dim a5 As Integer = 0
+        Dim IntTabIndex As Integer = 0
 
         '最初に入力フォーカスが移る順番
-        txtLeft.TabIndex = a5
-        a5 = a5 + 1
-        txtTop.TabIndex = a5
-        a5 = a5 + 1
-        Check1TopInfo.TabIndex = a5
-        a5 = a5 + 1
-        Check2CustomerTel.TabIndex = a5
-        a5 = a5 + 1
-        Check3DaihyoNm.TabIndex = a5
-        a5 = a5 + 1
-        GrpStartPosition.TabIndex = a5
-        a5 = a5 + 1
-        RbtnStartP1Top.TabIndex = a5
-        a5 = a5 + 1
-        RbtnStartP2Btm.TabIndex = a5
-        a5 = a5 + 1
-        txtStartPmm.TabIndex = a5
-        a5 = a5 + 1
-        GrpAdress.TabIndex = a5
+        txtLeft.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        txtTop.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        Check1TopInfo.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        Check2CustomerTel.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        Check3DaihyoNm.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        GrpStartPosition.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        RbtnStartP1Top.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        RbtnStartP2Btm.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        txtStartPmm.TabIndex = IntTabIndex
+        IntTabIndex = IntTabIndex + 1
+        GrpAdress.TabIndex = IntTabIndex
         ' Every slot from 1 to UBound must hold a control, or setting TabIndex fails here.
         For i = 1 To UBound(ObjRbtnKbnAdrs)
-            a5 = a5 + 1
-            ObjRbtnKbnAdrs(i).TabIndex = a5
+            IntTabIndex = IntTabIndex + 1
+            ObjRbtnKbnAdrs(i).TabIndex = IntTabIndex
         Next
 
-        a5 = a5 + 1
-        ListBoxPrinter.TabIndex = a5
+        IntTabIndex = IntTabIndex + 1
+        ListBoxPrinter.TabIndex = IntTabIndex
 
         '-------------
         PnlJishaNmFont.Visible = False
