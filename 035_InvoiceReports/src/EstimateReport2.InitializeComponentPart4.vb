@@ -7,7 +7,7 @@ Imports System.Drawing
 Partial Public Class EstimateReport2
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
-#Region "Xi"
+#Region "InitializeComponent"
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart4()
         '
