@@ -454,7 +454,7 @@ Public Class ComFrmMfCarEtcLine
     '=========================================================================
     Private Sub Control_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtSelString.Leave
         '文字列の取得
-        Dim ObjFrmName As String = CType(sender.GetType().Name, String)
+        Dim ObjFrmName As String = sender.GetType().Name
         Dim objTextBox As TextBox
 
         Select Case ObjFrmName
@@ -551,7 +551,7 @@ Public Class ComFrmMfCarEtcLine
         ' Close, so a failure here leaves the dialog open.
         Select Case ObjIntGrpCd
             Case 3200, 3300, 3400
-                Call S_UpdateTblMfCarEtc(CType(ObjIntGrpCd.ToString, String), PubStrSelectIndex4, 6, "0")
+                Call S_UpdateTblMfCarEtc(ObjIntGrpCd.ToString, PubStrSelectIndex4, 6, "0")
             Case Else
         End Select
 

@@ -296,7 +296,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
                             lblSokoKyori.Text = P_GetStringRight(Space(10) &
                                                  P_NumFormatVB((CDbl(Trim(txtAll_TotalKin.Value & "")) + CDbl(Trim(txtTaxTotalKin.Value & ""))).ToString(), "#,###"), 10)
                             lblSokoKyori.Text = lblSokoKyori.Text & _
-                                                "(" & P_GetStringRight(Space(9) & P_NumFormatVB(CStr(Trim(txtTaxTotalKin.Value & "")), "#,###"), 9) & ")"
+                                                "(" & P_GetStringRight(Space(9) & P_NumFormatVB(Trim(txtTaxTotalKin.Value & ""), "#,###"), 9) & ")"
                         Else
                             lblSokoKyori.Text = P_GetStringRight(Space(10) & _
                                                 P_NumFormatVB(CDbl(Trim(txtAll_TotalKin.Value & "")).ToString(), "#,###"), 10)
