@@ -184,8 +184,8 @@ Partial Public Class frm_InportCar
         I_InsertNum = 0
         I_UpdateNum = 0
 
-        Dim ObjStrNewCode As Long
-        ObjStrNewCode = ComMjOLE.P_GetMaxValue("TblMfCustomerCarNew", "CustCarIdKey", "")
+        Dim ObjLngNewCode As Long
+        ObjLngNewCode = ComMjOLE.P_GetMaxValue("TblMfCustomerCarNew", "CustCarIdKey", "")
 
         Dim ObjIntInsertableCount As Integer
 
@@ -255,14 +255,14 @@ Partial Public Class frm_InportCar
 
             If IntOprFlg = 2 Then
                 '取得値をインクリメントする
-                ObjStrNewCode = ObjStrNewCode + 1
+                ObjLngNewCode = ObjLngNewCode + 1
                 '範囲外は処理をスキップする(上下に振り切った場合2147483648になる）
-                If ObjStrNewCode > Int32.MaxValue Then
+                If ObjLngNewCode > Int32.MaxValue Then
                     ObjBlnIsAddingOverLimit = True
                 End If
 
                 If ObjBlnIsAddingStopped = False And ObjBlnIsAddingOverLimit = False Then
-                    ObjStrSQL_Date = ObjStrSQL_Date & CStr(ObjStrNewCode) & ","
+                    ObjStrSQL_Date = ObjStrSQL_Date & CStr(ObjLngNewCode) & ","
                     '0 CustCarIdKey
                     ObjStrSQL_Date = ObjStrSQL_Date & P_GetForDbSetNumber(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 2).Value & "")) & ","
                     '1 CustomerCd
@@ -489,13 +489,13 @@ Partial Public Class frm_InportCar
                         ReDim Preserve ObjStrArrayCarPicOrgFileName5(IntCarPicCnt)
 
                         '顧客車両№（ｶｽﾀﾑｶｰNO連番)
-                        ObjStrArrayCustCarNo(IntCarPicCnt) = CStr(ObjStrNewCode)
+                        ObjStrArrayCustCarNo(IntCarPicCnt) = CStr(ObjLngNewCode)
                         If Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).Value & "") <> "" And _
                         (FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).BackColor = System.Drawing.Color.White Or _
                         FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).BackColor = System.Drawing.Color.LightCyan) Then
 
                             ObjStrArrayCarPicOrgFileName1(IntCarPicCnt) = Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 83).Value & "") & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).Value & "")
-                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjStrNewCode & "_1." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).Value & "")) & "',"
+                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjLngNewCode & "_1." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 78).Value & "")) & "',"
                         Else
                             ObjStrArrayCarPicOrgFileName1(IntCarPicCnt) = ""
                             ObjStrSQL_Date = ObjStrSQL_Date & "'', "
@@ -505,7 +505,7 @@ Partial Public Class frm_InportCar
                         FpSpread1.ActiveSheet.Cells(IntRowCounter, 79).BackColor = System.Drawing.Color.LightCyan) Then
 
                             ObjStrArrayCarPicOrgFileName2(IntCarPicCnt) = Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 83).Value & "") & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 79).Value & "")
-                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjStrNewCode & "_2." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 79).Value & "")) & "',"
+                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjLngNewCode & "_2." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 79).Value & "")) & "',"
                         Else
                             ObjStrArrayCarPicOrgFileName2(IntCarPicCnt) = ""
                             ObjStrSQL_Date = ObjStrSQL_Date & "'', "
@@ -515,7 +515,7 @@ Partial Public Class frm_InportCar
                         FpSpread1.ActiveSheet.Cells(IntRowCounter, 80).BackColor = System.Drawing.Color.LightCyan) Then
 
                             ObjStrArrayCarPicOrgFileName3(IntCarPicCnt) = Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 83).Value & "") & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 80).Value & "")
-                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjStrNewCode & "_3." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 80).Value & "")) & "',"
+                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjLngNewCode & "_3." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 80).Value & "")) & "',"
                         Else
                             ObjStrArrayCarPicOrgFileName3(IntCarPicCnt) = ""
                             ObjStrSQL_Date = ObjStrSQL_Date & "'', "
@@ -525,7 +525,7 @@ Partial Public Class frm_InportCar
                         FpSpread1.ActiveSheet.Cells(IntRowCounter, 81).BackColor = System.Drawing.Color.LightCyan) Then
 
                             ObjStrArrayCarPicOrgFileName4(IntCarPicCnt) = Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 83).Value & "") & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 81).Value & "")
-                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjStrNewCode & "_4." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 81).Value & "")) & "',"
+                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjLngNewCode & "_4." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 81).Value & "")) & "',"
                         Else
                             ObjStrArrayCarPicOrgFileName4(IntCarPicCnt) = ""
                             ObjStrSQL_Date = ObjStrSQL_Date & "'', "
@@ -535,7 +535,7 @@ Partial Public Class frm_InportCar
                         FpSpread1.ActiveSheet.Cells(IntRowCounter, 82).BackColor = System.Drawing.Color.LightCyan) Then
 
                             ObjStrArrayCarPicOrgFileName5(IntCarPicCnt) = Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 83).Value & "") & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 82).Value & "")
-                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjStrNewCode & "_5." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 82).Value & "")) & "',"
+                            ObjStrSQL_Date = ObjStrSQL_Date & "'" & ObjLngNewCode & "_5." & MjComStringProc.P_GetFileExtMark(Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 82).Value & "")) & "',"
                         Else
                             ObjStrArrayCarPicOrgFileName5(IntCarPicCnt) = ""
 
@@ -591,7 +591,7 @@ Partial Public Class frm_InportCar
 
                     StrLog_Info = StrLog_Info _
                                         & CStr(IntRowCounter) & "行目=◎追加しました。" _
-                                        & "CD=" & ObjStrNewCode _
+                                        & "CD=" & ObjLngNewCode _
                                         & " MSG=" & vbTab & Trim(FpSpread1.ActiveSheet.Cells(IntRowCounter, 0).Value & "").Replace(vbNewLine, vbTab) _
                                         & vbNewLine
 
