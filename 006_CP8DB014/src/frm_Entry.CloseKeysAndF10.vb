@@ -27,14 +27,14 @@ Partial Public Class frm_Entry
     ''' <summary>
     ''' The main menu is shown again whenever this form closes, whether after a save or otherwise.
     ''' </summary>
-    Private Sub frm_Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frm_Entry_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         My.Forms.frm_Main.Show()
         Me.Dispose()
 
     End Sub
 
-    Private Sub frm_Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frm_Entry_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing is refused while adding (2) or updating (3), so the save path must leave these
         ' modes before it calls Me.Close().
@@ -46,7 +46,7 @@ Partial Public Class frm_Entry
 
     End Sub
 
-    Private Sub frm_Main_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_Entry_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim shtCtrlkeyflg As Int16
         Dim shtKeyCode As Int16

@@ -21,7 +21,7 @@ Partial Public Class frm_Entry
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Private Sub frm_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Entry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         KeyPreview = True   'これがないとファンクションキーイベントが定義できない  
 
@@ -251,7 +251,7 @@ Partial Public Class frm_Entry
 
     End Function
 
-    Private Sub frm_Main_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frm_Entry_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' パネル幅の設定
         If Me.Width < IntMinWidth Then Me.Width = IntMinWidth
         If Me.Height < IntMinHeigt Then Me.Height = IntMinHeigt
