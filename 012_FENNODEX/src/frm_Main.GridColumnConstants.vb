@@ -6,7 +6,7 @@ Partial Public Class frm_Main
 
 #Region "[宣言]明細グリッドの列・小数点・区分の定数"
     '=========================================================================================
-    ' S_SpdInit (frm_Main.6) が読む列定数。値は ObjSpd (frm_Main.10) の列と同じ位置
+    ' S_SpdInit (frm_Main.SpdInit) が読む列定数。値は ObjSpd (frm_Main.ObjSpdAndLookups) の列と同じ位置
     ' （見出し・セル種別・入力可否が ObjSpd の各列と合うように付けた）
     '=========================================================================================
     Private Const C_COL_DEL As Integer = ObjSpd.DEL_BTN              '削除ボタン
@@ -47,7 +47,7 @@ Partial Public Class frm_Main
     ' S_SpdInit は列 36 の幅も設定するので、列数は ObjSpd.EndColumn(36) + 1
     Private Const C_MAX_COLUMN_PRODUCT As Integer = ObjSpd.EndColumn + 1
 
-    ' frm_Main.3 (029) の選択列: F4=削除列 / F6=ID選択列 / F1 戻り後のカレント列=ID№
+    ' frm_Main.FormEvents (029) の選択列: F4=削除列 / F6=ID選択列 / F1 戻り後のカレント列=ID№
     Private Const C_COL_000 As Integer = ObjSpd.DEL_BTN
     Private Const C_COL_002 As Integer = ObjSpd.SEL_BTN1
     Private Const C_COL_003 As Integer = ObjSpd.IdKey
