@@ -1,4 +1,4 @@
-Module Module2
+Module TextEncodingJudge
     '   第三版
 #Const TRACE = True
 
