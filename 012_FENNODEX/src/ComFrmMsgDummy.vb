@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' ComFrmMsgDummy: the empty dialog the programs show right after a modal dialog closes
-''' (ComFrmMsgDummy.ShowDialog()), so that the calling form gets its focus back. Written for issue #3 (it stood
+''' (ComFrmMsgDummy.ShowDialog()), so that the calling form gets its focus back. Written here (it stood
 ''' nowhere): it shows nothing the user sees and closes itself each time it is shown.
 ''' </summary>
 Public Class ComFrmMsgDummy

@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' ComMjAPI: the Windows API helpers the shared modules call (written for issue #3; it stood nowhere).
+''' ComMjAPI: the Windows API helpers the shared modules call (written here; it stood nowhere).
 ''' P_IniRead / P_IniWrite read and write Windows-style .ini files (GetPrivateProfileString /
 ''' WritePrivateProfileString behaviour: [section], key=value, case-insensitive names, the default when the
 ''' file, section or key is missing). P_GetMachine returns this machine's name.

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ''' <summary>
-''' ComMjConst: the constants and enums the shared code and the programs read (written for issue #3; they stood
+''' ComMjConst: the constants and enums the shared code and the programs read (written here; they stood
 ''' nowhere). Each value is worked out from how the code uses it; where the code compares with a literal, the
 ''' constant takes that literal (noted beside it).
 ''' </summary>
