@@ -667,7 +667,7 @@ EXIT_P_UpdateTblDtZaiko:
                         'Idou OR HIkiate
                         If IsNumeric(Trim(StrSplit(7).ToString & "")) Then
                             StrTempTataiPrc(9) = (CDbl(Trim(StrSplit(7).ToString & "")) * (-1)).ToString            'ZaikoNow
-                            StrTempTataiPrc(10) = CStr(StrSplit(7).ToString)                        'ZaikoFuryoSu
+                            StrTempTataiPrc(10) = StrSplit(7).ToString                        'ZaikoFuryoSu
                             StrTempTataiPrc(32) = CStr(1)                                           'UPD06
                         Else
                             StrTempTataiPrc(9) = StrSplit(7).ToString                               'ZaikoNow

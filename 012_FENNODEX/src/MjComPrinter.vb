@@ -1286,7 +1286,7 @@ PRE_CHK_ANS:
         ' A new PrintDocument starts with PrinterSettings pointing at the default printer.
         Dim PD As System.Drawing.Printing.PrintDocument = New System.Drawing.Printing.PrintDocument()   '----印刷に使用するオブジェクトの作成
         If PD.PrinterSettings.IsValid Then                  '---プリンターが有効かを調べる
-            StrReturn = CType(PD.PrinterSettings.PrinterName & "", String)  '---デフォルトプリンターを調べる
+            StrReturn = PD.PrinterSettings.PrinterName & ""  '---デフォルトプリンターを調べる
         Else
             StrReturn = ""
         End If

@@ -931,7 +931,7 @@ Partial Module MjComTranslator
                 LstParam.Add(New OleDb.OleDbParameter("NyuShukoDay", CStr(P_DateFormat2(InStrNyuShukoDay, 201))))
             Else
                 StrSQL03 = StrSQL03 & "(NyuShukoDay = ?) "
-                LstParam.Add(New OleDb.OleDbParameter("NyuShukoDay", CStr(InStrNyuShukoDay)))
+                LstParam.Add(New OleDb.OleDbParameter("NyuShukoDay", InStrNyuShukoDay))
             End If
         End If
 

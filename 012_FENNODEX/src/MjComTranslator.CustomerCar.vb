@@ -225,13 +225,13 @@ Partial Module MjComTranslator
                         P_GetTransCustomerCar = RtnStr
                     Case 5
                         '車輌形状 → Replace処理追加 2016/05/01
-                        If IsNumeric(Trim(CStr(PllCnRs("ShataiKeijo").ToString & ""))) = True Then
+                        If IsNumeric(Trim(PllCnRs("ShataiKeijo").ToString & "")) = True Then
                             ' Only a numeric body-shape code is looked up with
                             ' P_GetTransTblMfCarEtc; an empty or non-numeric value gives an empty
                             ' last column. A numeric value outside the Integer range makes CInt
                             ' throw, which the Catch below reports, and the function then returns
                             ' "".
-                            StrTransWork3 = CStr(P_GetTransTblMfCarEtc(3100, CInt(Trim(CStr(PllCnRs("ShataiKeijo").ToString & ""))), 0))
+                            StrTransWork3 = CStr(P_GetTransTblMfCarEtc(3100, CInt(Trim(PllCnRs("ShataiKeijo").ToString & "")), 0))
                         Else
                             StrTransWork3 = ""
                         End If

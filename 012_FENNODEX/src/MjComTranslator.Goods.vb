@@ -307,8 +307,8 @@ Partial Module MjComTranslator
                         Else
                             P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & "0"
                         End If
-                        P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(CStr(objRd.Item("IdKey").ToString & ""))
-                        P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(CStr(objRd.Item("BarCode").ToString & ""))
+                        P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(objRd.Item("IdKey").ToString & "")
+                        P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(objRd.Item("BarCode").ToString & "")
                     Case 8
                 End Select
                 ' Field set 8 is left empty inside the Select and built here instead. Its name
@@ -316,8 +316,8 @@ Partial Module MjComTranslator
                 ' both. For example, HINMEI_HIDE "Oil A" with HINMEI "Engine oil" gives "Oil
                 ' A(Engine oil)". The comparison trims, but the output keeps the untrimmed text.
                 If InIntOutField = 8 Then
-                    If Trim(CStr(objRd.Item("HINMEI_HIDE").ToString & "")) <> "" Then
-                        If Trim(CStr(objRd.Item("HINMEI_HIDE").ToString & "")) = Trim(CStr(objRd.Item("HINMEI").ToString & "")) Then
+                    If Trim(objRd.Item("HINMEI_HIDE").ToString & "") <> "" Then
+                        If Trim(objRd.Item("HINMEI_HIDE").ToString & "") = Trim(objRd.Item("HINMEI").ToString & "") Then
                             P_GetTransTblMfShohin = objRd.Item("HINMEI_HIDE").ToString.Replace(vbTab, Space(1)) & vbTab
                         Else
                             P_GetTransTblMfShohin = objRd.Item("HINMEI_HIDE").ToString.Replace(vbTab, Space(1)) & "(" & objRd.Item("HINMEI").ToString.Replace(vbTab, Space(1)) & ")" & vbTab
@@ -334,8 +334,8 @@ Partial Module MjComTranslator
                     Else
                         P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & "0"
                     End If
-                    P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(CStr(objRd.Item("IdKey").ToString & ""))
-                    P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(CStr(objRd.Item("BarCode").ToString & ""))
+                    P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(objRd.Item("IdKey").ToString & "")
+                    P_GetTransTblMfShohin = P_GetTransTblMfShohin & vbTab & Trim(objRd.Item("BarCode").ToString & "")
                 End If
             End If
 

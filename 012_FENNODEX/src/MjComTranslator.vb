@@ -802,14 +802,14 @@ P_GetTransCommon_Exit:
                 Select Case (Trim(strUrikakeArr(2) & "").Length)
 
                     Case 6
-                        OutStrShimeYYYY = P_GetStringLeft(CStr(strUrikakeArr(2)), 4)
-                        OutStrShimeMM = P_GetStringMid(CStr(strUrikakeArr(2)), 5, 2)
+                        OutStrShimeYYYY = P_GetStringLeft(strUrikakeArr(2), 4)
+                        OutStrShimeMM = P_GetStringMid(strUrikakeArr(2), 5, 2)
                         OutStrShimeDD = P_GetStringRight(P_DateFormat2(P_GetDateFinishDay(OutStrShimeYYYY & "/" & OutStrShimeMM & "/01"), 201), 2)
 
                     Case 8
-                        OutStrShimeYYYY = P_GetStringLeft(CStr(strUrikakeArr(2)), 4)
-                        OutStrShimeMM = P_GetStringMid(CStr(strUrikakeArr(2)), 5, 2)
-                        OutStrShimeDD = P_GetStringMid(CStr(strUrikakeArr(2)), 7, 2)
+                        OutStrShimeYYYY = P_GetStringLeft(strUrikakeArr(2), 4)
+                        OutStrShimeMM = P_GetStringMid(strUrikakeArr(2), 5, 2)
+                        OutStrShimeDD = P_GetStringMid(strUrikakeArr(2), 7, 2)
 
                     Case Else
                         '何もしない

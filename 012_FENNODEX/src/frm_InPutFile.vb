@@ -606,9 +606,9 @@ Public Class frm_InPutFile
                                         If UBound(strSplit) >= 0 Then
                                             FpSpread1.ActiveSheet.Cells(RowNo - 1, ObjSpd.IdKeyV).Value = strSplit(0)
                                         End If
-                                        If UBound(strSplit) >= 3 AndAlso (Trim(CStr(strSplit(3) & "")) = "0" Or Trim(CStr(strSplit(3) & "")) = "1" _
-                                            Or Trim(CStr(strSplit(3) & "")) = "2" Or Trim(CStr(strSplit(3) & "")) = "3") Then     '要素3=MAX_SHOSU（P_GetTransTblMfShohinNew 3: 品名,単価,原価,小数桁）
-                                            intSurysyoKeta = CInt(Trim(CStr(strSplit(3) & "")))
+                                        If UBound(strSplit) >= 3 AndAlso (Trim(strSplit(3) & "") = "0" Or Trim(strSplit(3) & "") = "1" _
+                                            Or Trim(strSplit(3) & "") = "2" Or Trim(strSplit(3) & "") = "3") Then     '要素3=MAX_SHOSU（P_GetTransTblMfShohinNew 3: 品名,単価,原価,小数桁）
+                                            intSurysyoKeta = CInt(Trim(strSplit(3) & ""))
                                         End If
                                     End If
                                 End If

@@ -154,15 +154,15 @@ Partial Public Class frm_Main
                 '列
                 FpSpread1.ActiveSheet.Cells(Count - 1, 3).Value = CStr(Dr.Item("IdKey").ToString)
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 4).Value = Trim(CStr(Dr.Item("BarCode").ToString & ""))       '左詰のため頭のスペースをTRIMする
+                FpSpread1.ActiveSheet.Cells(Count - 1, 4).Value = Trim(Dr.Item("BarCode").ToString & "")       '左詰のため頭のスペースをTRIMする
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 5).Value = Trim(CStr(Dr.Item("BarCode").ToString & ""))       '左詰のため頭のスペースをTRIMする
+                FpSpread1.ActiveSheet.Cells(Count - 1, 5).Value = Trim(Dr.Item("BarCode").ToString & "")       '左詰のため頭のスペースをTRIMする
                 '列
                 FpSpread1.ActiveSheet.Cells(Count - 1, 6).Value = CStr(Dr.Item("IdKey").ToString)
                 '列
-                If Trim(CStr(Dr.Item("HINMEI_HMF").ToString & "")) = Trim(CStr(Dr.Item("HINMEI_Mf").ToString & "")) Then
+                If Trim(Dr.Item("HINMEI_HMF").ToString & "") = Trim(Dr.Item("HINMEI_Mf").ToString & "") Then
                     '伏品名と品名が違う場合だけ伏品名+品名
-                    FpSpread1.ActiveSheet.Cells(Count - 1, 7).Value = CStr(Dr.Item("HINMEI_HMF").ToString & "")
+                    FpSpread1.ActiveSheet.Cells(Count - 1, 7).Value = Dr.Item("HINMEI_HMF").ToString & ""
                 Else
                     ' When the hidden name and the name differ after trimming, both are shown, for
                     ' example "ABC" and "XYZ" give "ABC(XYZ)". The comparison trims but the
@@ -171,80 +171,80 @@ Partial Public Class frm_Main
                 End If
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 8).Value = CStr(Dr.Item("OutBlanchNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 8).Value = Dr.Item("OutBlanchNo").ToString & ""
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 9).Value = CStr(Dr.Item("OutSokoNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 9).Value = Dr.Item("OutSokoNo").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 10).Value = CStr(Dr.Item("SokoNameOut").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 10).Value = Dr.Item("SokoNameOut").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 12).Value = CStr(Dr.Item("InBlanchNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 12).Value = Dr.Item("InBlanchNo").ToString & ""
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 13).Value = CStr(Dr.Item("InSokoNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 13).Value = Dr.Item("InSokoNo").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 14).Value = MjComStringProc.P_DateFormatFrmYYYYMMDD(CStr(Dr.Item("KanryoYoteiDay").ToString & ""))
+                FpSpread1.ActiveSheet.Cells(Count - 1, 14).Value = MjComStringProc.P_DateFormatFrmYYYYMMDD(Dr.Item("KanryoYoteiDay").ToString & "")
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 16).Value = CStr(Dr.Item("ShiiresakiCd").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 16).Value = Dr.Item("ShiiresakiCd").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 17).Value = CStr(Dr.Item("OrderNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 17).Value = Dr.Item("OrderNo").ToString & ""
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 18).Value = CStr(Dr.Item("OrderBlcNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 18).Value = Dr.Item("OrderBlcNo").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 19).Value = CStr(Dr.Item("ShireNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 19).Value = Dr.Item("ShireNo").ToString & ""
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 20).Value = CStr(Dr.Item("ShireBlcNo").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 20).Value = Dr.Item("ShireBlcNo").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 21).Value = CStr(Dr.Item("HenpinsakiCd").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 21).Value = Dr.Item("HenpinsakiCd").ToString & ""
 
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 25).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("ShireTanka").ToString & ""), "#,##0")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 25).Value = MjComStringProc.P_NumFormatVB(Dr.Item("ShireTanka").ToString & "", "#,##0")
                 '列
-                FpSpread1.ActiveSheet.Cells(Count - 1, 26).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("ShireKakaku").ToString & ""), "#,##0")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 26).Value = MjComStringProc.P_NumFormatVB(Dr.Item("ShireKakaku").ToString & "", "#,##0")
 
                 ' Column 24 is cleared before the type switch, so types that set no counterparty
                 ' name show an empty cell instead of nothing.
                 FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = ""
 
-                FpSpread1.ActiveSheet.Cells(Count - 1, 27).Value = CStr(Dr.Item("Notes").ToString & "")
+                FpSpread1.ActiveSheet.Cells(Count - 1, 27).Value = Dr.Item("Notes").ToString & ""
 
                 '列
                 '移動数は少数にかかわらず移動で入力したそのままの小数点以下を表示
-                FpSpread1.ActiveSheet.Cells(Count - 1, 29).Value = CStr(Dr.Item("IdouSu").ToString & "")             '移動数を格納
+                FpSpread1.ActiveSheet.Cells(Count - 1, 29).Value = Dr.Item("IdouSu").ToString & ""             '移動数を格納
 
                 ' Column 30 keeps the decimal-place count that chose the format of column 11.
-                FpSpread1.ActiveSheet.Cells(Count - 1, 30).Value = CStr(Dr.Item("MAX_SHOSU_Mf").ToString & "")       '少数を格納
+                FpSpread1.ActiveSheet.Cells(Count - 1, 30).Value = Dr.Item("MAX_SHOSU_Mf").ToString & ""       '少数を格納
 
                 '列
                 ' 修正20100430 掛率計算における少数の端数処理 START
-                Select Case (CStr(Dr.Item("MAX_SHOSU_Mf").ToString & ""))
+                Select Case (Dr.Item("MAX_SHOSU_Mf").ToString & "")
 
                     Case "1"
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0.0")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0.0")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell1
 
                     Case "2"
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0.00")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0.00")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell2
 
                     Case "3"
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0.000")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0.000")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell3
 
                     Case "4"
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0.0000")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0.0000")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell4
 
                     Case "5"
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0.00000")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0.00000")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell5
 
                     Case Else
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(CStr(Dr.Item("IdouSu").ToString & ""), "#,##0")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 11).Value = MjComStringProc.P_NumFormatVB(Dr.Item("IdouSu").ToString & "", "#,##0")
                         FpSpread1.ActiveSheet.Cells(Count - 1, 11).CellType = ObjNumCell0
 
                 End Select
@@ -268,36 +268,36 @@ Partial Public Class frm_Main
                 Select Case ObjintNyuShukoKbn
                     Case 1 '入荷,
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("ShiiresakiCd").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("ShiiresakiCd").ToString & ""
                         '列
                         FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = "0"
 
                         '列(名称)
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("CutomerNameShiire").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("CutomerNameShiire").ToString & ""
 
                     Case 2 '受入,
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("InBlanchNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("InBlanchNo").ToString & ""
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = CStr(Dr.Item("InSokoNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = Dr.Item("InSokoNo").ToString & ""
 
                         '列(名称)
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("SokoNameIn").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("SokoNameIn").ToString & ""
 
                     Case 3 '売上,
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("OrderNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("OrderNo").ToString & ""
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = CStr(Dr.Item("OrderBlcNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = Dr.Item("OrderBlcNo").ToString & ""
 
                         '列(名称)
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("CutomerNameHanbai").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("CutomerNameHanbai").ToString & ""
 
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 33).Value = CStr(Dr.Item("ZaikoYobiSu1").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 33).Value = Dr.Item("ZaikoYobiSu1").ToString & ""
 
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 32).Value = CStr(Dr.Item("ZaikoYobiSu2").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 32).Value = Dr.Item("ZaikoYobiSu2").ToString & ""
 
                     Case 4 '預入,
 
@@ -311,12 +311,12 @@ Partial Public Class frm_Main
 
                     Case 10 '入庫,
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("InBlanchNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("InBlanchNo").ToString & ""
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = CStr(Dr.Item("InSokoNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = Dr.Item("InSokoNo").ToString & ""
 
                         '列(名称)
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("SokoNameIn").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("SokoNameIn").ToString & ""
 
                     Case 11 '出庫,
                         '列
@@ -358,11 +358,11 @@ Partial Public Class frm_Main
                     Case 501 '返品
                         '返品先にナル
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("HenpinsakiCd").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("HenpinsakiCd").ToString & ""
                         '列
                         FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = "0"
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("CutomerNameHenpin").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("CutomerNameHenpin").ToString & ""
 
                     ' Case 502 has an empty body, and Visual Basic Select Case never falls
                     ' through, so type 502 leaves columns 22 and 23 unset and column 24 blank.
@@ -372,12 +372,12 @@ Partial Public Class frm_Main
                         '返品売上者にナル
 
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("OrderNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("OrderNo").ToString & ""
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = CStr(Dr.Item("OrderBlcNo").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = Dr.Item("OrderBlcNo").ToString & ""
 
                         '列(名称)
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("CutomerNameHanbai").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("CutomerNameHanbai").ToString & ""
 
                     Case 504 '受入(出荷分)(返品)
                         '列
@@ -391,11 +391,11 @@ Partial Public Class frm_Main
                     Case 511 '返品入庫(返品)
                         '返品入庫は入庫のスライド
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = CStr(Dr.Item("HenpinsakiCd").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 22).Value = Dr.Item("HenpinsakiCd").ToString & ""
                         '列
                         FpSpread1.ActiveSheet.Cells(Count - 1, 23).Value = "0"
                         '列
-                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = CStr(Dr.Item("CutomerNameHenpin").ToString & "")
+                        FpSpread1.ActiveSheet.Cells(Count - 1, 24).Value = Dr.Item("CutomerNameHenpin").ToString & ""
 
                     Case 512 '返品出庫(返品)
                         '返品出庫は出庫のスライド

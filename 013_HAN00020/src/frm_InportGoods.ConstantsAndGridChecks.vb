@@ -77,7 +77,7 @@ Partial Public Class frm_InportGoods
 
         ' Appending "" turns Nothing into an empty string, so a missing argument also falls
         ' back to the form default.
-        If Trim(CStr(InStrDefaultDir & "")) = "" Then
+        If Trim(InStrDefaultDir & "") = "" Then
             InStrDefaultDir = ObjStrDefaultDir
         End If
 
