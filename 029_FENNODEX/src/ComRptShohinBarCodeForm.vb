@@ -88,7 +88,7 @@ Public Class ComRptShohinBarCodeForm
     End Sub
 
     Private Sub ComRptShohinBarCodeForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Ii001 As Integer
+        Dim IntLabelNo As Integer
         Dim StrMsg As String
         Dim strRet As String
 
@@ -146,9 +146,9 @@ Public Class ComRptShohinBarCodeForm
 
         CmbStartSheet.DropDownStyle = ComboBoxStyle.DropDownList
         CmbStartSheet.Items.Clear()
-        For Ii001 = 1 To PubObjIntMaxSheet
-            CmbStartSheet.Items.Add(MjComStringProc.P_NumFormatVB(Ii001.ToString, "00"))
-        Next Ii001
+        For IntLabelNo = 1 To PubObjIntMaxSheet
+            CmbStartSheet.Items.Add(MjComStringProc.P_NumFormatVB(IntLabelNo.ToString, "00"))
+        Next IntLabelNo
 
         ' Selecting the first item raises SelectedIndexChanged, which builds the table and the
         ' first preview while the form is still loading.
