@@ -48,7 +48,7 @@ Partial Public Class frm_Main
     Private Sub frm_Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         'モード別エラーチェック
-        If (ObjIntJobMode = 2 Or ObjIntJobMode = 3) Then
+        If (ObjIntJobMode = C_JOBADO Or ObjIntJobMode = C_JOBUPD) Then
             'データチェック
             If Not P_DataCheckMember() Then
                 ' Cancelling here keeps the form open, so FormClosed does not run: the database

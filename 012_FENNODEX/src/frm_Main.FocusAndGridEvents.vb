@@ -135,7 +135,7 @@ End Sub
 
 Private Sub FpSpread1_LeaveCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.LeaveCellEventArgs) Handles FpSpread1.LeaveCell
     'データ入力チェック
-    If Not ObjIntJobMode = 2 And Not ObjIntJobMode = 3 Then
+    If Not ObjIntJobMode = C_JOBADO And Not ObjIntJobMode = C_JOBUPD Then
         ' Cells are checked only in modes 2 and 3; in every other mode the grid can be left
         ' freely.
         Exit Sub
@@ -149,7 +149,7 @@ Private Sub FpSpread1_LeaveCell(ByVal sender As Object, ByVal e As FarPoint.Win.
 End Sub
 
 Private Sub FpSpread1_EnterCell(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EnterCellEventArgs) Handles FpSpread1.EnterCell
-    If Not ObjIntJobMode = 2 And Not ObjIntJobMode = 3 Then
+    If Not ObjIntJobMode = C_JOBADO And Not ObjIntJobMode = C_JOBUPD Then
         Exit Sub
     End If
     '状態が異動（赤）の場合、賞状番号１へ

@@ -634,7 +634,7 @@ JUMP_SET:
                 FpSpread1.ActiveSheet.SetActiveCell(InIntInitRow, ObjSpd.OrderNo)
             Case Else
                 '--- INSERT 2007/02/09 ID変更対応 ----------------start
-                If ObjIntJobMode = 2 Then
+                If ObjIntJobMode = C_JOBADO Then
                     If RbtnIdKey.Checked = True Then
                         FpSpread1.ActiveSheet.SetActiveCell(InIntInitRow, ObjSpd.IdKey)
                     Else

@@ -9,7 +9,7 @@ Partial Public Class frm_Main
 
     Private Sub S_SpreadMoveNextCell(ByVal InIntNowCol As Integer, ByVal InIntNowRow As Integer)
         ' Only job modes 2 and 3 move the cursor.
-        If Not (ObjIntJobMode = 2) And Not (ObjIntJobMode = 3) Then
+        If Not (ObjIntJobMode = C_JOBADO) And Not (ObjIntJobMode = C_JOBUPD) Then
             Exit Sub
         End If
         If InIntNowCol = 27 Then

@@ -40,7 +40,7 @@ Partial Public Class frm_Main
 
         If ObjIntJobMode = 4 Then
             blnIkkatsuInsert = False
-        ElseIf ObjIntJobMode = 3 Then
+        ElseIf ObjIntJobMode = C_JOBUPD Then
             blnIkkatsuInsert = False
         Else
             blnIkkatsuInsert = True
@@ -71,7 +71,7 @@ Partial Public Class frm_Main
         End If
         ' The list for the movement log is captured before the existing rows are deleted
         ' below, while the old rows still exist.
-        If ObjIntJobMode = 3 Then
+        If ObjIntJobMode = C_JOBUPD Then
             '一覧クリア前の一覧を取得　在庫移動ログファイル用
             Call ComMjZaiko.P_MakeTmpTblDtZaikoIdou(txtBlanchNo.Text, txtSokoNo.Text, txtNyuShukoDay.Text, txtCategoryId.Text, ObjintNyuShukoKbn, "0", 1)
         End If
