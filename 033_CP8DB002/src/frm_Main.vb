@@ -1125,9 +1125,9 @@ Public Class frm_Main
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Kingaku", CDbl(strKingaku))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Suryo", CDbl(strSuryo))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@SortId", CDbl(strSortId))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@CreateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@CreateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@CreateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
                 Case 2 ' アップデート
                     '旧値(前の名称)と現在の設定値が異なっている場合
@@ -1146,7 +1146,7 @@ Public Class frm_Main
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Kingaku", CDbl(strKingaku))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Suryo", CDbl(strSuryo))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@SortId", CDbl(strSortId))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
                 Case 3 ' 削除
                     ' Soft delete: the row stays in the table with DeleteFlg '1'. The loaders then
@@ -1157,7 +1157,7 @@ Public Class frm_Main
                     strSQL = strSQL & "UpdateDay=?, "
                     strSQL = strSQL & "UpdateUser=? "
                     strSQL = strSQL & "WHERE (GrpCd = " & CStr(ObjIntGrpCd) & ") and (DtlKey = " & CStr(IntKeyNo) & ") "
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
             End Select
             If IntUpdMode <> 0 Then
@@ -1368,9 +1368,9 @@ Public Class frm_Main
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Suryo", CDbl(strSuryo))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@YobiDbl", CDbl(strYobiDbl))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@SortId", CDbl(strSortId))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@CreateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@CreateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@CreateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
                 Case 2 ' アップデート
                     '旧値(前の名称)と現在の設定値が異なっている場合
@@ -1390,7 +1390,7 @@ Public Class frm_Main
                     Cmd_Mst_Upd.Parameters.AddWithValue("@Suryo", CDbl(strSuryo))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@YobiDbl", CDbl(strYobiDbl))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@SortId", CDbl(strSortId))
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
                 Case 3 ' 削除
                     strSQL = "UPDATE TblMfCarEtc "
@@ -1399,7 +1399,7 @@ Public Class frm_Main
                     strSQL = strSQL & "UpdateDay=?, "
                     strSQL = strSQL & "UpdateUser=? "
                     strSQL = strSQL & "WHERE (GrpCd = " & CStr(ObjIntGrpCd) & ") and (DtlKey = " & CStr(IntKeyNo) & ") "
-                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", CStr(MjComStringProc.P_GetDayOfNow(1)))
+                    Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateDay", MjComStringProc.P_GetDayOfNow(1))
                     Cmd_Mst_Upd.Parameters.AddWithValue("@UpdateUser", Trim(ComMjVariable.PubStrUserId & Space(1)))
             End Select
             If IntUpdMode <> 0 Then
