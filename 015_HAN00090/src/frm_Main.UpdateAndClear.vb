@@ -96,7 +96,7 @@ Partial Public Class frm_Main
                 Call ComMjMsgBox.S_MsgBox("P_Update Error" & vbCrLf & "BlcNo", "S", 1)
                 Exit Function
             End If
-            StrDataDate = CStr(Me.lblNyukinDay.Text)
+            StrDataDate = Me.lblNyukinDay.Text
             ' Mode 4 deletes the displayed row, so it needs no fetch and no new slip number.
             If ObjIntJobMode = 4 Then
                 'Delete処理
