@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' What the main menu's start calls and stood nowhere (issue #15): the start log P_PutTextDataUtility with its flag
+''' What the main menu's start calls and stood nowhere: the start log P_PutTextDataUtility with its flag
 ''' Pub_PutTextDataUtility, and the logon user and machine names for PubStrUserId.
 ''' </summary>
 Partial Module MjMyPrj

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' f_Opening: the opening screen the main menu shows while it starts (faMainMenu_Load shows it, hides the menu, and
-''' closes it when the menu is shown). Written for issue #15: it stood nowhere.
+''' closes it when the menu is shown). Written here: it stood nowhere.
 ''' </summary>
 Public Class f_Opening
 

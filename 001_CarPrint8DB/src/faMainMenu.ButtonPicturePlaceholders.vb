@@ -5,7 +5,7 @@ Option Explicit On
 ''' faMainMenu: the pictures of the five data-entry buttons that show only a picture (Btn1_01, Btn1_01S, Btn1_02S,
 ''' Btn1_03, Btn1_03S) stand nowhere (no .resx in the source; the empty resource set comes from EmptyResources.targets). Button_Click ignores a
 ''' button with neither text nor picture, so each missing picture becomes a blank placeholder of the button's size
-''' before Load runs, and the buttons act (issue #15).
+''' before Load runs, and the buttons act.
 ''' </summary>
 Partial Public Class faMainMenu
 
