@@ -592,8 +592,7 @@ EndSub:    '例外処理の終端
         ' follow the same sequence.
         Dim StrSqlOrderBy As String = "ORDER BY TblDtShahanMain.OrderNo; "
         '
-        Dim StrSQL As String = StrSqlSelect + StrSqlFrom + StrSqlWhere + StrSqlOrderBy
-        Return StrSQL
+        Return StrSqlSelect + StrSqlFrom + StrSqlWhere + StrSqlOrderBy
     End Function
 
     ''' <summary>
@@ -628,8 +627,7 @@ EndSub:    '例外処理の終端
                 StrSqlWhere = "WHERE(TblDtShahanSubShokeihi.OrderNo=?) "
         End Select
         '
-        Dim StrSQL As String = StrSqlDelete + StrSqlWhere
-        Return StrSQL
+        Return StrSqlDelete + StrSqlWhere
     End Function
 
     ''' <summary>
@@ -651,8 +649,7 @@ EndSub:    '例外処理の終端
                 StrSqlWhere = "WHERE(TblDtOrderNyukinTAN.OrderNo=?) "
         End Select
         '
-        Dim StrSQL As String = StrSqlDelete + StrSqlWhere
-        Return StrSQL
+        Return StrSqlDelete + StrSqlWhere
     End Function
     ''' <summary>
     ''' Builds the export query from TblDtOrderMain alone. Detail lines and payment history are read
@@ -793,8 +790,7 @@ EndSub:    '例外処理の終端
         End If
         Dim StrSqlOrderBy As String = "ORDER BY TblDtOrderMain.OrderNo"
         '
-        Dim StrSQL As String = StrSqlSelect + StrSqlFrom + StrSqlWhere + StrSqlOrderBy
-        Return StrSQL
+        Return StrSqlSelect + StrSqlFrom + StrSqlWhere + StrSqlOrderBy
     End Function
 
     Private ObjStrPutHanbaiInfo As String
