@@ -92,28 +92,28 @@ Partial Friend Class fKappu
                 ' Key codes 112 to 123 are F1 to F12. Only F9 (cancel) and F12 (exit) act; the
                 ' other cases do nothing.
                 Select Case KeyCode
-                    Case 112 To 119
-                    Case 120
+                    Case Keys.F1 To Keys.F8
+                    Case Keys.F9
                         ' Going through the click handler keeps its busy check and confirmation
                         ' for the key path too.
                         CmdCancel_Click(CmdCancel, e)       ' キャンセル
-                    Case 121 To 122
-                    Case 123
+                    Case Keys.F10 To Keys.F11
+                    Case Keys.F12
                         CmdExit_Click(CmdExit, e)           ' 終了
                     Case Else
                 End Select
             Else
                 ' Shift+Fキー
                 Select Case KeyCode
-                    Case 112 To 117
+                    Case Keys.F1 To Keys.F6
                 End Select
             End If
         Else
             ' Ctrl+Fキー
             Select Case KeyCode
-                Case 122
-                Case 123
-                Case 112 To 121
+                Case Keys.F11
+                Case Keys.F12
+                Case Keys.F1 To Keys.F10
             End Select
         End If
 

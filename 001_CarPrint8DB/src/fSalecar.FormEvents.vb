@@ -190,8 +190,8 @@ Partial Friend Class fSalecar
             Select Case KeyCodeConst
                 ' 122 and 123 are the key codes of F11 and F12. Like the other empty cases, they
                 ' are accepted and do nothing.
-                Case 122 ' F11キーが押された時の処理
-                Case 123 'F12
+                Case System.Windows.Forms.Keys.F11 ' F11キーが押された時の処理
+                Case System.Windows.Forms.Keys.F12 'F12
                 Case System.Windows.Forms.Keys.F1
                 Case System.Windows.Forms.Keys.F2
                 Case System.Windows.Forms.Keys.F3
