@@ -18,7 +18,7 @@ Module MjVariable
     Public Sub S_SetForm_fMainFrmWork()
 
         Dim intCnt As Integer
-        Dim PubStrPubVar As String
+        Dim StrTaxInfo As String
 
         ' This is fixed at 1, so every intCnt read uses the same slot as the literal (1) reads.
         intCnt = 1
@@ -39,20 +39,20 @@ Module MjVariable
         ' The label reads 外税 only for 0. Every other value reads as 内税.
         Select Case PubPubIntC税処理
             Case 0
-                PubStrPubVar = "外税"
+                StrTaxInfo = "外税"
             Case Else
-                PubStrPubVar = "内税"
+                StrTaxInfo = "内税"
         End Select
-        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & PubStrPubVar
+        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & StrTaxInfo
         Select Case (PubInt端数処理(1))
             Case 0
-                PubStrPubVar = "切捨て"
+                StrTaxInfo = "切捨て"
             Case 1
-                PubStrPubVar = "四捨五入"
+                StrTaxInfo = "四捨五入"
             Case 2
-                PubStrPubVar = "切上げ"
+                StrTaxInfo = "切上げ"
         End Select
-        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  端数処理：" & PubStrPubVar
+        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  端数処理：" & StrTaxInfo
         faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  税率：" & PubDbl税率(1) & "%"
 
         '車名
@@ -356,21 +356,21 @@ Module MjVariable
         ' written at the top of the routine. Any value other than 0 reads as 内税.
         Select Case PubInt税処理(1)
             Case 0
-                PubStrPubVar = "外税"
+                StrTaxInfo = "外税"
             Case Else
-                PubStrPubVar = "内税"
+                StrTaxInfo = "内税"
         End Select
-        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & PubStrPubVar
+        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & StrTaxInfo
 
         Select Case (PubInt端数処理(1))
             Case 0
-                PubStrPubVar = "切捨て"
+                StrTaxInfo = "切捨て"
             Case 1
-                PubStrPubVar = "四捨五入"
+                StrTaxInfo = "四捨五入"
             Case 2
-                PubStrPubVar = "切上げ"
+                StrTaxInfo = "切上げ"
         End Select
-        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  端数処理：" & PubStrPubVar
+        faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  端数処理：" & StrTaxInfo
 
         faMain.lblTaxInfo.Text = faMain.lblTaxInfo.Text & "  税率：" & PubDbl税率(1) & "%"
 
