@@ -181,8 +181,8 @@ Public Class ComFrmEtcSelect
 
                 ' Nothing is preselected when PubStrCtrl002 is empty. Codes "2" to "7" select
                 ' indices 1 to 6, and any other text selects index 0.
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
@@ -239,8 +239,8 @@ Public Class ComFrmEtcSelect
                 ObjRbtnTbl(6).Text = "テキストファイル(CarPrint8DB取込可能レイアウト)"
                 ObjRbtnTbl(6).Visible = True
 
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
@@ -300,8 +300,8 @@ Public Class ComFrmEtcSelect
                 ObjRbtnTbl(8).Text = "TAB区切りテキストファイル(分類1CD:画像コピー)"
                 ObjRbtnTbl(8).Visible = True
 
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
@@ -357,8 +357,8 @@ Public Class ComFrmEtcSelect
 
                 ' Mode 4 shows only indices 0 to 2, so codes "4" to "7" check buttons that stay
                 ' hidden.
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
@@ -402,8 +402,8 @@ Public Class ComFrmEtcSelect
                 ObjRbtnTbl(1).Text = "システムインポート用"
                 ObjRbtnTbl(1).Visible = True
 
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
@@ -439,8 +439,8 @@ Public Class ComFrmEtcSelect
                 ObjRbtnTbl(4).Text = "仕入車両一覧表 (車名・車種、仕入日付の昇順)"
                 ObjRbtnTbl(4).Visible = True
 
-                If Trim(CStr(PubStrCtrl002) & "") <> "" Then
-                    Select Case Trim(CStr(PubStrCtrl002) & "")
+                If Trim(PubStrCtrl002 & "") <> "" Then
+                    Select Case Trim(PubStrCtrl002 & "")
                         Case "2"
                             ObjRbtnTbl(1).Checked = True
 
