@@ -1138,8 +1138,8 @@ Public Class ComFrmMfHanTeikeiMemLine
         ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & "0, "
         ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & "0, "
 
-        ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & CInt(ObjIntZeishori) & ", "   '内税外税区分
-        ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & CInt(ObjIntMeisaiTankaShosu) & ", "  '明細単価小数点以下桁数
+        ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & ObjIntZeishori & ", "   '内税外税区分
+        ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & ObjIntMeisaiTankaShosu & ", "  '明細単価小数点以下桁数
 
         ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & "0, "
         ObjStrArrSQLSAVE(ObjIntCount) = ObjStrArrSQLSAVE(ObjIntCount) & "0, "

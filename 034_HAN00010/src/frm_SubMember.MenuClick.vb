@@ -421,12 +421,12 @@ Partial Public Class frm_SubMember
                 PubStrArg0 = "0"                                        '通常見積書
                 ' With Option Strict Off, these numeric settings are stored into string fields by
                 ' implicit conversion.
-                PubStrArg2 = CInt(PubMyPrjIntZeishori)
+                PubStrArg2 = PubMyPrjIntZeishori
                 ' SelectedIndex is -1 when no unit-price decimal setting is chosen, and that value
                 ' is passed on as it is.
                 PubStrArg1 = frm_Main.CmbMeisaiTankaShosu.SelectedIndex   '単価小数位
-                PubStrArg4 = CDbl(PubMyPrjDblZeiritsu)
-                PubStrArg3 = CInt(PubMyPrjIntHasuShori)
+                PubStrArg4 = PubMyPrjDblZeiritsu
+                PubStrArg3 = PubMyPrjIntHasuShori
                 '商品種類
                 PubIntArg1 = PubIntProductOfKind
                 With FpSpread1.ActiveSheet
