@@ -74,8 +74,7 @@ Partial Public Class ComFrmDtOrderLine
         If I_Shift = 0 And I_KeyShift = 0 Then
 
             Select Case I_KeyCode
-                ' 13 is the same value as Keys.Enter.
-                Case 13 'ENTERキー
+                Case Keys.Enter 'ENTERキー
 
                 ' An empty list has no row to pick.
                 If FpSpread1.ActiveSheet.RowCount <= 0 Then
