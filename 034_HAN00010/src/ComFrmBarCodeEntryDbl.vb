@@ -204,8 +204,7 @@ Public Class ComFrmBarCodeEntryDbl
                             Exit Sub
                         End If
                     End If
-                ' 112 to 123 are the key codes of F1 to F12.
-                Case 112, 113, 114, 115, 116, 117, 118, 119, 120, 121, 122, 123 'F1 ～ F12
+                Case Keys.F1, Keys.F2, Keys.F3, Keys.F4, Keys.F5, Keys.F6, Keys.F7, Keys.F8, Keys.F9, Keys.F10, Keys.F11, Keys.F12 'F1 ～ F12
 
                     Select Case KeyCode
                         Case System.Windows.Forms.Keys.F1
@@ -236,7 +235,7 @@ Public Class ComFrmBarCodeEntryDbl
             'F1,F2,F3,F4,F6,F7,F8,F9,F10,F11,F12
             '--------------------------------------------------------------------------------------------------------------------------
             Select Case KeyCode
-                Case 122, 123, 112, 113, 114, 115, 116, 117, 118, 119, 120, 121 'F1, F2, F3, F4, 'F6 ～ F12 'Ctrl ＋ F1 ～ F12
+                Case Keys.F11, Keys.F12, Keys.F1, Keys.F2, Keys.F3, Keys.F4, Keys.F5, Keys.F6, Keys.F7, Keys.F8, Keys.F9, Keys.F10 'F1, F2, F3, F4, 'F6 ～ F12 'Ctrl ＋ F1 ～ F12
                     Select Case KeyCode
                         Case System.Windows.Forms.Keys.F1
                         Case System.Windows.Forms.Keys.F2
