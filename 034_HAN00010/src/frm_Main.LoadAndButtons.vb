@@ -84,7 +84,7 @@ Partial Public Class frm_Main
         Select Case ObjIntJobMode
             Case 1
                 Me.Text = Me.Text & Space(1) & StrGroupMain & " 販売データ " & ObjStrJobName(ObjIntJobMode)
-                PubIntJobMode = 3
+                PubIntJobMode = ModeNO_SHINKI
 
             Case 3, 5
                 Me.Text = Me.Text & Space(1) & StrGroupMain & " 販売データ " & ObjStrJobName(ObjIntJobMode)
@@ -92,21 +92,21 @@ Partial Public Class frm_Main
                 ' PubStrSelectIndex2 is empty, else 3.
                 If ObjIntJobModeHAN00010 = 23 Or ObjIntJobModeHAN00010 = 25 Or _
                    ObjIntJobModeHAN00010 = 33 Or ObjIntJobModeHAN00010 = 35 Then
-                    PubIntJobMode = 3
+                    PubIntJobMode = ModeNO_SHINKI
                 ElseIf PubStrSelectIndex2 = "" Then
-                    PubIntJobMode = 2
+                    PubIntJobMode = ModeNO_HENSYU
                 Else
-                    PubIntJobMode = 3
+                    PubIntJobMode = ModeNO_SHINKI
                 End If
 
 
             Case 7
                 Me.Text = Me.Text & Space(1) & StrGroupMain & " 販売データ " & ObjStrJobName(ObjIntJobMode)
-                PubIntJobMode = 2
+                PubIntJobMode = ModeNO_HENSYU
 
             Case 2, 4, 6, 8
                 Me.Text = Me.Text & Space(1) & StrGroupMain & " 販売データ  " & ObjStrJobName(ObjIntJobMode)
-                PubIntJobMode = 1
+                PubIntJobMode = ModeNO_TEIGI
 
                 ' The help button is shown only in mode 6, and BtnHelp_Click opens a page only for
                 ' mode 6.
@@ -122,7 +122,7 @@ Partial Public Class frm_Main
 
             Case 501, 505, 506, 511, 515 '照会  <販売生データ取り込み>
                 Me.Text = Me.Text & Space(1) & StrGroupMain & " 販売データ  照会"
-                PubIntJobMode = 1
+                PubIntJobMode = ModeNO_TEIGI
 
         End Select
 
@@ -391,11 +391,11 @@ Partial Public Class frm_Main
                 ' On a failed load PubIntJobMode is set to 0 before closing. Exit Sub skips the
                 ' rest of the setup.
                 Call S_MsgBox("データ表示失敗", "S", 1)
-                PubIntJobMode = 0
+                PubIntJobMode = ModeNO_INIT
                 Me.Close()
                 Exit Sub
             Else
-                If PubIntJobMode = 3 Then
+                If PubIntJobMode = ModeNO_SHINKI Then
                     ' In mode 3 the loaded slip gets order number "0", and the dates below are
                     ' reset.
                     txtOrderNo.Text = "0"
@@ -445,7 +445,7 @@ Partial Public Class frm_Main
                 ' Only in PubIntJobMode 3 are the order date and estimate date set to today and
                 ' the other dates cleared. Mode 5 also sets the delivery date and sale date to
                 ' today.
-                If PubIntJobMode = 3 Then
+                If PubIntJobMode = ModeNO_SHINKI Then
                     txtDateEstimate.Text = P_GetDayOfNow(0)
                     txtDateNoki.Text = ""
                     txtDatePrintEstimate.Text = ""
@@ -466,7 +466,7 @@ Partial Public Class frm_Main
                 End If
 
             Case 5
-                If PubIntJobMode = 3 Then
+                If PubIntJobMode = ModeNO_SHINKI Then
                     txtDateEstimate.Text = P_GetDayOfNow(0)
                     txtDateNoki.Text = P_GetDayOfNow(0)
                     txtDatePrintEstimate.Text = ""
@@ -488,7 +488,7 @@ Partial Public Class frm_Main
         End Select
 
         '****  Form ReadOnly Control Set  **** 
-        If PubIntJobMode = 1 Then
+        If PubIntJobMode = ModeNO_TEIGI Then
             Call S_FormReadOnly(True)
         Else
             ' The tax rule check runs only when the form is editable.

@@ -64,7 +64,7 @@ Partial Public Class frm_Main
 
         ' Only modes 2 (UPDATE), 3 (INSERT) and 4 (DeleteFlg set) do any work. Any other mode
         ' returns False without writing.
-        If ComMjVariable.PubIntJobMode = 2 Or ComMjVariable.PubIntJobMode = 3 Or ComMjVariable.PubIntJobMode = 4 Then
+        If ComMjVariable.PubIntJobMode = ModeNO_HENSYU Or ComMjVariable.PubIntJobMode = ModeNO_SHINKI Or ComMjVariable.PubIntJobMode = ModeNO_SAKUJO Then
 
             ' Flag 0 means no stock movement. Flags 1 to 3 are set only for product kinds 2 and 4.
             ' Flag 1 is set for ObjIntJobMode 5, flag 2 for an edit and flag 3 for a cleared sale
@@ -253,7 +253,7 @@ Partial Public Class frm_Main
             '-------------------------------------------------------------------------------
             '   帳票シーケンス№最終読込処理
             '-------------------------------------------------------------------------------
-            If ComMjVariable.PubIntJobMode = 3 Then
+            If ComMjVariable.PubIntJobMode = ModeNO_SHINKI Then
                 '帳票シーケンス№にて登録№を採番
                 If ComMjVariable.PubBlnDemo Then
                     ' If the demo limit check fails, the function returns False before anything is
@@ -301,7 +301,7 @@ Partial Public Class frm_Main
             ReDim ArySqlBase(0)
 
             Select Case ComMjVariable.PubIntJobMode
-                Case 3
+                Case ModeNO_SHINKI
                     '追加処理
                     StrSql = "INSERT INTO " & ObjStrTargetDataMain
                     StrSql = StrSql & " ("
@@ -605,7 +605,7 @@ Partial Public Class frm_Main
                     StrSql = StrSql & "'', "                                                            '予備日付その４
                     StrSql = StrSql & "''"                                                              '予備日付その５
                     StrSql = StrSql & ")"
-                Case 2
+                Case ModeNO_HENSYU
                     '更新処理
                     StrSql = "UPDATE " & ObjStrTargetDataMain & " "
                     StrSql = StrSql & "SET "
@@ -778,7 +778,7 @@ Partial Public Class frm_Main
                     ' before the INSERTs in slots 1 to n.
                     ArySqlBase(0) = ArySqlBase(0) & "WHERE OrderNo= " & CStr(CInt(Trim(txtOrderNo.Text + Space(1)))) & " "
 
-                Case 4
+                Case ModeNO_SAKUJO
                     ' Mode 4 only flags the header as deleted. Detail and payment rows are left in
                     ' place, and no detail statements are built.
                     StrSql = "UPDATE " & ObjStrTargetDataMain & " "
@@ -806,7 +806,7 @@ Partial Public Class frm_Main
             ReDim AryZaikoDataNEW(L4)
 
             ' Details and their movement rows are rebuilt only in modes 2 and 3.
-            If ComMjVariable.PubIntJobMode = 2 Or ComMjVariable.PubIntJobMode = 3 Then
+            If ComMjVariable.PubIntJobMode = ModeNO_HENSYU Or ComMjVariable.PubIntJobMode = ModeNO_SHINKI Then
                 For i = 1 To UBound(MjMyPrj.PubIntMfShohinIdKey)
                     ReDim Preserve ArySqlBase(i)
                     ArySqlBase(i) = "INSERT INTO " & ObjStrTargetDataMember
@@ -981,7 +981,7 @@ Partial Public Class frm_Main
 
             ' Payments are rewritten only for ObjIntJobMode 7 or 8 in modes 2 and 3. Slot 0
             ' deletes every payment of the order, and slots 1 to n re-insert them numbered from 1.
-            If (ObjIntJobMode = 7 Or ObjIntJobMode = 8) And (ComMjVariable.PubIntJobMode = 2 Or ComMjVariable.PubIntJobMode = 3) Then
+            If (ObjIntJobMode = 7 Or ObjIntJobMode = 8) And (ComMjVariable.PubIntJobMode = ModeNO_HENSYU Or ComMjVariable.PubIntJobMode = ModeNO_SHINKI) Then
                 ArySqlBaseNYUKIN(0) = "DELETE FROM " & ObjStrTargetDataNyukin & " "
                 ArySqlBaseNYUKIN(0) = ArySqlBaseNYUKIN(0) & "WHERE OrderNo= " & CStr(CInt(Trim(txtOrderNo.Text + Space(1)))) & " "
                 For i = 1 To UBound(MjMyPrj.PubDblNyukinGaku)
