@@ -647,8 +647,7 @@ Public Class ComFrmPostLine
 
         Catch ex As Exception
             Dim StrMsg As String = ex.ToString & vbCrLf & "P_FormSet"
-            Dim StrKbn As String = "S"
-            ComMjMsgBox.S_MsgBox(StrMsg, StrKbn, 1)
+            ComMjMsgBox.S_MsgBox(StrMsg, "S", 1)
             BlnRet = False
         End Try
         Return BlnRet

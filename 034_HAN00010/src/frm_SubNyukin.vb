@@ -686,8 +686,7 @@ Public Class frm_SubNyukin
 
         Catch exc As Exception
 
-            Dim ErrMsgVal As String = exc.Message.ToString & vbCrLf & "P_FormSet"
-            Call ComMjMsgBox.S_MsgBox(ErrMsgVal, "S", 1)
+            Call ComMjMsgBox.S_MsgBox(exc.Message.ToString & vbCrLf & "P_FormSet", "S", 1)
         End Try
 
         ' Runs even after an exception, so the labels show totals for the rows loaded so far.
