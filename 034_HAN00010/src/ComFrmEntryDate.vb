@@ -335,11 +335,9 @@ Public Class ComFrmEntryDate
         txtDate1.Enter, txtDate2.Enter, txtYYYY.Enter, CmbMM.Enter
 
         If sender.GetType().Name = "ComboBox" Then
-            Dim cbxTarget As ComboBox = CType(sender, ComboBox)
-            cbxTarget.SelectAll()
+            CType(sender, ComboBox).SelectAll()
         Else
-            Dim txtTarget As TextBox = CType(sender, TextBox)
-            txtTarget.SelectAll()
+            CType(sender, TextBox).SelectAll()
         End If
     End Sub
 

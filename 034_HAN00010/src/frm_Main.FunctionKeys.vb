@@ -525,11 +525,9 @@ Partial Public Class frm_Main
 
     Private Sub S_SelectAllEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCutomerName.Enter, txtCustomerKana.Enter, txtPostNo.Enter, txtNotes.Enter, txtChoikiName.Enter, txtBanchi.Enter, txtBuillName.Enter, txtRoomNo.Enter, txtTelNo.Enter, txtNotesSecret.Enter, txtCustomerTel_FaxNo.Enter, txtCustomerGroupName.Enter
         If sender.GetType().Name = "ComboBox" Then
-            Dim cmb As ComboBox = CType(sender, ComboBox)
-            cmb.SelectAll()
+            CType(sender, ComboBox).SelectAll()
         Else
-            Dim txt As TextBox = CType(sender, TextBox)
-            txt.SelectAll()
+            CType(sender, TextBox).SelectAll()
         End If
     End Sub
 
