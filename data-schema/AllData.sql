@@ -441,7 +441,7 @@ CREATE TABLE TblDtShahanMain (
 
 -- TblDtShahanSubFuzoku (columns as the code names them; one row per OrderNo: the accessory lines 1-9 of fAccessories
 -- as faMain saves them; the cost lines FusokuGenkaUnit/Kei1-9 and FusokuGenkaTotal are added by the table check,
--- 012 ComMjTableCheck.8.vb, to this table and to TblDtShahanSubFuzokuT)
+-- 012 ComMjTableCheck.Steps017To025.vb, to this table and to TblDtShahanSubFuzokuT)
 CREATE TABLE TblDtShahanSubFuzoku (
   OrderNo LONG,
   FusokuhinCD1 LONG, FusokuhinCD2 LONG, FusokuhinCD3 LONG, FusokuhinCD4 LONG, FusokuhinCD5 LONG, FusokuhinCD6 LONG, FusokuhinCD7 LONG, FusokuhinCD8 LONG, FusokuhinCD9 LONG,

@@ -11,9 +11,9 @@ CREATE TABLE a_Version (
 );
 CREATE UNIQUE INDEX a_Version_INDEX01 ON a_Version (IdKey);
 
--- DtPrintedUrikakeHanMain (same columns as TempDat1 TmpRptHANA4WPMain, which CALVAREN copies in (017 frm_Main.4/.5)); added by the table checks: YobiMemoA
--- PrintedDay, PrintedUser, BillYYYY, BillMM: the close history CALVAREN writes (017 frm_Main.5) and frm_RePrint groups by.
--- Column order as CALVAREN writes them (017 frm_Main.5): the reprint (034 ComMjMakeTemp.8) reads SELECT * by position.
+-- DtPrintedUrikakeHanMain (same columns as TempDat1 TmpRptHANA4WPMain, which CALVAREN copies in (017 frm_Main.PrintedAfterUpdate/.PrintedAfterUpdateNew)); added by the table checks: YobiMemoA
+-- PrintedDay, PrintedUser, BillYYYY, BillMM: the close history CALVAREN writes (017 frm_Main.PrintedAfterUpdateNew) and frm_RePrint groups by.
+-- Column order as CALVAREN writes them (017 frm_Main.PrintedAfterUpdateNew): the reprint (034 ComMjMakeTemp.RptHHKIkkatusRePrint) reads SELECT * by position.
 CREATE TABLE DtPrintedUrikakeHanMain (
   OrderNo LONG,
   TopRight1 TEXT(255),
@@ -96,7 +96,7 @@ CREATE TABLE DtPrintedUrikakeHanMain (
   CutomerAddress7 TEXT(255)
 );
 
--- DtPrintedUrikakeHanSub (same columns as TempDat1 TmpRptHANA4WPSub, which CALVAREN copies in (017 frm_Main.4/.5))
+-- DtPrintedUrikakeHanSub (same columns as TempDat1 TmpRptHANA4WPSub, which CALVAREN copies in (017 frm_Main.PrintedAfterUpdate/.PrintedAfterUpdateNew))
 CREATE TABLE DtPrintedUrikakeHanSub (
   OrderNo LONG,
   BlcNo LONG,

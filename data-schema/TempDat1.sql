@@ -274,7 +274,7 @@ CREATE TABLE TmpRptHANA4WPMain (
   IkkatsuSeikyu TEXT(255)
 );
 
--- TmpRptHANA4WPSub (column order as CALVAREN reads SELECT * by position when it keeps the printed bill: 017 frm_Main.5)
+-- TmpRptHANA4WPSub (column order as CALVAREN reads SELECT * by position when it keeps the printed bill: 017 frm_Main.PrintedAfterUpdateNew)
 CREATE TABLE TmpRptHANA4WPSub (
   OrderNo LONG,
   BlcNo LONG,

@@ -5,7 +5,7 @@ Option Explicit On
 '   S_SettingComboList, S_FormClear, S_ReCalc, P_DataCheck, P_Update, P_FormSet,
 '   P_FormSetTblMfCustomerCarNew, P_FormSetTblDtZaikoCar, P_FormSetTblDtShitadori, S_SetFromNrkHojoPre
 '   （どこにも書かれていなかったものを、呼び出し側と同じフォルダのファイルから最も素直な形で補ったもの）
-' 契約データ: PrtData.mdb の TblDtContractOfCarBought（ComMjTableCheck.12 P_PRT003AddTable の表）
+' 契約データ: PrtData.mdb の TblDtContractOfCarBought（ComMjTableCheck.PrtStepsAndYobiDbl P_PRT003AddTable の表）
 ' 買主（lblKainushiName1/Address1）は起動引数の利用者名・住所
 '----------------------------------------------------------------------
 Partial Public Class frm_Main

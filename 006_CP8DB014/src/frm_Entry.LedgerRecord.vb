@@ -5,7 +5,7 @@ Option Explicit On
 '   S_SettingComboList, S_FormClear, P_FormSet, P_Update, S_SetCustomerInfo, S_SetFormAfterKokyakuKbn,
 '   S_PostNoEntryAfterProc, S_SetFromNrkHojoPre, P_FormSetTblMfCustomerCarNew / TblDtZaikoCar / TblDtShitadori
 '   （どこにも書かれていなかったものを、呼び出し側と同じフォルダのファイルから最も素直な形で補ったもの）
-' 台帳データ: PrtData.mdb の TblDtKobutsuDaicho（ComMjTableCheck.12 P_PRT004AddTable の表）。
+' 台帳データ: PrtData.mdb の TblDtKobutsuDaicho（ComMjTableCheck.PrtStepsAndYobiDbl P_PRT004AddTable の表）。
 ' 画面の項目名は「表示名 + 列名」（例 txtCarShameiBoughtName1 → BoughtName1）なので、列は項目名の末尾で対応させる。
 '----------------------------------------------------------------------
 Partial Public Class frm_Entry

@@ -4,7 +4,7 @@ Option Explicit On
 '------------------------------------------------------------------------------
 ' 入金完了日 入力の受注一覧（元のファイルには無い。CP8DB015 の起動フォーム）
 ' frm_Main（入金完了日の入力）が名指しする一覧画面: 受注を選んで frm_Main を開き、閉じると戻る。
-' 引数（呼び出し元 001 faMainMenu.5）: 基本の９項目 + 1（保守権限）+ 期限日付（PubStrLimitMaxDate）
+' 引数（呼び出し元 001 faMainMenu.ButtonClick）: 基本の９項目 + 1（保守権限）+ 期限日付（PubStrLimitMaxDate）
 '------------------------------------------------------------------------------
 Public Class FrmDtShahanLineCPDB15
     Inherits System.Windows.Forms.Form

@@ -46,7 +46,7 @@ Friend NotInheritable Class Customer
         Next
     End Sub
 
-    ''' <summary>A customer screen as frm_Main_Load (Frm_Main.4.vb:319-380, 727-751) leaves it.</summary>
+    ''' <summary>A customer screen as frm_Main_Load (Frm_Main.LoadAndResize.vb:319-380, 727-751) leaves it.</summary>
     Public Function NewScreen() As CTM00010.frm_Main
         Dim frm As New CTM00010.frm_Main
         S_Set(frm, "ObjChkEtcFlg", P_Array(Of CheckBox)(frm, "ChkEtcFlg", 10, "00"))
