@@ -39,7 +39,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
     ''' name not matching the class has no effect. ActiveReports raises ReportEnd once, after the
     ''' whole report has been processed.
     ''' </summary>
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoCarMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
 
     End Sub
 #End Region

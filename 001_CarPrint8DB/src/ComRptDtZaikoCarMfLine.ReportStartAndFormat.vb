@@ -12,7 +12,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
     ''' Landscape A4 list of purchased stock vehicles. The reader is handed to the report as its
     ''' data source, so the connection has to stay open while the report reads its rows.
     ''' </summary>
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub ComRptDtZaikoCarMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim SmCnStrCarP8 As String
         Dim SmComCarP8 As OleDbCommand
         Dim SmRdCarP8 As OleDbDataReader

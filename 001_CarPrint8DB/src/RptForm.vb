@@ -26,17 +26,17 @@ Inherits System.Windows.Forms.Form
     ''' </summary>
     Dim ObjIntZeroMode As Integer
 
-    Private Sub RptFrm_E00010_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub RptForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If blnCloseFlg Then
             Close()
         End If
     End Sub
 
-    Private Sub RptFrm_E00010_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
+    Private Sub RptForm_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
 
     End Sub
 
-    Private Sub RptFrm_E00010_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub RptForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
 
         ' The default printer is put back only when both printer names are known. A failure is
@@ -51,12 +51,12 @@ Inherits System.Windows.Forms.Form
 
     End Sub
 
-    Private Sub RptFrm_E00010_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub RptForm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
 
     End Sub
 
     'キーイベント処理
-    Private Sub RptFrm_E00010_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub RptForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Dim PsuIntKeyCode As System.Windows.Forms.Keys  'キーコード
         Dim PsuIntShiftCode As Short    'シフトコード
@@ -121,7 +121,7 @@ Inherits System.Windows.Forms.Form
     End Sub
 
     'ロード時処理
-    Private Sub RptFrm_E00010_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RptForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '各オブジェクトの表示を制御します
         blnCloseFlg = False
@@ -210,7 +210,7 @@ Inherits System.Windows.Forms.Form
 
     End Sub
 
-    Private Sub RptFrm_E00010_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub RptForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         '領域の設定
         Me.Viewer1.Height = Me.Height - 80
         Me.Viewer1.Width = Me.Width - 10

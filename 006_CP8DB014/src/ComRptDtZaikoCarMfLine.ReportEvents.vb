@@ -8,7 +8,7 @@ Imports Microsoft.VisualBasic
 Partial Public Class ComRptDtZaikoCarMfLine
     Inherits DataDynamics.ActiveReports.ActiveReport3
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub ComRptDtZaikoCarMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) _
                 Handles Me.ReportStart
 
         ' データベース(JET) オープン

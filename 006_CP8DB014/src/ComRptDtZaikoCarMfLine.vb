@@ -37,7 +37,7 @@ Partial Public Class ComRptDtZaikoCarMfLine
     ''' The Handles clause, not the method name, ties this to this report's ReportEnd, so renaming
     ''' the method leaves it attached.
     ''' </summary>
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub ComRptDtZaikoCarMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
 
     End Sub
 

@@ -52,7 +52,7 @@ Public Class ComRptAtesakiMfLineForm
         End If
     End Sub
 
-    Private Sub ComFrmRptLine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptAtesakiMfLineForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '***************************************
         '*　機能：ロード処理
         '***************************************

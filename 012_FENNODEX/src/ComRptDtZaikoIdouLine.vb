@@ -15,13 +15,13 @@ Public Class ComRptDtZaikoIdouLine
 
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoIdouLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         Dim rdr As OleDb.OleDbDataReader = TryCast(MyBase.DataSource, OleDb.OleDbDataReader)
         If rdr IsNot Nothing Then rdr.Close()
         If Obj_m_cnn IsNot Nothing Then Obj_m_cnn.Close()
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtZaikoIdouLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Dim cmd As OleDb.OleDbCommand                           ' コマンド オブジェクト 
         Dim reader As OleDb.OleDbDataReader                     ' リーダー
 

@@ -47,7 +47,7 @@ Public Class ComRptDtZaikoIdouLineFrm
         End If
     End Sub
 
-    Private Sub ComFrmRptLine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptDtZaikoIdouLineFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'レポート用フォーム読込
         Dim rpt1 As ComRptDtZaikoIdouLine 'レポート対象
 

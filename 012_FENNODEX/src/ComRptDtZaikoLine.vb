@@ -345,7 +345,7 @@ Imports DataDynamics.ActiveReports.Document
     Private m_iRow As Integer                       'データレコード内のカレントレコード位置
     Private Obj_m_cnn As System.Data.OleDb.OleDbConnection   'コネクション
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
 
         Dim L_Rs As System.Data.OleDb.OleDbDataReader = TryCast(Me.DataSource, System.Data.OleDb.OleDbDataReader)
         If Not L_Rs Is Nothing Then
@@ -358,7 +358,7 @@ Imports DataDynamics.ActiveReports.Document
 
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtZaikoLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Dim L_sqlComm As System.Data.OleDb.OleDbCommand
         Dim L_Rs As System.Data.OleDb.OleDbDataReader

@@ -636,7 +636,7 @@ Public Class ComRptDtZaikoLine2
 #End Region
 
 #Region "レポート終了 処理"
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoLine2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         If TypeOf DataSource Is System.Data.OleDb.OleDbDataReader Then
             CType(DataSource, System.Data.OleDb.OleDbDataReader).Close()
         End If
@@ -649,7 +649,7 @@ Public Class ComRptDtZaikoLine2
 
 #Region "レポート開始 処理"
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtZaikoLine2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         'データ抽出処理
         Dim ObjConnectString As String
         Dim objCMD As System.Data.OleDb.OleDbCommand

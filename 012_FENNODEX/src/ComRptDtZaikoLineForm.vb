@@ -35,7 +35,7 @@ Public Class ComRptDtZaikoLineForm
 
     End Sub
 
-    Private Sub ComFrmRptLine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptDtZaikoLineForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' KeyPreview lets the form's KeyDown see F12 even while the viewer has focus.
         Me.KeyPreview = True
         Me.Text = "Preview"

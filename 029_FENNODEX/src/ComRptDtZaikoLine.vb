@@ -10,7 +10,7 @@ Public Class ComRptDtZaikoLine
 
 #End Region
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         Dim dr As System.Data.OleDb.OleDbDataReader = TryCast(Me.DataSource, System.Data.OleDb.OleDbDataReader)
         If dr IsNot Nothing Then
             dr.Close()
@@ -22,7 +22,7 @@ Public Class ComRptDtZaikoLine
         End If
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtZaikoLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Dim strConn As String
         strConn = ComMjOLE.P_JetMdbGetConnectString()
 

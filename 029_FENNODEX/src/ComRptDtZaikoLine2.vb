@@ -649,7 +649,7 @@ Public Class ComRptDtZaikoLine2
 
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtZaikoLine2_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         If TypeOf DataSource Is System.Data.OleDb.OleDbDataReader Then
             CType(DataSource, System.Data.OleDb.OleDbDataReader).Close()
         End If
@@ -659,7 +659,7 @@ Public Class ComRptDtZaikoLine2
 
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtZaikoLine2_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         Dim strConn As String
         Dim sqlComm As OleDb.OleDbCommand

@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 Public Class ComRptAtesakiMfLineForm
     'タイトル：レポート出力画面品質変換モジュール（ComRptVbToArv3v0a品質変換モジュールをArv5v0aに移植）
     'メソッド一覧
-    '   Event ComFrmRptLine_Load(
+    '   Event ComRptAtesakiMfLineForm_Load(
     '   Private Event ComRptAtesakiMfLineForm_KeyDown(
     '           Private Event ComRptAtesakiMfLineForm_FormClosed(
     '   Event ComRptAtesakiMfLineForm_Resize
@@ -56,7 +56,7 @@ Public Class ComRptAtesakiMfLineForm
         End If
     End Sub
 
-    Private Sub ComFrmRptLine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ComRptAtesakiMfLineForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This lets the form see F12 before the viewer takes the key.
         Me.KeyPreview = True
         Me.Text = "Preview"

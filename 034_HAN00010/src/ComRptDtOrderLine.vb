@@ -19,11 +19,11 @@ Public Class ComRptDtOrderLine
 
     '------------------------------------------------------------------------------------------------------------------
     '   機能      : 出力終了
-    '   イベント  : ComRptAtesakiMfLine_ReportEnd
+    '   イベント  : ComRptDtOrderLine_ReportEnd
     '   機能説明  : ビューアのツールバーを有効に戻す
     '   備考      :
     '------------------------------------------------------------------------------------------------------------------
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtOrderLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ' Turns the viewer toolbar back on; ReportStart turned it off while the report is
         ' generated.
         ComRptDtOrderLineForm.Viewer1.Toolbar.Enabled = True
@@ -40,11 +40,11 @@ Public Class ComRptDtOrderLine
 
     '------------------------------------------------------------------------------------------------------------------
     '   機能      : 出力開始
-    '   イベント  : ComRptAtesakiMfLine_ReportStart
+    '   イベント  : ComRptDtOrderLine_ReportStart
     '   機能説明  : 
     '   備考      :
     '------------------------------------------------------------------------------------------------------------------
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtOrderLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         Dim blnOnOff As Boolean
         Dim dblValue1 As Double
         Dim dblValue2 As Double

@@ -8,7 +8,7 @@ Public Class ComRptDtOrderLineB
     Dim Objm_cnn As System.Data.OleDb.OleDbConnection
 
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptDtOrderLineB_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         'プレビュー画面にツールバーを表示する
         ComRptDtOrderLineCForm.Viewer1.Toolbar.Enabled = True
 
@@ -22,7 +22,7 @@ Public Class ComRptDtOrderLineB
 
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptDtOrderLineB_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         'SQL文
         Dim Objsql As String
         Dim Objsql1 As String

@@ -45,7 +45,7 @@ Public Class ComRptDtOrderLineBForm
 
     End Sub
 
-    Private Sub ComFrmRptLine_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptDtOrderLineBForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rpt As ComRptDtOrderLineB
 
         ' Lets this form's KeyDown see keys before the viewer control does.

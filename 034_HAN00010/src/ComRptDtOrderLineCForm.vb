@@ -58,7 +58,7 @@ Public Class ComRptDtOrderLineCForm
     '　　　：e              As      : 
     '　備考：処理概要(必要なら）
     '----------------------------------------------------------------------
-    Private Sub ComFrmRptLine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptDtOrderLineCForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Lets the form see F12 even while the viewer has focus.
         Me.KeyPreview = True

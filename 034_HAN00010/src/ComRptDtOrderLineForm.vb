@@ -48,7 +48,7 @@ Public Class ComRptDtOrderLineForm
     '　　　：e              As      : 
     '　備考：処理概要(必要なら）
     '----------------------------------------------------------------------
-    Private Sub ComFrmRptLine_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ComRptDtOrderLineForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Lets the form see F12 even while the viewer has focus.
         Me.KeyPreview = True

@@ -20,7 +20,7 @@ Public Class frm_Main
     '******************************************************
     '   画面起動時の処理
     '******************************************************
-    Private Sub RptFrm_E00010_Activated(ByVal sender As Object, _
+    Private Sub frm_Main_Activated(ByVal sender As Object, _
                                         ByVal e As System.EventArgs) Handles MyBase.Activated
         If blnCloseFlg = True Then
             Me.Close()
@@ -31,7 +31,7 @@ Public Class frm_Main
     '******************************************************
     '   入力項目にフォーカスが移った時処理
     '******************************************************
-    Private Sub RptFrm_E00010_Enter(ByVal sender As Object, _
+    Private Sub frm_Main_Enter(ByVal sender As Object, _
                                     ByVal e As System.EventArgs) Handles MyBase.Enter
 
     End Sub
@@ -39,7 +39,7 @@ Public Class frm_Main
     '******************************************************
     '   画面終了時の処理
     '******************************************************
-    Private Sub RptFrm_E00010_FormClosed(ByVal sender As Object, _
+    Private Sub frm_Main_FormClosed(ByVal sender As Object, _
                                          ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Dim StrMSGX As String
 
@@ -62,7 +62,7 @@ Public Class frm_Main
     '******************************************************
     '    フォーカスが移った時処理
     '******************************************************
-    Private Sub RptFrm_E00010_GotFocus(ByVal sender As Object, _
+    Private Sub frm_Main_GotFocus(ByVal sender As Object, _
                                        ByVal e As System.EventArgs) Handles MyBase.GotFocus
 
     End Sub
@@ -70,7 +70,7 @@ Public Class frm_Main
     '******************************************************
     '    F1〜F12キー処理（ファンクションキー以外の処理はカット)
     '******************************************************
-    Private Sub RptFrm_E00010_KeyDown(ByVal sender As Object, _
+    Private Sub frm_Main_KeyDown(ByVal sender As Object, _
                                       ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim intKeyCode As Short
         Dim intShift As Short
@@ -138,7 +138,7 @@ Public Class frm_Main
     '******************************************************
     '     画面表示時処理
     '******************************************************
-    Private Sub RptFrm_E00010_Load(ByVal sender As Object, _
+    Private Sub frm_Main_Load(ByVal sender As Object, _
                                    ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ObjStrArg() As Object   'パラメータリスト
         Dim intLoop As Integer
@@ -402,7 +402,7 @@ Public Class frm_Main
     '******************************************************
     '     フォームリサイズ処理
     '******************************************************
-    Private Sub RptFrm_E00010_Resize(ByVal sender As Object, _
+    Private Sub frm_Main_Resize(ByVal sender As Object, _
                                      ByVal e As System.EventArgs) Handles MyBase.Resize
 
         ' 40 pixels are left for the button row when the button is shown. E.g. form height 600

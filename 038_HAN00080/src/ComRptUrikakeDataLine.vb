@@ -7,7 +7,7 @@ Public Class ComRptUrikakeDataLine
         InitializeComponent()
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+    Private Sub ComRptUrikakeDataLine_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
         ComRptUrikakeDataLineForm.Viewer1.Toolbar.Enabled = True
         Dim objReader As OleDb.OleDbDataReader = TryCast(Me.DataSource, OleDb.OleDbDataReader)
         If objReader IsNot Nothing AndAlso Not objReader.IsClosed Then
@@ -20,7 +20,7 @@ Public Class ComRptUrikakeDataLine
         End If
     End Sub
 
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
+    Private Sub ComRptUrikakeDataLine_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
 
         '用紙設定
         Me.PageSettings.PaperKind = System.Drawing.Printing.PaperKind.A4

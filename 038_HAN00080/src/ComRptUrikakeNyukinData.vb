@@ -14,7 +14,7 @@ Public Class ComRptUrikakeNyukinData
     Dim Obj_m_cnn As OleDbConnection           ' ADOコネクションオブジェクト
     'INSERT END FOR VER12
 
-    Private Sub ComRptAtesakiMfLine_ReportEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+    Private Sub ComRptUrikakeNyukinData_ReportEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         '　プレビュー画面で印刷ボタン押下でダイアログを表示
         ComRptUrikakeNyukinDataForm.Viewer1.Toolbar.Enabled = True
         If TypeOf Me.DataSource Is OleDbDataReader Then DirectCast(Me.DataSource, OleDbDataReader).Close()
@@ -25,7 +25,7 @@ Public Class ComRptUrikakeNyukinData
     ''' The toolbar stays disabled until ReportEnd runs, so printing cannot start before all pages
     ''' are built.
     ''' </summary>
-    Private Sub ComRptAtesakiMfLine_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+    Private Sub ComRptUrikakeNyukinData_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' ページサイズ設定
         Me.PageSettings.PaperKind = Drawing.Printing.PaperKind.A4
         Me.PageSettings.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Portrait

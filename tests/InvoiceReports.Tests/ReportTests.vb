@@ -24,7 +24,7 @@ Public Class ReportTests
 
     ''' <summary>F5 as the user presses it (the print dialog, where a printer shows one, answered OK).</summary>
     Private Shared Sub S_PressF5(ByVal f As frm_Main)
-        SlipData.PressAnsweringPrintDialog(Sub() S_Call(f, "RptFrm_E00010_KeyDown", f, New KeyEventArgs(Keys.F5)))
+        SlipData.PressAnsweringPrintDialog(Sub() S_Call(f, "frm_Main_KeyDown", f, New KeyEventArgs(Keys.F5)))
     End Sub
 
     Private Shared Function P_PagesText(ByVal f As frm_Main) As String
