@@ -30,9 +30,9 @@ Partial Public Class frm_DtlShiireCar
         lblShiresakiName.Text = ""                      '仕入先名
         txtSokoKyoriShiire.Text = "0"                   '搬送距離
         CmbTenkenboUmu.SelectedIndex = 2                '点検簿
-        CmbTenkenboUmu.SelectedIndex = 2                '点検簿
-        CmbTenkenboUmu.SelectedIndex = 2                '点検簿
-        CmbTenkenboUmu.SelectedIndex = 2                '点検簿
+        CmbShuriRekiUmu.SelectedIndex = 2               '修理歴
+        CmbManualUmu.SelectedIndex = 2                  'マニュアル
+        CmbHoshoDocUmu.SelectedIndex = 2                '保証書
         txtSecretNotes.Text = ""                        '秘密欄
         lblShirePrice.Text = "0"                        '仕入代合計
         txtShireTaxRitsu.Text = P_NumFormatVB(PubDblTaxRitsu, "0.0")   '消費税率

@@ -151,6 +151,26 @@ Public Class CarTests
     End Sub
 
     <Fact>
+    Public Sub PurchaseCar_DetailFormClear_ResetsTheDocumentCombos()
+        Using data As New TestData()
+            Dim frm As frm_Main = P_NewEntry(1)
+            '修理歴・取説・保証書が「有」の仕入詳細（F7）をクリアすると、点検簿と同じく空欄（2）に戻る
+            MjMyPrj.PubStrCmbShuriRekiUmu = "1"
+            MjMyPrj.PubStrCmbManualUmu = "1"
+            MjMyPrj.PubStrCmbHoshoDocUmu = "1"
+            Dim IntIndex() As Integer = Nothing
+            data.OnForm = Sub(f As System.Windows.Forms.Form)
+                              Dim dtl As frm_DtlShiireCar = CType(f, frm_DtlShiireCar)
+                              TestData.Run(dtl, "S_FormClear")
+                              IntIndex = {dtl.CmbShuriRekiUmu.SelectedIndex, dtl.CmbManualUmu.SelectedIndex, dtl.CmbHoshoDocUmu.SelectedIndex}
+                              dtl.CmdFkey12.PerformClick()
+                          End Sub
+            frm.CmdFkey7.PerformClick()
+            Assert.Equal({2, 2, 2}, IntIndex)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PurchaseCar_PictureWhoseNameHasApostrophe_IsCopied()
         Using data As New TestData()
             Dim frm As frm_Main = P_NewEntry(1)
