@@ -518,7 +518,7 @@ Public Class ComFrmViewDtlShiireCar
 
             txtKatashiki.Text = StrSplitData(46) & ""
 
-            txtNenryo.Text = StrSplitData(46) & ""
+            txtNenryo.Text = StrSplitData(77) & ""
 
             ' Fields 100–104 hold the photo file names in slot order. They are kept so F5 can pass
             ' them to the report with the same path prefix.
