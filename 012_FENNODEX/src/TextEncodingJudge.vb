@@ -429,6 +429,9 @@ Module TextEncodingJudge
                 i += 1
             End If
         Next i
+        ' Plain single-byte text has no NUL byte (its lowercase letters pass the ranges above as kanji),
+        ' while UTF-16LE text has one in any ASCII character, a tab or a line end.
+        If Array.IndexOf(bytCode, CByte(0)) < 0 Then lngJudgeScore = 0
 
         Try
             JudgeUNI = CInt((lngJudgeScore * 100) / ((lngJudgeSize + 1) * 2))

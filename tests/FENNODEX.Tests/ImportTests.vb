@@ -81,6 +81,21 @@ Public Class ImportTests
         End Using
     End Sub
 
+    ''' <summary>A plain ASCII file (no byte-order mark) is read as the text it holds, not as UTF-16.</summary>
+    <Fact>
+    Public Sub PlainAsciiFileGivesItsRow()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            S_SeedMasters(df)
+            Dim StrFile As String = IO.Path.Combine(df.Path, "ascii.txt")
+            IO.File.WriteAllText(StrFile, "12" & vbTab & "2026/12/14" & vbTab & "101" & vbTab & "1" & vbTab & "ok" & vbCrLf, Text.Encoding.ASCII)
+            Dim imp As New FENNODEX.frm_InPutFile()
+            Dim Rows As List(Of String) = P_Read(imp, StrFile)
+            imp.Dispose()
+            Assert.Equal(1, Rows.Count)
+            Assert.StartsWith("0|", Rows(0))
+        End Using
+    End Sub
+
     ''' <summary>F10 numbers the lines of each day in date order, also when the file's last line has the earliest
     ''' date: the two lines of 12/14 get line numbers 1 and 2.</summary>
     <Fact>
