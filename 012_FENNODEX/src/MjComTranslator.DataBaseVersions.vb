@@ -466,7 +466,7 @@ Partial Module MjComTranslator
             End If
         End If
 
-        If P_PRT_CheckTableUmu("a_Version") = False Then
+        If PubCnectZdata.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, "a_Version", "TABLE"}).Rows.Count = 0 Then
             If BlnOpenMdbFlg = True Then Call S_JetMdbCloseZdata()
             Exit Function
         End If

@@ -666,7 +666,7 @@ Partial Module MjComTranslator
         End If
 
         ' A missing a_Version table returns the fixed stamp without querying.
-        If P_PRT_CheckTableUmu("a_Version") = False Then Exit Function
+        If PubCnectZdata.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, "a_Version", "TABLE"}).Rows.Count = 0 Then Exit Function
 
         '--- SQL発行 ------------------------
         StrSQLSelect = "SELECT a_Version.* "

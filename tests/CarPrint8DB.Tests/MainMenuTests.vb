@@ -26,6 +26,15 @@ Public Class MainMenuTests
         End Using
     End Sub
 
+    ''' <summary>Without the optional PrtData.mdb the menu shows the Z database version that ZdataLog.mdb holds.</summary>
+    <Fact>
+    Public Sub StartWithoutPrintDatabaseShowsTheZdataVersion()
+        Using m As New MenuFolder(), dlg As New Dialogs()
+            IO.File.Delete(IO.Path.Combine(m.DataDir, "PrtData.mdb"))
+            m.WithMenu(Sub(f) Assert.Contains("<データベースバージョン Z>  2011/01/05", f.txtInfo.Text))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub StartStopsWithE011WithoutCP8DB011()
         Using m As New MenuFolder(withCP8DB011:=False), dlg As New Dialogs()
