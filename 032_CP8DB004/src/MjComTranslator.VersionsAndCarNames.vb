@@ -666,7 +666,10 @@ Partial Module MjComTranslator
         End If
 
         ' A missing a_Version table returns the fixed stamp without querying.
-        If PubCnectZdata.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, "a_Version", "TABLE"}).Rows.Count = 0 Then Exit Function
+        If PubCnectZdata.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, "a_Version", "TABLE"}).Rows.Count = 0 Then
+            If BlnDataOpen = True Then Call S_JetMdbCloseZdata()
+            Exit Function
+        End If
 
         '--- SQL発行 ------------------------
         StrSQLSelect = "SELECT a_Version.* "
