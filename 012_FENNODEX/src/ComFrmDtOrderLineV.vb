@@ -711,7 +711,7 @@ Public Class ComFrmDtOrderLineV
             If IsNumeric(ObjTxtIndex.Text & Space(1)) = False Then
                 Call ComMjMsgBox.S_MsgBox("データNoは数値を設定して下さい。", "S", 1) : ObjTxtIndex.Focus() : Exit Function
             Else
-                If CDbl(ObjTxtIndex.Text) > 1000000000 Then
+                If CDbl(ObjTxtIndex.Text) > 1000000000 Or CDbl(ObjTxtIndex.Text) < CDbl(-2147483648) Then
                     Call ComMjMsgBox.S_MsgBox("入力値が大きすぎます。", "S", 1) : ObjTxtIndex.Focus() : Exit Function
                 End If
                 ObjTxtIndex.Text = CInt(Fix(ObjTxtIndex.Text))

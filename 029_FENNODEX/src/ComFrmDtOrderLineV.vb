@@ -872,9 +872,9 @@ Public Class ComFrmDtOrderLineV
                     Exit Function
                 End If
 
-                ' The cap of 1,000,000,000 sits below the Integer limit of 2,147,483,647, so the
-                ' CInt below cannot overflow.
-                If CDbl(txtWork.Text) > 1000000000 Then
+                ' The cap of 1,000,000,000 sits below the Integer limit of 2,147,483,647, and the
+                ' floor is the Integer limit -2,147,483,648, so the CInt below cannot overflow.
+                If CDbl(txtWork.Text) > 1000000000 Or CDbl(txtWork.Text) < CDbl(-2147483648) Then
                     S_MsgBox("入力値が大きすぎます。", "S", 1)
                     txtWork.Focus()
                     Exit Function

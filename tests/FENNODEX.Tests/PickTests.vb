@@ -159,4 +159,23 @@ Public Class PickTests
         End Using
     End Sub
 
+    ''' <summary>The sales-data list (return source, F8 on a 売上 line) refuses a data No below the Integer range with a
+    ''' message, as it refuses one above it.</summary>
+    <Fact>
+    Public Sub SalesListF1RefusesADataNoBelowTheIntegerRange()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            FENNODEX.ComMjVariable.PubStrCtrl001 = "1000"
+            Dim lst As New FENNODEX.ComFrmDtOrderLineV()
+            lst.Show()
+            Application.DoEvents()
+            lst.txtSelIndex.Text = "-99999999999"
+            Try
+                lst.CmdFkey1.PerformClick()
+            Finally
+                lst.Close()
+            End Try
+            Assert.Contains("入力値が大きすぎます。", dlg.Messages)
+        End Using
+    End Sub
+
 End Class
