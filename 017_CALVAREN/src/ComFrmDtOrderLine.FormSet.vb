@@ -117,8 +117,8 @@ Partial Public Class ComFrmDtOrderLine
         Select Case PubIntProductOfKind
             Case 2
                 ' For product kind 2, the sales modes that need the payment join are 6, 401, 511
-                ' and 515. The Case Else branch uses 6, 411, 501 and 505 instead. Keep these lists
-                ' in step with the WHERE clauses that test the payment table.
+                ' and 515. The Case Else branch uses 6, 411, 501, 505 and 506 instead. Keep these
+                ' lists in step with the WHERE clauses that test the payment table.
                 If (ObjIntMode = 6 Or ObjIntMode = 401 Or ObjIntMode = 511 Or ObjIntMode = 515) Then   '売上
                     StrSelect = StrSelect & _
                                          ObjStrTargetDataMain & ".KbnCustomer, " & _
@@ -140,7 +140,7 @@ Partial Public Class ComFrmDtOrderLine
                 End If
 
             Case Else
-                If (ObjIntMode = 6 Or ObjIntMode = 411 Or ObjIntMode = 501 Or ObjIntMode = 505) Then   '売上
+                If (ObjIntMode = 6 Or ObjIntMode = 411 Or ObjIntMode = 501 Or ObjIntMode = 505 Or ObjIntMode = 506) Then   '売上
                     StrSelect = StrSelect & _
                                          ObjStrTargetDataMain & ".KbnCustomer, " & _
                                          ObjStrTargetDataNyukin & ".OrderNo as OrderNoNkn, " & _

@@ -252,6 +252,32 @@ Public Class SlipTests
     End Sub
 
     <Fact>
+    Public Sub SalesHistory506_PaidOmitListsOnlyTheUnpaidSlips()
+        Using data As New DataFolder(1, 506), dlg As New Dialogs()
+            '車両管理の販売履歴(モード 506、車台番号指定)：同じ車台の売上 2 件、2 は入金あり
+            Dim StrToday As String = Date.Today.ToString("yyyy/MM/dd")
+            For Each IntNo As Integer In New Integer() {1, 2}
+                data.Exec("INSERT INTO TblDtOrderMain (OrderNo, ShadaiBango, BillKubun, YobiNum1, YobiNum3, DeleteFlg, DateEstimate, DateSaled, DateNyukinKanryo, TotalNyukinGaku, TotalGokeiGaku) " &
+                          "VALUES (" & IntNo & ", 'ABC-123', '0', 0, 0, '0', '" & StrToday & "', '" & StrToday & "', '', 0, 11000)")
+            Next
+            data.Exec("INSERT INTO TblDtOrderNyukinTAN (OrderNo, DateNyukin, BlcNo, NyukinGaku, NyukinKbn, DeleteFlg) VALUES (2, '" & StrToday & "', 1, 5000, 1, '0')")
+            ComMjVariable.PubStrCtrl001 = "506"
+            ComMjVariable.PubStrSelectIndex3 = "ABC-123"
+            Dim lst As ComFrmDtOrderLine = Global.HAN00010.My.MyProject.Forms.ComFrmDtOrderLine
+            lst.Show()
+            Application.DoEvents()
+            Try
+                Assert.Equal(2, lst.FpSpread1.ActiveSheet.RowCount)
+                lst.CnkNyukinSumiOmitt.Checked = True
+                lst.CmdFkey1.PerformClick()
+                Assert.Equal(1, lst.FpSpread1.ActiveSheet.RowCount)
+            Finally
+                lst.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListReportI_ShowsEachUnpaidAmountAndTheTotalInFull()
         Using data As New DataFolder(1, 1), dlg As New Dialogs()
             Dim frm As frm_Main = P_RegisterEstimate(dlg, "一覧 五郎")
