@@ -313,10 +313,11 @@ Partial Public Class ComFrmDtOrderLine
 
         'OrderNo
         If Trim(txtSelIndex.Text + Space(1)) <> "" Then
-            ' Non-numeric text makes CInt raise here, before the Try block. Zero or a negative
+            ' Text that is not a whole number within the Integer range, zero or a negative
             ' number adds no OrderNo filter.
-            If CInt(txtSelIndex.Text + Space(1)) > 0 Then
-                StrWhere = StrWhere & "AND (" & ObjStrTargetDataMain & ".OrderNo = " & CInt(txtSelIndex.Text + Space(1)) & ")"
+            Dim intSelIndex As Integer
+            If Integer.TryParse(Trim(txtSelIndex.Text + Space(1)), intSelIndex) AndAlso intSelIndex > 0 Then
+                StrWhere = StrWhere & "AND (" & ObjStrTargetDataMain & ".OrderNo = " & intSelIndex & ")"
             End If
         End If
 
@@ -514,10 +515,10 @@ Partial Public Class ComFrmDtOrderLine
         End Select
 
         '顧客ＣＤ
-        If IsNumeric(Trim(txtSelCustCd.Text & "")) Then
+        If IsNumeric(Trim(txtSelCustCd.Text & "")) AndAlso CDbl(txtSelCustCd.Text) <= CDbl(2147483647) AndAlso CDbl(txtSelCustCd.Text) >= CDbl(-2147483648) Then
             ' IsNumeric accepts decimals, and CInt rounds them half to even. For example, "12.5"
             ' filters customer 12 and "13.5" filters customer 14. A value beyond the Integer range
-            ' raises before the query runs.
+            ' adds no filter, as non-numeric text does.
             StrWhere = StrWhere & "AND (" & ObjStrTargetDataMain & ".CustomerCd = " & CInt(txtSelCustCd.Text + Space(1)) & ")"
         End If
 

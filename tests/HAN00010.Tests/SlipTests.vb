@@ -252,6 +252,31 @@ Public Class SlipTests
     End Sub
 
     <Fact>
+    Public Sub BillCancelList_F5WithUnconvertibleSearchFieldsListsAgain()
+        Using data As New DataFolder(2, 401), dlg As New Dialogs()
+            '請求書出力の取消(モード 401、HAN00050 から)：F1 の後にデータNoへ文字、顧客CDへ整数の範囲を超える値を入れて F5
+            Dim StrToday As String = Date.Today.ToString("yyyy/MM/dd")
+            data.Exec("INSERT INTO TblDtOrderHanMain (OrderNo, BillKubun, YobiNum1, YobiNum3, DeleteFlg, DateEstimate, DateSaled, DatePrintSeikyusho, DateNyukinKanryo, TotalNyukinGaku, TotalGokeiGaku) " &
+                      "VALUES (1, '0', 0, 0, '0', '" & StrToday & "', '" & StrToday & "', '" & StrToday & "', '', 0, 11000)")
+            ComMjVariable.PubStrCtrl001 = "401"
+            Dim lst As ComFrmDtOrderLine = Global.HAN00010.My.MyProject.Forms.ComFrmDtOrderLine
+            lst.Show()
+            Application.DoEvents()
+            Try
+                lst.CmdFkey1.PerformClick()
+                lst.FpSpread1.ActiveSheet.Cells(0, 1).Value = True
+                lst.txtSelIndex.Text = "abc"
+                lst.txtSelCustCd.Text = "99999999999"
+                lst.CmdFkey5.PerformClick()
+                Assert.Equal(0, lst.FpSpread1.ActiveSheet.RowCount)
+            Finally
+                lst.Close()
+            End Try
+            Assert.Equal("", data.Scalar("SELECT DatePrintSeikyusho FROM TblDtOrderHanMain WHERE OrderNo = 1").ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SalesHistory506_PaidOmitListsOnlyTheUnpaidSlips()
         Using data As New DataFolder(1, 506), dlg As New Dialogs()
             '車両管理の販売履歴(モード 506、車台番号指定)：同じ車台の売上 2 件、2 は入金あり
