@@ -534,7 +534,7 @@ Public Class frm_Main
                         ObjSQLString = ObjSQLString & "DeleteFlg) "
                         ObjSQLString = ObjSQLString & "values ("
                         ObjSQLString = ObjSQLString & "'" & ObjStrTextName & "',"
-                        ObjSQLString = ObjSQLString & "'" & ObjStrTextName & "',"
+                        ObjSQLString = ObjSQLString & "Null,"
                         ObjSQLString = ObjSQLString & "" & ObjNumSort & ","
                         ObjSQLString = ObjSQLString & "'" & P_GetDayOfNow(1) & "',"
                         ObjSQLString = ObjSQLString & "'" & P_GetForDbSetString(Trim(PubStrUserId + Space(1))) & "',"
@@ -546,17 +546,20 @@ Public Class frm_Main
                         ObjSQLString = "UPDATE " & ObjStrTargetTbl & " "
                         ObjSQLString = ObjSQLString & "SET "
                         ObjSQLString = ObjSQLString & "GrpName='" & ObjStrTextName & "', "
-                        ' OldName is set to the current name on both insert and update, so it
-                        ' always mirrors GrpName as last saved.
-                        ObjSQLString = ObjSQLString & "OldName='" & ObjStrTextName & "', "
+                        ' Insert and update leave OldName Null, marking the rows written in this
+                        ' save; at the end of the save it is set to GrpName, so it mirrors GrpName
+                        ' as last saved.
+                        ObjSQLString = ObjSQLString & "OldName=Null, "
                         ObjSQLString = ObjSQLString & "SortId=" & ObjNumSort & ", "
                         ObjSQLString = ObjSQLString & "UpdateDay='" & P_GetDayOfNow(1) & "', "
                         ObjSQLString = ObjSQLString & "UpdateUser='" & P_GetForDbSetString(Trim(PubStrUserId + Space(1))) & "', "
                         ObjSQLString = ObjSQLString & "DeleteFlg='" & ObjNumDeleted.ToString & "' "
-                        ' Rows are matched by their loaded name only. That is why P_DataCheck
-                        ' rejects duplicate names: a repeated name would let this UPDATE change
-                        ' every row sharing it.
-                        ObjSQLString = ObjSQLString & "WHERE (GrpName = '" & ObjStrTextNameOld & "') "
+                        ' Rows are matched by their loaded name among the rows not yet written in
+                        ' this save, so a row that took this name earlier in the save (names
+                        ' swapped, or a new row) is left alone. P_DataCheck rejects duplicate
+                        ' names: a repeated loaded name would let this UPDATE change every row
+                        ' sharing it.
+                        ObjSQLString = ObjSQLString & "WHERE (GrpName = '" & ObjStrTextNameOld & "' AND OldName Is Not Null) "
                     Case 3
                         ObjSQLString = "UPDATE " & ObjStrTargetTbl & " "
                         ObjSQLString = ObjSQLString & "SET "
@@ -590,7 +593,12 @@ Public Class frm_Main
         Next
         ' Commit happens only when at least one statement ran and none failed. With no changes,
         ' the empty transaction is rolled back.
+        ' Before the commit, the rows written in this save get OldName back from GrpName.
         If ObjIntJobCount > 0 And ObjIntErrCount = 0 Then
+            objCm = New OleDb.OleDbCommand("UPDATE " & ObjStrTargetTbl & " SET OldName = GrpName WHERE OldName Is Null", PubCnDat)
+            objCm.Transaction() = objTransaction
+            objCm.ExecuteNonQuery()
+            objCm.Dispose()
             objTransaction.Commit()
             P_Update = True
         Else

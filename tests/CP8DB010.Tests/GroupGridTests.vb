@@ -47,6 +47,42 @@ Public Class GroupGridTests
         End Using
     End Sub
 
+    ''' <summary>Two names swapped in one save stay two names: each row gets the other's name, not both the same one.</summary>
+    <Fact>
+    Public Sub SwappedNames_AreSavedByF1()
+        Using data As New TestData("2", "")
+            data.Exec(C_ROW & "('部品', '部品', 1, '0'), ('用品', '用品', 2, '0')")
+            Dim frm As frm_Main = TestData.ShowMain()
+            Dim grid As DataGridView = frm.DataGridViewEx1
+            TestData.TypeCell(grid, COL_NAME, 0, "用品")
+            TestData.TypeCell(grid, COL_NAME, 1, "部品")
+            frm.CmdBtn1.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(data.Messages)
+            Assert.Equal("用品/部品", grid(COL_NAME, 0).Value & "/" & grid(COL_NAME, 1).Value)
+            Assert.Equal("用品,用品/部品,部品", data.Scalar("SELECT group_concat(GrpName || ',' || OldName, '/') FROM (SELECT * FROM TblMfGrp2 ORDER BY SortId)").ToString())
+            frm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A new row takes the name a stored row leaves, and a sort by 名称 (a header click) puts the new row first:
+    ''' the save adds the one and renames the other.</summary>
+    <Fact>
+    Public Sub NewRowTakingALeftName_SortedFirst_IsSavedByF1()
+        Using data As New TestData("2", "")
+            data.Exec(C_ROW & "('CCC', 'CCC', 1, '0')")
+            Dim frm As frm_Main = TestData.ShowMain()
+            Dim grid As DataGridView = frm.DataGridViewEx1
+            TestData.TypeCell(grid, COL_NAME, 0, "DDD")
+            TestData.TypeCell(grid, COL_NAME, 1, "CCC")
+            grid.Sort(grid.Columns(COL_NAME), System.ComponentModel.ListSortDirection.Ascending)
+            frm.CmdBtn1.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("CCC,CCC/DDD,DDD", data.Scalar("SELECT group_concat(GrpName || ',' || OldName, '/') FROM (SELECT * FROM TblMfGrp2 ORDER BY GrpName)").ToString())
+            frm.Close()
+        End Using
+    End Sub
+
     ''' <summary>無効 ticked on a row disables it (DeleteFlg '1') when the form closes.</summary>
     <Fact>
     Public Sub DisabledRow_IsSavedOnClose()
