@@ -75,6 +75,7 @@ Public Class ComFrmDtUrikakeNrkLine
     '**************************************************************************
     Private Sub ComFrmDtUrikakeNrkLine_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim I As Short
+        If ObjCmbSel Is Nothing Then Exit Sub                   ' Load stopped before the form was set up (database not opened)
         For I = 0 To ObjCmbSel.Length - 1
             ' Combo indexes are stored under keys 1 to 3 and keywords under keys 5 to 7. Load
             ' reads the same keys, so the numbers must stay matched.

@@ -100,6 +100,30 @@ Public Class ListTests
         End Using
     End Sub
 
+    ''' <summary>The payments list closes itself in Load when the data database does not open (its folder is gone); its
+    ''' FormClosed then runs before the search boxes were set up.</summary>
+    <Fact>
+    Public Sub PaymentsListClosesWhenTheDataBaseDoesNotOpen()
+        Using m As New MenuFolder()
+            Dim f = m.ShowMenu()
+            Dim frm As New ComFrmDtUrikakeNrkLine()
+            Dim err As Exception = Nothing
+            Dim h As New Threading.ThreadExceptionEventHandler(Sub(s, e) err = e.Exception)
+            AddHandler Application.ThreadException, h
+            Try
+                ComMjVariable.PubStrDataPath = m.Exe("Missing\")
+                frm.Show()
+                Application.DoEvents()
+                Assert.Contains("データベースOPENエラー" & vbCrLf & "処理を中止します。", m.Messages)
+                Assert.Null(err)
+            Finally
+                RemoveHandler Application.ThreadException, h
+                frm.Dispose()
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The payments list's F1 key refuses a non-numeric 顧客CD while the list (itself a ShowDialog) stays the
     ''' active window: one OK closes the message, the focus is back in the box, and the list lists again.</summary>
     <Fact>
