@@ -1543,17 +1543,23 @@ Public Class ComFrmDtUrikakeNrkLine
         UpdateRecCount = 0
 
         For Index = 0 To strSql.Count - 1
-            ' Execute the INSERT.
-            cmdUpd = New OleDbCommand(strInsert, PubCnectTemp1)
-            cmdUpd.Transaction = UpdateTrans
-            Call S_AddSqlParams(cmdUpd, strSql(Index))
-            cmdUpd.ExecuteNonQuery()        '実行
-            cmdUpd.Dispose()
-            UpdateRecCount = UpdateRecCount + 1
+            Try
+                ' Execute the INSERT.
+                cmdUpd = New OleDbCommand(strInsert, PubCnectTemp1)
+                cmdUpd.Transaction = UpdateTrans
+                Call S_AddSqlParams(cmdUpd, strSql(Index))
+                cmdUpd.ExecuteNonQuery()        '実行
+                cmdUpd.Dispose()
+                UpdateRecCount = UpdateRecCount + 1
+            Catch ex As Exception
+                cmdUpd.Dispose()
+                Cnt = Cnt + 1
+            End Try
         Next
 
         If Cnt > 0 Then
             UpdateTrans.Rollback()
+            Call S_MsgBox("TmpMfCustomer INSERT 失敗 処理を中止します。", "S", 1)
         ElseIf UpdateRecCount > 0 Then
             UpdateTrans.Commit()
             rtn = True

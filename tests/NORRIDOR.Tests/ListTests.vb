@@ -124,6 +124,35 @@ Public Class ListTests
         End Using
     End Sub
 
+    ''' <summary>F8 印刷 of the payments list with a temp table that lacks a column the print fills: the print stops with
+    ''' its message, and the temp database it opened is closed again with the transaction ended.</summary>
+    <Fact>
+    Public Sub PaymentsPrintRollsBackWhenAnInsertFails()
+        Using m As New MenuFolder()
+            Dim f = m.ShowMenu()
+            Try
+                m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeNyukinHan (CustomerCd, NyukinDay, BlcNo, NyukinGaku, JishaFutanKin, TotalKin, KasanFlg, DeleteFlg) VALUES (7, '" & Date.Today.ToString("yyyyMMdd") & "', 1, 5000, 0, 5000, '0', '0')")
+                m.Sql("../TEMP/TempDat1.mdb", "ALTER TABLE TmpMfCustomer DROP COLUMN FootNotes")   ' a temp table of another layout
+                Dim made As Object = Nothing
+                m.OnForm("ComFrmDtUrikakeNrkLine") = Sub(frm)
+                                                         S_Key(frm, "CmdFkey1")
+                                                         Try
+                                                             made = P_Call(frm, "P_MakeTmpRptUrikakeLine")   ' F8 印刷
+                                                         Catch ex As TargetInvocationException
+                                                             made = ex.InnerException.Message
+                                                         End Try
+                                                         frm.Close()
+                                                     End Sub
+                MenuFolder.Press(f.BtnN2_10)
+                Assert.Equal(False, made)
+                Assert.Contains("TmpMfCustomer INSERT 失敗 処理を中止します。", m.Messages)
+                Assert.False(ComMjOLE.PubBlnOpenModeTemp1)
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The payments list's F1 key refuses a non-numeric 顧客CD while the list (itself a ShowDialog) stays the
     ''' active window: one OK closes the message, the focus is back in the box, and the list lists again.</summary>
     <Fact>
