@@ -1322,7 +1322,7 @@ Public Class ComFrmDtUrikakeNrkLine
         rtn = 0
         If InIntMode = 0 Then
             If Dir(InStrPutFileName) <> "" Then             ' ファイルが存在したときの処理を記述します。
-                If P_MsgYorN(InStrPutFileName & " は既に存在しています。" & vbCrLf & "上書きしてよろしいですか？", 0, 1) = True Then
+                If P_MsgYorN(InStrPutFileName & " は既に存在しています。" & vbCrLf & "上書きしてよろしいですか？", 0, 1) = False Then
                     Call S_MsgBox("処理を中止しました。", "I", 1)
                     Exit Function
                 End If

@@ -153,6 +153,31 @@ Public Class ListTests
         End Using
     End Sub
 
+    ''' <summary>The payments list's CSV export in its asking mode, over a file that is there: はい to 上書きしてよろしいですか？
+    ''' writes the file.</summary>
+    <Fact>
+    Public Sub PaymentsCsvOverwritesAnExistingFileOnYes()
+        Using m As New MenuFolder()
+            Dim f = m.ShowMenu()
+            Try
+                m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeNyukinHan (CustomerCd, NyukinDay, BlcNo, NyukinGaku, JishaFutanKin, TotalKin, KasanFlg, DeleteFlg) VALUES (7, '" & Date.Today.ToString("yyyyMMdd") & "', 1, 5000, 0, 5000, '0', '0')")
+                Dim csv As String = m.Exe("UrNuKn.csv")
+                IO.File.WriteAllText(csv, "old")
+                Dim written As Object = Nothing
+                m.OnForm("ComFrmDtUrikakeNrkLine") = Sub(frm)
+                                                         S_Key(frm, "CmdFkey1")
+                                                         written = P_Call(frm, "P_PutCsvData", csv, 0)
+                                                         frm.Close()
+                                                     End Sub
+                MenuFolder.Press(f.BtnN2_10)
+                Assert.Equal(1, written)
+                Assert.Contains("5000", IO.File.ReadAllText(csv, Text.Encoding.Unicode).Replace(",", ""))
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The payments list's F1 key refuses a non-numeric 顧客CD while the list (itself a ShowDialog) stays the
     ''' active window: one OK closes the message, the focus is back in the box, and the list lists again.</summary>
     <Fact>
