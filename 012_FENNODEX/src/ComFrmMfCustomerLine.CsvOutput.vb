@@ -82,9 +82,8 @@ Partial Public Class ComFrmMfCustomerLine
         If InIntMode = 0 Then
             ' Only mode 0 asks before overwriting. Any other mode overwrites silently.
             If Dir(InStrPutFileName, vbNormal) <> "" Then
-                ' A nonzero answer means the user declined, and the function returns 0 with
-                ' nothing written.
-                If ComMjMsgBox.P_MsgYorN(InStrPutFileName + " は既に存在しています。" + vbCrLf + "上書きしてよろしいですか？", 0, 1) <> 0 Then
+                ' A "No" answer returns 0 with nothing written.
+                If ComMjMsgBox.P_MsgYorN(InStrPutFileName + " は既に存在しています。" + vbCrLf + "上書きしてよろしいですか？", 0, 1) = False Then
                     Call ComMjMsgBox.S_MsgBox("処理を中止しました。", "I", 1)
                     Exit Function
                 End If

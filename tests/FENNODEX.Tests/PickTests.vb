@@ -159,6 +159,27 @@ Public Class PickTests
         End Using
     End Sub
 
+    ''' <summary>The customer list's F7 CSV to a file that exists already: はい to the overwrite question writes the list.</summary>
+    <Fact>
+    Public Sub CustomerListCsvOverwritesAnExistingFileOnYes()
+        Using dlg As New Dialogs(), df As New DataFolder()
+            S_SeedMasters(df)
+            S_SeedSupplier(df)
+            Dim StrFile As String = IO.Path.Combine(df.Path, "customers.txt")
+            IO.File.WriteAllText(StrFile, "old")
+            Dim cus As New FENNODEX.ComFrmMfCustomerLine()
+            cus.Show()
+            Application.DoEvents()
+            Try
+                cus.CmdFkey1.PerformClick()
+                P_Call(cus, "P_PutCsvData", StrFile, 0)
+            Finally
+                cus.Close()
+            End Try
+            Assert.Contains("山田部品商会", IO.File.ReadAllText(StrFile))
+        End Using
+    End Sub
+
     ''' <summary>The sales-data list (return source, F8 on a 売上 line) refuses a data No below the Integer range with a
     ''' message, as it refuses one above it.</summary>
     <Fact>
