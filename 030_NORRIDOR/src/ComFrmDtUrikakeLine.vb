@@ -1433,17 +1433,23 @@ Public Class ComFrmDtUrikakeLine
         InCnt = 0
         For i = 1 To UBound(StrSqlIns)
             If Trim(StrSqlIns(i) & Space(1)) <> "" Then
-                Db_Com = New OleDb.OleDbCommand(StrSqlIns(i), PubCnectTemp1)
-                Db_Com.Transaction = Db_Tran
+                Try
+                    Db_Com = New OleDb.OleDbCommand(StrSqlIns(i), PubCnectTemp1)
+                    Db_Com.Transaction = Db_Tran
 
-                Db_Com.ExecuteNonQuery()
-                Db_Com.Dispose()
-                InCnt = InCnt + 1
+                    Db_Com.ExecuteNonQuery()
+                    Db_Com.Dispose()
+                    InCnt = InCnt + 1
+                Catch ex As Exception
+                    Db_Com.Dispose()
+                    InTorikeshiCnt = InTorikeshiCnt + 1
+                End Try
             End If
 
         Next
         If InTorikeshiCnt > 0 Then
             Db_Tran.Rollback()
+            Call S_MsgBox("TmpMfCustomer INSERT 失敗 処理を中止します。", "S", 1)
         ElseIf InCnt > 0 Then
             Db_Tran.Commit()
             P_MakeTmpRptUrikakeLine = True

@@ -153,6 +153,35 @@ Public Class ListTests
         End Using
     End Sub
 
+    ''' <summary>F8 印刷 of the receivables list with a temp table that lacks a column the print fills: the print stops
+    ''' with its message and the temp database it opened is closed again.</summary>
+    <Fact>
+    Public Sub ReceivablesPrintRollsBackWhenAnInsertFails()
+        Using m As New MenuFolder()
+            Dim f = m.ShowMenu()
+            Try
+                m.Sql("AllData.mdb", "INSERT INTO TblDtUrikakeDataHan (CustomerCd, KonkaiTargetYYYY, KonkaiTargetMM, KonkaiMaeSeikyuKin, KonkaiNukinKin, KonkaiKurikoshiKin, KonkaiOkaiageKin, KonkaiSeikyuTaxKin, KonkaiSeikyuKin, StartZankin, DeleteFlg) VALUES (7, '2026', '11', 1000, 400, 600, 2000, 200, 2800, 0, '0')")
+                m.Sql("../TEMP/TempDat1.mdb", "ALTER TABLE TmpMfCustomer DROP COLUMN CutomerName5")   ' a temp table of another layout
+                Dim made As Object = Nothing
+                m.OnForm("ComFrmDtUrikakeLine") = Sub(frm)
+                                                      S_Key(frm, "CmdFkey1")
+                                                      Try
+                                                          made = P_Call(frm, "P_MakeTmpRptUrikakeLine")   ' F8 印刷
+                                                      Catch ex As TargetInvocationException
+                                                          made = ex.InnerException.Message
+                                                      End Try
+                                                      frm.Close()
+                                                  End Sub
+                MenuFolder.Press(f.BtnN2_09)
+                Assert.Equal(False, made)
+                Assert.Contains("TmpMfCustomer INSERT 失敗 処理を中止します。", m.Messages)
+                Assert.False(ComMjOLE.PubBlnOpenModeTemp1)
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
     ''' <summary>The payments list's CSV export in its asking mode, over a file that is there: はい to 上書きしてよろしいですか？
     ''' writes the file.</summary>
     <Fact>
